@@ -1,0 +1,56 @@
+Partial Class Frm_JudgeAsstRegister
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Txt_Region As System.Windows.Forms.TextBox
+    Public WithEvents Combo_Team As System.Windows.Forms.ComboBox
+    Public WithEvents TxtNameFirst As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MemNo As System.Windows.Forms.TextBox
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Btn_Clear As System.Windows.Forms.Button
+    Public WithEvents Lab_Nat As System.Windows.Forms.Label
+    Friend WithEvents Btn_Register As System.Windows.Forms.Button
+    Friend WithEvents Btn_Edit As System.Windows.Forms.Button
+    Friend WithEvents Rad_Asst As System.Windows.Forms.RadioButton
+    Friend WithEvents Rad_Judge As System.Windows.Forms.RadioButton
+    Friend WithEvents Btn_LinkPhoto As System.Windows.Forms.Button
+    Friend WithEvents LstV_JdgList As System.Windows.Forms.ListView
+    Friend WithEvents JNum As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JMemNo As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JChapt As System.Windows.Forms.ColumnHeader
+    Friend WithEvents JNat As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Combo_ChiefJudge As System.Windows.Forms.ComboBox
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents PreviewToolStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStrip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Ctx_PhotoManager As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPageSizeAndMargins As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpSystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents Lab_AsstListed As System.Windows.Forms.Label
+    Public WithEvents Lab_JdgsListed As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItemCSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LstV_AstList As System.Windows.Forms.ListView
+    Friend WithEvents ANum As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ANat As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AMem As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AChapt As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripLogo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Toolstrip_Highlight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_MemChapt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents OutputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Preview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Print As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Highlight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_MemChapt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Logo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_CSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UtilitiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

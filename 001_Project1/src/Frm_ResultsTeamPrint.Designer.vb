@@ -1,0 +1,56 @@
+Partial Class Frm_ResultsTeamPrint
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Txt_TeamMemNo As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStrip_Preview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Print As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Defaults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Margins As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Help As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_FPSlogs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Chk_Level As System.Windows.Forms.CheckBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip_Designer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Combo_Reports As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Ctx_SeqLinked As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripLogo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents UtilitiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Designer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Defaults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Preview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Print As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Textfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_CSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Logo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Info As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Textfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_CSV As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStrip_Flags As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Rad_RepSortAlph As System.Windows.Forms.RadioButton
+    Friend WithEvents Rad_RepSortNum As System.Windows.Forms.RadioButton
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Menu_SeqLock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_SeqLock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStrip_ScoreAdjustment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents HdrStrip_1 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Margins As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutputList As System.Windows.Forms.ContextMenuStrip
+End Class

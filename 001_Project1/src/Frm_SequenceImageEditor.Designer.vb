@@ -1,0 +1,57 @@
+Partial Class Frm_SequenceImageEditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Menu_Preview4Up As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Print4Up As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Prev4Up As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Print4Up As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_ClearGrab As System.Windows.Forms.Button
+    Friend WithEvents Menu_ClearGrabImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_ClearGrabImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Defaults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Pan_Footer As System.Windows.Forms.Panel
+    Friend WithEvents Pan_Filename As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip_BoxOutline As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rad_SortNat As System.Windows.Forms.RadioButton
+    Friend WithEvents Timer_TitleRefresh As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_CopyImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_PasteImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_CopyImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_PasteImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Btn_PasteImage As System.Windows.Forms.Button
+    Friend WithEvents Btn_CopyImage As System.Windows.Forms.Button
+    Friend WithEvents Lab_CopiedFilename As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Menu_Logo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Menu_Highlight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Highlight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_Logo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Pan_Vline1 As System.Windows.Forms.Panel
+    Friend WithEvents Pbx_WindRight As System.Windows.Forms.PictureBox
+    Friend WithEvents Pbx_WindLeft As System.Windows.Forms.PictureBox
+    Friend WithEvents Pbx_Erase As System.Windows.Forms.PictureBox
+    Friend WithEvents Btn_Undo As System.Windows.Forms.Button
+    Public WithEvents Lab_Erase As System.Windows.Forms.Label
+    Friend WithEvents Rad_WindLeft As System.Windows.Forms.RadioButton
+    Friend WithEvents Rad_WindRight As System.Windows.Forms.RadioButton
+    Friend WithEvents Pan_Vline2 As System.Windows.Forms.Panel
+    Friend WithEvents Menu_ShowLibrary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip_ShowLibrary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents HdrStrip_1 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents HdrStrip_4 As System.Windows.Forms.Label
+    Friend WithEvents Menu_BrtAndConValues As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Rad_Level As System.Windows.Forms.RadioButton
+    Friend WithEvents Rad_Title As System.Windows.Forms.RadioButton
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Pan_RePos As System.Windows.Forms.Panel
+    Friend WithEvents Timer_FormOpen As System.Windows.Forms.Timer
+    Friend WithEvents FinshToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

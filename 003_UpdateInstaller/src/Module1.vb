@@ -1,0 +1,3 @@
+Module Module1
+    Public NewVerFileName As String
+End Module
