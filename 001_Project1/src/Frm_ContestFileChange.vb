@@ -13,7 +13,7 @@ Friend Class Frm_ContestFileChange
         ComboTeamCD.Items.Clear()
         ComboTeamFD.Items.Clear()
         ComboTeamSD.Items.Clear()
-        Dim AllCodes = My.Computer.FileSystem.ReadAllText(DirSupp & "\teams.txt")
+        Dim AllCodes = My.Computer.FileSystem.ReadAllText(DirSupp & "/teams.txt")
         Try
             Dim n As Integer
             Dim DraratiaCode As String
@@ -160,7 +160,7 @@ Friend Class Frm_ContestFileChange
                 Try
                     For Each AllSeqFiles In My.Computer.FileSystem.GetFiles(DirSeqs)
                         If AllSeqFiles.EndsWith(CurrentCtfCompactName & ".png") Then
-                            n = InStrRev(AllSeqFiles, "\")
+                            n = LastSlash(AllSeqFiles)
                             FileName = Strings.Right(AllSeqFiles, Len(AllSeqFiles) - n)
                             ' Every occurrence of the current name in the file name is replaced,
                             ' not only the one before ".png". For example, with a current name of
@@ -192,7 +192,7 @@ Friend Class Frm_ContestFileChange
         ' RecentFileList(1) holds the full path of the open contest file. For example,
         ' "C:\Draratia\Spring.ctx" gives a DirPath of "C:\Draratia\" (with the trailing backslash) and a
         ' FileName1 of "Spring.ctx".
-        Dim n As Integer = InStrRev(RecentFileList(1), "\")
+        Dim n As Integer = LastSlash(RecentFileList(1))
         DirPath = Strings.Left(RecentFileList(1), n)
         FileName1 = Strings.Right(RecentFileList(1), Len(RecentFileList(1)) - n)
         CfnString = DirPath      '  ... set this up to create the new filename + path ... that can then be used for the file rename

@@ -61,7 +61,7 @@ Friend Class Frm_ContestFileNew
         ' characters become the nation code.
         Team_n = 1
         Try
-            InString = System.IO.File.ReadAllText(DirSupp & "\teams.txt")
+            InString = System.IO.File.ReadAllText(DirSupp & "/teams.txt")
             Do
                 TeamStrng = GetFx("team_" & CStr(Team_n).PadLeft(2, "0"c), InString)
                 If Trim(TeamStrng) > "" Then
@@ -246,7 +246,7 @@ Friend Class Frm_ContestFileNew
                     ' in case you manage to propose an identical filename
 
                     If UCase(MyDialogContest.FileName) =
-                      UCase(DirCont) & "\CONTESTNAME.CTF" Then
+                      UCase(DirCont) & "/CONTESTNAME.CTF" Then
                         ' The name test ignores case, and this warning ends the whole save rather
                         ' than reopening the dialog.
                         Msg_Text = "Warning! ..."
@@ -263,7 +263,7 @@ Friend Class Frm_ContestFileNew
                     ' as then we can change any character(s) which are
                     ' "dangerous" for at the filing-system level
 
-                    z = InStrRev(MyDialogContest.FileName, "\")
+                    z = LastSlash(MyDialogContest.FileName)
                     ' This keeps only what follows the last backslash. For example,
                     ' "C:\Conx\Spring Open.ctx" gives z = 8 and length 23, so the 15 characters
                     ' "Spring Open.ctx" are kept.
@@ -333,7 +333,7 @@ Friend Class Frm_ContestFileNew
         DraratiaCtx = DraratiaCtx & "<admin_club>" & Trim(TextClubName.Text) & vbCrLf
         DraratiaCtx = DraratiaCtx & "<admin_dates>" & Trim(TextDateRange.Text) & vbCrLf
         DraratiaCtx = DraratiaCtx & "<admin_fileurn>" & GetDateTime("") & vbCrLf
-        i = InStrRev(ContestFilePath, "\")
+        i = LastSlash(ContestFilePath)
         ' Only the file name, with no folder, is shown on the main form and stored as admin_icfn.
         Frm_MainForm.TextFilename.Text = Microsoft.VisualBasic.Right(ContestFilePath, (Len(ContestFilePath) - i))
         DraratiaCtx = DraratiaCtx & "<admin_icfn>" & Frm_MainForm.TextFilename.Text & vbCrLf
@@ -372,9 +372,9 @@ Friend Class Frm_ContestFileNew
         DraratiaCtx = DraratiaCtx & "<formht_sequence>" & vbCrLf
         ' These support files are appended as they stand after the tag lines. The fairplay.ctx
         ' copy refreshed at load is the one written here.
-        DraratiaCtx = DraratiaCtx & System.IO.File.ReadAllText(DirSupp & "\fairplay.ctx")
-        DraratiaCtx = DraratiaCtx & System.IO.File.ReadAllText(DirSupp & "\levels.txt")
-        DraratiaCtx = DraratiaCtx & System.IO.File.ReadAllText(DirSupp & "\teams.txt")
+        DraratiaCtx = DraratiaCtx & System.IO.File.ReadAllText(DirSupp & "/fairplay.ctx")
+        DraratiaCtx = DraratiaCtx & System.IO.File.ReadAllText(DirSupp & "/levels.txt")
+        DraratiaCtx = DraratiaCtx & System.IO.File.ReadAllText(DirSupp & "/teams.txt")
         NameEvent = TextEventName.Text
         NameAirfield = TextAirfield.Text
         NameMainTrophy = TextMainTrophy.Text
@@ -464,15 +464,15 @@ Friend Class Frm_ContestFileNew
         RemoveHandler Shown, AddressOf TestForFPchange
 
         OK = True
-        Dim AppcFpSupport As String = System.IO.File.ReadAllText(DirAppc & "\fairplay.ctx")
+        Dim AppcFpSupport As String = System.IO.File.ReadAllText(DirAppc & "/fairplay.ctx")
         Dim SuppFpSupport As String
         Try
-            SuppFpSupport = System.IO.File.ReadAllText(DirSupp & "\fairplay.ctx")
+            SuppFpSupport = System.IO.File.ReadAllText(DirSupp & "/fairplay.ctx")
 
         Catch ex As Exception
             Msg_Text = "Folder missing ..." &
                 "¦Can't find DRARATIA support file '" &
-                DirSupp & "\fairplay.ctx' - please check and re-try!"
+                DirSupp & "/fairplay.ctx' - please check and re-try!"
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "I"
             Msg_Type = "C"

@@ -155,7 +155,7 @@ Public Class Frm_ContestFilesArchive
         '  ··················································
         Lab_Progress.Visible = True : Lab_Progress.Text = "  Fetching the file ...  " : Lab_Progress.Refresh()
         ' Removes any older temp copy before the download writes the same name.
-        If My.Computer.FileSystem.FileExists(DirTemp + "\" + msgFname) Then My.Computer.FileSystem.DeleteFile(DirTemp + "\" + msgFname)
+        If My.Computer.FileSystem.FileExists(DirTemp + "/" + msgFname) Then My.Computer.FileSystem.DeleteFile(DirTemp + "/" + msgFname)
         DownloadOneFtpFile("contest_datafiles", msgFname, DirTemp, msgFname, False)
         ' ··············································
         '  Process any DRARATIA contest file --> copy from TEMP folder to the DATA folder and open it

@@ -4,7 +4,7 @@ Public Class Frm_DevelopmentLog
 
         Dim MyBrowser As New WebBrowser
         ' Loads DevLog.htm from the DirAppc folder; SoftVer is set when the splash screen loads.
-        Dim Adr As String = DirAppc & "\DevLog.htm"
+        Dim Adr As String = DirAppc & "/DevLog.htm"
 
         'Provides the location of the HTML file to be loaded in the browser control
 

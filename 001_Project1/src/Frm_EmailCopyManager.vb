@@ -86,7 +86,7 @@ Public Class Frm_EmailCopyManager
         FixBadChrs(ctxname, True, True, False)
         If Chk_SequenceImages.Checked Then
             For X = 1 To UBound(SeqImgList)
-                Finfo = My.Computer.FileSystem.GetFileInfo(DirSeqs + "\" + SeqImgList(X)) 'NOTE: this size not acurate on disk size for folders > 4 GB
+                Finfo = My.Computer.FileSystem.GetFileInfo(DirSeqs + "/" + SeqImgList(X)) 'NOTE: this size not acurate on disk size for folders > 4 GB
                 ' Only images whose name ends with the contest name plus ".png" are counted.
                 If Finfo.Name.EndsWith(ctxname.Replace(".ctx", ".png")) Then
                     SeqImgFiles += 1
@@ -105,7 +105,7 @@ Public Class Frm_EmailCopyManager
                 ' Column 0 holds the photo base name; a row counts only when columns 1 and 2 are
                 ' both filled, the same filter used when copying.
                 If ImageNames(1, X) > "" And ImageNames(2, X) > "" Then
-                    Finfo = My.Computer.FileSystem.GetFileInfo(DirPhot + "\" + ImageNames(0, X) + ".jpg")
+                    Finfo = My.Computer.FileSystem.GetFileInfo(DirPhot + "/" + ImageNames(0, X) + ".jpg")
                     PhotoFiles += 1
                     PhotoBytes += Finfo.Length
                 End If
@@ -168,14 +168,14 @@ Public Class Frm_EmailCopyManager
 
         If Chk_ContestFile.Checked Then
             AttCount += 1
-            EmailAttachments(AttCount) = DirConx + "\" + GetCtxFilename(ContestFilePath) + ".ctx"
+            EmailAttachments(AttCount) = DirConx + "/" + GetCtxFilename(ContestFilePath) + ".ctx"
         End If
 
         If Chk_Photos.Checked Then
             For X = 1 To UBound(ImageNames, 2)
                 If ImageNames(1, X) > "" And ImageNames(2, X) > "" Then
                     AttCount += 1
-                    EmailAttachments(AttCount) = DirPhot + "\" + ImageNames(0, X) + ".jpg"
+                    EmailAttachments(AttCount) = DirPhot + "/" + ImageNames(0, X) + ".jpg"
                 End If
             Next X
         End If
@@ -183,7 +183,7 @@ Public Class Frm_EmailCopyManager
         If Chk_SequenceImages.Checked Then
             For X = 1 To UBound(SeqImgList)
                 AttCount += 1
-                EmailAttachments(AttCount) = DirSeqs + "\" + SeqImgList(X)
+                EmailAttachments(AttCount) = DirSeqs + "/" + SeqImgList(X)
             Next X
         End If
 
@@ -223,16 +223,16 @@ Public Class Frm_EmailCopyManager
 
         ' Both sub-folders are made even when their group is unchecked.
         Try
-            If Not My.Computer.FileSystem.DirectoryExists(Txt_CopyPath.Text + "\photos") Then
-                My.Computer.FileSystem.CreateDirectory(Txt_CopyPath.Text + "\photos")
+            If Not My.Computer.FileSystem.DirectoryExists(Txt_CopyPath.Text + "/photos") Then
+                My.Computer.FileSystem.CreateDirectory(Txt_CopyPath.Text + "/photos")
             End If
-            If Not My.Computer.FileSystem.DirectoryExists(Txt_CopyPath.Text + "\sequences") Then
-                My.Computer.FileSystem.CreateDirectory(Txt_CopyPath.Text + "\sequences")
+            If Not My.Computer.FileSystem.DirectoryExists(Txt_CopyPath.Text + "/sequences") Then
+                My.Computer.FileSystem.CreateDirectory(Txt_CopyPath.Text + "/sequences")
             End If
         Catch ex As Exception
             Msg_Text = "Ooops ...¦The sub-folders at:¦ ¦"
-            Msg_Text += "    " + Txt_CopyPath.Text + "\photos¦"
-            Msg_Text += "    " + Txt_CopyPath.Text + "\sequences"
+            Msg_Text += "    " + Txt_CopyPath.Text + "/photos¦"
+            Msg_Text += "    " + Txt_CopyPath.Text + "/sequences"
             Msg_Text += "¦ ¦are missing or can't be made ... please fix this problem and try again."
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "I"
@@ -250,21 +250,21 @@ Public Class Frm_EmailCopyManager
             For X = 1 To UBound(EmailAttachments)
                 ftarget = Txt_CopyPath.Text
                 fname = EmailAttachments(X)
-                Y = InStrRev(fname, "\")
+                Y = LastSlash(fname)
                 If Y > 0 Then fname = VB.Right(fname, Len(fname) - Y)
                 ' The match is case-sensitive; the .ctx file and anything else not ending in
                 ' ".jpg" or ".png" goes to the target folder itself.
                 If fname.EndsWith(".jpg") Then
-                    ftarget += "\photos"
+                    ftarget += "/photos"
                 ElseIf fname.EndsWith(".png") Then
-                    ftarget += "\sequences"
+                    ftarget += "/sequences"
                 End If
                 ' The existing copy is deleted first because CopyFile without the overwrite flag
                 ' throws when the target exists.
-                If My.Computer.FileSystem.FileExists(ftarget + "\" + fname) Then
-                    My.Computer.FileSystem.DeleteFile(ftarget + "\" + fname)
+                If My.Computer.FileSystem.FileExists(ftarget + "/" + fname) Then
+                    My.Computer.FileSystem.DeleteFile(ftarget + "/" + fname)
                 End If
-                My.Computer.FileSystem.CopyFile(EmailAttachments(X), ftarget + "\" + fname)
+                My.Computer.FileSystem.CopyFile(EmailAttachments(X), ftarget + "/" + fname)
             Next
         Catch ex As Exception
             Msg_Text = "Ooops ...¦File copying has failed ..."

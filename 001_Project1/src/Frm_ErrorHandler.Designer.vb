@@ -191,7 +191,7 @@ Partial Class Frm_ErrorHandler
         Me.Lab_Backups.Name = "Lab_Backups"
         Me.Lab_Backups.Size = New System.Drawing.Size(125, 15)
         Me.Lab_Backups.TabIndex = 0
-        Me.Lab_Backups.Text = "c:\aerobatics\backups"
+        Me.Lab_Backups.Text = "c:/aerobatics/backups"
         '
         'Label17
         '

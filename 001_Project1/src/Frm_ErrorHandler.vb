@@ -6,7 +6,7 @@ Public Class Frm_ErrorHandler
     Private Sub Frm_Error_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The time stamp separates backups of the same contest file taken at different times.
-        BuFname = DirBack & "\" & "Backup " & GetTimeDateStamp() & " - " & GetCtxFilename(ContestFilePath) & ".ctx"
+        BuFname = DirBack & "/" & "Backup " & GetTimeDateStamp() & " - " & GetCtxFilename(ContestFilePath) & ".ctx"
         System.IO.File.WriteAllText(BuFname, DraratiaCtx)
         ' Only the folder is shown here; the full backup path stays in BuFname.
         Lab_Backups.Text = DirBack

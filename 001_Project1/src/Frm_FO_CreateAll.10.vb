@@ -221,7 +221,7 @@ Restart:
             If o > 0 And Mid$(Flags, 72, 1) = "Y" Then
                 ' Image.FromFile throws if the png for this country is not in the flags folder
                 ' under DirAppc.
-                Dim imgToPrint As System.Drawing.Image = System.Drawing.Image.FromFile(DirAppc & "\flags\" & Flag_Name(o) & Flag_TLA(o) & "16.png")
+                Dim imgToPrint As System.Drawing.Image = System.Drawing.Image.FromFile(DirAppc & "/flags/" & Flag_Name(o) & Flag_TLA(o) & "16.png")
                 Dim r As System.Drawing.Rectangle = New Rectangle((PmrgL + 602 + s), CInt(PmrgT + Yadd + 0.5), 16, 16) 'X, Y, W, H
                 If Ptf = True Then
                     With e.Graphics

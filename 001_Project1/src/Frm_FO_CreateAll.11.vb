@@ -169,7 +169,7 @@ Partial Public Class Frm_FO_CreateAll
             If Save_File.FileName > "" Then
                 OutputFileName = Save_File.FileName
                 ' WorkFolder keeps the chosen folder so the next save dialog opens there.
-                Dim slash As Integer = InStrRev(OutputFileName, "\")
+                Dim slash As Integer = LastSlash(OutputFileName)
                 WorkFolder = Strings.Left(OutputFileName, slash - 1)
                 Try
                     ' Deleting first turns a locked file into the message below instead of a
@@ -249,8 +249,8 @@ Partial Public Class Frm_FO_CreateAll
         FixBadChrs(contName, False, True, True)
         Try
             ' A locked existing file is reported and the export stops before anything is written.
-            If My.Computer.FileSystem.FileExists(DirWork & "\" & "Flying Order " & contName & ".txt") Then
-                My.Computer.FileSystem.DeleteFile(DirWork & "\" & "Flying Order " & contName & ".txt")
+            If My.Computer.FileSystem.FileExists(DirWork & "/" & "Flying Order " & contName & ".txt") Then
+                My.Computer.FileSystem.DeleteFile(DirWork & "/" & "Flying Order " & contName & ".txt")
             End If
         Catch ex As Exception
             Msg_Text = "File problem ..."
@@ -263,11 +263,11 @@ Partial Public Class Frm_FO_CreateAll
             Exit Sub
         End Try
 
-        System.IO.File.WriteAllText(DirWork & "\" & "Flying Order " & contName & ".txt", Rec)
+        System.IO.File.WriteAllText(DirWork & "/" & "Flying Order " & contName & ".txt", Rec)
 
         Try
             ' The file is already written, so a failure to open the viewer is ignored.
-            Process.Start(DirWork & "\" & "Flying Order " & contName & ".txt")
+            Process.Start(DirWork & "/" & "Flying Order " & contName & ".txt")
         Catch
         End Try
 

@@ -175,11 +175,6 @@ Partial Public Class Frm_FO_CreateAll
     Friend WithEvents Panel3 As Panel
     Friend WithEvents Menu_TitleEdit As ToolStripMenuItem
 
-    ''' <summary>
-    ''' Win32 ReleaseCapture takes no arguments and releases mouse capture held by a window on the
-    ''' calling thread; declaring it as a Sub drops its BOOL result.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Friend DragIndex As Integer             'listview drag variables/arrays
     Friend DropIndex As Integer             'used in Frm_FO_CreateAll and preceded by GrpInf... that are calculated therein

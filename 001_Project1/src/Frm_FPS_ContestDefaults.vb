@@ -11,7 +11,7 @@ Public Class Frm_FPS_ContestDefaults
 
         ' Any failure leaves the remaining labels with their designer text.
         Try
-            Dim param As String = IO.File.ReadAllText(DirAppc & "\fairplay.ctx")
+            Dim param As String = IO.File.ReadAllText(DirAppc & "/fairplay.ctx")
 
             Lab_FPS1FigConf.Text = GetFx("fps1_figsd", param)
             Lab_FPS1SeqConf.Text = GetFx("fps1_seqsd", param)

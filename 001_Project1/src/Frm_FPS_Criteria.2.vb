@@ -424,10 +424,10 @@ Partial Friend Class Frm_FPS_Criteria
         dataline += Trim(Txt_FPS2seqSDupper.Text) & vbCrLf
         Try
             ' WriteAllText creates the file or replaces any existing copy in full.
-            File.WriteAllText(DirSupp & "\fairplay.ctx", dataline)
+            File.WriteAllText(DirSupp & "/fairplay.ctx", dataline)
         Catch myError As Exception '....... instantiate an exception
             Msg_Text = "Ooops ..."
-            Msg_Text = Msg_Text & "¦Can't open/delete/save file '" & DirSupp & "\fairplay.ctx' !"
+            Msg_Text = Msg_Text & "¦Can't open/delete/save file '" & DirSupp & "/fairplay.ctx' !"
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "I"
             Msg_Type = "C"
@@ -470,7 +470,7 @@ Partial Friend Class Frm_FPS_Criteria
         Try '... try to read in the file
             ' The official settings come from DirAppc, not the DirSupp copy that BtnDefault_Click
             ' writes.
-            s = File.ReadAllText(DirAppc & "\fairplay.ctx")
+            s = File.ReadAllText(DirAppc & "/fairplay.ctx")
             Txt_SF00.Text = GetFx("sfam00", s)
             Txt_SF01.Text = GetFx("sfam01", s)
             Txt_SF02.Text = GetFx("sfam02", s)
@@ -493,7 +493,7 @@ Partial Friend Class Frm_FPS_Criteria
             Txt_FPS2seqSDupper.Text = GetFx("fps2_seqsdhi", s)
         Catch ex As Exception '.... if fails
             Msg_Text = "Ooops ..."
-            Msg_Text = Msg_Text & "¦Can't open file '" & DirSupp & "\fairplay.ctx' !"
+            Msg_Text = Msg_Text & "¦Can't open file '" & DirSupp & "/fairplay.ctx' !"
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "I"
             Msg_Type = "C"

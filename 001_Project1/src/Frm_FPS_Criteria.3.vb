@@ -1,7 +1,6 @@
 Partial Friend Class Frm_FPS_Criteria
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub Menu_Logo_Click(sender As Object, e As EventArgs)
         Frm_LogoControl.ShowDialog()

@@ -142,7 +142,6 @@ Partial Friend Class Frm_FPS_Criteria
 
 #Region "Declarations - Form and Print"
     ' drag the window
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     ' local variables
     Friend ShftCtrl As Boolean

@@ -59,7 +59,7 @@ Public Class Frm_FileLocations
         ' On cancel the path stays at the current folder, not empty. MakeChangesReset then rejects
         ' it as the same folder.
         If NewFolderPath = "" Then Exit Sub
-        If NewFolderPath.EndsWith("\") Then NewFolderPath = Microsoft.VisualBasic.Left(NewFolderPath, Len(NewFolderPath) - 1)
+        If NewFolderPath.EndsWith("/") Then NewFolderPath = Microsoft.VisualBasic.Left(NewFolderPath, Len(NewFolderPath) - 1)
 
         For Each AnyItem In Pan_Locations.Controls
 
@@ -174,11 +174,11 @@ Public Class Frm_FileLocations
 
             ' Takes the name after the last backslash, for example "C:\A\b.txt": slash at 5,
             ' length 10, Right 5 gives "b.txt".
-            WhereSlash = InStrRev(FileLocation, "\")
+            WhereSlash = LastSlash(FileLocation)
             FileName = Microsoft.VisualBasic.Right(FileLocation, Len(FileLocation) - WhereSlash)
 
             Try
-                If My.Computer.FileSystem.FileExists(NewFolderPath & "\" & FileName) Then
+                If My.Computer.FileSystem.FileExists(NewFolderPath & "/" & FileName) Then
 
                     If Not OverWriteAllFiles Then
                         Msg_Text = "This file already exists at the destination ..."
@@ -191,10 +191,10 @@ Public Class Frm_FileLocations
                             Case Is = "O"
                                 ' MoveFile without the overwrite flag throws if the target exists,
                                 ' so the old copy is deleted first.
-                                My.Computer.FileSystem.DeleteFile(NewFolderPath & "\" & FileName)
+                                My.Computer.FileSystem.DeleteFile(NewFolderPath & "/" & FileName)
                             Case Is = "Y"
                                 OverWriteAllFiles = True
-                                My.Computer.FileSystem.DeleteFile(NewFolderPath & "\" & FileName)
+                                My.Computer.FileSystem.DeleteFile(NewFolderPath & "/" & FileName)
                             Case Is = "N"
                                 ' An empty FileLocation marks this file as skipped for the move
                                 ' below.
@@ -205,14 +205,14 @@ Public Class Frm_FileLocations
                                 Exit For
                         End Select
                     Else
-                        My.Computer.FileSystem.DeleteFile(NewFolderPath & "\" & FileName)
+                        My.Computer.FileSystem.DeleteFile(NewFolderPath & "/" & FileName)
                     End If
 
                 End If
 
                 If FileLocation > "" Then   'make sure this file hasn't been skipped
                     FilesMoved += 1
-                    My.Computer.FileSystem.MoveFile(FileLocation, NewFolderPath & "\" & FileName)
+                    My.Computer.FileSystem.MoveFile(FileLocation, NewFolderPath & "/" & FileName)
                     Lab_AllDone.Text = FilesMoved & " files moved"
                     ' The loop runs on the UI thread, so the label is repainted by hand.
                     Me.Refresh()
@@ -257,7 +257,7 @@ Public Class Frm_FileLocations
 
     Sub ResetFileLocations(ByVal NewDirPath As String)
 
-        If Not My.Computer.FileSystem.FileExists("c:\aerobatics\filelocs5.ctx") Then
+        If Not My.Computer.FileSystem.FileExists("c:/aerobatics/filelocs5.ctx") Then
             Msg_Text = "Can't locate 'filelocs5.ctx' ..."
             Msg_Text &= "¦You must have the DRARATIA pointer file 'filelocs5.ctx' in folder 'c:\aerobatics'.¦ "
             Msg_Text &= "¦Replace that folder if necessary, then copy 'filelocs5.ctx' to that location"
@@ -310,7 +310,7 @@ Public Class Frm_FileLocations
                     DirTemp = NewDirPath
             End Select
 
-            S = IO.File.ReadAllText("c:\aerobatics\filelocs5.ctx")
+            S = IO.File.ReadAllText("c:/aerobatics/filelocs5.ctx")
 
             Wa = InStr(S, NameStr)
             ' If the tag is missing (Wa = 0) or its line has no CRLF after it, InStr or Mid throws
@@ -325,7 +325,7 @@ Public Class Frm_FileLocations
             ' tag.
             S = S.Replace(T, NewDirPath)
 
-            IO.File.WriteAllText("c:\aerobatics\filelocs5.ctx", S)
+            IO.File.WriteAllText("c:/aerobatics/filelocs5.ctx", S)
 
         Catch ex As Exception
 

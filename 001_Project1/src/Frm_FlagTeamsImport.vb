@@ -145,7 +145,7 @@ Public Class Frm_FlagTeamsImport
 
                 Txt = "This is your DRARATIA default list of Teams"
                 Try
-                    contestdata = File.ReadAllText(DirSupp & "\teams.txt")
+                    contestdata = File.ReadAllText(DirSupp & "/teams.txt")
 
                     Dim cnt As Integer = 0
                     Position = 1
@@ -168,7 +168,7 @@ Public Class Frm_FlagTeamsImport
                 Catch ex As Exception
 
                     Msg_Text = "Ooops ..."
-                    Msg_Text = Msg_Text & "¦Can't find '" & DirSupp & "\teams.txt' !"
+                    Msg_Text = Msg_Text & "¦Can't find '" & DirSupp & "/teams.txt' !"
                     Msg_BtnTxt = "O"
                     Msg_BtnDlg = "Y"
                     Msg_Type = "C"

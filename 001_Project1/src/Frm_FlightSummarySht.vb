@@ -6,7 +6,6 @@ Public Class Frm_FlightSummarySht
     Friend StdCIVApens As String = "    Use the standard CIVA Unlimited penalty set"
     Friend Olist As Boolean
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub Frm_FlightSummarySht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LocateForm(Me, Xloc, 70, Yloc, 35)

@@ -69,7 +69,7 @@ Partial Class Frm_InfoRemoteTabletURI
         Me.Label2.TabIndex = 554
         Me.Label2.Text = "2. Browse to set the local ""cache"" in your computer where data" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "    files post" &
     "ed back from the remote tablet system will be stored." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "    In DRARATIA this is usually " &
-    "c:\aerobatics\workfiles\cache"
+    "c:/aerobatics/workfiles/cache"
         '
         'Label1
         '

@@ -1,10 +1,6 @@
 Partial Public Class Frm_JudgeAnalysisIndividual
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Used in BeginPrint to drop any mouse capture held when printing starts.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub ShowColourCodes(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 

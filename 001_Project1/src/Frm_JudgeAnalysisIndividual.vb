@@ -127,12 +127,6 @@ Partial Public Class Frm_JudgeAnalysisIndividual
     Friend SeqSel As Integer
     Friend Nseqs As Integer
     Friend Vp As Integer
-    ''' <summary>
-    ''' Win32 call that ends mouse capture held by a window on this thread. It is Private, so only
-    ''' this class can call it. It takes no arguments and returns nothing, so it gives no failure
-    ''' result.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     ''' <summary>
     ''' All controls above stay Nothing until InitializeComponent runs. Any setup added here must

@@ -28,7 +28,6 @@ Partial Friend Class Frm_JudgeAnalysisOverall
     Friend SortList(1, 1), Sq As String
     Friend JdgPZ0(1, 1), JdgPZ1(1, 1), LevSelected, InclWu As String
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub Frm_JudgeOverallAnalysis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -1931,7 +1930,7 @@ SkipPLine:
             If SFNme.FileName > "" Then
                 FName = SFNme.FileName
                 ' The chosen folder becomes the default for the next save.
-                p = InStrRev(FName, "\", , CompareMethod.Binary)
+                p = LastSlash(FName)
                 WorkFolder = Strings.Left(FName, p - 1)
                 ' delete the file in case it is still locked from a previous CSV process
                 Try

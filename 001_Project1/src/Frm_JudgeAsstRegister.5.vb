@@ -371,7 +371,7 @@ Partial Public Class Frm_JudgeAsstRegister
             ' EndsWith here is case-sensitive, so a file ending in ".JPG" is not considered.
             If pic_File.EndsWith(".jpg") Then
 
-                imp = InStrRev(pic_File, "\")
+                imp = LastSlash(pic_File)
                 ' Drops the folder and the 4-character ".jpg", so "...\Ann Lee.jpg" gives "Ann
                 ' Lee".
                 jJ = Mid(pic_File, imp + 1, Len(pic_File) - imp - 4)

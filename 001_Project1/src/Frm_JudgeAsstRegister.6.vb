@@ -2,7 +2,6 @@ Imports System.Drawing.Printing
 Partial Public Class Frm_JudgeAsstRegister
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
 #Region " Print Routines "
 
@@ -108,11 +107,11 @@ PointOfReEntry_here_4_5:
                             ' When checked, every row with a known nation code gets the same FAI
                             ' image instead of its national flag.
                             If Chk_FAIflag.Checked Then
-                                iconThumb = Image.FromFile(DirAppc & "\flags\FAI OfficialFAI16.png")
+                                iconThumb = Image.FromFile(DirAppc & "/flags/FAI OfficialFAI16.png")
                             Else
                                 ' Image.FromFile throws if the file is missing, and the exception
                                 ' leaves the PrintPage handler.
-                                iconThumb = Image.FromFile(DirAppc & "\flags\" & Flag_Name(TopOfs) & Flag_TLA(TopOfs) & "16.png")
+                                iconThumb = Image.FromFile(DirAppc & "/flags/" & Flag_Name(TopOfs) & Flag_TLA(TopOfs) & "16.png")
                             End If
                             Dim thumbRect As New Rectangle(PmrgL + 252, CInt(PmrgT + Yadd + 0.5), 16, 16)
                             If Ptf Then e.Graphics.DrawImage(iconThumb, thumbRect)
@@ -202,9 +201,9 @@ PointOfReEntry_here_Retry_2:
                         If TopOfs > 0 Then
                             Dim iconThumb As Image = Nothing
                             If Chk_FAIflag.Checked Then
-                                iconThumb = Image.FromFile(DirAppc & "\flags\FAI OfficialFAI16.png")
+                                iconThumb = Image.FromFile(DirAppc & "/flags/FAI OfficialFAI16.png")
                             Else
-                                iconThumb = Image.FromFile(DirAppc & "\flags\" & Flag_Name(TopOfs) & Flag_TLA(TopOfs) & "16.png")
+                                iconThumb = Image.FromFile(DirAppc & "/flags/" & Flag_Name(TopOfs) & Flag_TLA(TopOfs) & "16.png")
                             End If
                             Dim thumbRect As New Rectangle(PmrgL + 252, CInt(PmrgT + Yadd + 0.5), 16, 16)
                             If Ptf Then e.Graphics.DrawImage(iconThumb, thumbRect)

@@ -51,7 +51,7 @@ Partial Public Class Frm_JudgeAsstRegister : Inherits System.Windows.Forms.Form
                 Pfilename = FileSave.FileName
 
                 ' -- modify the folder-path for next time
-                Pindex2 = InStrRev(Pfilename, "\")
+                Pindex2 = LastSlash(Pfilename)
                 ' Keeps the folder without its trailing backslash, e.g. "C:\Work\a.csv" gives
                 ' "C:\Work".
                 WorkFolder = Microsoft.VisualBasic.Left(Pfilename, Pindex2 - 1)

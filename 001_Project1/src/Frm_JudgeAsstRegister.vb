@@ -99,12 +99,6 @@ Partial Public Class Frm_JudgeAsstRegister
 
 #Region "Modify screen"
 
-    ''' <summary>
-    ''' Win32 ReleaseCapture from user32.dll releases the mouse capture held by a window on the
-    ''' calling thread. It is Private, so only this class can call it, and as a Declare Sub any
-    ''' return value is dropped.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
 #End Region
 

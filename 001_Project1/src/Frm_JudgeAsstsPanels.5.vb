@@ -287,7 +287,7 @@ Resume1:
                     ' IndexOf gives -1 for an unknown nation, and this test also skips index 0.
                     ' Character 72 of Flags set to "Y" turns flag images on.
                     If i > 0 And Mid(Flags, 72, 1) = "Y" Then
-                        Dim myImage As Image = Image.FromFile(DirAppc & "\flags\" & Flag_Name(i) & Flag_TLA(i) & "16.png")
+                        Dim myImage As Image = Image.FromFile(DirAppc & "/flags/" & Flag_Name(i) & Flag_TLA(i) & "16.png")
                         Dim flagRectangle = New Rectangle(PmrgL + 192, PmrgT + Yadd + 1, 16, 16)
                         e.Graphics.DrawImage(myImage, flagRectangle)
                     End If
@@ -301,7 +301,7 @@ Resume1:
                     Bit2 = Trim(OutBlk(2, OutLn))
                     i = Array.IndexOf(Flag_TLA, Bit2)
                     If i > 0 And Mid(Flags, 72, 1) = "Y" Then
-                        Dim myImage As Image = Image.FromFile(DirAppc & "\flags\" & Flag_Name(i) & Flag_TLA(i) & "16.png")
+                        Dim myImage As Image = Image.FromFile(DirAppc & "/flags/" & Flag_Name(i) & Flag_TLA(i) & "16.png")
                         Dim flagRectangle = New Rectangle(PmrgL + GotoX + 170, PmrgT + Yadd + 1, 16, 16)
                         e.Graphics.DrawImage(myImage, flagRectangle)
                     End If

@@ -89,13 +89,13 @@ Partial Public Class Frm_JudgeAsstsPanels
         SaveFileDialog1.RestoreDirectory = False
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             If SaveFileDialog1.FileName > "" Then
-                If UCase(SaveFileDialog1.FileName) = UCase(DirWork) + "\ALLOCATED_JUDGES" Then
+                If UCase(SaveFileDialog1.FileName) = UCase(DirWork) + "/ALLOCATED_JUDGES" Then
                     MessageBox.Show(Me, "You haven't set filename!", "Warning!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
                 TxtFileName = SaveFileDialog1.FileName
                 ' This is the position of the last backslash. For example, "C:\Work\a.csv" leaves
                 ' WorkFolder as "C:\Work" for the next export.
-                DotPos = InStrRev(TxtFileName, "\")
+                DotPos = LastSlash(TxtFileName)
                 WorkFolder = Strings.Left(TxtFileName, DotPos - 1)
                 Try
                     ' An existing file is deleted first. If the delete fails, nothing is written.

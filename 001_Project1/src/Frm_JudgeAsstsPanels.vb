@@ -55,15 +55,6 @@ Partial Public Class Frm_JudgeAsstsPanels
     ''' </summary>
     Friend LstV_sel As ListView.SelectedListViewItemCollection
 
-    ''' <summary>
-    ''' Win32 call that releases the mouse capture held by a window of this thread. ExactSpelling
-    ''' binds only the export named exactly ReleaseCapture, with no A or W suffix, since it takes no
-    ''' strings.
-    ''' </summary>
-    <DllImport("user32.dll",
-                CharSet:=CharSet.Ansi, ExactSpelling:=True, SetLastError:=True)>
-    Private Shared Sub ReleaseCapture()
-    End Sub
 
 
 End Class

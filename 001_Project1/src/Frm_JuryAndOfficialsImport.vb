@@ -25,7 +25,7 @@ Public Class Frm_JuryAndOfficialsImport
             Dim J As Integer
             ' InStrRev gives 0 when there is no backslash, so the whole of CopyString is shown as
             ' the file name.
-            J = InStrRev(CopyString, "\")
+            J = LastSlash(CopyString)
             HdrStrip_1.Text = "  File: " + Right(CopyString, Len(CopyString) - J)
             ' Starts with every box unticked, so only entries the organiser ticks are imported.
             Btn_Clear_Click(sender, e)

@@ -152,7 +152,7 @@ Partial Friend Class Frm_JuryRegister
             End If
             ' The file name is the flag name, then the code, then "16.png". If the file is
             ' missing, Image.FromFile throws, and only the combo handler's calls catch that.
-            Panl.BackgroundImage = Image.FromFile(DirAppc & "\flags\" & FlagName & FlagTLA & "16.png")
+            Panl.BackgroundImage = Image.FromFile(DirAppc & "/flags/" & FlagName & FlagTLA & "16.png")
             Panl.BackColor = BackColor
             Panl.BorderStyle = BorderStyle.None
             Panl.Visible = True
@@ -387,7 +387,7 @@ Partial Friend Class Frm_JuryRegister
         Dim Fullname As String, Reply As String, Namer As String, FName As String, X As Integer
         For Each Fullname In My.Computer.FileSystem.GetFiles(DirPhot)
             If Fullname.EndsWith(".jpg") Then
-                X = InStrRev(Fullname, "\")
+                X = LastSlash(Fullname)
                 ' Takes the text between the last backslash and the extension, e.g. "C:\Photos\Ann
                 ' Lee.jpg" gives X = 10 and Namer = Mid(..., 11, 7) = "Ann Lee".
                 Namer = Mid(Fullname, X + 1, Len(Fullname) - X - 4)

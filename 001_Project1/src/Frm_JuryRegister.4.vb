@@ -1,7 +1,6 @@
 Partial Friend Class Frm_JuryRegister
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Public WithEvents Combo_J4nat As ComboBox
     Public WithEvents Combo_J3nat As ComboBox
@@ -221,7 +220,7 @@ Partial Friend Class Frm_JuryRegister
         If xFno > 0 And (Mid(Flags, 72, 1) = "Y") Then
             ' For an FAI official the file name joins ZNat and Zflag, e.g. flags\FAI
             ' OfficialFAI16.png; otherwise it is the nation name, code and "16.png".
-            Img = Image.FromFile(DirAppc + "\flags\" & ZNat & Zflag & "16.png")
+            Img = Image.FromFile(DirAppc + "/flags/" & ZNat & Zflag & "16.png")
         Else
             Img = Nothing
         End If

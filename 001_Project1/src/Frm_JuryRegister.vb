@@ -117,10 +117,4 @@ Partial Friend Class Frm_JuryRegister
     Friend JustOnce As Boolean
     Friend Olist As Boolean
 
-    ''' <summary>
-    ''' Win32 ReleaseCapture takes no arguments and frees the mouse capture held by any window on
-    ''' this thread. Being Private, only code in this class can call it, and the user32 entry point
-    ''' is bound on first call.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 End Class

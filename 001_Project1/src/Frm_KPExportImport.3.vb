@@ -47,15 +47,15 @@ Partial Public Class Frm_KPExportImport
         ' Now look at the export and import library files in the support folder. If the installed filesystem 
         '   data and the ctx library data is same - so do nothing. For any other option then the updates must 
         '   be copied from the installation appcode format library to the supp folder.
-        If My.Computer.FileSystem.FileExists(DirSupp & "\" & "impexpkp.ctd") Then
+        If My.Computer.FileSystem.FileExists(DirSupp & "/" & "impexpkp.ctd") Then
             ' Any leftover .ctd file is removed on every load.
-            My.Computer.FileSystem.DeleteFile(DirSupp & "\" & "impexpkp.ctd")
+            My.Computer.FileSystem.DeleteFile(DirSupp & "/" & "impexpkp.ctd")
         End If
         ' Test if impexpkp.ctx is there on the support folder, and if not copy it from the library folder
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\" & "impexpkp.ctx") Then
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/" & "impexpkp.ctx") Then
             ' An existing support copy is kept. The library copy is only used when the support
             ' copy is absent, and CopyFile throws if that source is missing too.
-            My.Computer.FileSystem.CopyFile(DirAppc & "\" & "impexpkp.ctx", DirSupp & "\" & "impexpkp.ctx")
+            My.Computer.FileSystem.CopyFile(DirAppc & "/" & "impexpkp.ctx", DirSupp & "/" & "impexpkp.ctx")
         End If
         FixImpExpCtxFinalFreestyleP9Error()
         ' Stays False until the end of Load, and ShowTheFormData does nothing while it is False.
@@ -116,14 +116,14 @@ Partial Public Class Frm_KPExportImport
                 Combo_StoredData.ForeColor = Color.DarkBlue
                 Combo_StoredData.BackColor = Color.LightCyan
                 ' Try reading from the file. It should be ok and have, in theory, more than 6 stored data sets
-                If File.Exists(DirSupp & "\" & "impexpkp.ctx") Then
-                    KP_usingthisdata = File.ReadAllText(DirSupp & "\" & "impexpkp.ctx")
+                If File.Exists(DirSupp & "/" & "impexpkp.ctx") Then
+                    KP_usingthisdata = File.ReadAllText(DirSupp & "/" & "impexpkp.ctx")
                 End If
             Case Else          ' your own name for import - impexp_my.ctx
                 Combo_StoredData.ForeColor = Color.FromArgb(0, 64, 0)
                 Combo_StoredData.BackColor = Color.Honeydew
-                If File.Exists(DirSupp & "\" & "impexp_my.ctx") Then
-                    KP_usingthisdata = File.ReadAllText(DirSupp & "\" & "impexp_my.ctx")
+                If File.Exists(DirSupp & "/" & "impexp_my.ctx") Then
+                    KP_usingthisdata = File.ReadAllText(DirSupp & "/" & "impexp_my.ctx")
                 End If
         End Select
         If Combo_StoredData.Items.Count > 0 Then NoStoredData = False
@@ -160,7 +160,7 @@ Partial Public Class Frm_KPExportImport
         ' The empty-library warning applies only to the library set, not to the user's own file.
         If Rad_DraratiaKP.Checked And NoStoredData Then
             ' we will have a blank file so no point doing the data library load
-            Msg_Text = "A vital file is missing ..." : Msg_Text = Msg_Text + "¦" + "The DRARATIA library file '" & DirSupp & "\" & "impexpkp.ctx' that stores your K-factor"
+            Msg_Text = "A vital file is missing ..." : Msg_Text = Msg_Text + "¦" + "The DRARATIA library file '" & DirSupp & "/" & "impexpkp.ctx' that stores your K-factor"
             Msg_Text = Msg_Text + "¦" & "and Penalty sets for Import is empty or missing from your DRARATIA Support folder." & "¦"
             Msg_Text = Msg_Text + "¦" + "A new library of stored K-factor and Penalty sets is available online from DRARATIA and can be"
             Msg_Text = Msg_Text + "¦" + "installed using the Toolbox menu " + Invts + "Check online for complete K+P library data file update" + Invts + ".¦"
@@ -173,8 +173,8 @@ Partial Public Class Frm_KPExportImport
                     ' this is started from a non-version-change folder as data may be for the previous year - esp. in the
                     ' first year of a two year cycle. This will inevitably cause confusion.
                     '
-                    If My.Computer.FileSystem.FileExists(DirSupp & "\" & "impexpkp.ctx") Then
-                        Kstr = My.Computer.FileSystem.ReadAllText(DirSupp & "\" & "impexpkp.ctx")
+                    If My.Computer.FileSystem.FileExists(DirSupp & "/" & "impexpkp.ctx") Then
+                        Kstr = My.Computer.FileSystem.ReadAllText(DirSupp & "/" & "impexpkp.ctx")
                         ' Characters 7 to 10 of the library file are read as its year. A shorter
                         ' file yields a shorter or empty string.
                         yrdat = Mid(Kstr, 7, 4)

@@ -22,7 +22,7 @@ Partial Public Class Frm_KPExportImport
             End If
         Loop
         'check the stored file year
-        Dim AllTxt As String = My.Computer.FileSystem.ReadAllText(DirSupp & "\impexpkp.ctx")
+        Dim AllTxt As String = My.Computer.FileSystem.ReadAllText(DirSupp & "/impexpkp.ctx")
         ' Characters 7 to 10 of the stored file must hold a year. It is compared as "20" plus the
         ' last two characters of SoftVer, so "nn" matches "20nn".
         If Mid(AllTxt, 7, 4) = "20" & Strings.Right(SoftVer, 2) Then
@@ -104,7 +104,7 @@ Partial Public Class Frm_KPExportImport
 #Region "Preview imported data"
     Private Sub PreviewImp(sender As Object, e As EventArgs)
         Dim q, q2 As Integer, KFacts, Title, Pact, KFpanel As String
-        Dim FILE_NAME As String = DirSupp & "\impexpkp.ctx"
+        Dim FILE_NAME As String = DirSupp & "/impexpkp.ctx"
         Dim logFile As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(FILE_NAME)
         ' This shows the creation time, not the last write time.
         Lab_FileDate.Text = "Date of stored K+P file: " & logFile.CreationTime

@@ -170,16 +170,16 @@ Pens1:
         '------------------------------------------------------------------------------------
         'Now, read previous data (if any) and write out to the "impexp_my.ctx" file .... ---
         '------------------------------------------------------------------------------------
-        If System.IO.File.Exists(DirSupp + "\impexp_my.ctx") Then
+        If System.IO.File.Exists(DirSupp + "/impexp_my.ctx") Then
             '--- there already exists this file, so read it and then delete -------------------
-            NowK = File.ReadAllText(DirSupp + "\impexp_my.ctx")  '--- this is the content of the existing file - now ...  
-            My.Computer.FileSystem.DeleteFile(DirSupp + "\impexp_my.ctx")
+            NowK = File.ReadAllText(DirSupp + "/impexp_my.ctx")  '--- this is the content of the existing file - now ...  
+            My.Computer.FileSystem.DeleteFile(DirSupp + "/impexp_my.ctx")
         Else
             NowK = ""               '--- first export record !
         End If
         ' The whole file is rewritten with the new record after all earlier ones, separated by a
         ' line break. The first record therefore starts after one.
-        File.WriteAllText(DirSupp + "\impexp_my.ctx", NowK + ControlChars.CrLf + Out)
+        File.WriteAllText(DirSupp + "/impexp_my.ctx", NowK + ControlChars.CrLf + Out)
         DoSound("ting")
         Lab_Stored.Visible = True
         ' DoEvents lets the "stored" label paint before Sleep blocks the UI thread for one second.
@@ -347,10 +347,10 @@ Pens1:
             ' An DRARATIA library keeps its "<DRARATIA_" header line. If the delete removed it, the
             ' 11-character header is copied from the stored reference file and put back on top.
             If InStr(MidString, "<DRARATIA_20") = 0 Then
-                If My.Computer.FileSystem.FileExists((DirSupp + "\impexpkp.ctd")) Then
-                    KPimpexpFile = File.ReadAllText(DirSupp + "\impexpkp.ctx")
+                If My.Computer.FileSystem.FileExists((DirSupp + "/impexpkp.ctd")) Then
+                    KPimpexpFile = File.ReadAllText(DirSupp + "/impexpkp.ctx")
                 Else
-                    KPimpexpFile = File.ReadAllText(DirAppc + "\impexpkp.ctx")
+                    KPimpexpFile = File.ReadAllText(DirAppc + "/impexpkp.ctx")
                 End If
 
                 iPosh = InStr(KPimpexpFile, "<DRARATIA_20")
@@ -361,11 +361,11 @@ Pens1:
         Select Case Rad_DraratiaKP.Checked
             Case True
                 ' The file is deleted and written again in full with the set removed.
-                My.Computer.FileSystem.DeleteFile(DirSupp + "\impexpkp.ctx")
-                File.WriteAllText(DirSupp + "\impexpkp.ctx", MidString)
+                My.Computer.FileSystem.DeleteFile(DirSupp + "/impexpkp.ctx")
+                File.WriteAllText(DirSupp + "/impexpkp.ctx", MidString)
             Case False
-                My.Computer.FileSystem.DeleteFile(DirSupp + "\impexp_my.ctx")
-                File.WriteAllText(DirSupp + "\impexp_my.ctx", MidString)
+                My.Computer.FileSystem.DeleteFile(DirSupp + "/impexp_my.ctx")
+                File.WriteAllText(DirSupp + "/impexp_my.ctx", MidString)
         End Select
         ' These run only after the rewrite, so anything they read from disk already lacks the
         ' deleted set.
@@ -414,10 +414,10 @@ Pens1:
                 ' restores.
                 WhereString = "<DRARATIA_" + Mid(DateString, 7, 4) + ">" + ControlChars.CrLf
 
-                My.Computer.FileSystem.DeleteFile(DirSupp + "\impexpkp.ctx")
+                My.Computer.FileSystem.DeleteFile(DirSupp + "/impexpkp.ctx")
                 ' The DRARATIA file is kept, holding only the header, while the personal file is
                 ' deleted outright.
-                File.WriteAllText(DirSupp + "\impexpkp.ctx", WhereString)
+                File.WriteAllText(DirSupp + "/impexpkp.ctx", WhereString)
 
                 Combo_StoredData.Items.Clear()
 
@@ -433,7 +433,7 @@ Pens1:
                 Msg_Type = "C"
                 If ShowMessage(Me) <> "Y" Then Exit Sub
 
-                My.Computer.FileSystem.DeleteFile(DirSupp + "\impexp_my.ctx")
+                My.Computer.FileSystem.DeleteFile(DirSupp + "/impexp_my.ctx")
 
                 Combo_StoredData.Items.Clear()
 
@@ -494,11 +494,11 @@ Pens1:
         MidString = StringAbove + Newg + StringBelow
         Select Case Rad_DraratiaKP.Checked
             Case True
-                My.Computer.FileSystem.DeleteFile(DirSupp + "\impexpkp.ctx")
-                File.WriteAllText(DirSupp + "\impexpkp.ctx", MidString)
+                My.Computer.FileSystem.DeleteFile(DirSupp + "/impexpkp.ctx")
+                File.WriteAllText(DirSupp + "/impexpkp.ctx", MidString)
             Case False
-                My.Computer.FileSystem.DeleteFile(DirSupp + "\impexp_my.ctx")
-                File.WriteAllText(DirSupp + "\impexp_my.ctx", MidString)
+                My.Computer.FileSystem.DeleteFile(DirSupp + "/impexp_my.ctx")
+                File.WriteAllText(DirSupp + "/impexp_my.ctx", MidString)
         End Select
         ' The in-memory copy is updated directly, so later edits see the new title without
         ' reloading.

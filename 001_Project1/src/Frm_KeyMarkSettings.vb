@@ -238,7 +238,7 @@ SkipPZ:
         Keycode &= CStr(Asc(Txt_HZ.Text)).PadRight(5)
         Keycode &= CStr(Asc(Txt_AV.Text)).PadRight(5)
         Keycode &= CStr(Asc(Txt_CA.Text)).PadRight(5)
-        Spgs = DirSupp & "\keybd.txt"
+        Spgs = DirSupp & "/keybd.txt"
         ' The whole file is rewritten; the 25 fields give 125 characters.
         File.WriteAllText(Spgs, Keycode)
         GetKeyboardDataFile()
@@ -289,7 +289,7 @@ SkipPZ:
     ''' </summary>
     Private Sub GetKeyCodes()
         Try
-            Fdata = File.ReadAllText(DirSupp & "\keybd.txt")
+            Fdata = File.ReadAllText(DirSupp & "/keybd.txt")
             For Each ctrl As Control In Panel_Keys.Controls
                 If Strings.Left(ctrl.Name, 3) <> "Txt" Then Continue For
                 Select Case ctrl.Name

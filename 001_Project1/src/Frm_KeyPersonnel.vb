@@ -7,7 +7,6 @@ Friend Class Frm_KeyPersonnel
     Friend KeyTx As String
     Friend Item As Object, Cmbx As ComboBox, TxBx As TextBox, Panl As Panel
     Friend IsUpdated, GoToPrint, JustOnce, Olist As Boolean
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
     '-------------------------------------------------------------------------------------------------------------------
     ' Program         Module section for 'DRARATIA'
     '   Form:         Frm_KeyPersonnel
@@ -141,7 +140,7 @@ Friend Class Frm_KeyPersonnel
                 If TxBx.Text > "" And wkstr > "" And TxBx.Text <> wkstr Then
                     For Each fntp In My.Computer.FileSystem.GetFiles(DirPhot)
                         If fntp.EndsWith(".jpg") Then
-                            wkint = InStrRev(fntp, "\")
+                            wkint = LastSlash(fntp)
                             ' Strips the folder and the 4-character ".jpg". For example,
                             ' "C:\Pix\Ab Cd.jpg" has its last "\" at 7 and length 16, so Mid from
                             ' 8 for 16-7-4=5 characters gives "Ab Cd". EndsWith is case-sensitive,

@@ -20,7 +20,7 @@ Public Class Frm_KeyPersonnelImport
         End If
         ' Sk is the position of the last backslash, so the Right call keeps just the file name.
         ' For "C:\a\b.ctx", Sk = 5 and Right takes 10 - 5 = 5 characters, giving "b.ctx".
-        Sk = InStrRev(CopyString, "\", -1, CompareMethod.Binary)
+        Sk = LastSlash(CopyString)
         HdrStrip_1.Text = "  Source file: " & Microsoft.VisualBasic.Right(CopyString, Len(CopyString) - Sk)
         kt = 0
         '

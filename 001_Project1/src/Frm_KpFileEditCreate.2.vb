@@ -21,7 +21,7 @@ Partial Public Class Frm_KpFileEditCreate
 
         ClearTheForm(sender, e)
         Menu_DeleteThisDataSet.Enabled = False 'Use only if there ARE datasets in this file
-        Txt_ImportFrom.Text = DirSupp & "\" & "impexpkp.ctx"
+        Txt_ImportFrom.Text = DirSupp & "/" & "impexpkp.ctx"
         AddNewSet = False
         Controls.Add(NewTxb)
         Controls.Add(NewBtn)

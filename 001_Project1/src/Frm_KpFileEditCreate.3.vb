@@ -1,8 +1,7 @@
 Partial Public Class Frm_KpFileEditCreate
     Inherits System.Windows.Forms.Form
 
-    Friend DataSetCopy As String, Tx As String,
-    TxBx As TextBox, Flab As Label
+    Friend DataSetCopy As String
     '___________________________________
 
     Private Sub RebuildDataSetCopy(sender As Object, e As EventArgs)

@@ -429,7 +429,7 @@ Partial Public Class Frm_KpFileEditCreate
   Private Sub MenuSaveAsImportFolder_Click(sender As Object, e As EventArgs)
 
     Dim TextStr As String = Txt_ImportFrom.Text
-    Dim Cnt As Integer = InStrRev(TextStr, "\")
+    Dim Cnt As Integer = LastSlash(TextStr)
     ' With no backslash, the save folder is left unchanged. Otherwise it becomes the text before
     ' the last backslash, for example "Dir\file.ctx" gives "Dir".
     If Cnt > 0 Then Txt_SaveTarget.Text = Strings.Left(TextStr, Cnt - 1)
@@ -449,7 +449,7 @@ Partial Public Class Frm_KpFileEditCreate
       Exit Sub
     Else
       Str1 = Txt_ImportFrom.Text
-      Cnt = InStrRev(Str1, "\")
+      Cnt = LastSlash(Str1)
       ' With no backslash Cnt is 0 and the whole text is kept. Only a lowercase ".ctx" is removed.
       Str2 = Strings.Right(Str1, Len(Str1) - Cnt)
       Txt_SaveFileName.Text = Str2.Replace(".ctx", "")
@@ -550,7 +550,7 @@ Partial Public Class Frm_KpFileEditCreate
     If Txt_SaveTarget.Text > "" Then
       ' WriteAllText overwrites any existing file of that name, and a line break is appended after
       ' AllFile.
-      Call File.WriteAllText(Txt_SaveTarget.Text & "\" & Txt_SaveFileName.Text & ".ctx", AllFile & vbCrLf)
+      Call File.WriteAllText(Txt_SaveTarget.Text & "/" & Txt_SaveFileName.Text & ".ctx", AllFile & vbCrLf)
     End If
     SetIsupdated(False)
 

@@ -27,7 +27,7 @@ Private Sub Frm_ArchiveContestFiles_Shown(sender As Object, e As EventArgs) Hand
         Lab_Progress.Visible = True
         Btn_ImportFile.Enabled = False
         '=====
-        DeleteThisFile(DirWork & "\impexpkp.ctx")
+        DeleteThisFile(DirWork & "/impexpkp.ctx")
         '
         Me.Refresh()
         '=====
@@ -59,12 +59,12 @@ Private Sub Frm_ArchiveContestFiles_Shown(sender As Object, e As EventArgs) Hand
                         '
                         ' Anm: sometimes the file is not ready - error says nothing on server!
                         '
-                        Myftp.Download("impexpkp.ctx", DirTemp & "\impexpkp.ctx")
+                        Myftp.Download("impexpkp.ctx", DirTemp & "/impexpkp.ctx")
                         Exit For
                     End If
                 Next
                 ' move to load file...
-                WorkLine = File.ReadAllText(DirTemp & "\impexpkp.ctx")
+                WorkLine = File.ReadAllText(DirTemp & "/impexpkp.ctx")
             Catch ex As Exception
                 Msg_Text = "Ooops ..."
                 Msg_Text += "¦Can't find 'impexpkp.ctx' in the DRARATIA website"
@@ -147,11 +147,11 @@ Private Sub Frm_ArchiveContestFiles_Shown(sender As Object, e As EventArgs) Hand
     '
     Private Sub Btn_ImportFile_Click(sender As Object, e As EventArgs) Handles Btn_ImportFile.Click
         'move the supplied file into the supplementary data folder
-        DeleteThisFile(DirSupp & "\impexpkp.ctx")
+        DeleteThisFile(DirSupp & "/impexpkp.ctx")
         ' File.Copy does not overwrite, so it relies on the existing target having been deleted
         ' just before.
-        File.Copy((DirTemp & "\impexpkp.ctx"), (DirSupp & "\impexpkp.ctx"))
-        DeleteThisFile(DirTemp & "\impexpkp.ctx")
+        File.Copy((DirTemp & "/impexpkp.ctx"), (DirSupp & "/impexpkp.ctx"))
+        DeleteThisFile(DirTemp & "/impexpkp.ctx")
         '
         Me.Close()
     End Sub

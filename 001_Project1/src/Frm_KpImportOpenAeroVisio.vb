@@ -106,7 +106,7 @@ Public Class Frm_KpImportOpenAeroVisio
                 TargetFile = ofd.FileName
                 ' This keeps the folder with its trailing backslash for the next dialog. For
                 ' example, "C:\seq\a.seq" gives X = 7 and OpenFrom = "C:\seq\".
-                X = InStrRev(ofd.FileName, "\")
+                X = LastSlash(ofd.FileName)
                 OpenFrom = Microsoft.VisualBasic.Left(ofd.FileName, X)
                 OK = True
             Else
@@ -148,7 +148,7 @@ Public Class Frm_KpImportOpenAeroVisio
         Dim XX As Integer
         If LstV_FilePath.Items.Count > 0 Then LstV_FilePath.Items(0).Remove()
         ListItm0 = LstV_FilePath.Items.Add(" ")
-        XX = InStrRev(TargetFile, "\")
+        XX = LastSlash(TargetFile)
         FileName = Microsoft.VisualBasic.Right(TargetFile, Len(TargetFile) - XX)
         LstV_FilePath.Items(0).Text = FileName
         LstV_FilePath.Items(0).ToolTipText = TargetFile & " "

@@ -15,7 +15,6 @@ Friend Class Frm_KpOutputSelector
     Friend tx0 As String
     Friend ty As String
     Friend Spacer As Boolean
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
     ''' <summary>
     ''' Places the form, puts the cursor over the Go button and restores the three ticks from the
     ''' shared flag string.

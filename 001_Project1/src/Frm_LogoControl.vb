@@ -22,14 +22,14 @@ Public Class Frm_LogoControl
         OpenFrom = ""
 
         'First we need to read the Logo Profile and read the Logo file
-        If My.Computer.FileSystem.FileExists(DirSupp & "\pagelogo.txt") Then
-            Dim ReadLogoText As String = System.IO.File.ReadAllText(DirSupp & "\pagelogo.txt")
+        If My.Computer.FileSystem.FileExists(DirSupp & "/pagelogo.txt") Then
+            Dim ReadLogoText As String = System.IO.File.ReadAllText(DirSupp & "/pagelogo.txt")
             ' Anything shorter than the 15-character prefix plus a few characters of path is
             ' replaced on disk with a blank-logo default. Its path part is empty, so no image is
             ' loaded.
             If Len(ReadLogoText) < 18 Then
                 ReadLogoText = "LogoBlank@100px"
-                System.IO.File.WriteAllText(DirSupp & "\pagelogo.txt", ReadLogoText)
+                System.IO.File.WriteAllText(DirSupp & "/pagelogo.txt", ReadLogoText)
             End If
             'Read file content to strings
             ShowLogo = Strings.Left(ReadLogoText, 9)
@@ -251,7 +251,7 @@ ShowHelp:
         Dim OpenFileDialog1 As New System.Windows.Forms.OpenFileDialog()
         Dim Lloc As Integer
         If LogoPath > "" Then
-            Lloc = InStrRev(LogoPath, "\")
+            Lloc = LastSlash(LogoPath)
             OpenFrom = Strings.Left(LogoPath, Lloc - 1)
         Else
             OpenFrom = My.Computer.FileSystem.SpecialDirectories.MyDocuments
@@ -346,10 +346,10 @@ ShowHelp:
                                     Format(LogoSize, "000") & "px" &
                                     LogoPath
         Try
-            If My.Computer.FileSystem.FileExists(DirSupp & "\pagelogo.txt") Then
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\pagelogo.txt")
+            If My.Computer.FileSystem.FileExists(DirSupp & "/pagelogo.txt") Then
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/pagelogo.txt")
             End If
-            System.IO.File.WriteAllText(DirSupp & "\pagelogo.txt", WriteLogoLine)
+            System.IO.File.WriteAllText(DirSupp & "/pagelogo.txt", WriteLogoLine)
         Catch ex As Exception
             Msg_Text = "Kill this file first ..."
             Msg_Text = Msg_Text & "¦Can't delete " & LogoPath

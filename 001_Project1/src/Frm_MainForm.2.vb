@@ -31,8 +31,8 @@ Partial Friend Class Frm_MainForm
 
         Try
             ' A failure to delete this file is ignored so that startup always continues.
-            If My.Computer.FileSystem.FileExists(DirWork & "\UpdateInfo.txt") Then
-                My.Computer.FileSystem.DeleteFile(DirWork & "\UpdateInfo.txt")
+            If My.Computer.FileSystem.FileExists(DirWork & "/UpdateInfo.txt") Then
+                My.Computer.FileSystem.DeleteFile(DirWork & "/UpdateInfo.txt")
             End If
         Catch ex As Exception
         End Try
@@ -105,7 +105,7 @@ Partial Friend Class Frm_MainForm
                 End If
             Case Keys.F10
                 If e.Modifiers = (Keys.Shift Or Keys.Control) Then
-                    Process.Start(DirAppc & "\Ctx File Tokens.pdf")
+                    Process.Start(DirAppc & "/Ctx File Tokens.pdf")
                 End If
             Case Keys.F11
                 If e.Modifiers = (Keys.Shift Or Keys.Control) Then
@@ -162,7 +162,7 @@ Partial Friend Class Frm_MainForm
         CnameSfx = Strings.Right(Cn, 4)         'gets file extension alone with period
         CnameBare = GetContestFilename(ContestFilePath)  'gets file name less extension alone
 
-        Dim i = InStrRev(ContestFilePath, "\")      'location of last "\"
+        Dim i = LastSlash(ContestFilePath)      'location of last "\"
         ' ContestFilePath must hold a full path. For example, "C:\A\b.ctx" gives i = 5 and
         ' CpathBare = "C:\A".
         CpathBare = Strings.Left(ContestFilePath, (i - 1))  'path only, no file name 
@@ -186,7 +186,7 @@ Partial Friend Class Frm_MainForm
                     Select Case Resp
                         Case "Y"    'Have selected to move the file into \datax
                             Try
-                                If My.Computer.FileSystem.FileExists(DirConx & "\" & CnameBare & CnameSfx) = True Then
+                                If My.Computer.FileSystem.FileExists(DirConx & "/" & CnameBare & CnameSfx) = True Then
                                     'Have to delete the existing file here.
                                     Msg_Text = "File exists ..."
                                     Msg_Text += "¦There is already a file with this name in"
@@ -199,12 +199,12 @@ Partial Friend Class Frm_MainForm
                                     ' CopyFile without an overwrite flag throws when the target
                                     ' exists, so the old file is deleted only after the user
                                     ' agrees to overwrite it.
-                                    My.Computer.FileSystem.DeleteFile(DirConx & "\" & CnameBare & CnameSfx)
+                                    My.Computer.FileSystem.DeleteFile(DirConx & "/" & CnameBare & CnameSfx)
                                 End If
-                                My.Computer.FileSystem.CopyFile(ContestFilePath, DirConx & "\" & CnameBare & CnameSfx)
+                                My.Computer.FileSystem.CopyFile(ContestFilePath, DirConx & "/" & CnameBare & CnameSfx)
                                 ' The path switches to \datax only after the copy succeeds. The
                                 ' original file stays where it was.
-                                ContestFilePath = DirConx & "\" & CnameBare & CnameSfx
+                                ContestFilePath = DirConx & "/" & CnameBare & CnameSfx
                             Catch ex As Exception
                                 Msg_Text = "Problem copying file ..."
                                 Msg_Text += "¦The file could not be copied to the new location."
@@ -218,14 +218,14 @@ Partial Friend Class Frm_MainForm
                         ' Any answer other than "Y", including closing the dialog, keeps the file
                         ' where it is.
                         Case Else    'Have selected to use the existing location of the file.
-                            ContestFilePath = CpathBare & "\" & CnameBare & CnameSfx
+                            ContestFilePath = CpathBare & "/" & CnameBare & CnameSfx
                     End Select
                 End If
 
             Case ".ctf"
                 'An older v4 .ctf format file has been selected. Do .ctx translation processes,
                 'including for eventual .v4 files and translation of this file. 
-                ContestFilePath = CpathBare & "\" & CnameBare & CnameSfx
+                ContestFilePath = CpathBare & "/" & CnameBare & CnameSfx
                 Call CtfToCtxManager(sender, e)
                 If OK = False Then
                     ContestFilePath = ""
@@ -296,13 +296,13 @@ Partial Friend Class Frm_MainForm
             Case "N"
                 ' For a fresh copy, the old file is deleted first because CopyFile will not
                 ' overwrite. Any other answer opens whatever is already in \datax.
-                If My.Computer.FileSystem.FileExists(DirConx & "\DRARATIA v5 Example Contest File.ctx") Then
-                    My.Computer.FileSystem.DeleteFile(DirConx & "\DRARATIA v5 Example Contest File.ctx")
+                If My.Computer.FileSystem.FileExists(DirConx & "/DRARATIA v5 Example Contest File.ctx") Then
+                    My.Computer.FileSystem.DeleteFile(DirConx & "/DRARATIA v5 Example Contest File.ctx")
                 End If
-                My.Computer.FileSystem.CopyFile(DirAppc & "\DRARATIA v5 Example Contest File.ctx", DirConx & "\DRARATIA v5 Example Contest File.ctx")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/DRARATIA v5 Example Contest File.ctx", DirConx & "/DRARATIA v5 Example Contest File.ctx")
         End Select
 
-        ContestFilePath = DirConx & "\DRARATIA v5 Example Contest File.ctx"
+        ContestFilePath = DirConx & "/DRARATIA v5 Example Contest File.ctx"
         Call OpenAnDraratiaFile(sender, e)
 
     End Sub
@@ -315,7 +315,7 @@ Partial Friend Class Frm_MainForm
         DraratiaCtx = ""
         OK = True
         Dim m = GetContestFilename(ContestFilePath)
-        If My.Computer.FileSystem.FileExists(Dirconx & "\" & m & ".ctx") Then
+        If My.Computer.FileSystem.FileExists(Dirconx & "/" & m & ".ctx") Then
             Ctx_Exists = True
         Else
             Ctx_Exists = False
@@ -340,7 +340,7 @@ Partial Friend Class Frm_MainForm
                 Case "Y"
                     ' Choosing the existing file switches the path to .ctx, which lets
                     ' OpenAnDraratiaFile go on to load it.
-                    ContestFilePath = DirConx & "\" & m & ".ctx"
+                    ContestFilePath = DirConx & "/" & m & ".ctx"
                     OK = True
                     Exit Sub
             End Select
@@ -348,7 +348,7 @@ Partial Friend Class Frm_MainForm
 
         Dim Runprog As String
         Try
-            Runprog = My.Application.Info.DirectoryPath & "\DRARATIA_Translate.exe"
+            Runprog = My.Application.Info.DirectoryPath & "/DRARATIA_Translate.exe"
             Dim StartInfo As New ProcessStartInfo(Runprog)
             ' Spaces become "@" so that each of the three paths stays a single space-separated
             ' argument, e.g. "C:\My Files\a.ctf" is passed as "C:\My@Files\a.ctf".

@@ -11,12 +11,12 @@ Partial Friend Class Frm_MainForm
     ''' </summary>
     Private Sub MonitorCtxTranslation(sender As Object, e As System.EventArgs)
         Dim TxTranStatus As String = ""
-        If My.Computer.FileSystem.FileExists(DirTemp & "\TransMsg.txt") Then
-            TxTranStatus = My.Computer.FileSystem.ReadAllText(DirTemp & "\TransMsg.txt")
+        If My.Computer.FileSystem.FileExists(DirTemp & "/TransMsg.txt") Then
+            TxTranStatus = My.Computer.FileSystem.ReadAllText(DirTemp & "/TransMsg.txt")
             If TxTranStatus = "Exists!" Or TxTranStatus = "Success!" Then
                 System.Threading.Thread.Sleep(1000)
                 Dim Bpos As Integer
-                Bpos = InStrRev(ContestFilePath, "\")
+                Bpos = LastSlash(ContestFilePath)
                 ' With no backslash Bpos is 0 and the whole string is kept. Example: in
                 ' "C:\A\Open.ctf" the last backslash is at position 5, which leaves the right 8
                 ' characters, "Open.ctf".
@@ -26,13 +26,13 @@ Partial Friend Class Frm_MainForm
                 ' ContestFilePath is rewritten before the existence check. Later calls therefore
                 ' work out the same DirConx .ctx path again, and the .ctf replace no longer
                 ' changes anything.
-                ContestFilePath = DirConx & "\" & CnameBare
+                ContestFilePath = DirConx & "/" & CnameBare
                 Try
                     If My.Computer.FileSystem.FileExists(ContestFilePath) Then
                         Ctx_Timer.Stop()
                         ' The status file is deleted so the next FileExists check does not find
                         ' this old status.
-                        File.Delete(DirTemp & "\TransMsg.txt")
+                        File.Delete(DirTemp & "/TransMsg.txt")
                         OpenAnDraratiaFile(sender, e)
                         Exit Sub
                     End If
@@ -101,8 +101,8 @@ Partial Friend Class Frm_MainForm
         Next i
         ' My.Computer.FileSystem.DeleteFile throws if recentfiles.txt is missing, so the file must
         ' already exist.
-        My.Computer.FileSystem.DeleteFile(DirSupp & "\recentfiles.txt")
-        IO.File.WriteAllText(DirSupp & "\recentfiles.txt", recentline)
+        My.Computer.FileSystem.DeleteFile(DirSupp & "/recentfiles.txt")
+        IO.File.WriteAllText(DirSupp & "/recentfiles.txt", recentline)
     End Sub
 
     Sub ClearRecentFilenames(sender As Object, e As System.EventArgs)
@@ -223,7 +223,7 @@ regenList:
         Loop While OK
 
         Dim BPosn As Integer
-        BPosn = InStrRev(Cpath, "\")
+        BPosn = LastSlash(Cpath)
         ' Cpath must contain a backslash. With BPosn 0, Left is asked for -1 characters and
         ' throws. Example: "D:\Meets\Open.ctf" gives FPath "D:\Meets", with no trailing backslash.
         Dim FPath As String = Microsoft.VisualBasic.Left(Cpath, BPosn - 1)
@@ -461,7 +461,7 @@ regenList:
             If SaveAsFolder > "" Then
                 Cdlg.InitialDirectory = SaveAsFolder
             Else
-                Cdlg.InitialDirectory = DirConx & "\"
+                Cdlg.InitialDirectory = DirConx & "/"
             End If
 
             Cdlg.Filter = "Contest files (*.ctx)|*.ctx"
@@ -474,7 +474,7 @@ regenList:
                 If Cdlg.ShowDialog <> DialogResult.OK Then Exit Sub ' CancelEvent passed by 'Save As' box
                 If Cdlg.FileName > "" Then
                     ' The placeholder name in DirCont is refused. The comparison ignores case.
-                    If UCase(Cdlg.FileName) = UCase(DirCont & "\ContestName.ctx") Then
+                    If UCase(Cdlg.FileName) = UCase(DirCont & "/ContestName.ctx") Then
                         Msg_Text = "Warning!"
                         Msg_Text = Msg_Text & "¦You haven't set the Contest Name!"
                         Msg_BtnTxt = "O"

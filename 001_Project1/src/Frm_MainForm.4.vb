@@ -163,7 +163,7 @@ Partial Friend Class Frm_MainForm
         ' The log folder is looked up before it is used as the starting folder.
         GetFileLocs()
         With F1
-            .InitialDirectory = DirLogN & "\"
+            .InitialDirectory = DirLogN & "/"
             .Filter = "FP Process Log files (.txt)|*.txt"
             .FileName = ""
             .RestoreDirectory = False
@@ -285,7 +285,7 @@ Partial Friend Class Frm_MainForm
     End Sub
 
     Private Sub Ctx_DataMap_Click(sender As Object, e As EventArgs) Handles Ctx_DataMap.Click
-        Process.Start(DirAppc & "\Ctx File Tokens.pdf")
+        Process.Start(DirAppc & "/Ctx File Tokens.pdf")
     End Sub
 
     Private Sub Ctx_OpenInNotepad_Click(sender As Object, e As EventArgs) Handles Ctx_OpenInNotepad.Click
@@ -296,11 +296,11 @@ Partial Friend Class Frm_MainForm
     End Sub
 
     Private Sub Ctx_AltHelpSystem_Click(sender As Object, e As EventArgs) Handles Ctx_AltHelpSystem.Click
-        Process.Start(DirAppc & "\The DRARATIA v5.1 Help System.pdf")
+        Process.Start(DirAppc & "/The DRARATIA v5.1 Help System.pdf")
     End Sub
 
     Private Sub Ctx_v4editor_Click(sender As Object, e As EventArgs) Handles Ctx_v4editor.Click
-        Process.Start(DirAppc & "\DRARATIA v4 File Editor.exe")
+        Process.Start(DirAppc & "/DRARATIA v4 File Editor.exe")
     End Sub
 
 
@@ -371,7 +371,7 @@ Partial Friend Class Frm_MainForm
         TextCJ.Text = NameCJ
         TextSD.Text = NameSD
         TextFD.Text = NameFD
-        Dim K As Integer = InStrRev(ContestFilePath, "\")
+        Dim K As Integer = LastSlash(ContestFilePath)
 
         Set_LabStatus()
     End Sub

@@ -26,11 +26,11 @@ Public Class Frm_MsgBox
             ControlBox = False
             Select Case Msg_Type
                 Case "E" : BackColor = Color.LightYellow : Pan_Base.BackColor = Color.FromArgb(255, 255, 164)
-                    picBox.BackgroundImage = Image.FromFile(DirAppc & "\Exclamation_36x56.png")
+                    picBox.BackgroundImage = Image.FromFile(DirAppc & "/Exclamation_36x56.png")
                 Case "C" : BackColor = Color.FromArgb(255, 240, 240) : Pan_Base.BackColor = Color.FromArgb(255, 232, 232)
-                    picBox.BackgroundImage = Image.FromFile(DirAppc & "\Critical_36x56.png")
+                    picBox.BackgroundImage = Image.FromFile(DirAppc & "/Critical_36x56.png")
                 Case "I" : BackColor = Color.FromArgb(235, 255, 255) : Pan_Base.BackColor = Color.FromArgb(205, 255, 255)
-                    picBox.BackgroundImage = Image.FromFile(DirAppc & "\Information_36x56.png")
+                    picBox.BackgroundImage = Image.FromFile(DirAppc & "/Information_36x56.png")
                 ' An unknown type closes the window without showing it.
                 Case Else : Me.Close() : Exit Sub
             End Select

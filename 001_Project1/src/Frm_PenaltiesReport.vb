@@ -15,10 +15,6 @@ Imports Project1.Module_ftp
 ''' </summary>
 Public Class Frm_PenaltiesReport
 
-    ''' <summary>
-    ''' Used at BeginPrint to drop any mouse capture before the print dialog or preview opens.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     ' This Form was spawned from Frm_Management for the User to review - and print,
     ' Penalties and/or Zeros awarded during the Contest.
@@ -2167,7 +2163,7 @@ WriteCombinedLines:
         If DialogSave.ShowDialog = DialogResult.OK Then                             ' If OK button clicked
             If DialogSave.FileName > "" Then
                 FileName1 = DialogSave.FileName                                    ' Save the FileName
-                c = InStrRev(FileName1, "\")
+                c = LastSlash(FileName1)
                 ' Remembers the chosen folder for the next export.
                 WorkFolder = Microsoft.VisualBasic.Left(FileName1, c - 1)
                 Try

@@ -51,7 +51,7 @@ Public Class Frm_PhotoArchive
         ArchFolder = "photo_archive"
         ' Local thumbnail cache. The same folder path is also written out directly in
         ' MaintainLocalThumbnailCopies and VerifyLocalArchive_Thumbs.
-        ArchIntPath = DirWork & "\photoarchive_thumbs"
+        ArchIntPath = DirWork & "/photoarchive_thumbs"
         PicsBytesToGo = 0
         PicsTtlNo = 0
         Lab_SourceFolder.Text = DirPhot
@@ -80,7 +80,7 @@ Public Class Frm_PhotoArchive
         Abort = False
         Pbx_TeamArch.Visible = False
         LstV_DoNothing = False
-        Pan_PicAndFlagArch.BackgroundImage = Image.FromFile(DirAppc & "\DRARATIA-BgShPilotPicOnly.png")
+        Pan_PicAndFlagArch.BackgroundImage = Image.FromFile(DirAppc & "/DRARATIA-BgShPilotPicOnly.png")
         Pmsg = "Select a" & Chr(13) & Chr(10) &
                "person to" & Chr(13) & Chr(10) &
                "display the" & Chr(13) & Chr(10) &
@@ -253,7 +253,7 @@ Public Class Frm_PhotoArchive
                             Fpic_Flag.Width = 48
                             Fpic_Flag.Height = 40
                             Fpic_Flag.BorderStyle = BorderStyle.None
-                            Fpic_Flag.Image = GetImage(DirAppc & "\flags\" & Flag_Name(Flag) & Flag_TLA(Flag) & "48.png")
+                            Fpic_Flag.Image = GetImage(DirAppc & "/flags/" & Flag_Name(Flag) & Flag_TLA(Flag) & "48.png")
                             Fpic_Flag.Visible = True
                             Flabl.Text = Flag_Name(Flag)
                             Flabl.ForeColor = Color.DarkBlue
@@ -301,7 +301,7 @@ Public Class Frm_PhotoArchive
                         Fpic_Nat.Width = 16
                         Fpic_Nat.Height = 14
                         Fpic_Nat.BorderStyle = BorderStyle.None
-                        Fpic_Nat.Image = GetImage(DirAppc & "\flags\" & Flag_Name(Flag) & Flag_TLA(Flag) & "16.png")
+                        Fpic_Nat.Image = GetImage(DirAppc & "/flags/" & Flag_Name(Flag) & Flag_TLA(Flag) & "16.png")
                         Fpic_Nat.Visible = True
                     End If
                 End If
@@ -313,14 +313,14 @@ Public Class Frm_PhotoArchive
                 ' the marker for an existing archive photo.
                 Url = System.Array.IndexOf(ArchNames, Microsoft.VisualBasic.LCase(ImageNames(0, i)))
                 If Url >= 0 Then
-                    Fpic_Grn.Image = GetImage(DirAppc & "\Bullet8pxGreen.png")
+                    Fpic_Grn.Image = GetImage(DirAppc & "/Bullet8pxGreen.png")
                     Fpic_Grn.Name = "Green"
                 End If
 
                 Fpic.Width = 71
                 Fpic.Height = 101
                 Fpic.SizeMode = PictureBoxSizeMode.StretchImage
-                Fpic.Image = GetImage(DirPhot & "\" & ImageNames(0, i) & ".jpg")
+                Fpic.Image = GetImage(DirPhot & "/" & ImageNames(0, i) & ".jpg")
                 Fpic.BorderStyle = BorderStyle.FixedSingle
                 Flab.AutoSize = False
                 Flab.Font = F7.Font
@@ -433,10 +433,10 @@ Public Class Frm_PhotoArchive
     End Sub
 
     Private Sub MaintainLocalThumbnailCopies()
-        Dim ArchThumbsFolder As String = DirWork & "\photoarchive_thumbs"
+        Dim ArchThumbsFolder As String = DirWork & "/photoarchive_thumbs"
         If My.Computer.FileSystem.DirectoryExists(ArchThumbsFolder) Then
             For Each imgfile As String In My.Computer.FileSystem.GetFiles(ArchThumbsFolder)
-                Dim P As Integer = InStrRev(imgfile, "\")
+                Dim P As Integer = LastSlash(imgfile)
                 Dim Fname As String = Microsoft.VisualBasic.Right(imgfile, Len(imgfile) - P)
                 ' Strips the team part and "s.jpg" (8 characters) from each local thumbnail name
                 ' before decoding it. Files whose name is not found at index 1 or above in
@@ -444,7 +444,7 @@ Public Class Frm_PhotoArchive
                 Dim suffpoint As String = Microsoft.VisualBasic.Mid(imgfile, P + 1, Len(imgfile) - P - 8)
                 Dim SuffName As String = HexToName(suffpoint)
                 If System.Array.IndexOf(ArchNames, SuffName) < 1 Then
-                    My.Computer.FileSystem.DeleteFile(DirWork & "\photoarchive_thumbs\" & Fname)
+                    My.Computer.FileSystem.DeleteFile(DirWork & "/photoarchive_thumbs/" & Fname)
                 End If
             Next
 
@@ -499,7 +499,7 @@ Public Class Frm_PhotoArchive
                         Fpic_Flag.Width = 48
                         Fpic_Flag.Height = 40
                         Fpic_Flag.BorderStyle = BorderStyle.None
-                        Fpic_Flag.Image = GetImage(DirAppc & "\flags\" & Flag_Name(Flag) & Flag_TLA(Flag) & "48.png")
+                        Fpic_Flag.Image = GetImage(DirAppc & "/flags/" & Flag_Name(Flag) & Flag_TLA(Flag) & "48.png")
                         Fpic_Flag.Visible = True
                         Flabl.Text = Flag_Name(Flag)
                         Flabl.ForeColor = Color.DarkBlue
@@ -543,7 +543,7 @@ Public Class Frm_PhotoArchive
                     Fpic_Nat.Width = 16
                     Fpic_Nat.Height = 14
                     Fpic_Nat.BorderStyle = BorderStyle.None
-                    Fpic_Nat.Image = GetImage(DirAppc & "\flags\" & Flag_Name(Flag) & Flag_TLA(Flag) & "16.png")
+                    Fpic_Nat.Image = GetImage(DirAppc & "/flags/" & Flag_Name(Flag) & Flag_TLA(Flag) & "16.png")
                     Fpic_Nat.Visible = True
                 End If
             End If
@@ -551,7 +551,7 @@ Public Class Frm_PhotoArchive
             Fpic.Width = 71
             Fpic.Height = 101
             Fpic.SizeMode = PictureBoxSizeMode.StretchImage
-            Fpic.Image = GetImage(ArchIntPath & "\" & ImagesArchLocal(2, i))
+            Fpic.Image = GetImage(ArchIntPath & "/" & ImagesArchLocal(2, i))
             Fpic.BorderStyle = BorderStyle.FixedSingle
             Flab.AutoSize = False
             Flab.Font = F7.Font
@@ -707,7 +707,7 @@ Public Class Frm_PhotoArchive
         ' toggled.
         ChkBxClicked = sender.ToString
 
-        Dim fl As String = DirPhot & "\" & Microsoft.VisualBasic.Right(sender.name, Len(sender.name) - 7) & ".jpg"
+        Dim fl As String = DirPhot & "/" & Microsoft.VisualBasic.Right(sender.name, Len(sender.name) - 7) & ".jpg"
         ' The photo file must still exist in DirPhot, since its size is read on every click.
         FileBytes = My.Computer.FileSystem.GetFileInfo(fl).Length
         If ChkBxClicked.EndsWith("1") Then
@@ -960,7 +960,7 @@ Public Class Frm_PhotoArchive
             If ShowMessage(Me) <> "Y" Then Exit Sub
         End If
 
-        Dim envvar As String = DirPhot & "\" & ListName & ".jpg"
+        Dim envvar As String = DirPhot & "/" & ListName & ".jpg"
 
         Try
             If My.Computer.FileSystem.FileExists(envvar) Then
@@ -985,7 +985,7 @@ Public Class Frm_PhotoArchive
         ' Splits the target path into folder and file name, e.g. "C:\Photos\Jane Doe.jpg" becomes
         ' "C:\Photos" and "Jane Doe.jpg". The archive photo is saved under the target person's
         ' name, which is what links it.
-        foundat = InStrRev(envvar, "\")
+        foundat = LastSlash(envvar)
         ListPhotoNameFull = Microsoft.VisualBasic.Left(envvar, foundat - 1)
         LocalPhotoName = Microsoft.VisualBasic.Right(envvar, Len(envvar) - foundat)
         SmallName = ListPhotoName
@@ -1172,7 +1172,7 @@ Public Class Frm_PhotoArchive
                         Dim TargName As String = LCase(LocalPhotoName)
                         HexN = NameToHex(TargName)
 
-                        FilesToSend(0, targ) = DirPhot & "\" & LocalPhotoName & ".jpg"
+                        FilesToSend(0, targ) = DirPhot & "/" & LocalPhotoName & ".jpg"
                         ' The remote base name is the hex name plus the 3-character team. "s.jpg"
                         ' (thumbnail) or "b.jpg" (full photo) is appended when uploading.
                         FilesToSend(1, targ) = HexN & NewNat
@@ -1199,7 +1199,7 @@ Public Class Frm_PhotoArchive
         End If
 
         'Open the ftp connection and send the files in the list that was assembled above
-        Dim TempImage As String = DirWork & "\temp.jpg"
+        Dim TempImage As String = DirWork & "/temp.jpg"
         Try
             AddToLog(" ")
             SetUpDraratiaFtpCreds("photo_archive")
@@ -1351,9 +1351,9 @@ Public Class Frm_PhotoArchive
                         ' Server-supplied names that are empty, ".", "..", or contain a character
                         ' invalid in a file name (including path separators) are never written.
                         ' Thumbnails already cached locally are not downloaded again.
-                        If IsPlainFileName(PhotoNameTemp) AndAlso Not My.Computer.FileSystem.FileExists(ArchIntPath & "\" & PhotoNameTemp) Then
+                        If IsPlainFileName(PhotoNameTemp) AndAlso Not My.Computer.FileSystem.FileExists(ArchIntPath & "/" & PhotoNameTemp) Then
                             'Download the thumbnail to the local cache
-                            Myftp.Download(PhotoNameTemp, ArchIntPath & "\" & PhotoNameTemp)
+                            Myftp.Download(PhotoNameTemp, ArchIntPath & "/" & PhotoNameTemp)
                         End If
 
                     Catch ex As Exception
@@ -1453,14 +1453,14 @@ Public Class Frm_PhotoArchive
         Next
 
         OK = True
-        Dim ArchThumbsFolder As String = DirWork & "\photoarchive_thumbs"
+        Dim ArchThumbsFolder As String = DirWork & "/photoarchive_thumbs"
         Dim FoundItem As String = ""
         Try
             Dim LastApos As Integer
             ' Local thumbnails missing from the server are deleted. Any error stops the pruning
             ' and leaves OK False.
             For Each item As String In My.Computer.FileSystem.GetFiles(ArchThumbsFolder)
-                LastApos = InStrRev(item, "\")
+                LastApos = LastSlash(item)
                 FoundItem = Mid(item, LastApos + 1, Len(item) - LastApos)
                 If System.Array.IndexOf(FTPThumbs, FoundItem) < 1 Then
                     My.Computer.FileSystem.DeleteFile(item)
@@ -1469,7 +1469,7 @@ Public Class Frm_PhotoArchive
 
         Catch ex As Exception
             Msg_Text = "Ooops ..."
-            Msg_Text &= "¦Can't delete " & DirWork & "\photoarchive_thumbs\" & FoundItem & " ..."
+            Msg_Text &= "¦Can't delete " & DirWork & "/photoarchive_thumbs/" & FoundItem & " ..."
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "Y"
             Msg_Type = "E"

@@ -124,7 +124,7 @@ Private Sub Frm_PhotoExpImp_Load(ByVal sender As Object, ByVal e As System.Event
             FileInfo = My.Computer.FileSystem.GetFileInfo(FileName)
 
             'get the file name
-            occ = InStrRev(FileName, "\")
+            occ = LastSlash(FileName)
 
             FileShort = VB.Right(FileName, Len(FileName) - occ)
 
@@ -480,14 +480,14 @@ SearchMark:
 
 		For x = 0 To Lstv_Photos.Items.Count - 1
 			Try
-				If My.Computer.FileSystem.FileExists(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text) Then
+				If My.Computer.FileSystem.FileExists(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text) Then
 					' Tnum is reset to 0 before the loop; while it equals 2, selected files that
 					' already exist are replaced without asking.
 					If Lstv_Photos.Items(x).Selected And Tnum = 2 Then 'overwrite all identically named files
 						' The old file is deleted first because CopyFile without an overwrite
 						' argument throws when the destination exists.
-						My.Computer.FileSystem.DeleteFile(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text)
-						My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+						My.Computer.FileSystem.DeleteFile(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text)
+						My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 						filecount = filecount + 1
 						Lab_FileCount.Text = CStr(filecount)
 						Lab_FileCount.Refresh()
@@ -497,15 +497,15 @@ SearchMark:
 						' this file, N skips it.
 						Call Photo_Message(Lstv_Photos.Items(x).Text, tx)
 						If tx = "O" Then 'overwrite the one identically named file
-							My.Computer.FileSystem.DeleteFile(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text)
-							My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+							My.Computer.FileSystem.DeleteFile(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text)
+							My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 							filecount = filecount + 1
 							Lab_FileCount.Text = CStr(filecount)
 							Lab_FileCount.Refresh()
 							My.Application.DoEvents()
 						ElseIf tx = "Y" Then 'overwrite all identically named files
-							My.Computer.FileSystem.DeleteFile(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text)
-							My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+							My.Computer.FileSystem.DeleteFile(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text)
+							My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 							filecount = filecount + 1
 							Lab_FileCount.Text = CStr(filecount)
 							Lab_FileCount.Refresh()
@@ -520,7 +520,7 @@ SearchMark:
 					End If
 				Else
 					If Lstv_Photos.Items(x).Selected Then
-						My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+						My.Computer.FileSystem.CopyFile(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 						filecount = filecount + 1
 						Lab_FileCount.Text = CStr(filecount)
 						Lab_FileCount.Refresh()
@@ -561,10 +561,10 @@ SearchMark:
 		For x = 0 To Lstv_Photos.Items.Count - 1
 			If Lstv_Photos.Items(x).Selected Then
 				Try
-					If My.Computer.FileSystem.FileExists(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text) Then
+					If My.Computer.FileSystem.FileExists(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text) Then
 						If Tnum = 2 Then 'overwrite all identically named files
-							My.Computer.FileSystem.DeleteFile(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text)
-							My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+							My.Computer.FileSystem.DeleteFile(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text)
+							My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 							filecount = filecount + 1
 							Lab_FileCount.Text = CStr(filecount)
 							Lab_FileCount.Refresh()
@@ -572,15 +572,15 @@ SearchMark:
 						Else
 							Call Photo_Message(Lstv_Photos.Items(x).Text, tx)
 							If tx = "O" Then 'overwrite the one identically named file
-								My.Computer.FileSystem.DeleteFile(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text)
-								My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+								My.Computer.FileSystem.DeleteFile(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text)
+								My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 								filecount = filecount + 1
 								Lab_FileCount.Text = CStr(filecount)
 								Lab_FileCount.Refresh()
 								My.Application.DoEvents()
 							ElseIf tx = "Y" Then 'overwrite all identically named files
-								My.Computer.FileSystem.DeleteFile(Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text)
-								My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+								My.Computer.FileSystem.DeleteFile(Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text)
+								My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 								filecount = filecount + 1
 								Lab_FileCount.Text = CStr(filecount)
 								Lab_FileCount.Refresh()
@@ -592,7 +592,7 @@ SearchMark:
 							End If
 						End If
 					Else
-						My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "\" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "\" + Lstv_Photos.Items(x).Text)
+						My.Computer.FileSystem.CopyFile(Lab_IntFolder.Text + "/" + Lstv_Photos.Items(x).Text, Lab_ExtFolder.Text + "/" + Lstv_Photos.Items(x).Text)
 						filecount = filecount + 1
 						Lab_FileCount.Text = CStr(filecount)
 						Lab_FileCount.Refresh()

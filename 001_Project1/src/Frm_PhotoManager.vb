@@ -31,7 +31,6 @@ Public Class Frm_PhotoManager
     Friend Pick As Integer
     Friend Restart As Integer
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
 #End Region
 
@@ -158,7 +157,7 @@ Public Class Frm_PhotoManager
         TxtThis = Combo_ACROphotos.SelectedItem.ToString
         ' Drops the one-character marker and trims the spaces, so "●  Smith" becomes DirPhot &
         ' "\Smith.jpg".
-        thisPdir = DirPhot & "\" & Trim$(Microsoft.VisualBasic.Right(TxtThis, Len(TxtThis) - 1)) & ".jpg"
+        thisPdir = DirPhot & "/" & Trim$(Microsoft.VisualBasic.Right(TxtThis, Len(TxtThis) - 1)) & ".jpg"
 
         If Combo_ACROphotos.SelectedItem.ToString = "No photos are stored ..." Then
             thisPhoto = Nothing
@@ -253,7 +252,7 @@ Public Class Frm_PhotoManager
     Private Sub Btn_DeletePhoto_Click(sender As Object, e As EventArgs) Handles Btn_DeletePhoto.Click, ToolStripMenuItem_Delete.Click, Menu_DelPic.Click
         Dim DelFile As String = Combo_ACROphotos.SelectedItem.ToString
         ' Drops the marker and its two spaces (3 characters), so "●  Smith" becomes "Smith.jpg".
-        DelFile = DirPhot & "\" & Microsoft.VisualBasic.Right(DelFile, Len(DelFile) - 3) & ".jpg"
+        DelFile = DirPhot & "/" & Microsoft.VisualBasic.Right(DelFile, Len(DelFile) - 3) & ".jpg"
 
         Msg_Text = "Confirmation please ..."
         Msg_Text &= "¦Do you really want to delete the stored photo:"
@@ -475,7 +474,7 @@ Public Class Frm_PhotoManager
 
                 If HasPhoto Then
                     Dim Img As Image
-                    Img = Image.FromFile(DirAppc & "\tick-grey04.gif")
+                    Img = Image.FromFile(DirAppc & "/tick-grey04.gif")
                     Dim Rect As Rectangle = New Rectangle(PmrgL + 8, PmrgT + Yadd + 1, 11, 12)
                     e.Graphics.DrawImage(Img, Rect)
                 End If

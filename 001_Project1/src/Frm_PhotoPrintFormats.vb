@@ -29,7 +29,6 @@ Public Class Frm_PhotoPrintFormats
     ''' True while the pointer is inside OutputList, as measured by CheckMousePos.
     ''' </summary>
     Friend Olist As Boolean
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub Frm_PhotoPrintFormats_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -600,14 +599,14 @@ brk:
                 ' leaves PsAdd at 0, so the text is not indented.
                 If TmpVal > 0 Then
                     Try
-                        Dim oImage As Image = Image.FromFile(DirAppc & "\flags\" _
+                        Dim oImage As Image = Image.FromFile(DirAppc & "/flags/" _
                             & Flag_Name(TmpVal) & Flag_TLA(TmpVal) & "48.png")
                         ' With flag position 9 set, officials in these roles get the FAI official
                         ' image instead of the team flag. The 20-per-page layout does not include
                         ' Jury Member.
                         If Mid(Flags, 9, 1) = "Y" Then 'This event has been flagged as a FAI
                             If TmpStr = "Contest Judge" Or TmpStr = "Chief Judge" Or TmpStr = "Jury Member" Then
-                                oImage = Image.FromFile(DirAppc & "\flags\" & "FAI OfficialFAI48.png")
+                                oImage = Image.FromFile(DirAppc & "/flags/" & "FAI OfficialFAI48.png")
                             End If
                         End If
                         Dim oRectangle As New Rectangle(PmrgL + Space + 2,
@@ -664,7 +663,7 @@ brk:
 
             Strg = TxStore3(1, PrintItem)
             FixBadChrs(Strg, False, False, False)
-            Dim oImage1 As Image = Image.FromFile(DirPhot & "\" & Strg & ".jpg")
+            Dim oImage1 As Image = Image.FromFile(DirPhot & "/" & Strg & ".jpg")
             ' The photo sits 3 units inside the 402 x 566 box on every side: 3 + 396 + 3 = 402 and
             ' 3 + 560 + 3 = 566. Printer graphics default to hundredths of an inch, so the photo
             ' is about 3.96 by 5.6 inches.
@@ -711,7 +710,7 @@ brk:
                         Try
                             ' A photo that fails to load shows a message for that person, and the
                             ' captions are still drawn.
-                            Dim oImage As Image = Image.FromFile(DirPhot & "\" & Nme & ".jpg")
+                            Dim oImage As Image = Image.FromFile(DirPhot & "/" & Nme & ".jpg")
                             Dim oRectangle As New Rectangle(PmrgL + 2 + (col - 1) * Space,
                                           PmrgT + Yadd + (row - 1) * Spacing, 120, 170)
                             e.Graphics.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias
@@ -754,11 +753,11 @@ brk:
                             TmpVal = Array.IndexOf(Flag_TLA, TmP)
                             If TmpVal > 0 Then
                                 Try
-                                    Dim oImage As Image = Image.FromFile(DirAppc & "\flags\" _
+                                    Dim oImage As Image = Image.FromFile(DirAppc & "/flags/" _
                                         & Flag_Name(TmpVal) & Flag_TLA(TmpVal) & "48.png")
                                     If Mid(Flags, 9, 1) = "Y" Then 'This event has been flagged as a FAI
                                         If Pos = "Contest Judge" Or Pos = "Chief Judge" Then
-                                            oImage = Image.FromFile(DirAppc & "\flags\" & "FAI OfficialFAI48.png")
+                                            oImage = Image.FromFile(DirAppc & "/flags/" & "FAI OfficialFAI48.png")
                                         End If
                                     End If
                                     ' The 28-unit flag sits 2 above the first caption line. The

@@ -41,7 +41,6 @@ Public Class Frm_PilotDisqualify
     Friend SeqLocked As Boolean
 
     '### Releases the mouse capture before printing ##########################################################################
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
     '########################################################################################################################
 
 

@@ -52,7 +52,7 @@ Partial Friend Class Frm_PilotMarkSheet
         Dim TstSeq As String = Mid(SeqData, 1, 3)      ' General purpose sequence number test
         Dim TabN As Integer = 1
         Dim PZentryEnable As Boolean = False
-        Dim sts As String = File.ReadAllText(DirSupp & "\keybd.txt")
+        Dim sts As String = File.ReadAllText(DirSupp & "/keybd.txt")
         ' The PZ key setting is a fixed 5-character field at position 103 of the keyboard file,
         ' read here before the file check below.
         Dim ex As String = Trim(Mid(sts, 103, 5))
@@ -126,10 +126,10 @@ Partial Friend Class Frm_PilotMarkSheet
                         ' right-aligned in five characters, and the Trim on reading gives back
                         ' "32".
                         Mid(sts, 103, 5) = "   32"
-                        File.WriteAllText(DirSupp & "\keybd.txt", sts)
+                        File.WriteAllText(DirSupp & "/keybd.txt", sts)
                     Case Else
                         Mid(sts, 103, 5) = "   88"
-                        File.WriteAllText(DirSupp & "\keybd.txt", sts)
+                        File.WriteAllText(DirSupp & "/keybd.txt", sts)
                 End Select
             End If
         End If

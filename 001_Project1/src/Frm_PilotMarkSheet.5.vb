@@ -73,7 +73,7 @@ Partial Friend Class Frm_PilotMarkSheet
                 ' is set and nothing is stored.
                 If InStr(DraratiaCtx, "<marks_" & CStr(SequenceNumber).PadLeft(2, "0"c) & "p" & CStr(PilotNumber).PadLeft(3, "0"c) & ">") > 0 Then
                     Draratia913 = True
-                    Response = DirBack & "\Backup " & CStr(GetTimeDateStamp()) & " - " & GetContestFilename(ContestFilePath) & ".ctx"
+                    Response = DirBack & "/Backup " & CStr(GetTimeDateStamp()) & " - " & GetContestFilename(ContestFilePath) & ".ctx"
                     Msg_Text = "Important ..."
                     Msg_Text = Msg_Text & "¦You are trying to file a completely blank sheet for this pilot although some marks or"
                     Msg_Text = Msg_Text & "¦penalties have already been stored in the contest file."

@@ -1,7 +1,6 @@
 Partial Friend Class Frm_PilotMarkSheet
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Public Delegate Sub MarkEnteredEventHandler(kmark As String)
 
@@ -30,7 +29,7 @@ Partial Friend Class Frm_PilotMarkSheet
         'Determine name of output file
         TxtFilename = "RawMarks_" & Dtab(2, 1) & "_" & Dtab(2, 2) & "_" & Dtab(2, 3) & "_" & Dtab(2, 4) & "_" & Dtab(2, 5)
         FixBadChrs(TxtFilename, True, True, False)
-        FilePath = DirWork & "\" & TxtFilename & ".txt"
+        FilePath = DirWork & "/" & TxtFilename & ".txt"
         ' The old file is deleted before any content is built, so a locked file stops the export
         ' with nothing written.
         If My.Computer.FileSystem.FileExists(FilePath) Then 'Delete it

@@ -4,11 +4,6 @@ Imports System.Drawing.Printing
 Partial Friend Class Frm_PilotMarkSheet
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Win32 call that releases mouse capture held by a window on the current thread. It takes no
-    ''' arguments and returns nothing here, so a failed release is not reported.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer

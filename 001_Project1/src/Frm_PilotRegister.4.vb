@@ -195,7 +195,7 @@ skipstp:
         Try
             ' Each CRLF-separated line becomes one entry. Blank lines are skipped and lines longer
             ' than 15 characters are cut to 15.
-            Dim Alist$ = File.ReadAllText(DirSupp & "\draratia_actypes.txt")
+            Dim Alist$ = File.ReadAllText(DirSupp & "/draratia_actypes.txt")
 
             While True
                 Dim toks, n As String
@@ -215,7 +215,7 @@ skipstp:
 
         Catch ex As Exception
             Msg_Text = "A vital file Is missing ..."
-            Msg_Text &= "¦The file '" & DirSupp & "\draratia_actypes.txt' is missing or corrupt."
+            Msg_Text &= "¦The file '" & DirSupp & "/draratia_actypes.txt' is missing or corrupt."
             Msg_Text &= "¦and the aeroplane types sub-menu will therefore be blank."
             Msg_Text &= "¦Please re-attach the source or re-install DRARATIA and try again."
             Msg_BtnTxt = "O" : Msg_BtnDlg = "Y" : Msg_Type = "C"

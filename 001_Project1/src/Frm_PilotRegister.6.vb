@@ -6,8 +6,7 @@ Imports System.Drawing.Drawing2D
 Partial Public Class Frm_PilotRegister
     Inherits Form
 
-    Friend Psel, Lsex, Lnam, Ljnr, Lmem, Lchp, Ltyp, Lreg, Lvl1, Lhc1, Lvl2, Lhc2,
-        Lnat, Lact, Labc, Lmul, Lgdp, Lrok As Integer
+    Friend Psel As Integer
 
     Private Sub BtnRegPilot_Click(sender As Object, e As EventArgs) Handles Btn_Register.Click
         Dim Itm, Posa As Integer
@@ -324,7 +323,7 @@ Partial Public Class Frm_PilotRegister
 
         For Each foundPix As String In My.Computer.FileSystem.GetFiles(DirPhot)
             If foundPix.EndsWith(".jpg") = True Or foundPix.EndsWith(".JPG") = True Then
-                Posa = InStrRev(foundPix, "\")
+                Posa = LastSlash(foundPix)
                 Apix = Mid(foundPix, Posa + 1, Len(foundPix) - Posa - 4)
                 If OldName = Apix AndAlso OldName <> Bpix Then  'apix is the filename of each image found
                     'oldname is the name as previously set

@@ -256,7 +256,7 @@ AC_FINI:
         If FileD.ShowDialog() = DialogResult.OK Then
             If FileD.FileName > "" Then
                 FName = FileD.FileName
-                i = InStrRev(FName, "\")
+                i = LastSlash(FName)
                 ' The chosen folder becomes the starting folder for the next save.
                 WorkFolder = Microsoft.VisualBasic.Left(FName, i - 1)
                 Try

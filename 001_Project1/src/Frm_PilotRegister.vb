@@ -210,10 +210,4 @@ Partial Public Class Frm_PilotRegister
     ''' </summary>
     Friend CtxPos As System.Drawing.Point
 
-    ''' <summary>
-    ''' Win32 ReleaseCapture frees the mouse capture held by a window of the calling thread. It
-    ''' takes no arguments, so Ansi marshalling has no effect. Being Private, only this class's own
-    ''' partial parts can call it.
-    ''' </summary>
-    Private Declare Ansi Sub ReleaseCapture Lib "user32.dll" ()
 End Class

@@ -29,7 +29,7 @@ Public Class Frm_PreviewSheet
         NotNow = True
         SetPreviewPages()
 
-        Dim A = System.IO.File.ReadAllText(DirSupp & "\acrodata.txt")
+        Dim A = System.IO.File.ReadAllText(DirSupp & "/acrodata.txt")
         Dim Bin, Gin, Rin As String
         Dim CoolR As Integer
         ' The colour comes from three 3-character fields at positions 10, 13 and 16 of

@@ -209,12 +209,12 @@ Partial Public Class Frm_ProcMarkSheets
                 FixBadChrs(FP1, False, False, False)
                 MNA = 115
                 Try
-                    If My.Computer.FileSystem.FileExists(DirPhot & "\" & FP1 & ".jpg") = True Then '    does it exist?
+                    If My.Computer.FileSystem.FileExists(DirPhot & "/" & FP1 & ".jpg") = True Then '    does it exist?
                         Dim img As Image                                            '               yes - prep
                         Dim x2 As New Rectangle
                         ' The image is drawn at 100 x 141 inside a 104 x 145 border, leaving a
                         ' 2-unit margin on each side.
-                        img = Image.FromFile(DirPhot & "\" & FP1 & ".jpg")
+                        img = Image.FromFile(DirPhot & "/" & FP1 & ".jpg")
                         x2 = New Rectangle((PmrgL + 2), PmrgT + 4, 100, 141)
                         With e.Graphics
                             .SmoothingMode = SmoothingMode.AntiAlias
@@ -230,7 +230,7 @@ Partial Public Class Frm_ProcMarkSheets
                 Catch ex As Exception
                     Msg_Text = "Ooops - photo problem ..."
                     Msg_Text = Msg_Text & "¦Can't open the photo file:"
-                    Msg_Text = Msg_Text & "¦    " & DirPhot & "\" & FP1 & ".jpg¦"
+                    Msg_Text = Msg_Text & "¦    " & DirPhot & "/" & FP1 & ".jpg¦"
                     Msg_Text = Msg_Text & "¦Please check the source file, and use DRARATIA Photo manager to restore it if necessary"
                     Msg_BtnTxt = "O"
                     Msg_BtnDlg = "Y"
@@ -247,7 +247,7 @@ Partial Public Class Frm_ProcMarkSheets
                     If K1 > 0 Then
                         Dim img As Image
                         Dim x3 As Rectangle
-                        img = Image.FromFile(DirAppc & "\flags\" & Flag_Name(K1) & Flag_TLA(K1) & "48.png")
+                        img = Image.FromFile(DirAppc & "/flags/" & Flag_Name(K1) & Flag_TLA(K1) & "48.png")
                         XT = GetStringWide(FntArial_12B, FP)
                         x3 = New Rectangle((PmrgL + MNA), (PmrgT - 4), 48, 48)
                         e.Graphics.DrawImage(img, x3)

@@ -99,11 +99,6 @@ Partial Public Class Frm_ProcMarkSheets
     Friend WithEvents Btn_CloseForm As Button
     Friend WithEvents Rad_Number As RadioButton
 
-    ''' <summary>
-    ''' Binds to the user32 ReleaseCapture function, which releases the mouse capture held by a
-    ''' window of the calling thread; being a Sub, its result is not read.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
     Friend CtrlShft As Boolean
     ''' <summary>
     ''' Unassigned Boolean fields start as False.

@@ -125,10 +125,10 @@ Public Class Frm_RemoteFilesResultsCSV
         FixBadChrs(RepNameDef, False, True, False)
 
         'delete any extant output files
-        Dim RepLoc = DirWork & "\" & RepNameDef & ".csv"
+        Dim RepLoc = DirWork & "/" & RepNameDef & ".csv"
         ' This name must match the one passed to TransmitCacheFile, or the upload looks for a
         ' different file.
-        Dim RepDest = tablet_cache & "\" & tablet_hash & "_out_results_" & RepNameDef & ".csv"
+        Dim RepDest = tablet_cache & "/" & tablet_hash & "_out_results_" & RepNameDef & ".csv"
 
         ' A locked old file stops here, before any report is built or sent.
         If My.Computer.FileSystem.FileExists(RepLoc) Then

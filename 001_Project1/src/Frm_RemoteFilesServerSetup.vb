@@ -39,7 +39,7 @@ Public Class Frm_RemoteFilesServerSetup
 
         ' A blank cache defaults under the work folder. For example, a DirWork of C:\work gives
         ' C:\work\cache.
-        If tablet_cache = "" Then tablet_cache = DirWork & "\cache"     ' get the (e.g. local) package cache
+        If tablet_cache = "" Then tablet_cache = DirWork & "/cache"     ' get the (e.g. local) package cache
         Lab_PackageCache.Text = tablet_cache                            ' display the cache location
 
         Txt_HashCode.Text = tablet_hash                                 ' display the tablet hash code (16 hex chrs)
@@ -523,7 +523,7 @@ Public Class Frm_RemoteFilesServerSetup
 
             ' The local source is testfile.txt in DirAppc. If it is missing, the upload throws and
             ' the Catch reports an FTP failure.
-            Myftp.Upload("testfile_sent.txt", DirAppc & "\testfile.txt")
+            Myftp.Upload("testfile_sent.txt", DirAppc & "/testfile.txt")
             Lab_Test2.ForeColor = Color.DarkGreen              ' set the green tick
             Pbox_Red.Visible = False                            ' hide the red area
             Pbox_RedGreen.Location = New Point(481, 180)        ' set the green / red area
@@ -534,9 +534,9 @@ Public Class Frm_RemoteFilesServerSetup
 
             ' Removes any earlier download so the comparison below can only read the file just
             ' retrieved.
-            If My.Computer.FileSystem.FileExists(LocalCache & "\testfile_retrieved.txt") Then My.Computer.FileSystem.DeleteFile(LocalCache & "\testfile_retrieved.txt")
+            If My.Computer.FileSystem.FileExists(LocalCache & "/testfile_retrieved.txt") Then My.Computer.FileSystem.DeleteFile(LocalCache & "/testfile_retrieved.txt")
 
-            Myftp.Download("testfile_sent.txt", LocalCache & "\testfile_retrieved.txt")    ' download the current server file
+            Myftp.Download("testfile_sent.txt", LocalCache & "/testfile_retrieved.txt")    ' download the current server file
 
             Lab_Test3.ForeColor = Color.DarkGreen               ' set the green tick
 
@@ -545,8 +545,8 @@ Public Class Frm_RemoteFilesServerSetup
 
             ' Both files are read as whole text, so any difference in content, including line
             ' endings, counts as corruption.
-            TestInput = System.IO.File.ReadAllText(DirAppc & "\testfile.txt")        ' read the original test data (we will compare with returned file)
-            TestOutput = System.IO.File.ReadAllText(LocalCache & "\testfile_retrieved.txt") ' read the downloaded test data (we will compare with returned file)
+            TestInput = System.IO.File.ReadAllText(DirAppc & "/testfile.txt")        ' read the original test data (we will compare with returned file)
+            TestOutput = System.IO.File.ReadAllText(LocalCache & "/testfile_retrieved.txt") ' read the downloaded test data (we will compare with returned file)
 
             If TestOutput <> TestInput Then ' if the data that has been sent has been corrupted then stop here
                 ProgBar.Value = 56
@@ -574,7 +574,7 @@ Public Class Frm_RemoteFilesServerSetup
             ProgBar.Value = 80
             Me.Refresh()
 
-            My.Computer.FileSystem.DeleteFile(LocalCache & "\testfile_retrieved.txt")
+            My.Computer.FileSystem.DeleteFile(LocalCache & "/testfile_retrieved.txt")
 
         Catch ex As Exception
             Msg_Text = "FTP system failure ..."

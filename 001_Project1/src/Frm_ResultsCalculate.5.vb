@@ -236,28 +236,28 @@ Partial Public Class Frm_ResultsCalculate
 
         ' Only logs with a file name set are written, each replacing any file of that name. Log12
         ' and Log14 are written by Log_FileOverall instead.
-        If Log00(0) > "" Then File.WriteAllText(DirLogN & "\" & Log00(0), Log00(1))         ' 'Log00=Tab1Dat
-        If Log01(0) > "" Then File.WriteAllText(DirLogN & "\" & Log01(0), Log01(1))         ' 'Log01=Tab2Dat
-        If Log02(0) > "" Then File.WriteAllText(DirLogN & "\" & Log02(0), Log02(1))         ' 'Log02=RI_Norm
-        If Log03(0) > "" Then File.WriteAllText(DirLogN & "\" & Log03(0), Log03(1))   ' 'Log03=NrmDat
-        If Log04(0) > "" Then File.WriteAllText(DirLogN & "\" & Log04(0), Log04(1))   ' 'Log04=FtdDat
-        If Log05(0) > "" Then File.WriteAllText(DirLogN & "\" & Log05(0), Log05(1))             ' 'Log05=After AdjRT
-        If Log06(0) > "" Then File.WriteAllText(DirLogN & "\" & Log06(0), Log06(1))             ' 'Log06=CalcSummary
-        If Log07(0) > "" Then File.WriteAllText(DirLogN & "\" & Log07(0), Log07(1))             ' 'Log07=Cd720SumLog
-        If Log08(0) > "" Then File.WriteAllText(DirLogN & "\" & Log08(0), Log08(1))             ' 'Log08=Cd969R12B
-        If Log09(0) > "" Then File.WriteAllText(DirLogN & "\" & Log09(0), Log09(1))             ' 'Log09=Cd969R12E
-        If Log10(0) > "" Then File.WriteAllText(DirLogN & "\" & Log10(0), Log10(1))             ' 'Log10=Cd554AdjPilot
-        If Log11(0) > "" Then File.WriteAllText(DirLogN & "\" & Log11(0), Log11(1))             ' 'Log11=Cd554AdjPL5wd
-        If Log13(0) > "" Then File.WriteAllText(DirLogN & "\" & Log13(0), Log13(1))          ' 'Log13=Sort by Group
+        If Log00(0) > "" Then File.WriteAllText(DirLogN & "/" & Log00(0), Log00(1))         ' 'Log00=Tab1Dat
+        If Log01(0) > "" Then File.WriteAllText(DirLogN & "/" & Log01(0), Log01(1))         ' 'Log01=Tab2Dat
+        If Log02(0) > "" Then File.WriteAllText(DirLogN & "/" & Log02(0), Log02(1))         ' 'Log02=RI_Norm
+        If Log03(0) > "" Then File.WriteAllText(DirLogN & "/" & Log03(0), Log03(1))   ' 'Log03=NrmDat
+        If Log04(0) > "" Then File.WriteAllText(DirLogN & "/" & Log04(0), Log04(1))   ' 'Log04=FtdDat
+        If Log05(0) > "" Then File.WriteAllText(DirLogN & "/" & Log05(0), Log05(1))             ' 'Log05=After AdjRT
+        If Log06(0) > "" Then File.WriteAllText(DirLogN & "/" & Log06(0), Log06(1))             ' 'Log06=CalcSummary
+        If Log07(0) > "" Then File.WriteAllText(DirLogN & "/" & Log07(0), Log07(1))             ' 'Log07=Cd720SumLog
+        If Log08(0) > "" Then File.WriteAllText(DirLogN & "/" & Log08(0), Log08(1))             ' 'Log08=Cd969R12B
+        If Log09(0) > "" Then File.WriteAllText(DirLogN & "/" & Log09(0), Log09(1))             ' 'Log09=Cd969R12E
+        If Log10(0) > "" Then File.WriteAllText(DirLogN & "/" & Log10(0), Log10(1))             ' 'Log10=Cd554AdjPilot
+        If Log11(0) > "" Then File.WriteAllText(DirLogN & "/" & Log11(0), Log11(1))             ' 'Log11=Cd554AdjPL5wd
+        If Log13(0) > "" Then File.WriteAllText(DirLogN & "/" & Log13(0), Log13(1))          ' 'Log13=Sort by Group
 
-        If UncLog.ToString > "" Then File.WriteAllText(DirLogN & "\" & UncLogFname, UncLog.ToString)    ' ' Log of Uncorrected pilots figures marks - F6 function
+        If UncLog.ToString > "" Then File.WriteAllText(DirLogN & "/" & UncLogFname, UncLog.ToString)    ' ' Log of Uncorrected pilots figures marks - F6 function
 
     End Sub
 
     Private Sub Log_FileOverall()       ' ' End of processing log
 
-        If Log12(0) > "" Then File.WriteAllText(DirLogN & "\" & Log12(0), Log12(1))             ' 'Log12=Cd830RunCalcDyn
-        If Log14(0) > "" Then File.WriteAllText(DirLogN & "\" & Log14(0), Log14(1))             ' 'Log14=Cd921FindLowestTixNew
+        If Log12(0) > "" Then File.WriteAllText(DirLogN & "/" & Log12(0), Log12(1))             ' 'Log12=Cd830RunCalcDyn
+        If Log14(0) > "" Then File.WriteAllText(DirLogN & "/" & Log14(0), Log14(1))             ' 'Log14=Cd921FindLowestTixNew
 
     End Sub
 

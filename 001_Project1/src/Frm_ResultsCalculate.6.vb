@@ -345,7 +345,7 @@ Partial Public Class Frm_ResultsCalculate
         sx.Append(vbCrLf + "See " + Invts + "F12 - Uncertainty data ..." + Invts + " for full details.")
         sx.Append(vbCrLf + "End of Group Summary Report")
         Log11(0) = hdr + ".txt" : Log11(1) = sx.ToString
-        If Log11(0) > "" Then File.WriteAllText(DirLogN + "\" + Log11(0), Log11(1))
+        If Log11(0) > "" Then File.WriteAllText(DirLogN + "/" + Log11(0), Log11(1))
     End Sub
 
     Private Sub Log_FPS2()
@@ -363,7 +363,7 @@ Partial Public Class Frm_ResultsCalculate
         FPS2log += "Pilot    Fig   RI AVG    FPS2 AVG" + vbCrLf
         FPS2log += RI_Averages + vbCrLf + "End"
         ' Unlike F06 to F11, this log is written to disk here.
-        File.WriteAllText(DirLogN + "\" + hdr + ".txt", FPS2log)
+        File.WriteAllText(DirLogN + "/" + hdr + ".txt", FPS2log)
     End Sub
 
     Private Sub OutputProb()
@@ -430,14 +430,14 @@ Partial Public Class Frm_ResultsCalculate
                 ar(N) += t
             Next
         Next
-        If My.Computer.FileSystem.FileExists(DirLogN + "\PreMtx.txt") Then My.Computer.FileSystem.DeleteFile(DirLogN + "\PreMtx.txt")
+        If My.Computer.FileSystem.FileExists(DirLogN + "/PreMtx.txt") Then My.Computer.FileSystem.DeleteFile(DirLogN + "/PreMtx.txt")
         nx = ""
         For N = 0 To n1
             nx += ar(N) + vbCrLf
         Next
-        File_DumpMtx(DirLogN + "\PreMtx.txt", nx)
+        File_DumpMtx(DirLogN + "/PreMtx.txt", nx)
         ' The dump opens in the program Windows associates with .txt files.
-        System.Diagnostics.Process.Start(DirLogN + "\PreMtx.txt")
+        System.Diagnostics.Process.Start(DirLogN + "/PreMtx.txt")
     End Sub
 
 End Class

@@ -114,13 +114,13 @@ Partial Public Class Frm_ResultsCalculate
             FInMtxString = FInMtxString & MtxLine(ThisCol) & vbCrLf
         Next ThisCol
 
-        If My.Computer.FileSystem.FileExists(DirLogN & "\FinMtx.txt") Then
-            My.Computer.FileSystem.DeleteFile(DirLogN & "\FinMtx.txt")
+        If My.Computer.FileSystem.FileExists(DirLogN & "/FinMtx.txt") Then
+            My.Computer.FileSystem.DeleteFile(DirLogN & "/FinMtx.txt")
         End If
-        File_DumpMtx(DirLogN & "\FinMtx.txt", FInMtxString)
+        File_DumpMtx(DirLogN & "/FinMtx.txt", FInMtxString)
 
         ' Opens the dump in the program Windows associates with .txt files.
-        Process.Start(DirLogN & "\FinMtx.txt")
+        Process.Start(DirLogN & "/FinMtx.txt")
 
     End Sub
 

@@ -21,7 +21,7 @@ Public Class Frm_ResultsErrorInfo
         For index As Integer = 0 To Ln - 2
             wkg = wkg + Lbox_ProbList.Items(index).ToString + vbCrLf
         Next
-        Dim path = DirTemp & "\ProbList.txt"
+        Dim path = DirTemp & "/ProbList.txt"
         If My.Computer.FileSystem.FileExists(path) = True Then My.Computer.FileSystem.DeleteFile(path)
         Call File.WriteAllText(path, wkg)
         ' Opens the file in the program associated with .txt files.

@@ -498,7 +498,7 @@ Partial Class Frm_ResultsReportPrint
             FileTx(DirWork & FileName, k)
         Catch ex As Exception
             Msg_Text = "File not Saved ..."
-            Msg_Text = Msg_Text & "¦Couldn't Save file " & DirWork & "\AllData.csv"
+            Msg_Text = Msg_Text & "¦Couldn't Save file " & DirWork & "/AllData.csv"
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "Y"
             Msg_Type = "E"

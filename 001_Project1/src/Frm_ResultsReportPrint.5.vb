@@ -366,13 +366,13 @@ Partial Friend Class Frm_ResultsReportPrint
         If CsvFiles.ShowDialog() = DialogResult.OK Then
             If CsvFiles.FileName > "" Then
                 ' This only shows a message; the save still goes ahead.
-                If UCase(CsvFiles.FileName) = UCase(DirWork) & "\ALLOCATED_JUDGES" Then
+                If UCase(CsvFiles.FileName) = UCase(DirWork) & "/ALLOCATED_JUDGES" Then
                     MessageBox.Show(Me, "You haven't set filename!", "Warning!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
                 CsvFileDestn = CsvFiles.FileName
                 ' trap folder for later use
-                ipos = InStrRev(CsvFileDestn, "\")
+                ipos = LastSlash(CsvFileDestn)
                 WorkFolder = Microsoft.VisualBasic.Left(CsvFileDestn, ipos - 1)
                 'if the file name exists, then delete it.
                 Try

@@ -168,7 +168,6 @@ Partial Friend Class Frm_ResultsReportPrint
     'Runs through Current Event displaying results of sequences,section,classes as selected on Startup screen. Report printing program
     'Right click in most boxes to show context menu relating to that widget
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" Alias "ReleaseCapture" ()
 
     ''' <summary>
     ''' String fields here start as Nothing. VB's = treats Nothing as equal to "", so comparisons

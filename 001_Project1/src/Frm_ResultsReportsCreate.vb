@@ -262,11 +262,5 @@ Partial Friend Class Frm_ResultsReportsCreate
     ''' </summary>
     Private bx As Integer
 
-    ''' <summary>
-    ''' Windows API call that ends any mouse capture held by a window of this thread. The native
-    ''' function returns a success flag, which this Sub declaration discards, so a failed release
-    ''' goes unnoticed.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
 End Class

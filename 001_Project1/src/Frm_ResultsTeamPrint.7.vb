@@ -131,7 +131,7 @@ Partial Public Class Frm_ResultsTeamPrint
 
         ' Any earlier export with this name in DirWork is removed before the report is calculated.
         ' If it cannot be deleted, the export stops here.
-        csvFile = DirWork & "\" & "Team Results for - " & Microsoft.VisualBasic.Right(RptName, Len(RptName) - 7)
+        csvFile = DirWork & "/" & "Team Results for - " & Microsoft.VisualBasic.Right(RptName, Len(RptName) - 7)
 
         If My.Computer.FileSystem.FileExists(csvFile) Then
             Try
@@ -415,12 +415,12 @@ Partial Public Class Frm_ResultsTeamPrint
 
         If saveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If saveFileDialog1.FileName > "" Then
-                If UCase(saveFileDialog1.FileName) = UCase(DirWork) & "\" & "ALLOCATED_JUDGES" Then
+                If UCase(saveFileDialog1.FileName) = UCase(DirWork) & "/" & "ALLOCATED_JUDGES" Then
                     MessageBox.Show(Me, "You haven't set filename!", "Warning!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
                 csvFile = saveFileDialog1.FileName
-                j = InStrRev(csvFile, "\")
+                j = LastSlash(csvFile)
                 ' The folder of the chosen file is kept in WorkFolder and offered first on the
                 ' next export.
                 WorkFolder = Microsoft.VisualBasic.Left$(csvFile, j - 1)

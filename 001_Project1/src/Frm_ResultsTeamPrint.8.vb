@@ -22,7 +22,7 @@ Partial Public Class Frm_ResultsTeamPrint
         ' uses the text after the first seven characters.
         ReportNmbr = Val(Mid(Combo_Reports.SelectedItem.ToString, 4, 2))
         Tmc = Combo_Reports.SelectedItem.ToString : FixBadChrs(Tmc, False, True, False)
-        filename = DirWork & "\" & "Team Results for - " & Microsoft.VisualBasic.Right(Tmc, Len(Tmc) - 7) & ".txt"
+        filename = DirWork & "/" & "Team Results for - " & Microsoft.VisualBasic.Right(Tmc, Len(Tmc) - 7) & ".txt"
         ' The old file is deleted first. If it is locked, the export stops before any report is
         ' calculated.
         If My.Computer.FileSystem.FileExists(filename) Then

@@ -44,11 +44,6 @@ Partial Public Class Frm_ResultsTeamPrint
     Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
     Friend WithEvents Btn_RptInfo As System.Windows.Forms.Button
 
-    ''' <summary>
-    ''' The Win32 ReleaseCapture takes no arguments and returns a BOOL. Declaring it as a Sub
-    ''' discards that result, so a failed release is never seen here.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     'GLOBAL VARIABLES
     Friend FormIsShowing As Boolean

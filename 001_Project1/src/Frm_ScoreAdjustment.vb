@@ -17,7 +17,6 @@ Public Class Frm_ScoreAdjustment
     ''' </summary>
     Friend Fk1Pos, LineSelected, Lstv_hmax As Integer, RestartHere, MaxLines, Pline As Integer, IsUpdated, NotNow As Boolean
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     ''' <summary>
     ''' Load clears both lists, fills them from the ctx data and SeqDesc, sizes the form to the row

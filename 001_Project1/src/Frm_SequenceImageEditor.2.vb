@@ -79,7 +79,7 @@ Partial Public Class Frm_SequenceImageEditor
 
         ' The 1x1 transparent gif must exist in DirAppc, or Image.FromFile throws and Load stops
         ' here. Image.FromFile keeps the file open while WkgSeqImg is alive.
-        WkgSeqImg = Image.FromFile(DirAppc & "\1x1-transparent.gif")                                ' 1x1 pixel  (stops flicker during loading)
+        WkgSeqImg = Image.FromFile(DirAppc & "/1x1-transparent.gif")                                ' 1x1 pixel  (stops flicker during loading)
         ' SeqImg is a Bitmap clone of the placeholder, so it can be drawn on independently of
         ' WkgSeqImg.
         SeqImg = CType(WkgSeqImg.Clone, Bitmap)                                                     ' set as a bitmap working image
@@ -402,7 +402,7 @@ Partial Public Class Frm_SequenceImageEditor
         MakeFilename()                                                                                          ' v4.2.8235.29211 for missing ImgTitle2
         ' Treats the image as worked on only if its file exists under DirSeqs and the source
         ' header is not ImgSrc6. Either test failing sets WorkStarted to False.
-        If My.Computer.FileSystem.FileExists(DirSeqs & "\" & Lab_Ident.Text) = False _
+        If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) = False _
         Or HdrStrip_2.Text = ImgSrc6 Then
             WorkStarted = False
         Else
@@ -444,7 +444,7 @@ Partial Public Class Frm_SequenceImageEditor
         MakeFilename()                                                                                          ' v4.2.8235.29211 for missing ImgTitle2
         ' This is the rule that finally sets WorkStarted. It is True only when the file named in
         ' Lab_Ident exists under DirSeqs and the source header is not "No Image stored".
-        If My.Computer.FileSystem.FileExists(DirSeqs & "\" & Lab_Ident.Text) = False Then
+        If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) = False Then
             WorkStarted = False
         ElseIf HdrStrip_2.Text = ImgSrc6 Then
             WorkStarted = False

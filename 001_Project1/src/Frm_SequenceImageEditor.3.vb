@@ -12,7 +12,7 @@ Partial Public Class Frm_SequenceImageEditor
     ' what to do with the image:  save to disk, clear, print, etc.
 
     If Lab_Ident.Text <= "" Then Return
-    If My.Computer.FileSystem.FileExists(DirSeqs & "\" & Lab_Ident.Text) Then
+    If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) Then
 
       ' Sets up combos, etc ready for working with the Image, either stored, newly imported, grabbed or pasted.
 
@@ -31,7 +31,7 @@ Partial Public Class Frm_SequenceImageEditor
       Else
 
         Lab_NoImage.Visible = False
-        GetImageFromDisk(DirSeqs & "\" & Lab_Ident.Text)
+        GetImageFromDisk(DirSeqs & "/" & Lab_Ident.Text)
         If Not OK Then Return
         WkgSeqImg = SeqImg
         ImageIsFromFile = True
@@ -59,7 +59,7 @@ Partial Public Class Frm_SequenceImageEditor
 
     ElseIf WorkStarted Then
 
-    ElseIf Not WorkStarted Or Not My.Computer.FileSystem.FileExists(DirSeqs & "\" & Lab_Ident.Text) Then
+    ElseIf Not WorkStarted Or Not My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) Then
 
       SeqImg = Nothing : WkgSeqImg = Nothing : WorkStarted = False
       SetUpEnables(False) : SetIsUpdated(False)
@@ -438,14 +438,14 @@ Partial Public Class Frm_SequenceImageEditor
 
     Dim B As New Bitmap(27, 27), tB As New Bitmap(20, 20)
     ' FromFile throws if a cursor image is missing from DirAppc.
-    tB = CType(Bitmap.FromFile(DirAppc & "\eraser01.png"), Bitmap)
+    tB = CType(Bitmap.FromFile(DirAppc & "/eraser01.png"), Bitmap)
     Dim G As Graphics = Graphics.FromImage(tB)
     Dim Hnd As IntPtr = tB.GetHicon : EraseCursor = New Cursor(Hnd) : Pbx_Erase.Image = tB
 
-    tB = CType(Bitmap.FromFile(DirAppc & "\hand_open02.png"), Bitmap)
+    tB = CType(Bitmap.FromFile(DirAppc & "/hand_open02.png"), Bitmap)
     Hnd = tB.GetHicon : CurHandOpen = New Cursor(Hnd)
 
-    tB = CType(Bitmap.FromFile(DirAppc & "\hand_shut02.png"), Bitmap)
+    tB = CType(Bitmap.FromFile(DirAppc & "/hand_shut02.png"), Bitmap)
     Hnd = tB.GetHicon : CurHandShut = New Cursor(Hnd)
 
   End Sub
@@ -677,8 +677,8 @@ Partial Public Class Frm_SequenceImageEditor
         Height = 503 : ShowFileMessage(1)
       End If
     Else
-      If My.Computer.FileSystem.FileExists(DirSeqs & "\" & Lab_Ident.Text) Then
-        Dim f As New FileStream(DirSeqs & "\" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
+      If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) Then
+        Dim f As New FileStream(DirSeqs & "/" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
         SeqImg = CType(Bitmap.FromStream(f), Bitmap) : f.Close()
         WkgSeqImg = SeqImg
         ImageIsFromFile = True : SetUpEnables(False) : Btn_ClearGrab.Enabled = False

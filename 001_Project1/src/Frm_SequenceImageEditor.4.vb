@@ -59,15 +59,15 @@ Partial Public Class Frm_SequenceImageEditor
       Try
          ' Image.FromFile keeps its file open until the image is disposed. Any failure in this
          ' block is ignored and the grab still goes ahead.
-         If WkgSeqImg Is Nothing Then WkgSeqImg = Image.FromFile(DirAppc & "\1x1-transparent.gif")
+         If WkgSeqImg Is Nothing Then WkgSeqImg = Image.FromFile(DirAppc & "/1x1-transparent.gif")
          ' New Bitmap copies the pixels, so tempimage survives the Dispose calls below and can
          ' restore the screen if the grab is cancelled. If this line is not reached, tempimage
          ' stays Nothing and a cancel leaves no image.
          tempimage = New Bitmap(WkgSeqImg)
-         If SeqImg Is Nothing Then SeqImg = Image.FromFile(DirAppc & "\1x1-transparent.gif")
+         If SeqImg Is Nothing Then SeqImg = Image.FromFile(DirAppc & "/1x1-transparent.gif")
          SeqImg.Dispose()
          WkgSeqImg.Dispose()
-         Pbx_Image.Image = Image.FromFile(DirAppc & "\5x5-transparent.gif")
+         Pbx_Image.Image = Image.FromFile(DirAppc & "/5x5-transparent.gif")
          Pbx_Image.Image = Nothing
       Catch ex As Exception
       End Try
@@ -128,12 +128,12 @@ Partial Public Class Frm_SequenceImageEditor
       ' -------------------------------------------
 
       Try
-         If WkgSeqImg Is Nothing Then WkgSeqImg = Image.FromFile(DirAppc & "\1x1-transparent.gif")
+         If WkgSeqImg Is Nothing Then WkgSeqImg = Image.FromFile(DirAppc & "/1x1-transparent.gif")
          tempimage = New Bitmap(WkgSeqImg)
-         If SeqImg Is Nothing Then SeqImg = Image.FromFile(DirAppc & "\1x1-transparent.gif")
+         If SeqImg Is Nothing Then SeqImg = Image.FromFile(DirAppc & "/1x1-transparent.gif")
          SeqImg.Dispose()
          WkgSeqImg.Dispose()
-         Pbx_Image.Image = Image.FromFile(DirAppc & "\5x5-transparent.gif")
+         Pbx_Image.Image = Image.FromFile(DirAppc & "/5x5-transparent.gif")
          Pbx_Image.Image = Nothing
       Catch ex As Exception
       End Try
@@ -553,7 +553,7 @@ Partial Public Class Frm_SequenceImageEditor
       Lab_CopiedFilename.Refresh()
       ' SeqImg is used as scratch space for the stored file and is restored from WkgSeqImg at the
       ' end.
-      GetImageFromDisk(DirSeqs & "\" & Lab_CopiedFilename.Text)
+      GetImageFromDisk(DirSeqs & "/" & Lab_CopiedFilename.Text)
       If Not OK Then Exit Sub
       Dim units As GraphicsUnit = GraphicsUnit.Pixel
       ' Destination rows 0 to 35 stay white from Clear. The source from row 36 down is drawn from
@@ -729,7 +729,7 @@ Partial Public Class Frm_SequenceImageEditor
       OK = True
       Try
          ' The existence check means a missing file is not treated as an error.
-         If My.Computer.FileSystem.FileExists(DirSeqs & "\" & Lab_Ident.Text) Then My.Computer.FileSystem.DeleteFile(DirSeqs & "\" & Lab_Ident.Text)
+         If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) Then My.Computer.FileSystem.DeleteFile(DirSeqs & "/" & Lab_Ident.Text)
       Catch ex As Exception
          OK = False
          Msg_Text = "Umm ..."

@@ -50,7 +50,7 @@ Partial Public Class Frm_SequenceImageEditor
         End If
 
         'Establish if sequence already saved ...
-        If My.Computer.FileSystem.FileExists(DirSeqs & "\" & Lab_Ident.Text) Then
+        If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) Then
             'Image is already saved ... save it again?
             Msg_Text = "File exists ..."
             Msg_Text = Msg_Text & "¦A sequence diagram is already stored with this filename!"
@@ -193,7 +193,7 @@ Partial Public Class Frm_SequenceImageEditor
         UpdateCombosForStoredSeqs()
 
         ' Read in the bitmap from the file ...
-        Dim fs = New FileStream(DirSeqs & "\" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
+        Dim fs = New FileStream(DirSeqs & "/" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
         SeqImg = CType(Image.FromStream(fs), Bitmap)
         fs.Close()
         WkgSeqImg = SeqImg
@@ -228,7 +228,7 @@ Partial Public Class Frm_SequenceImageEditor
         g7.DrawString(ImgTitle2.Replace("≡ ", ""), FntArial_08B, Brushes.Navy, 7, 18)
         WindArrow(g7, 80)
         ' Save full circles image for use by 'print full size' option
-        BmFile.Save(DirSeqs & "\" & Lab_Ident.Text, Imaging.ImageFormat.Png)
+        BmFile.Save(DirSeqs & "/" & Lab_Ident.Text, Imaging.ImageFormat.Png)
         BmFile.Dispose()
     End Sub
 
@@ -515,7 +515,7 @@ Partial Public Class Frm_SequenceImageEditor
             Try
                 ImgNam = TxStore3(2, Pick)
                 Dim pen = New Pen(Brushes.LightSteelBlue)
-                Img = Image.FromFile(DirSeqs & "\" & ImgNam)
+                Img = Image.FromFile(DirSeqs & "/" & ImgNam)
                 Dim ImgScale As Single = 0.71
                 ' Scale 0.71 fits a 313-wide image drawn at x 7 into 227 pixels: (7 + 313) x 0.71
                 ' is about 227.

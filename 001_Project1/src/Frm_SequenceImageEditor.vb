@@ -194,12 +194,6 @@ Partial Public Class Frm_SequenceImageEditor
   Friend CurHandOpen, CurHandShut As Cursor
 #End Region
 
-    ''' <summary>
-    ''' Win32 call that ends the mouse capture held by any window on this thread, so later mouse
-    ''' messages go to whatever window lies under the pointer. It is Private, so only this class can
-    ''' call it, and it takes no arguments and returns nothing.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
 
 End Class

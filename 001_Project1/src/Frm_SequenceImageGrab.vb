@@ -21,10 +21,10 @@ Public Class Frm_SequenceImageGrab
         Dim sp, s, cc As String
         Dim sa As Integer = Screen.AllScreens.Length
 
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\imgfactors.xml") _
-            Then My.Computer.FileSystem.CopyFile(DirAppc & "\imgfactors.xml", DirSupp & "\imgfactors.xml")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/imgfactors.xml") _
+            Then My.Computer.FileSystem.CopyFile(DirAppc & "/imgfactors.xml", DirSupp & "/imgfactors.xml")
 
-        s = File.ReadAllText(DirSupp & "\imgfactors.xml")
+        s = File.ReadAllText(DirSupp & "/imgfactors.xml")
         Dim k As Integer = 1
         Dim n, m, w, h As Integer
         '---------------------------------------------------------------------------------Initialise value of constants-------
@@ -261,12 +261,12 @@ Public Class Frm_SequenceImageGrab
 
         Dim A_Bitmap As New Bitmap(16, 16)
         ' Both PNGs must exist in DirAppc, or Bitmap.FromFile throws.
-        A_Bitmap = Bitmap.FromFile(DirAppc & "\hand_open02.png")
+        A_Bitmap = Bitmap.FromFile(DirAppc & "/hand_open02.png")
         Dim A_Graphic As Graphics = Graphics.FromImage(A_Bitmap)
         Dim QueryIcon As IntPtr = A_Bitmap.GetHicon
         HandOpen = New Cursor(QueryIcon)
 
-        A_Bitmap = Bitmap.FromFile(DirAppc & "\hand_shut02.png")
+        A_Bitmap = Bitmap.FromFile(DirAppc & "/hand_shut02.png")
         Dim TransIcon As IntPtr = A_Bitmap.GetHicon
         HandShut = New Cursor(TransIcon)
     End Sub

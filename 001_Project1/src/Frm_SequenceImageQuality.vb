@@ -80,7 +80,7 @@ Public Class Frm_SequenceImageQuality
         End Select
         St &= "</doc>" & Chr(13) & Chr(10)
         ' Replaces the whole file on each save.
-        System.IO.File.WriteAllText(DirSupp & "\imgfactors.xml", St)
+        System.IO.File.WriteAllText(DirSupp & "/imgfactors.xml", St)
         Me.Close()
     End Sub
 End Class

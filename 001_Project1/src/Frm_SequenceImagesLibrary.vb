@@ -33,7 +33,7 @@ Public Class Frm_SequenceImagesLibrary
         Dim ps, ss As String, qs As String, Id As ListViewItem
 
         For Each s As String In My.Computer.FileSystem.GetFiles(DirSeqs)
-            Dim n As Integer = InStrRev(s, "\", -1, CompareMethod.Binary)
+            Dim n As Integer = LastSlash(s)
             ss = Mid(s, n + 1, Len(s) - n) 'isolate the file name from the file path
 
             If ss.StartsWith("SeqImg_") Then

@@ -10,7 +10,6 @@ Imports System.Drawing.Printing
 Partial Public Class Frm_SequenceManager
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs)
         IsUpdated = False

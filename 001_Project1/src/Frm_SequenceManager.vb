@@ -171,10 +171,4 @@ Partial Public Class Frm_SequenceManager
 
     Friend LstvLineEdited As Integer
 
-    ''' <summary>
-    ''' Declare statements are implicitly Shared, so this needs no form instance. Being Private,
-    ''' only code in this class can call it. ReleaseCapture releases the mouse capture held by a
-    ''' window on the calling thread; calling it when nothing holds capture has no effect.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 End Class

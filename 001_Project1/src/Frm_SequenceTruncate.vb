@@ -5,7 +5,6 @@ Public Class Frm_SequenceTruncate
     Friend Plines(0) As Integer
     Friend OldXloc, OldYloc As Integer
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub Frm_SequenceTruncate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim T1, T2 As String

@@ -53,8 +53,8 @@ Public Class Frm_SupportFilesRestore
                 ' Delete comes first because CopyFile without an overwrite flag throws when the
                 ' target already exists. If either step throws, the file name is added to the
                 ' failure list and the count is not raised.
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\draratia_actypes.txt")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\draratia_actypes.txt", DirSupp & "\draratia_actypes.txt")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/draratia_actypes.txt")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/draratia_actypes.txt", DirSupp & "/draratia_actypes.txt")
                 SS = SS + 1
             Catch Ex As Exception
                 ' Each failed name goes on its own line, indented by eight spaces, for the failure
@@ -65,8 +65,8 @@ Public Class Frm_SupportFilesRestore
 
         If Chk_comments.Checked Then
             Try
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\comments.xml")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\comments.xml", DirSupp & "\comments.xml")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/comments.xml")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/comments.xml", DirSupp & "/comments.xml")
                 SS = SS + 1
             Catch ex As Exception
                 SS_Files = SS_Files & "        " & "comments.xml" & vbNewLine
@@ -75,8 +75,8 @@ Public Class Frm_SupportFilesRestore
 
         If Chk_fairplay.Checked Then
             Try
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\fairplay.ctx")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\fairplay.ctx", DirSupp & "\fairplay.ctx")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/fairplay.ctx")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/fairplay.ctx", DirSupp & "/fairplay.ctx")
                 SS = SS + 1
             Catch ex As Exception
                 SS_Files = SS_Files & "        " & "fairplay.ctx" & vbNewLine
@@ -85,8 +85,8 @@ Public Class Frm_SupportFilesRestore
 
         If Chk_impexpkp.Checked Then
             Try
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\impexpkp.ctx")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\impexpkp.ctx", DirSupp & "\impexpkp.ctx")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/impexpkp.ctx")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/impexpkp.ctx", DirSupp & "/impexpkp.ctx")
                 ' This runs only after a successful copy. If it throws, the file is listed as
                 ' failed even though the default copy is already in place.
                 FixImpExpCtxFinalFreestyleP9Error()
@@ -98,8 +98,8 @@ Public Class Frm_SupportFilesRestore
 
         If Chk_keybd.Checked Then
             Try
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\keybd.txt")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\keybd.txt", DirSupp & "\keybd.txt")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/keybd.txt")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/keybd.txt", DirSupp & "/keybd.txt")
                 SS = SS + 1
             Catch ex As Exception
                 SS_Files = SS_Files & "        " & "keybd.txt" & vbNewLine
@@ -108,8 +108,8 @@ Public Class Frm_SupportFilesRestore
 
         If Chk_levels.Checked Then
             Try
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\levels.txt")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\levels.txt", DirSupp & "\levels.txt")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/levels.txt")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/levels.txt", DirSupp & "/levels.txt")
                 SS = SS + 1
             Catch ex As Exception
                 SS_Files = SS_Files & "        " & "levels.txt" & vbNewLine
@@ -118,8 +118,8 @@ Public Class Frm_SupportFilesRestore
 
         If Chk_teams.Checked Then
             Try
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\teams.txt")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\teams.txt", DirSupp & "\teams.txt")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/teams.txt")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/teams.txt", DirSupp & "/teams.txt")
                 SS = SS + 1
             Catch ex As Exception
                 SS_Files = SS_Files & "        " & "teams.txt" & vbNewLine

@@ -304,8 +304,8 @@ Partial Public Class Frm_UserSettings
         Dim dummy1, test_line As String
         Dim pos, t_cnt, s_cnt, p_Count, r As Integer
 
-        dummy1 = File.ReadAllText(DirAppc & "\civa_actypes.txt")
-        test_line = File.ReadAllText(DirSupp & "\draratia_actypes.txt")
+        dummy1 = File.ReadAllText(DirAppc & "/civa_actypes.txt")
+        test_line = File.ReadAllText(DirSupp & "/draratia_actypes.txt")
 
         'extract civa_actypes.txt into an array variable
         Dim civa(1000) As String
@@ -430,8 +430,8 @@ Partial Public Class Frm_UserSettings
 ' not the write succeeded.
 TryAgain2:
         Try
-            If My.Computer.FileSystem.FileExists(DirSupp & "\draratia_actypes.txt") Then My.Computer.FileSystem.DeleteFile(DirSupp & "\draratia_actypes.txt")
-            File.WriteAllText(DirSupp & "\draratia_actypes.txt", test_line)
+            If My.Computer.FileSystem.FileExists(DirSupp & "/draratia_actypes.txt") Then My.Computer.FileSystem.DeleteFile(DirSupp & "/draratia_actypes.txt")
+            File.WriteAllText(DirSupp & "/draratia_actypes.txt", test_line)
         Catch ex As Exception
             msg_text = "¦"
             msg_text = msg_text & "¦"
@@ -443,16 +443,16 @@ TryAgain2:
 
         End Try
 
-        Process.Start("Notepad.exe", DirSupp & "\draratia_actypes.txt")
+        Process.Start("Notepad.exe", DirSupp & "/draratia_actypes.txt")
 
     End Sub
 
     Private Sub Btn_ACROlist_Click(sender As Object, e As EventArgs)
-        Process.Start("Notepad.exe", DirSupp & "\draratia_actypes.txt")
+        Process.Start("Notepad.exe", DirSupp & "/draratia_actypes.txt")
     End Sub
 
     Private Sub Btn_CIVAlist_Click(sender As Object, e As EventArgs)
-        Process.Start("Notepad.exe", DirAppc & "\civa_actypes.txt")
+        Process.Start("Notepad.exe", DirAppc & "/civa_actypes.txt")
     End Sub
 
     Private Sub FileZoomSetting()

@@ -8,9 +8,6 @@ Partial Public Class Frm_UserSettings
 
 #Region " Window Movement and State Control "
 
-    <DllImport("user32.dll", CharSet:=CharSet.Ansi, SetLastError:=True, ExactSpelling:=True)> _
-    Private Shared Sub ReleaseCapture()
-    End Sub
 
 #End Region
 #Region " OTHER PRINT SUBS "
@@ -140,7 +137,7 @@ Partial Public Class Frm_UserSettings
             End Select
 
             ' The whole of Kdata is written back, not just the changed field.
-            File.WriteAllText(DirSupp & "\keybd.txt", Kdata)                  '-- updates keybd.txt file
+            File.WriteAllText(DirSupp & "/keybd.txt", Kdata)                  '-- updates keybd.txt file
 
             ' The choice is also kept as "Y" or "N" in the context file.
             PutX("admin_pzisused", L_Ctx)

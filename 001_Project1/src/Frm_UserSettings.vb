@@ -123,11 +123,5 @@ Partial Public Class Frm_UserSettings
     Friend PrevSet As Boolean
     Friend skipdialog As Boolean
 
-    ''' <summary>
-    ''' Win32 ReleaseCapture takes no arguments and releases mouse capture from whichever window in
-    ''' this thread holds it. It returns a BOOL, but this Sub declaration discards it, so a failed
-    ''' release goes unnoticed.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
 End Class

@@ -409,7 +409,7 @@ Partial Public Class Frm_WebContestTeamReport
                 Msg_BtnDlg = "YN"
                 Msg_Type = "I"
                 If ShowMessage(Me) = "Y" Then
-                    Rmaster = File.ReadAllText(DirAppc + "\" + "ConSys_ResultsPageNoMarks.htm")
+                    Rmaster = File.ReadAllText(DirAppc + "/" + "ConSys_ResultsPageNoMarks.htm")
 
                     tmpHTML = Txt_ContRepTitle.Text
                     ' The title is cut at the first "●": "Finals ● Day 2" gives "Finals".
@@ -427,9 +427,9 @@ Partial Public Class Frm_WebContestTeamReport
                     If Chk_RunContestResults.Checked Then
                         ' Double quotes are stripped from the label text to get a bare file name.
                         Upload_Fname = Lab_ContWebFilename.Text.Replace("""", "")
-                        FailHTML = Lab_WebStoreFolder.Text + "\" + Upload_Fname
+                        FailHTML = Lab_WebStoreFolder.Text + "/" + Upload_Fname
                         ResetUploadDriver(FailHTML, Rmaster)
-                        FileTx(WebStoreFolder + "\" + Upload_Fname, Rmaster)
+                        FileTx(WebStoreFolder + "/" + Upload_Fname, Rmaster)
                     End If
                 Else
                     Calc_Abort = True
@@ -485,11 +485,11 @@ Partial Public Class Frm_WebContestTeamReport
         'shows both if both are run
         Try
             If Chk_RunTeamResults.Checked = True Then
-                Process.Start(Lab_WebStoreFolder.Text + "\" + TeamFname)
+                Process.Start(Lab_WebStoreFolder.Text + "/" + TeamFname)
             End If
 
             If Chk_RunContestResults.Checked = True Then
-                Process.Start(Lab_WebStoreFolder.Text + "\" + ResFname)
+                Process.Start(Lab_WebStoreFolder.Text + "/" + ResFname)
             End If
 
         Catch ex As Exception

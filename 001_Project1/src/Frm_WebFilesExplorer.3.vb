@@ -40,7 +40,7 @@ Partial Public Class Frm_WebFilesExplorer
             For Each TempString1 In My.Computer.FileSystem.GetFiles(SourcePlace)
                 FileTitle = TempString1.ToString()
                 ' For "C:\Web\res.htm" n is 7 and TempString2 becomes "res.htm".
-                n = InStrRev(FileTitle, "\")       'finds position of first backslash starting from the right
+                n = LastSlash(FileTitle)       'finds position of first backslash starting from the right
                 TempString2 = Microsoft.VisualBasic.Right(FileTitle, Len(FileTitle) - n)
                 If InStr(FtpDataFile, TempString2) = 0 Then
                     ' Keeps one entry per line whether or not the data text already ends with a
@@ -116,7 +116,7 @@ Partial Public Class Frm_WebFilesExplorer
                     ' o+8 and this yields "res.htm".
                     FileTitle = Mid(FtpDataFile, o + 1, m - o - 1)
 
-                    If My.Computer.FileSystem.FileExists(SourcePlace & "\" & FileTitle) = False Then
+                    If My.Computer.FileSystem.FileExists(SourcePlace & "/" & FileTitle) = False Then
                         ' Keeps everything before the flag letter and everything after this line's
                         ' CR and LF, so the whole entry is dropped.
                         TempString2 = Microsoft.VisualBasic.Left(FtpDataFile, o - 1)
@@ -165,7 +165,7 @@ Partial Public Class Frm_WebFilesExplorer
         IcheckKbytes = 0
         IuncheckKbytes = 0
         For j = 0 To Lstv_LocalFiles.Items.Count - 1
-            TempName = SourcePlace & "\" & Lstv_LocalFiles.Items.Item(j).Text
+            TempName = SourcePlace & "/" & Lstv_LocalFiles.Items.Item(j).Text
             TempInfo = My.Computer.FileSystem.GetFileInfo(TempName)   'Exclusion list may raise an exception
 
             If Lstv_LocalFiles.Items.Item(j).ForeColor = Drawing.Color.Navy Then
@@ -617,7 +617,7 @@ Partial Public Class Frm_WebFilesExplorer
 
         TempString = "FTPdatX_" & ContFileURN & "_" & TempICName & "_" & TempString2 & ".txt"
         'FTPdataX is coded to hold 'files which need to be uploaded' so only files ticked will appear in this file
-        File.WriteAllText(DirWork & "\" & "ty", FtpDataFile)
+        File.WriteAllText(DirWork & "/" & "ty", FtpDataFile)
     End Sub
 
 End Class

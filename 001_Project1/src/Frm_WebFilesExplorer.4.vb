@@ -236,8 +236,8 @@ Partial Public Class Frm_WebFilesExplorer
         If x < 65 Or x > 90 Then x = 64 'Out of range reverts to 00 for safety
         DataNameNo = CStr(x - 64).PadLeft(2, "0") '1 to "01"
         DataName = "FTPdatX_" & ContFileURN & "_" & AirBricks & "_" & DataNameNo & ".txt"
-        If File.Exists(DirWork & "\" & DataName) Then
-            FTPdataX = File.ReadAllText(DirWork & "\" & DataName)
+        If File.Exists(DirWork & "/" & DataName) Then
+            FTPdataX = File.ReadAllText(DirWork & "/" & DataName)
             If FTPdataX > "" Then
                 Lstv_LocalFiles.BeginUpdate()
                 '------------ Module to find the position of the data start, 20 characters after the start of the tag
@@ -321,7 +321,7 @@ Partial Public Class Frm_WebFilesExplorer
             ' Only the first checked file opens; with none checked the exception is swallowed and
             ' nothing happens.
             Dim TempFile As String = Lstv_LocalFiles.CheckedItems(0).Text
-            Process.Start(WebStoreFolder & "\" & TempFile)
+            Process.Start(WebStoreFolder & "/" & TempFile)
         Catch ex As Exception
             'No action
         End Try
@@ -363,7 +363,7 @@ Partial Public Class Frm_WebFilesExplorer
                     ' Names that would resolve outside WebStoreFolder are skipped but still
                     ' deselected below.
                     If IsPathInFolder(WebStoreFolder, RText) Then
-                        MyFtp.Download(RText, WebStoreFolder & "\" & RText)
+                        MyFtp.Download(RText, WebStoreFolder & "/" & RText)
                     End If
                     LstV_RemoteFiles.Items(x).Selected = False
                     My.Application.DoEvents()
@@ -393,9 +393,9 @@ Partial Public Class Frm_WebFilesExplorer
             ShowMessage(Me)
             Exit Sub
         End If
-        MyFtp.Download(TempFile, DirTemp & "\" & TempFile)
+        MyFtp.Download(TempFile, DirTemp & "/" & TempFile)
         MyftpClose(MyFtp)
-        Process.Start(DirTemp & "\" & TempFile)
+        Process.Start(DirTemp & "/" & TempFile)
         Btn_ClearSelections_Click(sender, e)
     End Sub
 
@@ -403,9 +403,9 @@ Partial Public Class Frm_WebFilesExplorer
         Try
             ' The trailing "\" makes the root end in a separator, so "C:\Web" cannot match a
             ' sibling such as "C:\Website\a.htm".
-            Dim root As String = Path.GetFullPath(folder & "\")
-            If Not root.EndsWith("\") Then root &= "\"
-            Dim target As String = Path.GetFullPath(folder & "\" & name)
+            Dim root As String = Path.GetFullPath(folder & "/")
+            If Not root.EndsWith("/") Then root &= "/"
+            Dim target As String = Path.GetFullPath(folder & "/" & name)
             ' True only for a path strictly inside the folder: names using ".." to climb out,
             ' rooted names and the folder itself all fail.
             Return target.Length > root.Length AndAlso target.StartsWith(root, StringComparison.OrdinalIgnoreCase)
@@ -436,8 +436,8 @@ Partial Public Class Frm_WebFilesExplorer
                 For x = 0 To Lstv_LocalFiles.Items.Count - 1
                     If Lstv_LocalFiles.Items(x).Checked Then
                         ' Files already gone from disk are skipped without a message.
-                        If My.Computer.FileSystem.FileExists(WebStoreFolder & "\" & Lstv_LocalFiles.Items(x).Text) Then
-                            My.Computer.FileSystem.DeleteFile(WebStoreFolder & "\" & Lstv_LocalFiles.Items(x).Text)
+                        If My.Computer.FileSystem.FileExists(WebStoreFolder & "/" & Lstv_LocalFiles.Items(x).Text) Then
+                            My.Computer.FileSystem.DeleteFile(WebStoreFolder & "/" & Lstv_LocalFiles.Items(x).Text)
                         End If
                     End If
                 Next

@@ -177,7 +177,7 @@ Partial Public Class Frm_WebIndexPage
         ' The panel grows with the font size and its top moves up, so the bottom edge stays at y =
         ' 195. At Hsize 20 the height is 26 and the top is at 169.
         PanHdr.Height = 4 + (Hsize * 1.1)  ' allow a little extra
-        PanHdr.BackgroundImage = Image.FromFile(DirAppc & "\DRARATIA-IndexSky-Buttons.jpg")
+        PanHdr.BackgroundImage = Image.FromFile(DirAppc & "/DRARATIA-IndexSky-Buttons.jpg")
         PanHdr.Location = New Point(143, 195 - PanHdr.Height)
         PanHdr.Controls.Add(HdrLbl)
         PanHdr.Visible = True
@@ -522,7 +522,7 @@ Partial Public Class Frm_WebIndexPage
             'display file
             Txt_SetItemLink.Text = MenuFD.FileName
             Txt_SetItemLink.ForeColor = Color.DarkGreen
-            LPos = InStrRev(MenuFD.FileName, "\")
+            LPos = LastSlash(MenuFD.FileName)
 
             ' The folder of the chosen file is kept, including its trailing backslash, so the next
             ' browse starts there. With no backslash, InStrRev returns 0 and the result is empty.

@@ -313,16 +313,16 @@ Partial Public Class Frm_WebIndexPage
         If Chk_IncCIVAbuttons.Checked = True Then
 
             ' The blog variant is used only when draratia_blog.htm exists in the store folder.
-            If My.Computer.FileSystem.FileExists(WebStoreFolder & "\draratia_blog.htm") = True Then
-                Rmaster = File.ReadAllText(DirAppc & "\ConSys_IndexPage_incblog.htm")
+            If My.Computer.FileSystem.FileExists(WebStoreFolder & "/draratia_blog.htm") = True Then
+                Rmaster = File.ReadAllText(DirAppc & "/ConSys_IndexPage_incblog.htm")
                 Inccivabuttons = True
             Else
-                Rmaster = File.ReadAllText(DirAppc & "\ConSys_IndexPage_excblog.htm")
+                Rmaster = File.ReadAllText(DirAppc & "/ConSys_IndexPage_excblog.htm")
                 Inccivabuttons = False
             End If
 
         Else
-            Rmaster = File.ReadAllText(DirAppc & "\ConSys_IndexPage_excbtns.htm")
+            Rmaster = File.ReadAllText(DirAppc & "/ConSys_IndexPage_excbtns.htm")
             Inccivabuttons = False
         End If
 
@@ -539,7 +539,7 @@ Partial Public Class Frm_WebIndexPage
                 ' page links relatively. Example: "C:\Web\results.htm" becomes "results.htm".
                 If B.StartsWith(Module_Variables.WebStoreFolder) = True Then
 
-                    i = InStrRev(B, "\", -1, CompareMethod.Binary)
+                    i = LastSlash(B)
 
                     B = Strings.Right(B, Len(B) - i)
 
@@ -608,13 +608,13 @@ Partial Public Class Frm_WebIndexPage
 
         End If
 
-        ResetUploadDriver(WebStoreFolder & "\" & Txt_IndexFilename.Text & ".htm", Rbrowse)
+        ResetUploadDriver(WebStoreFolder & "/" & Txt_IndexFilename.Text & ".htm", Rbrowse)
 
-        FileTx(WebStoreFolder & "\" & Trim(Txt_IndexFilename.Text) & ".htm", Rmaster)
+        FileTx(WebStoreFolder & "/" & Trim(Txt_IndexFilename.Text) & ".htm", Rmaster)
 
         'This permits dynamic review of progress/points and final results pages
         'prior to 'resetting' and publishing.
-        FileTx(WebStoreFolder & "\Rbrowse.htm", Rbrowse)
+        FileTx(WebStoreFolder & "/Rbrowse.htm", Rbrowse)
 
     End Sub
 
@@ -632,12 +632,12 @@ Partial Public Class Frm_WebIndexPage
             And Txt_LogoTarget.Text <> "Something pretty" Then
 
             Logofilepath = Trim(Txt_LogoTarget.Text)
-            Logofilename = Strings.Right(Logofilepath, Len(Logofilepath) - InStrRev(Logofilepath, "\"))
+            Logofilename = Strings.Right(Logofilepath, Len(Logofilepath) - LastSlash(Logofilepath))
 
             If Logofilename > "" Then
                 Try
                     OK = True
-                    Logofilepath = WebStoreFolder & "\indexlogo.png"
+                    Logofilepath = WebStoreFolder & "/indexlogo.png"
 
                     'resize logo per user set dimensions ...
 

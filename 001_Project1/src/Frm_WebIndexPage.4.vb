@@ -1,7 +1,6 @@
 Partial Public Class Frm_WebIndexPage
     Inherits System.Windows.Forms.Form
 
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
     Private Sub Btn_TestInBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim q As Integer
@@ -59,7 +58,7 @@ Partial Public Class Frm_WebIndexPage
         ' 800 px page width.
         HdrLen += m
         'Now check the folder and file existence, and display the page if OK
-        BrowsePage = WebStoreFolder & "\" & "Rbrowse.htm"
+        BrowsePage = WebStoreFolder & "/" & "Rbrowse.htm"
         If My.Computer.FileSystem.FileExists(BrowsePage) Then
             ' The width warning does not block anything. The page still opens after the
             ' message.

@@ -189,10 +189,5 @@ Partial Public Class Frm_WebIndexPage
     ''' one, and it is not part of the components container.
     ''' </summary>
     Friend Bmap As Bitmap
-    ''' <summary>
-    ''' Win32 ReleaseCapture takes mouse capture away from whichever window on the current thread
-    ''' holds it. Because the declaration is Private, only code in this class can call it.
-    ''' </summary>
-    Private Declare Sub ReleaseCapture Lib "user32.dll" ()
 
 End Class

@@ -95,7 +95,7 @@ Public Class Frm_WebUploadManager
         Dim ftpDataFileName As String = MakeFtpDataFileName()
         Dim ftpCtxPw, FtpText As String
 
-        FtpText = IO.File.ReadAllText(DirWork & "\" & ftpDataFileName)
+        FtpText = IO.File.ReadAllText(DirWork & "/" & ftpDataFileName)
 
         'Get ctx file!
         Dim nxt, nxtpo, xc As Integer
@@ -208,7 +208,7 @@ Public Class Frm_WebUploadManager
                     ' Upload returns.
                     If FtpStatus(0, FpntrA) = "S" Then
                         FtpStatus(0, FpntrA) = "U"
-                        bendpos = InStrRev(FtpStatus(1, FpntrA), "\")
+                        bendpos = LastSlash(FtpStatus(1, FpntrA))
                         filenm = Microsoft.VisualBasic.Right(FtpStatus(1, FpntrA), Len(FtpStatus(1, FpntrA)) - bendpos)
                         FtpLog.Add("   ftp channel-1 sending:   " & filenm)
 
@@ -278,7 +278,7 @@ Public Class Frm_WebUploadManager
                 Try
                     If FtpStatus(0, FpntrA) = "S" Then
                         FtpStatus(0, FpntrA) = "U"
-                        bendpos = InStrRev(FtpStatus(1, FpntrA), "\")
+                        bendpos = LastSlash(FtpStatus(1, FpntrA))
                         filenm = Microsoft.VisualBasic.Right(FtpStatus(1, FpntrA), Len(FtpStatus(1, FpntrA)) - bendpos)
                         FtpLog.Add("   ftp channel-2 sending:   " & filenm)
 
@@ -470,7 +470,7 @@ Public Class Frm_WebUploadManager
         ' CleanUpCurrentFiles, so an interrupted file is written back as S and is offered again
         ' next time.
         For n = 1 To UBound(FtpStatus, 2)
-            Bendpos = InStrRev(FtpStatus(1, n), "\")
+            Bendpos = LastSlash(FtpStatus(1, n))
             Filnam = Microsoft.VisualBasic.Right(FtpStatus(1, n), Len(FtpStatus(1, n)) - Bendpos)
             FtpDataFile = FtpDataFile & FtpStatus(0, n) & Filnam & vbCrLf
         Next
@@ -510,7 +510,7 @@ Public Class Frm_WebUploadManager
         End If
 
         LoadCtxFile()
-        FileTx(WebStoreFolder & "\" & Frm_MainForm.TextFilename.Text, DraratiaCtx)
+        FileTx(WebStoreFolder & "/" & Frm_MainForm.TextFilename.Text, DraratiaCtx)
 
         folder01 = New System.IO.DirectoryInfo(WebStoreFolder)
         filIndex = folder01.GetFiles
@@ -539,7 +539,7 @@ Public Class Frm_WebUploadManager
         OK = True
 
         For n = 1 To UBound(FtpStatus, 2)    '   locate saved status, if any, for each file in the store folder
-            ChunkSize = InStrRev(FtpStatus(1, n), "\")
+            ChunkSize = LastSlash(FtpStatus(1, n))
             tempString = Microsoft.VisualBasic.Right(FtpStatus(1, n), Len(FtpStatus(1, n)) - ChunkSize)
 
             ocp = InStr(FtpDataFile, tempString)   'Locate file in files sent database (ocp is character position, 0 if new)
@@ -636,7 +636,7 @@ Public Class Frm_WebUploadManager
                 Myftp2 = New Ftp
                 ConnectFtp(azo, aze, Myftp2)
                 Myftp2.Upload(ctfCtxFileName, ContestFilePath)
-                Myftp2.Upload(ftpDataFileName, DirWork & "\" & FtpFileName)
+                Myftp2.Upload(ftpDataFileName, DirWork & "/" & FtpFileName)
                 MyftpClose(Myftp2)
             Catch ex As Exception
             End Try

@@ -231,7 +231,7 @@ Module Module_CtfToCtx
 
     Public Function MakeNewTeamsDotTxt()
         Try
-            Dim txtContent = System.IO.File.ReadAllText(DirSupp + "\teams.ctd")
+            Dim txtContent = System.IO.File.ReadAllText(DirSupp + "/teams.ctd")
             Dim result = ""
             For num = 1 To 40
                 ' Builds tags team_01 to team_40 from 23-character fixed-width slots. Team 3
@@ -239,7 +239,7 @@ Module Module_CtfToCtx
                 result &= "<team_" + CStr(num).PadLeft(2, "0"c) + ">"
                 result &= Trim(Mid(txtContent, 1 + ((num - 1) * 23), 23)) + vbCrLf
             Next
-            System.IO.File.WriteAllText(DirSupp + "\teams.txt", result)
+            System.IO.File.WriteAllText(DirSupp + "/teams.txt", result)
 
         Catch ex As Exception
         End Try
@@ -248,7 +248,7 @@ Module Module_CtfToCtx
 
     Public Function MakeNewLevelsDotCtx()
         Try
-            Dim txtContent = System.IO.File.ReadAllText(DirSupp + "\levels.ctd")
+            Dim txtContent = System.IO.File.ReadAllText(DirSupp + "/levels.ctd")
             Dim result = ""
             For num = 1 To 12
                 result &= "<level_" + CStr(num).PadLeft(2, "0"c) + ">"
@@ -256,7 +256,7 @@ Module Module_CtfToCtx
                 ' result is written to levels.txt.
                 result &= Trim(Mid(txtContent, 1 + ((num - 1) * 24), 24)) + vbCrLf
             Next
-            System.IO.File.WriteAllText(DirSupp + "\levels.txt", result)
+            System.IO.File.WriteAllText(DirSupp + "/levels.txt", result)
 
         Catch ex As Exception
         End Try
@@ -286,15 +286,15 @@ Module Module_CtfToCtx
         result &= "<fps2_seqsdhi>1.65" + vbCrLf
         result &= "<fps2_on>Y" + vbCrLf
         ' Overwrites any existing fairplay.ctx with these defaults.
-        System.IO.File.WriteAllText(DirSupp + "\fairplay.ctx", result)
+        System.IO.File.WriteAllText(DirSupp + "/fairplay.ctx", result)
         Return True
     End Function
 
     Public Function MakeNewRecentFilesDotTxt()
         Const skipLen As Integer = 200
-        If My.Computer.FileSystem.FileExists(DirSupp + "\recentfiles.ctd") Then
+        If My.Computer.FileSystem.FileExists(DirSupp + "/recentfiles.ctd") Then
             Try
-                Dim txtContent = System.IO.File.ReadAllText(DirSupp + "\recentfiles.ctd")
+                Dim txtContent = System.IO.File.ReadAllText(DirSupp + "/recentfiles.ctd")
                 Dim result = ""
                 Dim indivFile = ""
                 Dim cLen = Len(txtContent)
@@ -303,10 +303,10 @@ Module Module_CtfToCtx
                     indivFile = Trim(Mid(txtContent, num, skipLen))
                     If indivFile > "" Then result &= indivFile & vbCrLf
                 Next
-                System.IO.File.WriteAllText(DirSupp + "\recentfiles.txt", result)
+                System.IO.File.WriteAllText(DirSupp + "/recentfiles.txt", result)
             Catch ex As Exception
                 Msg_Text = "File issue ...¦"
-                Msg_Text &= "¦Not able to create and file " + DirSupp + "\recentfiles.txt"
+                Msg_Text &= "¦Not able to create and file " + DirSupp + "/recentfiles.txt"
                 Msg_BtnTxt = "O"
                 Msg_BtnDlg = "Y"
                 Msg_Type = "E"
@@ -315,7 +315,7 @@ Module Module_CtfToCtx
             End Try
         Else
             ' Without recentfiles.ctd, the copy in DirAppc is used instead.
-            My.Computer.FileSystem.CopyFile(DirAppc + "\recentfiles.txt", DirSupp + "\recentfiles.txt")
+            My.Computer.FileSystem.CopyFile(DirAppc + "/recentfiles.txt", DirSupp + "/recentfiles.txt")
         End If
         Return True
     End Function

@@ -363,7 +363,7 @@ Partial Module Module_Functions
         Try
             ' Play runs in the background and returns before the sound ends. A missing file is
             ' ignored, and OK is returned unchanged.
-            My.Computer.Audio.Play(DirAppc & "\" & SoundFile & ".wav")
+            My.Computer.Audio.Play(DirAppc & "/" & SoundFile & ".wav")
         Catch ex As Exception
             ' Do nohing;
         End Try
@@ -406,10 +406,10 @@ Partial Module Module_Functions
         Dim CurLine As String
         Dim NewLine As String
         Try
-            If Not File.Exists(DirSupp & "\acrodata.txt") Then File.WriteAllText(DirSupp & "\acrodata.txt", FirstLine)
+            If Not File.Exists(DirSupp & "/acrodata.txt") Then File.WriteAllText(DirSupp & "/acrodata.txt", FirstLine)
         Catch ex As Exception
             Msg_Text = "A vital file is missing ..."
-            Msg_Text &= "¦The file '" & DirSupp & "\acrodata.txt' is missing or corrupt."
+            Msg_Text &= "¦The file '" & DirSupp & "/acrodata.txt' is missing or corrupt."
             Msg_Text &= "¦Please re-start DRARATIA, or re-install DRARATIA and try again."
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "Y"
@@ -420,7 +420,7 @@ Partial Module Module_Functions
         End Try
 
         NewLine = ""
-        CurLine = File.ReadAllText(DirSupp & "\acrodata.txt")
+        CurLine = File.ReadAllText(DirSupp & "/acrodata.txt")
 
         Select Case Btn
             Case "Default" : NewLine = FirstLine
@@ -431,7 +431,7 @@ Partial Module Module_Functions
         End Select
 
         Try
-            File.WriteAllText(DirSupp & "\acrodata.txt", NewLine)
+            File.WriteAllText(DirSupp & "/acrodata.txt", NewLine)
         Catch ex As Exception
             Msg_Text = "Oops ..."
             Msg_Text &= "¦Problem storing the new header strip colour data!"

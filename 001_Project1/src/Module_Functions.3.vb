@@ -12,7 +12,7 @@ Partial Module Module_Functions
             ' Everything is inside a Try with an empty Catch. A missing file, a component above
             ' 255 or a "Pan" control that is not a Panel silently stops the recolouring at that
             ' point.
-            Dim HdrFmt = File.ReadAllText(DirSupp & "\acrodata" & ".txt")
+            Dim HdrFmt = File.ReadAllText(DirSupp & "/acrodata" & ".txt")
             ' heading strip Foreground colour = characters 1-9 (red, green, blue)
             Dim Fr As Integer = Val(Mid(HdrFmt, 1, 3)) : CheckTheColour(Fr)
             Dim Fg As Integer = Val(Mid(HdrFmt, 4, 3)) : CheckTheColour(Fg)
@@ -414,7 +414,7 @@ Partial Module Module_Functions
         ' missing png throws here, because there is no Catch.
         For n As Integer = 1 To UBound(Flag_Name)
             ImageList_NatFlags.Images.Add(
-                Image.FromFile(DirAppc & "\flags\" & Flag_Name(n) & Flag_TLA(n) & "16.png"))
+                Image.FromFile(DirAppc & "/flags/" & Flag_Name(n) & Flag_TLA(n) & "16.png"))
         Next
     End Function
 
@@ -422,9 +422,9 @@ Partial Module Module_Functions
         ' FormatEvents Form
         ImageList_Locks.Images.Clear()
         ' Callers select these images by position: 0 green, 1 red, 2 transparent.
-        ImageList_Locks.Images.Add(Image.FromFile(DirAppc & "\lock_green02.png"))
-        ImageList_Locks.Images.Add(Image.FromFile(DirAppc & "\lock_red02.png"))
-        ImageList_Locks.Images.Add(Image.FromFile(DirAppc & "\10x10-transparent.gif"))
+        ImageList_Locks.Images.Add(Image.FromFile(DirAppc & "/lock_green02.png"))
+        ImageList_Locks.Images.Add(Image.FromFile(DirAppc & "/lock_red02.png"))
+        ImageList_Locks.Images.Add(Image.FromFile(DirAppc & "/10x10-transparent.gif"))
 
     End Function
 
@@ -435,10 +435,10 @@ Partial Module Module_Functions
 
         ' The lock state is also left in the shared OK, which is returned.
         If Locked = LockRed Then
-            PicBox.Image = Bitmap.FromFile(DirAppc & "\Btn_Lock-v5.png")
+            PicBox.Image = Bitmap.FromFile(DirAppc & "/Btn_Lock-v5.png")
             OK = True
         Else
-            PicBox.Image = Bitmap.FromFile(DirAppc & "\Btn_Unlock-v5.png")
+            PicBox.Image = Bitmap.FromFile(DirAppc & "/Btn_Unlock-v5.png")
             OK = False
         End If
 
@@ -500,7 +500,7 @@ Partial Module Module_Functions
     Function ShowHelpPage(ByVal PageName As String) As Boolean
 
         Try
-            Dim HelpProcess As New ProcessStartInfo(DirAppc & "\DRARATIA Help5.exe")
+            Dim HelpProcess As New ProcessStartInfo(DirAppc & "/DRARATIA Help5.exe")
             ' Spaces become @ so the page name reaches the help program as one argument. Launch
             ' failures are ignored.
             HelpProcess.Arguments = PageName.Replace(" ", "@") ' replace all the spaces in the page name with @'s

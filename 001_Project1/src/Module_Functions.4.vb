@@ -125,26 +125,26 @@ Partial Module Module_Functions
         OK = False : RescueFileName = "" : MsgBtns = "" : MsgDlgs = "" : ExistingFolder = "" : TheFoldersPath = ""
         ' A leading backslash is stripped so the joins below yield a single separator, e.g.
         ' "\a.ctf" becomes "a.ctf".
-        If FileToOpen.StartsWith("\") Then FileToOpen = Microsoft.VisualBasic.Right(FileToOpen, Len(FileToOpen) - 1)
+        If FileToOpen.StartsWith("/") Then FileToOpen = Microsoft.VisualBasic.Right(FileToOpen, Len(FileToOpen) - 1)
         ' Only .ctf and .ctx names are handled; any other extension leaves OK False, so nothing is
         ' copied and False is returned.
         Select Case Microsoft.VisualBasic.Right(FileToOpen, 4)
             Case ".ctf"  'is a contest data file
                 ' With no existing file of that name, OK is set here and the file is copied
                 ' straight in with no prompt or backup.
-                If My.Computer.FileSystem.FileExists(DirCont & "\" & FileToOpen) Then ExistingFolder = DirCont : PresentBeforeCopy = True : TheFoldersPath = "\data" Else OK = True
+                If My.Computer.FileSystem.FileExists(DirCont & "/" & FileToOpen) Then ExistingFolder = DirCont : PresentBeforeCopy = True : TheFoldersPath = "/data" Else OK = True
             Case ".ctx"  'is an expressions file
-                If My.Computer.FileSystem.FileExists(DirConx & "\" & FileToOpen) Then ExistingFolder = DirConx : PresentBeforeCopy = True : TheFoldersPath = "\datax" Else OK = True
+                If My.Computer.FileSystem.FileExists(DirConx & "/" & FileToOpen) Then ExistingFolder = DirConx : PresentBeforeCopy = True : TheFoldersPath = "/datax" Else OK = True
         End Select
         If PresentBeforeCopy Then
             OK = True
-            OtherFileInfo = My.Computer.FileSystem.GetFileInfo(OtherPath & "\" & FileToOpen)
+            OtherFileInfo = My.Computer.FileSystem.GetFileInfo(OtherPath & "/" & FileToOpen)
             OtherFileSize = OtherFileInfo.Length
             OtherFiledate = OtherFileInfo.LastAccessTime.ToString
-            ExistingFileInfo = My.Computer.FileSystem.GetFileInfo(ExistingFolder & "\" & FileToOpen)
+            ExistingFileInfo = My.Computer.FileSystem.GetFileInfo(ExistingFolder & "/" & FileToOpen)
             ExistingFileSize = ExistingFileInfo.Length
             ExistingFiledate = ExistingFileInfo.LastAccessTime.ToString
-            RescueFileName = DirBack & "\" & "Rescue " & GetTimeDateStamp() & " - " & FileToOpen
+            RescueFileName = DirBack & "/" & "Rescue " & GetTimeDateStamp() & " - " & FileToOpen
             Select Case OpenWhereItIs
                 Case True
                     ' MsgDlgs gives one answer letter per button, in button order: Y import, N
@@ -175,8 +175,8 @@ Partial Module Module_Functions
                             ' The existing file is moved out first because the CopyFile below is
                             ' called without overwrite and would throw if the target were still
                             ' present.
-                            Case ".ctf" : My.Computer.FileSystem.MoveFile(DirCont & "\" & FileToOpen, RescueFileName, True)
-                            Case ".ctx" : My.Computer.FileSystem.MoveFile(DirConx & "\" & FileToOpen, RescueFileName, True)
+                            Case ".ctf" : My.Computer.FileSystem.MoveFile(DirCont & "/" & FileToOpen, RescueFileName, True)
+                            Case ".ctx" : My.Computer.FileSystem.MoveFile(DirConx & "/" & FileToOpen, RescueFileName, True)
                         End Select
                     Catch ex As Exception
                         Msg_Text = "Whoops! File problem ..." : Msg_Text = Msg_Text & "¦DRARATIA can't handle the Rescue file!"
@@ -194,11 +194,11 @@ Partial Module Module_Functions
             Try
                 Select Case Microsoft.VisualBasic.Right(FileToOpen, 4)
                     Case ".ctf"
-                        My.Computer.FileSystem.CopyFile(OtherPath & "\" & FileToOpen, DirCont & "\" & FileToOpen)
-                        ContestFilePath = DirCont & "\" & FileToOpen
+                        My.Computer.FileSystem.CopyFile(OtherPath & "/" & FileToOpen, DirCont & "/" & FileToOpen)
+                        ContestFilePath = DirCont & "/" & FileToOpen
                     Case ".ctx"
-                        My.Computer.FileSystem.CopyFile(OtherPath & "\" & FileToOpen, DirConx & "\" & FileToOpen)
-                        ContestFilePath = DirConx & "\" & FileToOpen
+                        My.Computer.FileSystem.CopyFile(OtherPath & "/" & FileToOpen, DirConx & "/" & FileToOpen)
+                        ContestFilePath = DirConx & "/" & FileToOpen
                 End Select
             Catch ex As Exception
                 Msg_Text = "Whoops! File copying problem ..." : Msg_Text = Msg_Text & "¦DRARATIA can't copy this file to " & DirCont & "!"

@@ -441,7 +441,7 @@ Partial Module Module_Functions
             ' this contest.
             If ImageFile.EndsWith(SeqImgCtxImg & ".png") Then
                 I = I + 1       'count of matching names files
-                ImageFile = ImageFile.Replace(DirSeqs & "\", "")    'drop the images path if any.
+                ImageFile = ImageFile.Replace(DirSeqs & "/", "")    'drop the images path if any.
                 SeqImgList(I) = ImageFile
             End If
         Next
@@ -498,14 +498,14 @@ Partial Module Module_Functions
         Dim DirFlag As Boolean = False
         ReDim RecentFileList(10)
 
-        If Not System.IO.File.Exists(DirSupp & "\recentfiles.txt") Then
+        If Not System.IO.File.Exists(DirSupp & "/recentfiles.txt") Then
             Try
                 NumRcntFiles = 1
-                S = DirConx & "\" & ConExmCtx
-                System.IO.File.WriteAllText(DirSupp & "\recentfiles.txt", S)
+                S = DirConx & "/" & ConExmCtx
+                System.IO.File.WriteAllText(DirSupp & "/recentfiles.txt", S)
             Catch ex As Exception
                 Msg_Text = "A vital file is missing ..."
-                Msg_Text += "¦The file '" & DirSupp & "\recentfiles.txt' is missing or corrupt."
+                Msg_Text += "¦The file '" & DirSupp & "/recentfiles.txt' is missing or corrupt."
                 Msg_Text += "¦Please re-start DRARATIA, or re-install DRARATIA and try again."
                 Msg_BtnTxt = "O"
                 Msg_BtnDlg = "Y"
@@ -517,7 +517,7 @@ Partial Module Module_Functions
 
         End If
         '     # We know the vital file exists and is safe to read.
-        S = System.IO.File.ReadAllText(DirSupp & "\recentfiles.txt")
+        S = System.IO.File.ReadAllText(DirSupp & "/recentfiles.txt")
         NumRcntFiles = 0
         K = 1
         J = 0
@@ -531,7 +531,7 @@ Partial Module Module_Functions
                 If T > Nothing Then
                     ' A path ending in "\" is a directory. It is never stored, so rewriting the
                     ' file from RecentFileList removes it.
-                    If T.EndsWith("\") Then
+                    If T.EndsWith("/") Then
                         DirFlag = True
                     Else
                         NumRcntFiles = NumRcntFiles + 1
@@ -558,11 +558,11 @@ Partial Module Module_Functions
         FileRecentFileList()    ' to replace the file in case of directories there......
         If NumRcntFiles = 0 Then
             '    # must be a new installation, so start with the example contest.
-            If Not My.Computer.FileSystem.FileExists(DirConx & "\" & ConExmCtx) Then
+            If Not My.Computer.FileSystem.FileExists(DirConx & "/" & ConExmCtx) Then
                 ' An existing copy of the example contest is never overwritten.
-                My.Computer.FileSystem.CopyFile(DirAppc & "\" & ConExmCtx, DirConx & "\" & ConExmCtx)
+                My.Computer.FileSystem.CopyFile(DirAppc & "/" & ConExmCtx, DirConx & "/" & ConExmCtx)
             End If
-            RecentFileList(1) = DirConx & "\" & ConExmCtx
+            RecentFileList(1) = DirConx & "/" & ConExmCtx
             NumRcntFiles = 1
             FileRecentFileList()
         End If
@@ -585,10 +585,10 @@ Partial Module Module_Functions
             If T > Nothing Then S = S & T & vbCrLf
         Next I
         Try
-            System.IO.File.WriteAllText(DirSupp & "\recentfiles.txt", S)
+            System.IO.File.WriteAllText(DirSupp & "/recentfiles.txt", S)
         Catch ex As Exception
             Msg_Text = "Folder problem ..."
-            Msg_Text += "¦Can't file the updated recent filenames list in " & DirSupp & "\recentfiles.txt !"
+            Msg_Text += "¦Can't file the updated recent filenames list in " & DirSupp & "/recentfiles.txt !"
             Msg_BtnTxt = "O"
             Msg_BtnDlg = "Y"
             Msg_Type = "I"

@@ -262,7 +262,7 @@ Partial Module Module_Functions
             If Index > 0 Then
                 Dim FlagName As String = Flag_Name(Index)
                 ' Flag_Name "France", code "FRA" and size 16 give flags\FranceFRA16.png.
-                Img = Image.FromFile(DirAppc & "\flags\" & FlagName & FlagTLA & Fsize & ".png")
+                Img = Image.FromFile(DirAppc & "/flags/" & FlagName & FlagTLA & Fsize & ".png")
             Else
                 OK = False
             End If
@@ -356,9 +356,9 @@ Partial Module Module_Functions
     ''' </summary>
     Public Function ImageList_UpDown(ImageList_UpDn As ImageList) As Boolean
         ImageList_UpDn.Images.Clear()
-        ImageList_UpDn.Images.Add(Image.FromFile(DirAppc & "\arrow-down.gif"))
-        ImageList_UpDn.Images.Add(Image.FromFile(DirAppc & "\arrow-up.gif"))
-        ImageList_UpDn.Images.Add(Image.FromFile(DirAppc & "\10x10-transparent.gif"))
+        ImageList_UpDn.Images.Add(Image.FromFile(DirAppc & "/arrow-down.gif"))
+        ImageList_UpDn.Images.Add(Image.FromFile(DirAppc & "/arrow-up.gif"))
+        ImageList_UpDn.Images.Add(Image.FromFile(DirAppc & "/10x10-transparent.gif"))
         Return Nothing
     End Function
 
@@ -555,7 +555,7 @@ Partial Module Module_Functions
         If ContestFilePath > "" Then
             ' Btext is built before Try so the failure message can show it. Names carry a
             ' one-second stamp, so two backups within the same second overwrite each other.
-            Dim Btext As String = DirBack & "\Backup " & GetTimeDateStamp() & " - " & GetContestFilename(ContestFilePath) & ".ctx"
+            Dim Btext As String = DirBack & "/Backup " & GetTimeDateStamp() & " - " & GetContestFilename(ContestFilePath) & ".ctx"
             Try
                 If My.Computer.FileSystem.DirectoryExists(DirBack) Then
                     System.IO.File.WriteAllText(Btext, DraratiaCtx)

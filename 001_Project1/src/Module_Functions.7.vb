@@ -12,8 +12,8 @@ Partial Module Module_Functions
         'But the original template file "impexpkp.ctx" contained values for the marks window for 240->210 after maxval=9.
         'This was originally based on the presumption that there were no more than 8 rounds in the sequence, which proved
         'to be untrue. This function must be run once, sometime during the start-up process, to fix that error (if any).
-        If My.Computer.FileSystem.FileExists(DirSupp & "\impexpkp.ctx") Then
-            Dim impexptec As String = System.IO.File.ReadAllText(DirSupp & "\impexpkp.ctx")
+        If My.Computer.FileSystem.FileExists(DirSupp & "/impexpkp.ctx") Then
+            Dim impexptec As String = System.IO.File.ReadAllText(DirSupp & "/impexpkp.ctx")
             Try
                 'Len is used in case of a zero length file ... (not likely)
                 If Len(impexptec) > 15 Then
@@ -29,7 +29,7 @@ Partial Module Module_Functions
                     If Mid(impexptec, y + 13, 3) = "240" Then Mid(impexptec, y + 13, 3) = "210" 'if 240 is found, correct it to 210
                     ' The file is rewritten whenever the search succeeds, even when neither value
                     ' was changed.
-                    System.IO.File.WriteAllText(DirSupp & "\impexpkp.ctx", impexptec)
+                    System.IO.File.WriteAllText(DirSupp & "/impexpkp.ctx", impexptec)
                 End If
             Catch ex As Exception
 
@@ -380,7 +380,7 @@ Partial Module Module_Functions
         '- Each module/function/sub should have a coded name that will be logged here so that, in the event
         '  of a technical problem, the user can provide log information as well as screen shots to include 
         '  with the issue.
-        Dim fn As String = "\TechLog.txt"
+        Dim fn As String = "/TechLog.txt"
         Dim Info As String = ""
         ' A new log is made by deleting the old file, and the header below is then written because
         ' the file no longer exists.
@@ -615,10 +615,10 @@ Partial Module Module_Functions
         Dim OkGoNoGo As Object = OutputTitleEditOnOff()
         If OkGoNoGo = True Then
             ' Image.FromFile throws if the image file is missing from DirAppc.
-            Menu_TitleEdit.Image = Image.FromFile(DirAppc & "\tick_grn3.png")
+            Menu_TitleEdit.Image = Image.FromFile(DirAppc & "/tick_grn3.png")
             Return "Output title editing is On - click for Off"
         Else
-            Menu_TitleEdit.Image = Image.FromFile(DirAppc & "\cross_redsmall01.png")
+            Menu_TitleEdit.Image = Image.FromFile(DirAppc & "/cross_redsmall01.png")
             Return "Output title editing is Off - click for On"
         End If
 

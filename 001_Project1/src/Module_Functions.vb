@@ -332,7 +332,7 @@ Partial Module Module_Functions
             End If
         Catch ex As System.Exception
 
-            Dim i As Integer = InStrRev(Locn, "\")
+            Dim i As Integer = LastSlash(Locn)
             Dim folder As String = Microsoft.VisualBasic.Left$(Locn, i - 1)
             Dim FiLnm As String = Microsoft.VisualBasic.Right$(Locn, Len(Locn) - i)
             Msg_Text = "File Save error ..."
@@ -362,7 +362,7 @@ Partial Module Module_Functions
         Dim nam As String
 
         'strip file suffix and file path leaving just filename
-        stksfx = InStrRev(PathGiven, "\")
+        stksfx = LastSlash(PathGiven)
         ' Drops the folder and a four-character suffix, e.g. "C:\Data\Contest1.ctx" gives Mid$
         ' from 9 for 20 - 8 - 4 = 8 characters, "Contest1".
         nam = Mid$(PathGiven, stksfx + 1, Len(PathGiven) - stksfx - 4) 'strip file suffix
@@ -421,5 +421,21 @@ Partial Module Module_Functions
 
 
 #End Region
+
+    ''' <summary>
+    ''' Releases the mouse capture before a print dialog or preview opens, the managed way, so that
+    ''' it works wherever the program runs.
+    ''' </summary>
+    Public Sub ReleaseCapture()
+        If Form.ActiveForm IsNot Nothing Then Form.ActiveForm.Capture = False
+    End Sub
+
+    ''' <summary>
+    ''' Position of the last folder separator in a path, "\" or "/", so that paths split the same
+    ''' wherever the program runs.
+    ''' </summary>
+    Public Function LastSlash(PathGiven As String) As Integer
+        Return Math.Max(InStrRev(PathGiven, "/"), InStrRev(PathGiven, "\"))
+    End Function
 
 End Module

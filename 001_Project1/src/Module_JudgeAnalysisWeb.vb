@@ -166,9 +166,9 @@ Module Module_JudgeAnalysisWeb
                                             ScoreAnomalies, JdgCol, Jindx)
 
                 If ContFileYear < 23 Then ' old conreg system
-                    JdgHeader = "\ConSys_JudgeAnalysisSingle_PZ.htm"
+                    JdgHeader = "/ConSys_JudgeAnalysisSingle_PZ.htm"
                 Else
-                    JdgHeader = "\ConSys_JudgeAnalysisSingle.htm"
+                    JdgHeader = "/ConSys_JudgeAnalysisSingle.htm"
                 End If
                 Tfile = File.ReadAllText(DirAppc & JdgHeader)
 
@@ -246,7 +246,7 @@ Module Module_JudgeAnalysisWeb
             TopBnrW = "width=" & Chr(34) & "1100" & Chr(34)
             ' Sequence 3 and judge 7 give JdgAn_s03j07.htm. SetWebJdgAnalSeqFlags reads characters
             ' 8 to 9 and 11 to 12 of this name, so the format must stay fixed width.
-            Sfile = WebStoreFolder & "\JdgAn_s" & Format(SeqNum, "00") & "j" & Format(JdgCpb, "00") & ".htm"
+            Sfile = WebStoreFolder & "/JdgAn_s" & Format(SeqNum, "00") & "j" & Format(JdgCpb, "00") & ".htm"
             Sfile2 = TopBnrW.Replace("1100", CStr(WidthNew))
             Sm = Sm.Replace(TopBnrW, Sfile2)
             ' RiJdGtOt takes the ranking index that MakeJfile_Header rounded to two places.
@@ -259,19 +259,19 @@ Module Module_JudgeAnalysisWeb
         Frm_ResultsCalculate.Pbx_JudgeAnalysis.Refresh()
         ' A logo is copied only when it is absent from the web folder, so an existing file there
         ' is kept.
-        If Not My.Computer.FileSystem.FileExists(WebStoreFolder & "\DRARATIA-v501-150.png") Then
+        If Not My.Computer.FileSystem.FileExists(WebStoreFolder & "/DRARATIA-v501-150.png") Then
             My.Computer.FileSystem.CopyFile(
-                DirAppc & "\DRARATIA-v501-150.png",
-                WebStoreFolder & "\DRARATIA-v501-150.png", True)
-            ResetUploadDriver(DirAppc & "\DRARATIA-v501-150.png",
-                              WebStoreFolder & "\DRARATIA-v501-150.png")
+                DirAppc & "/DRARATIA-v501-150.png",
+                WebStoreFolder & "/DRARATIA-v501-150.png", True)
+            ResetUploadDriver(DirAppc & "/DRARATIA-v501-150.png",
+                              WebStoreFolder & "/DRARATIA-v501-150.png")
         End If
-        If Not My.Computer.FileSystem.FileExists(WebStoreFolder & "\FairPlay-Report-logo.jpg") Then
+        If Not My.Computer.FileSystem.FileExists(WebStoreFolder & "/FairPlay-Report-logo.jpg") Then
             My.Computer.FileSystem.CopyFile(
-                DirAppc & "\FairPlay-Report-logo.jpg",
-                WebStoreFolder & "\FairPlay-Report-logo.jpg", True)
-            ResetUploadDriver(DirAppc & "\FairPlay-Report-logo.jpg",
-                              WebStoreFolder & "\FairPlay-Report-logo.jpg")
+                DirAppc & "/FairPlay-Report-logo.jpg",
+                WebStoreFolder & "/FairPlay-Report-logo.jpg", True)
+            ResetUploadDriver(DirAppc & "/FairPlay-Report-logo.jpg",
+                              WebStoreFolder & "/FairPlay-Report-logo.jpg")
         End If
     End Sub
 

@@ -19,18 +19,18 @@ Module Module_Startup
         Dim uFolder As String
         ' CreateDirectory also creates the missing parent, so c:\aerobatics appears with its first
         ' subfolder. The first-time panel and help page show only when the root folder was absent.
-        If Not My.Computer.FileSystem.DirectoryExists("c:\aerobatics") Then
+        If Not My.Computer.FileSystem.DirectoryExists("c:/aerobatics") Then
             Try
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\backups")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\data")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\datax")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\help")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\logs")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\photos")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\sequences")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\support")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\temp")
-                My.Computer.FileSystem.CreateDirectory("c:\aerobatics\workfiles")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/backups")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/data")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/datax")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/help")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/logs")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/photos")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/sequences")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/support")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/temp")
+                My.Computer.FileSystem.CreateDirectory("c:/aerobatics/workfiles")
                 Frm_MainForm.Pan_FirstTimeInfo.Visible = True
                 ShowHelpPage("index")
             Catch ex As Exception
@@ -50,55 +50,55 @@ Module Module_Startup
 
         '----------------------------------------------------------------------------------
         'Ensure the resources required are properly set up in the DRARATIA aerobatics folders
-        If Not My.Computer.FileSystem.FileExists("c:\aerobatics\filelocs5.ctx") Then
+        If Not My.Computer.FileSystem.FileExists("c:/aerobatics/filelocs5.ctx") Then
             ' The copy happens before GetFileLocs so the file is present when that call runs.
-            My.Computer.FileSystem.CopyFile(DirAppc & "\filelocs5.ctx", "c:\aerobatics\filelocs5.ctx")
+            My.Computer.FileSystem.CopyFile(DirAppc & "/filelocs5.ctx", "c:/aerobatics/filelocs5.ctx")
         End If
         GetFileLocs()
         ' The installed source here is civa_actypes.txt, which is saved under the name
         ' draratia_actypes.txt.
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\draratia_actypes.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\civa_actypes.txt", DirSupp & "\draratia_actypes.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\fairplay.ctx") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\fairplay.ctx", DirSupp & "\fairplay.ctx")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\acrodata.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\acrodata.txt", DirSupp & "\acrodata.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\levels.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\levels.txt", DirSupp & "\levels.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\teams.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\teams.txt", DirSupp & "\teams.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\keybd.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\keybd.txt", DirSupp & "\keybd.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\pagelogo.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\pagelogo.txt", DirSupp & "\pagelogo.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\webchampdata.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\webchampdata.txt", DirSupp & "\webchampdata.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\comments.xml") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\comments.xml", DirSupp & "\comments.xml")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\imgfactors.xml") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\imgfactors.xml", DirSupp & "\imgfactors.xml")
-        If Not My.Computer.FileSystem.FileExists(DirConx & "\" & ConExmCtx) Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\" & ConExmCtx, DirConx & "\" & ConExmCtx)
-        If Not My.Computer.FileSystem.FileExists(DirWork & "\DRARATIA-v501-150.png") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\DRARATIA-v501-150.png", DirWork & "\DRARATIA-v501-150.png")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/draratia_actypes.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/civa_actypes.txt", DirSupp & "/draratia_actypes.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/fairplay.ctx") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/fairplay.ctx", DirSupp & "/fairplay.ctx")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/acrodata.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/acrodata.txt", DirSupp & "/acrodata.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/levels.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/levels.txt", DirSupp & "/levels.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/teams.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/teams.txt", DirSupp & "/teams.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/keybd.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/keybd.txt", DirSupp & "/keybd.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/pagelogo.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/pagelogo.txt", DirSupp & "/pagelogo.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/webchampdata.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/webchampdata.txt", DirSupp & "/webchampdata.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/comments.xml") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/comments.xml", DirSupp & "/comments.xml")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/imgfactors.xml") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/imgfactors.xml", DirSupp & "/imgfactors.xml")
+        If Not My.Computer.FileSystem.FileExists(DirConx & "/" & ConExmCtx) Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/" & ConExmCtx, DirConx & "/" & ConExmCtx)
+        If Not My.Computer.FileSystem.FileExists(DirWork & "/DRARATIA-v501-150.png") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/DRARATIA-v501-150.png", DirWork & "/DRARATIA-v501-150.png")
         ' impexpkp.ctx must be in place before FixImpExpCtxFinalFreestyleP9Error runs below.
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\impexpkp.ctx") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\impexpkp.ctx", DirSupp & "\impexpkp.ctx")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\testfile.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\testfile.txt", DirSupp & "\testfile.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/impexpkp.ctx") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/impexpkp.ctx", DirSupp & "/impexpkp.ctx")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/testfile.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/testfile.txt", DirSupp & "/testfile.txt")
         GetFileLocs()
         'Whilst updating the 'impexpkp.ctx' modify it to overcome a bug in the older version that misnames P9 in Final Freestyle
         FixImpExpCtxFinalFreestyleP9Error()
         'Each time update the 'comments.xml' file ensuring the current version
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\comments.xml") Then
-            My.Computer.FileSystem.CopyFile(DirAppc & "\comments.xml", DirSupp & "\comments.xml")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/comments.xml") Then
+            My.Computer.FileSystem.CopyFile(DirAppc & "/comments.xml", DirSupp & "/comments.xml")
         Else
             Try
                 ' CopyFile without the overwrite flag throws if the target exists, so the old copy
                 ' is deleted first. A failure is reported and startup carries on with whatever
                 ' file is left.
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\comments.xml")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\comments.xml", DirSupp & "\comments.xml")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/comments.xml")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/comments.xml", DirSupp & "/comments.xml")
             Catch ex As Exception
                 Msg_Text = "Update problem ..."
                 Msg_Text = Msg_Text & "¦Can't update 'comments'xml' in " & DirSupp & "!"
@@ -109,52 +109,52 @@ Module Module_Startup
             End Try
         End If
         'Sometimes the keyboard file ends up with image data - if less than 119 bytes replace it
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\keybd.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\keybd.txt", DirSupp & "\keybd.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/keybd.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/keybd.txt", DirSupp & "/keybd.txt")
         ' Any keybd.txt shorter than 119 bytes, including an empty one, is swapped for the
         ' installed copy. The copy just above guarantees the file exists, which FileLen needs.
-        If FileLen(DirSupp & "\keybd.txt") < 119 Then
-            My.Computer.FileSystem.DeleteFile(DirSupp & "\keybd.txt")
-            My.Computer.FileSystem.CopyFile(DirAppc & "\keybd.txt", DirSupp & "\keybd.txt")
+        If FileLen(DirSupp & "/keybd.txt") < 119 Then
+            My.Computer.FileSystem.DeleteFile(DirSupp & "/keybd.txt")
+            My.Computer.FileSystem.CopyFile(DirAppc & "/keybd.txt", DirSupp & "/keybd.txt")
         End If
-        If Not My.Computer.FileSystem.FileExists(DirConx & "\" & ConExmCtx) Then _
-         My.Computer.FileSystem.CopyFile(DirAppc & "\" & ConExmCtx, DirConx & "\" & ConExmCtx)
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\acrodata.txt") Then _
-         My.Computer.FileSystem.CopyFile(DirAppc & "\acrodata.txt", DirSupp & "\acrodata.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\webchampdata.txt") Then _
-         My.Computer.FileSystem.CopyFile(DirAppc & "\webchampdata.txt", DirSupp & "\webchampdata.txt")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\imgfactors.xml") Then _
-         My.Computer.FileSystem.CopyFile(DirAppc & "\imgfactors.xml", DirSupp & "\imgfactors.xml")
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\draratia_actypes.txt") Then _
- My.Computer.FileSystem.CopyFile(DirAppc & "\draratia_actypes.txt", DirSupp & "\draratia_actypes.txt")
+        If Not My.Computer.FileSystem.FileExists(DirConx & "/" & ConExmCtx) Then _
+         My.Computer.FileSystem.CopyFile(DirAppc & "/" & ConExmCtx, DirConx & "/" & ConExmCtx)
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/acrodata.txt") Then _
+         My.Computer.FileSystem.CopyFile(DirAppc & "/acrodata.txt", DirSupp & "/acrodata.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/webchampdata.txt") Then _
+         My.Computer.FileSystem.CopyFile(DirAppc & "/webchampdata.txt", DirSupp & "/webchampdata.txt")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/imgfactors.xml") Then _
+         My.Computer.FileSystem.CopyFile(DirAppc & "/imgfactors.xml", DirSupp & "/imgfactors.xml")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/draratia_actypes.txt") Then _
+ My.Computer.FileSystem.CopyFile(DirAppc & "/draratia_actypes.txt", DirSupp & "/draratia_actypes.txt")
         'Check that the new '*.txt' files are what is expected and ensure that the old formats are replaced
         Dim ftc As String
-        If File.Exists(DirSupp & "\teams.txt") Then
-            ftc = File.ReadAllText(DirSupp & "\teams.txt")
+        If File.Exists(DirSupp & "/teams.txt") Then
+            ftc = File.ReadAllText(DirSupp & "/teams.txt")
             ' A file whose text does not begin with "<", including an empty file, is treated as
             ' the old format and replaced by the installed copy.
             If Not ftc.StartsWith("<") Then
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\teams.txt")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\teams.txt", DirSupp & "\teams.txt")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/teams.txt")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/teams.txt", DirSupp & "/teams.txt")
             End If
         End If
-        If File.Exists(DirSupp & "\levels.txt") Then
-            ftc = File.ReadAllText(DirSupp & "\levels.txt")
+        If File.Exists(DirSupp & "/levels.txt") Then
+            ftc = File.ReadAllText(DirSupp & "/levels.txt")
             If Not ftc.StartsWith("<") Then
-                My.Computer.FileSystem.DeleteFile(DirSupp & "\levels.txt")
-                My.Computer.FileSystem.CopyFile(DirAppc & "\levels.txt", DirSupp & "\levels.txt")
+                My.Computer.FileSystem.DeleteFile(DirSupp & "/levels.txt")
+                My.Computer.FileSystem.CopyFile(DirAppc & "/levels.txt", DirSupp & "/levels.txt")
             End If
         End If
         'In case they do not exist build the '*.txt' files
-        If Not File.Exists(DirSupp & "\teams.txt") Then MakeNewTeamsDotTxt()
+        If Not File.Exists(DirSupp & "/teams.txt") Then MakeNewTeamsDotTxt()
         ' These builders run only when the file is still absent after the copy and replace steps
         ' above.
-        If Not File.Exists(DirSupp & "\levels.txt") Then MakeNewLevelsDotCtx()
-        If Not File.Exists(DirSupp & "\fairplay.ctx") Then MakeNewFairplayDotCtx()
+        If Not File.Exists(DirSupp & "/levels.txt") Then MakeNewLevelsDotCtx()
+        If Not File.Exists(DirSupp & "/fairplay.ctx") Then MakeNewFairplayDotCtx()
         ' recentfiles.txt is made before BuildRecentFilesMenu runs at the end of this Sub.
-        If Not File.Exists(DirSupp & "\recentfiles.txt") Then MakeNewRecentFilesDotTxt()
+        If Not File.Exists(DirSupp & "/recentfiles.txt") Then MakeNewRecentFilesDotTxt()
         'Ensure the current '*.css' file for the HTML version is available in the 'temp' folder
-        If Not File.Exists(DirTemp & "\style1.css") Then My.Computer.FileSystem.CopyFile(DirAppc & "\style1.css", DirTemp & "\style1.css")
+        If Not File.Exists(DirTemp & "/style1.css") Then My.Computer.FileSystem.CopyFile(DirAppc & "/style1.css", DirTemp & "/style1.css")
         'Also set-up the medal letters
         Medals = {"000", "YYY", "YYN", "YNN", "NNN", "NYY", "NNY", "YNY", "NYN"}
         'Check if working folders are established for the current DRARATIA file
@@ -291,12 +291,12 @@ GetFolder:
                         'Ensure it is a usable form For the DRARATIA structure functions
                         '  - trim any backslash
                         '  - (it Then automatically has the filename added)
-                        If pth.EndsWith("\") Then pth = Left(pth, Len(pth) - 1)
+                        If pth.EndsWith("/") Then pth = Left(pth, Len(pth) - 1)
                         '  - set the revised resource path
                         FolderPath = pth
                         'Record the new location in the 'filelocs5.ctx'
                         Dim insertpoint, segmentdivider As Integer, insertstring, ctsegment1, ctsegment2 As String
-                        ctsegment1 = File.ReadAllText("c:\aerobatics\filelocs5.ctx")
+                        ctsegment1 = File.ReadAllText("c:/aerobatics/filelocs5.ctx")
                         ' The tag name must appear in the file exactly as passed and its value
                         ' must end at a CRLF. Example: with text "A<data>old" & CRLF & "Z" & CRLF
                         ' (15 chars) and FolderName "data", InStr gives 2 and insertpoint becomes
@@ -315,7 +315,7 @@ GetFolder:
                         '  - construct the revised text to add into '.ctx' file
                         ctsegment1 = ctsegment2 & FolderPath & insertstring
                         '  - write the revised string to the '.ctx' file
-                        File.WriteAllText("c:\aerobatics\filelocs5.ctx", ctsegment1)
+                        File.WriteAllText("c:/aerobatics/filelocs5.ctx", ctsegment1)
                     Else 'The FolderBrowserDialog failed to select a new folder location
                         ' Cancelling the browser returns to the existence check for the same path,
                         ' so the message repeats until the folder can be created, a folder is

@@ -230,7 +230,7 @@ Module Module_ftp
                 MyftpClose(MyFtp)
                 Exit Sub
             End If
-            Myftp.Download(FileToFetch, LocalPath & "\" & DestFilename)
+            Myftp.Download(FileToFetch, LocalPath & "/" & DestFilename)
 
         Catch ex As Exception
             If YNmsg Then
@@ -282,7 +282,7 @@ Module Module_ftp
         tablet_hash = Module_CtfToCtx.GetX("tablet_hashcode")
 
         Try
-            tx = My.Computer.FileSystem.ReadAllText(DirWork & "\RTS_" & tablet_hash & ".txt")
+            tx = My.Computer.FileSystem.ReadAllText(DirWork & "/RTS_" & tablet_hash & ".txt")
         Catch FailedToFindFile As Exception
             OK = False
             Exit Sub
@@ -354,8 +354,8 @@ Module Module_ftp
         tx = tx & tablet_cache & vbCrLf
         tx = tx & tablet_hash & vbCrLf
 
-        If My.Computer.FileSystem.FileExists(DirWork & "\RTS_" & tablet_hash & ".txt") Then My.Computer.FileSystem.DeleteFile(DirWork & "\RTS_" & tablet_hash & ".txt")
-        My.Computer.FileSystem.WriteAllText(DirWork & "\RTS_" & tablet_hash & ".txt", tx, False, Text.Encoding.UTF8)
+        If My.Computer.FileSystem.FileExists(DirWork & "/RTS_" & tablet_hash & ".txt") Then My.Computer.FileSystem.DeleteFile(DirWork & "/RTS_" & tablet_hash & ".txt")
+        My.Computer.FileSystem.WriteAllText(DirWork & "/RTS_" & tablet_hash & ".txt", tx, False, Text.Encoding.UTF8)
 
     End Sub
     Sub ValidateCerificate(ByVal sender As Object, ByVal e As ServerCertificateValidateEventArgs)
@@ -422,7 +422,7 @@ Module Module_ftp
 
         If WebStoreFolder > "" Then GetFtpDataFileInfo("FTPdataFile")
         FtpFileName = MakeFtpDataFileName()
-        FtpDataFilePath = DirWork & "\" & FtpFileName
+        FtpDataFilePath = DirWork & "/" & FtpFileName
 
         If FtpDataFile > Nothing Then
 
@@ -545,7 +545,7 @@ Module Module_ftp
         OK = True
 
         Try
-            FtpDataFile = System.IO.File.ReadAllText(DirWork & "\" & FtpFileName)
+            FtpDataFile = System.IO.File.ReadAllText(DirWork & "/" & FtpFileName)
         Catch
             OK = False
         End Try
@@ -585,7 +585,7 @@ Module Module_ftp
         ' For the tablet program ......
 
         If FtpDataFile.StartsWith(vbCrLf) And WebStoreFolder > "" Then FtpDataFile = WebStoreFolder & FtpDataFile
-        FtpDataFilePath = DirWork & "\" & MakeFtpDataFileName()
+        FtpDataFilePath = DirWork & "/" & MakeFtpDataFileName()
         ' the line below shouldn't happen but alas! Corruption happened !
         If Not FtpDataFilePath.EndsWith("00.txt") Then System.IO.File.WriteAllText(FtpDataFilePath, FtpDataFile)
 
@@ -666,7 +666,7 @@ Module Module_ftp
         Dim x1 As Integer
         Dim EntryStarts As Integer
         Dim EntryEnds As Integer
-        Dim ftp_dic As String = System.IO.File.ReadAllText(DirAppc & "\nysinyd.dab")
+        Dim ftp_dic As String = System.IO.File.ReadAllText(DirAppc & "/nysinyd.dab")
 
         x1 = 0
         EntryStarts = 1
@@ -713,7 +713,7 @@ Module Module_ftp
         ftp_folder = stxx
 
         Try
-            stx = System.IO.File.ReadAllText(DirSupp & "\webchampdata.txt")
+            stx = System.IO.File.ReadAllText(DirSupp & "/webchampdata.txt")
             ReDim IntDestData(105)
             Dim strm As String
             Dim X As Integer = 1
@@ -774,9 +774,9 @@ Module Module_ftp
         If LCase(ftp_type) = "f" Then
 
             Try
-                Myftp.Upload(MyFileName, tablet_cache & "\" & MyFileName)
+                Myftp.Upload(MyFileName, tablet_cache & "/" & MyFileName)
                 Try
-                    My.Computer.FileSystem.DeleteFile(tablet_cache & "\" & MyFileName)
+                    My.Computer.FileSystem.DeleteFile(tablet_cache & "/" & MyFileName)
                 Catch
                     Msg_Text = "Ooops ..."
                     Msg_Text = Msg_Text & "¦Couldn't delete '" & MyFileName & "' after successful sending from the cache at:¦ "
@@ -802,8 +802,8 @@ Module Module_ftp
         Else    ' the upload is to a locals-net cached folder!
 
             Try
-                If My.Computer.FileSystem.FileExists(tablet_localnet & "\" & MyFileName) Then My.Computer.FileSystem.DeleteFile(tablet_localnet & "\" & MyFileName)
-                My.Computer.FileSystem.CopyFile(tablet_cache & "\" & MyFileName, tablet_localnet & "\" & MyFileName)
+                If My.Computer.FileSystem.FileExists(tablet_localnet & "/" & MyFileName) Then My.Computer.FileSystem.DeleteFile(tablet_localnet & "/" & MyFileName)
+                My.Computer.FileSystem.CopyFile(tablet_cache & "/" & MyFileName, tablet_localnet & "/" & MyFileName)
 
             Catch ex As Exception
                 Msg_Text = "Ooops ..."
@@ -819,7 +819,7 @@ Module Module_ftp
         End If
 
         Try
-            My.Computer.FileSystem.DeleteFile(tablet_cache & "\" & MyFileName)
+            My.Computer.FileSystem.DeleteFile(tablet_cache & "/" & MyFileName)
         Catch
 
         End Try
@@ -953,7 +953,7 @@ Module Module_ftp
                     Select Case Fitem.Name
                         Case "DevLog.htm"
                             Try
-                                MyftpC.Download("DevLog.htm", DirTemp & "\DevLog.htm")
+                                MyftpC.Download("DevLog.htm", DirTemp & "/DevLog.htm")
                                 GotDev = True
                                 If GotDev And GotDraratia Then Exit For
                             Catch

@@ -8,43 +8,43 @@ Partial Module Module_Functions
     ''' </summary>
     Public Function SendSupportFiles() As String
         Try
-            CopyFileToTargetFolder(DirAppc & "\style1.css", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\blue_lines.gif", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\green_lines.gif", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA-pageleft-v2.gif", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\1x1-transparent.gif", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\5x5-transparent.gif", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\10x10-transparent.gif", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA-bg02.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA-v501-35.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA-v501-150.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA-IndexSky-Clear.jpg", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\125x1Grey.gif", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\Button-World-Aerobatics-Blue-2025.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\Button-World-Aerobatics-White-2025.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\Button-CIVA-Instagram-Blue-2025.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\Button-CIVA-Instagram-White-2025.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\Button-CIVA-News-Blue-2025.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\Button-CIVA-News-White-2025.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA_indexbullet-power.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA_indexbullet-glider.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA_indexbullet-round1.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA_indexbullet-round2.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA_indexbullet-triangle1.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\DRARATIA_indexbullet-triangle2.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\webpic_bg.jpg", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/style1.css", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/blue_lines.gif", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/green_lines.gif", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA-pageleft-v2.gif", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/1x1-transparent.gif", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/5x5-transparent.gif", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/10x10-transparent.gif", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA-bg02.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA-v501-35.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA-v501-150.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA-IndexSky-Clear.jpg", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/125x1Grey.gif", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/Button-World-Aerobatics-Blue-2025.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/Button-World-Aerobatics-White-2025.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/Button-CIVA-Instagram-Blue-2025.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/Button-CIVA-Instagram-White-2025.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/Button-CIVA-News-Blue-2025.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/Button-CIVA-News-White-2025.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-power.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-glider.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-round1.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-round2.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-triangle1.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-triangle2.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/webpic_bg.jpg", WebStoreFolder)
             ' Only the text after the last backslash is kept, so this file lands directly in
             ' WebStoreFolder, not in a flags subfolder.
-            CopyFileToTargetFolder(DirAppc & "\flags\FAI OfficialFAI16.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_left_50x30_bronze.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_left_50x30_gold.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_left_50x30_silver.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_mid_1x30_bronze.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_mid_1x30_gold.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_mid_1x30_silver.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_right_60x30_bronze.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_right_60x30_gold.png", WebStoreFolder)
-            CopyFileToTargetFolder(DirAppc & "\cellback_right_60x30_silver.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/flags/FAI OfficialFAI16.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_left_50x30_bronze.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_left_50x30_gold.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_left_50x30_silver.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_mid_1x30_bronze.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_mid_1x30_gold.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_mid_1x30_silver.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_right_60x30_bronze.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_right_60x30_gold.png", WebStoreFolder)
+            CopyFileToTargetFolder(DirAppc & "/cellback_right_60x30_silver.png", WebStoreFolder)
         Catch ex As Exception
         End Try
         Return Nothing
@@ -52,13 +52,13 @@ Partial Module Module_Functions
 
     Public Function CopyFileToTargetFolder(ByVal SourceFile As String, ByVal DestFolder As String) As Boolean
         ' SourceName is everything after the last backslash, or the whole string if there is none.
-        Dim ExtPos As Integer = InStrRev(SourceFile, "\")
+        Dim ExtPos As Integer = LastSlash(SourceFile)
         Dim SourceName = Right(SourceFile, Len(SourceFile) - ExtPos)
         ' A file that already exists at the destination is never overwritten, so a changed source
         ' file does not replace an older copy.
-        If Not My.Computer.FileSystem.FileExists(DestFolder & "\" & SourceName) Then
+        If Not My.Computer.FileSystem.FileExists(DestFolder & "/" & SourceName) Then
             Try
-                My.Computer.FileSystem.CopyFile(SourceFile, DestFolder & "\" & SourceName)
+                My.Computer.FileSystem.CopyFile(SourceFile, DestFolder & "/" & SourceName)
             Catch ex As Exception
                 Msg_Text = "File copy error ..."
                 Msg_Text &= "¦Failed to copy source file:¦"
@@ -84,7 +84,7 @@ Partial Module Module_Functions
             Return ""
         End If
         Dim ConFile As String = PathGiven
-        Dim NL As Integer = InStrRev(PathGiven, "\")
+        Dim NL As Integer = LastSlash(PathGiven)
         If NL < Len(PathGiven) Then
             ConFile = Mid(ConFile, NL + 1, Len(ConFile) - NL - 4)
         Else
@@ -98,10 +98,10 @@ Partial Module Module_Functions
         Dim xfile, n As String, ok, ln As Integer
         ' On first use the default file from DirAppc is copied, so later edits in DirSupp are
         ' kept.
-        If Not My.Computer.FileSystem.FileExists(DirSupp & "\imgfactors.xml") Then
-            My.Computer.FileSystem.CopyFile(DirAppc & "\imgfactors.xml", DirSupp & "\imgfactors.xml")
+        If Not My.Computer.FileSystem.FileExists(DirSupp & "/imgfactors.xml") Then
+            My.Computer.FileSystem.CopyFile(DirAppc & "/imgfactors.xml", DirSupp & "/imgfactors.xml")
         End If
-        xfile = File.ReadAllText(DirSupp & "\imgfactors.xml")
+        xfile = File.ReadAllText(DirSupp & "/imgfactors.xml")
 
         'GET DEFAULT 96dpi SCREEN SIZE ------------------------------------------------
         Dim dpi As Integer = 96

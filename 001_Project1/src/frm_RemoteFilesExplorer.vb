@@ -251,7 +251,7 @@ Public Class Frm_RemoteFilesExplorer
 
                 If LstV_Server.Items(ListIndex).Selected Then
                     Try
-                        My.Computer.FileSystem.DeleteFile(tablet_localnet & "\" & LstV_Server.Items(ListIndex).Text)
+                        My.Computer.FileSystem.DeleteFile(tablet_localnet & "/" & LstV_Server.Items(ListIndex).Text)
                     Catch ex As Exception
                         Msg_Text = "Ooops ..."
                         Msg_Text = Msg_Text & "¦Couldn't delete file:"

@@ -89,7 +89,7 @@ NoFileFound1:
             '-----------------------
             'For when adm_pzisused does not yet exist in an external file EZ8.CTX source file
 
-            fn = System.IO.File.ReadAllText(DirSupp & "\keybd.txt")
+            fn = System.IO.File.ReadAllText(DirSupp & "/keybd.txt")
             ' Five spaces at characters 106-110 mean the option is off. Saving Y or N means later
             ' loads take the branches above and do not read this file.
             Dim pk As String = Mid(fn, 106, 5)

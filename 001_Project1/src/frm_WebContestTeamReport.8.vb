@@ -161,7 +161,7 @@ Partial Public Class Frm_WebContestTeamReport
         Select Case CStr(GetX(Rtok & "scoreshtsize"))
             Case "Min"
                 Min_wd = True
-                Rmaster = My.Computer.FileSystem.ReadAllText(DirAppc & "\ConSys_PilotFpPageMin.htm")
+                Rmaster = My.Computer.FileSystem.ReadAllText(DirAppc & "/ConSys_PilotFpPageMin.htm")
                 phtop = InStr(Rmaster, "id=" & Chr(34) & "PilotFPS" & Chr(34), vbTextCompare)
                 ' The top pixel value is read as the 3 characters found 28 characters after the
                 ' id="PilotFPS" match, so the template attribute layout must not change. For
@@ -174,7 +174,7 @@ Partial Public Class Frm_WebContestTeamReport
                 PstrtEndPhp = TxReplace(PstrtEndPhp, "contest_date", NameEvent, 1)
             Case Else
                 Min_wd = False
-                Rmaster = My.Computer.FileSystem.ReadAllText(DirAppc & "\ConSys_PilotFpPage.htm")
+                Rmaster = My.Computer.FileSystem.ReadAllText(DirAppc & "/ConSys_PilotFpPage.htm")
                 phtop = InStr(Rmaster, "id=" & Chr(34) & "PilotFPS" & Chr(34), vbTextCompare)
                 TopPx = CInt(Mid(Rmaster, phtop + 28, 3))
                 phtop = InStr(Rmaster, "<!--Htop-->", vbTextCompare)
@@ -265,9 +265,9 @@ Partial Public Class Frm_WebContestTeamReport
         FigImgSz = 1
 
         'Check for seq_diagram and insert image
-        If My.Computer.FileSystem.FileExists(DirSeqs + "\" + SeqDiagIdent) Then
-            FileCopy(DirSeqs + "\" + SeqDiagIdent, WebStoreFolder + "\" + SeqDiagIdent)
-            SeqImage = CType(Image.FromFile(DirSeqs + "\" + SeqDiagIdent), Bitmap)
+        If My.Computer.FileSystem.FileExists(DirSeqs + "/" + SeqDiagIdent) Then
+            FileCopy(DirSeqs + "/" + SeqDiagIdent, WebStoreFolder + "/" + SeqDiagIdent)
+            SeqImage = CType(Image.FromFile(DirSeqs + "/" + SeqDiagIdent), Bitmap)
             ' Scales the diagram so it is no wider than elevTop. A width of 800 with elevTop 550
             ' gives a factor of 0.6875.
             If elevTop < SeqImage.Width Then FigImgSz = elevTop / SeqImage.Width
@@ -287,13 +287,13 @@ Partial Public Class Frm_WebContestTeamReport
         GetxFlags()
         ' A photo needs the menu item checked, character 66 of Flags set to "Y" and the jpg
         ' present. Any failure removes the photo div.
-        If Menu_ScoreSheets.Checked And Mid$(Flags, 66, 1) = "Y" And My.Computer.FileSystem.FileExists(DirPhot & "\" & HdrLine & ".jpg") Then
+        If Menu_ScoreSheets.Checked And Mid$(Flags, 66, 1) = "Y" And My.Computer.FileSystem.FileExists(DirPhot & "/" & HdrLine & ".jpg") Then
             Try
-                PhotoX = Image.FromFile(DirPhot & "\" & HdrLine & ".jpg")
+                PhotoX = Image.FromFile(DirPhot & "/" & HdrLine & ".jpg")
                 PhotoBoxPic = New System.Windows.Forms.PictureBox()
                 'The following code resizes the image to a thumbnail.  It does this to reduce the file storage size.
                 PhotoBoxPic.Image = PhotoX.GetThumbnailImage(60, 84, Nothing, New System.IntPtr)
-                CreateWWWphotoName = Lab_WebStoreFolder.Text & "\photo_" & HexisedName & ".jpg"
+                CreateWWWphotoName = Lab_WebStoreFolder.Text & "/photo_" & HexisedName & ".jpg"
                 PhotoBoxPic.Image.Save(CreateWWWphotoName, System.Drawing.Imaging.ImageFormat.Jpeg)
                 PstrtEndPhp = TxReplace(PstrtEndPhp, "5x5-transparent.gif", "photo_" & HexisedName & ".jpg", 1)
                 PstrtEndPhp = TxReplace(PstrtEndPhp, "width=" & Chr(34) & "5" & Chr(34), "width=" & Chr(34) & "60" & Chr(34), 1)
@@ -325,8 +325,8 @@ Partial Public Class Frm_WebContestTeamReport
                         PstrtEndPhp = TxReplace(PstrtEndPhp, "10x10-transparent.gif", HdrLine, 1)
                         PstrtEndPhp = TxReplace(PstrtEndPhp, "left: 206px", "left: " & CStr(elevTop - Jpc) & "px", 1)
 
-                        HexisedName = DirAppc + "\flags\" + HdrLine     'Source
-                        CopyFileToTargetFolder(DirAppc & "\flags\" + HdrLine, WebStoreFolder)
+                        HexisedName = DirAppc + "/flags/" + HdrLine     'Source
+                        CopyFileToTargetFolder(DirAppc & "/flags/" + HdrLine, WebStoreFolder)
                     End If
                 End If
             Catch
@@ -861,8 +861,8 @@ Partial Public Class Frm_WebContestTeamReport
         PageName = "pilot_p" & Format(PilotNo, "000") & "s" & Format(Val(RepSeq), "00")
         DeleteLineLabels(BuildStr)
         ' The upload driver is reset for this page before the file is written.
-        ResetUploadDriver(Lab_WebStoreFolder.Text & "\" & PageName & ".htm", BuildStr)
-        FileTx(Lab_WebStoreFolder.Text & "\" & PageName & ".htm", BuildStr)
+        ResetUploadDriver(Lab_WebStoreFolder.Text & "/" & PageName & ".htm", BuildStr)
+        FileTx(Lab_WebStoreFolder.Text & "/" & PageName & ".htm", BuildStr)
 
         PageEnd = ""
         PstrtEndPhp = ""

@@ -33,8 +33,8 @@ Public Class Frm_TranslateCtfToCtx
 
         ' Removes the previous run's result, so the main program sees only this run's Success! or
         ' Failed!.
-        If My.Computer.FileSystem.FileExists(TempFolder & "\TransMsg.txt") Then _
-            My.Computer.FileSystem.DeleteFile(TempFolder & "\TransMsg.txt")
+        If My.Computer.FileSystem.FileExists(TempFolder & "/TransMsg.txt") Then _
+            My.Computer.FileSystem.DeleteFile(TempFolder & "/TransMsg.txt")
         If OK = False Then
             MessageBox.Show("Can't open c:\aerobatics\filelocs5.ctx so" & Chr(13) & Chr(10) & _
                             "new-style .ctx contest-file system failed!", _
@@ -47,18 +47,18 @@ Public Class Frm_TranslateCtfToCtx
                 MessageBox.Show("Initialise failure ...", _
                                 "The instruction from DRARATIA is not accepted, please try again!", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
-                IO.File.WriteAllText(TempFolder & "\TransMsg", "Failed!")
+                IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
                 Close()
             Case ""
                 ' user has not yet selected an .ctf file for translation
                 Btn_Browse.Enabled = True
             Case Else
                 Lab_FileToTranslate.Text = PathToTranslate
-                Dim Lof As Integer = InStrRev(PathToTranslate, "\")
+                Dim Lof As Integer = LastSlash(PathToTranslate)
                 ' For example, PathToTranslate D:\draratia\data\Club.ctf with PathToSaveCtx
                 ' D:\draratia\datax gives D:\draratia\datax\Club.ctx. The ".ctf" replace is case-sensitive
                 ' and hits every occurrence in the file name.
-                Dim CtxPath As String = PathToSaveCtx + "\" + Microsoft.VisualBasic.Right(PathToTranslate, Len(PathToTranslate) - Lof).Replace(".ctf", ".ctx")
+                Dim CtxPath As String = PathToSaveCtx + "/" + Microsoft.VisualBasic.Right(PathToTranslate, Len(PathToTranslate) - Lof).Replace(".ctf", ".ctx")
                 Tbx_SaveFolder.Text = CtxPath
                 ' The form is shown and refreshed before the work starts, so the Lbx lines appear
                 ' while Load is still running.
@@ -85,11 +85,11 @@ Public Class Frm_TranslateCtfToCtx
 
             ' Now check that the contest is analysable by DRARATIA
             ' We need to extract just the name of the .ctf file with no path detail
-            Dim Lof As Integer = InStrRev(PathToTranslate, "\")
+            Dim Lof As Integer = LastSlash(PathToTranslate)
             Cname = Microsoft.VisualBasic.Right(PathToTranslate, Len(PathToTranslate) - Lof)
             ' The default target is the datax folder with the extension changed, e.g. Club.ctf
             ' becomes <datax>\Club.ctx.
-            Tbx_SaveFolder.Text = DataxFolder & "\" & Cname.Replace(".ctf", ".ctx")
+            Tbx_SaveFolder.Text = DataxFolder & "/" & Cname.Replace(".ctf", ".ctx")
         Else
             Exit Sub
         End If
@@ -108,8 +108,8 @@ Public Class Frm_TranslateCtfToCtx
     ''' that file from file_locs.ctd, so later runs take the first branch.
     ''' </summary>
     Private Sub MakeNewFileLocs5(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If My.Computer.FileSystem.FileExists("c:\aerobatics\filelocs5.ctx") Then
-            NewFlocs = My.Computer.FileSystem.ReadAllText("c:\aerobatics\filelocs5.ctx")
+        If My.Computer.FileSystem.FileExists("c:/aerobatics/filelocs5.ctx") Then
+            NewFlocs = My.Computer.FileSystem.ReadAllText("c:/aerobatics/filelocs5.ctx")
             Dim Pos, PosE As Integer
             ' Each value runs from just after its tag to the next CR-LF, so every tag line must
             ' end in CR-LF; 6 is the length of "<data>".
@@ -127,14 +127,14 @@ Public Class Frm_TranslateCtfToCtx
             OldFlocs = ""
             NewFlocs = ""
             OK = True
-            If My.Computer.FileSystem.FileExists("c:\aerobatics\file_locs.ctd") Then
-                OldFlocs = System.IO.File.ReadAllText("c:\aerobatics\file_locs.ctd")
+            If My.Computer.FileSystem.FileExists("c:/aerobatics/file_locs.ctd") Then
+                OldFlocs = System.IO.File.ReadAllText("c:/aerobatics/file_locs.ctd")
             Else
                 MessageBox.Show("DRARATIA can't find your file pointers," & Chr(13) & Chr(10) & _
                                 "which are normally at c:\aerobatics\file_locs.ctd", _
                                 "File pointers issue ...", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
-                IO.File.WriteAllText(TempFolder & "\TransMsg", "Failed!")
+                IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
                 TransGood = False
                 OK = False
             End If
@@ -160,7 +160,7 @@ Public Class Frm_TranslateCtfToCtx
             ' Creates the datax folder so the later save has a target.
             If My.Computer.FileSystem.DirectoryExists(DataxFolder) = False Then _
                 My.Computer.FileSystem.CreateDirectory(DataxFolder)
-            IO.File.WriteAllText("c:\aerobatics\filelocs5.ctx", NewFlocs)
+            IO.File.WriteAllText("c:/aerobatics/filelocs5.ctx", NewFlocs)
         End If
     End Sub
 
@@ -184,13 +184,13 @@ Public Class Frm_TranslateCtfToCtx
             ' Random access with a 100-byte record length, so record K is bytes (K-1)*100+1 to
             ' K*100.
             FileOpen(Main_Fno, PathToTranslate, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, 100)
-            Dim Mst As New Compatibility.VB6.FixedLengthString(100)
+            Dim Mst As New String(" "c, 100)
             For K = 1 To FL
                 ' True marks the string as fixed-length, so exactly the 100 characters are read
                 ' with no length descriptor.
-                FileGet(Main_Fno, Mst.Value, K, True)
-                Mfile(K) = Mst.Value
-                Mykey = Mid(Mst.Value, 1, 4)
+                FileGet(Main_Fno, Mst, K, True)
+                Mfile(K) = Mst
+                Mykey = Mid(Mst, 1, 4)
                 ' check that the key starts with a capital letter
                 If Microsoft.VisualBasic.Left(Mykey, 1) < "A" Or Microsoft.VisualBasic.Left(Mykey, 1) > "Z" Then
                     ' A single record whose key does not start with A to Z abandons the whole
@@ -205,13 +205,13 @@ Public Class Frm_TranslateCtfToCtx
                                      "usable new .ctx file for you.", "Can't read this file", _
                                      MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     FileClose({Main_Fno})
-                    My.Computer.FileSystem.WriteAllText(TempFolder & "\TransMsg", "Failed!", True)
+                    My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg", "Failed!", True)
                     Me.Close()
                     Exit Sub
                 Else
                     ' Mline keeps the original record number as text; ValidateMainFile uses it as
                     ' an index through implicit conversion.
-                    Mkey(K) = Mid(Mst.Value, 1, 4)
+                    Mkey(K) = Mid(Mst, 1, 4)
                     Mline(K) = CStr(K)
                 End If
             Next K
@@ -222,7 +222,7 @@ Public Class Frm_TranslateCtfToCtx
                             "in another application - perhaps DRARATIA itself?", "Can't read this file", _
                              MessageBoxButtons.OK, MessageBoxIcon.Warning)
             FileClose({Main_Fno})
-            My.Computer.FileSystem.WriteAllText(TempFolder & "\TransMsg", "Failed!", True)
+            My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg", "Failed!", True)
             Me.Close()
             Exit Sub
         End Try
@@ -258,7 +258,7 @@ Public Class Frm_TranslateCtfToCtx
         ' missing.
         If Array.IndexOf(Mkey, "ICFN") < 1 Then
             St1 = "ICFN" & Space(96)
-            K = InStrRev(PathToTranslate, "\")
+            K = LastSlash(PathToTranslate)
             S1 = Microsoft.VisualBasic.Right(PathToTranslate, Len(PathToTranslate) - K)
             S1 = S1.Replace(".ctf", "")
             ' ICFN gets the file name without its path or .ctf, padded to 96 so the record stays
@@ -322,14 +322,14 @@ Public Class Frm_TranslateCtfToCtx
         Dim Pos As Integer
         Dim FBD1 As New FolderBrowserDialog
         Dim S1 As String
-        Pos = InStrRev(Tbx_SaveFolder.Text, "\")
+        Pos = LastSlash(Tbx_SaveFolder.Text)
         ' The picker starts at the folder part of the current target path, trailing backslash
         ' included.
         S1 = Microsoft.VisualBasic.Left(Tbx_SaveFolder.Text, Pos)
         FBD1.SelectedPath = S1
         If FBD1.ShowDialog() = DialogResult.OK Then
             PathToSaveCtx = FBD1.SelectedPath
-            Tbx_SaveFolder.Text = PathToSaveCtx + "\" + Cname + "x"
+            Tbx_SaveFolder.Text = PathToSaveCtx + "/" + Cname + "x"
         End If
     End Sub
 
@@ -1410,7 +1410,7 @@ Public Class Frm_TranslateCtfToCtx
         ' A failed translation writes Failed! to TransMsg.txt for the main program and closes
         ' without saving.
         If FailCause > "" Then
-            IO.File.WriteAllText(TempFolder & "\TransMsg.txt", "Failed!")
+            IO.File.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!")
             If FailItem = "" Then FailItem = "(unknown)"
             MessageBox.Show("Translation of the selected .ctf file to .ctx format has failed in the" _
                                        & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "   " & FailCause & " section." _
@@ -1440,7 +1440,7 @@ Public Class Frm_TranslateCtfToCtx
                 If Mfile(K) > "" Then txt = txt + Mfile(K) & Chr(13) & Chr(10)
             Next K
         Catch ex As Exception
-            IO.File.WriteAllText(TempFolder & "\TransMsg", "Failed!")
+            IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
             MessageBox.Show("No data to save", _
                             "The file has not been translated successfully", _
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -1456,7 +1456,7 @@ Public Class Frm_TranslateCtfToCtx
                 If My.Computer.FileSystem.FileExists(Tbx_SaveFolder.Text) Then _
                 My.Computer.FileSystem.DeleteFile(Tbx_SaveFolder.Text)
             Catch ex2 As Exception
-                IO.File.WriteAllText(TempFolder & "\TransMsg", "Failed!")
+                IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
                 MessageBox.Show("Can't overwrite " & Tbx_SaveFolder.Text, _
                                 "The file has been translated but not Saved successfully", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -1466,9 +1466,9 @@ Public Class Frm_TranslateCtfToCtx
 
             IO.File.WriteAllText(Tbx_SaveFolder.Text, txt)
             ' Success! is written only after the .ctx file has been written.
-            IO.File.WriteAllText(TempFolder & "\TransMsg.txt", "Success!")
+            IO.File.WriteAllText(TempFolder & "/TransMsg.txt", "Success!")
         Catch ex1 As Exception
-            IO.File.WriteAllText(TempFolder & "\TransMsg.txt", "Failed!")
+            IO.File.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!")
             MessageBox.Show("Not able to file the new copy of -" & Chr(13) & Chr(10) & _
                             Tbx_SaveFolder.Text & Chr(13) & Chr(10) & _
                             "The MS error message is -" & Chr(13) & Chr(10) & ex1.Message, _

@@ -22,8 +22,8 @@ Public Class Frm_GetNewDraratiaBuild
             End Try
             'if a prior copy of the installer exists then first delete it
             Try
-                If My.Computer.FileSystem.FileExists(LocalDir & "\" & NewVerFileName) Then
-                    My.Computer.FileSystem.DeleteFile(LocalDir & "\" & NewVerFileName)
+                If My.Computer.FileSystem.FileExists(LocalDir & "/" & NewVerFileName) Then
+                    My.Computer.FileSystem.DeleteFile(LocalDir & "/" & NewVerFileName)
                 End If
             Catch ex As Exception
                 MessageBox.Show("Can't delete a prior copy of the new installer - please visit" & vbCrLf & _
@@ -34,8 +34,8 @@ Public Class Frm_GetNewDraratiaBuild
             End Try
             'rename the downloaded file in the temp folder
             Try
-                If My.Computer.FileSystem.FileExists(LocalDir & "\" & "DRARATIA") Then
-                    My.Computer.FileSystem.RenameFile(LocalDir & "\" & "DRARATIA", NewVerFileName)
+                If My.Computer.FileSystem.FileExists(LocalDir & "/" & "DRARATIA") Then
+                    My.Computer.FileSystem.RenameFile(LocalDir & "/" & "DRARATIA", NewVerFileName)
                 End If
             Catch ex As Exception
                 MessageBox.Show("Can't update the downloaded filename - please visit" & vbCrLf & _
@@ -47,7 +47,7 @@ Public Class Frm_GetNewDraratiaBuild
             End Try
             'run the re-named file
             Try
-                NewVerFileName = LocalDir & "\" & NewVerFileName
+                NewVerFileName = LocalDir & "/" & NewVerFileName
                 Process.Start(NewVerFileName)
                 Close()
             Catch ex As Exception
@@ -62,8 +62,8 @@ Public Class Frm_GetNewDraratiaBuild
                                  "help with a problem' for advice on updates and re-installations.", "Internal system failure ...", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 'copy the file to the desktop 
                 Dim userdesktop As String = My.Computer.FileSystem.SpecialDirectories.Desktop
-                Dim instCommonName As Integer = InStrRev(NewVerFileName, "\")
-                Dim newDestination As String = userdesktop & "\" & Microsoft.VisualBasic.Right(NewVerFileName, Len(NewVerFileName) - instCommonName)
+                Dim instCommonName As Integer = LastSlash(NewVerFileName)
+                Dim newDestination As String = userdesktop & "/" & Microsoft.VisualBasic.Right(NewVerFileName, Len(NewVerFileName) - instCommonName)
                 Try
                     If My.Computer.FileSystem.FileExists(newDestination) Then My.Computer.FileSystem.DeleteFile(newDestination)
                     My.Computer.FileSystem.CopyFile(NewVerFileName, newDestination)

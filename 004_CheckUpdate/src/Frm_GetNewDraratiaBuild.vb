@@ -30,8 +30,8 @@ Public Class Frm_GetNewDraratiaBuild
 
         DirTemp = My.Computer.FileSystem.SpecialDirectories.Temp
         Try
-            If My.Computer.FileSystem.FileExists(DirTemp & "\DevLog.htm") Then
-                My.Computer.FileSystem.DeleteFile(DirTemp & "\DevLog.htm")
+            If My.Computer.FileSystem.FileExists(DirTemp & "/DevLog.htm") Then
+                My.Computer.FileSystem.DeleteFile(DirTemp & "/DevLog.htm")
             End If
         Catch ex As Exception
             ' Do not worry about errors here
@@ -40,13 +40,13 @@ Public Class Frm_GetNewDraratiaBuild
         Dim InfoDir As String = ""
         Try
             Dim MyTextFile As String
-            MyTextFile = File.ReadAllText("c:\aerobatics\filelocs5.ctx")
+            MyTextFile = File.ReadAllText("c:/aerobatics/filelocs5.ctx")
             Dim StPos, EndPos As Integer
             StPos = InStr(MyTextFile, "<workfiles>")
             EndPos = InStr(StPos, MyTextFile, vbCrLf)
             InfoDir = Mid(MyTextFile, StPos + 11, EndPos - StPos - 11)
-            If My.Computer.FileSystem.FileExists(InfoDir & "\UpdateInfo.txt") Then
-                My.Computer.FileSystem.DeleteFile(InfoDir & "\UpdateInfo.txt")
+            If My.Computer.FileSystem.FileExists(InfoDir & "/UpdateInfo.txt") Then
+                My.Computer.FileSystem.DeleteFile(InfoDir & "/UpdateInfo.txt")
             End If
         Catch
             Close()
@@ -67,7 +67,7 @@ Public Class Frm_GetNewDraratiaBuild
             For Each WIt As FtpItem In MyFtpItems
                 If WIt.Name = "DevLog.htm" Then
                     Try
-                        MyFtp.Download("DevLog.htm", DirTemp & "\DevLog.htm")
+                        MyFtp.Download("DevLog.htm", DirTemp & "/DevLog.htm")
                         GotDev = True
                         If GotDev And GotDraratia Then Exit For
                     Catch ex As Exception
@@ -110,10 +110,10 @@ Public Class Frm_GetNewDraratiaBuild
                 End Try
             End Try
             If OldD >= NewD Then
-                File.WriteAllText(InfoDir & "\UpdateInfo.txt", "No update")
+                File.WriteAllText(InfoDir & "/UpdateInfo.txt", "No update")
                 Close()
             Else
-                File.WriteAllText(InfoDir & "\UpdateInfo.txt", "Success")
+                File.WriteAllText(InfoDir & "/UpdateInfo.txt", "Success")
                 Me.SetDesktopLocation(400, 80)
                 Me.Opacity = 1
                 Me.Show()
@@ -130,7 +130,7 @@ Public Class Frm_GetNewDraratiaBuild
                 Timer_Fetching.Interval = 200
                 Timer_Fetching.Start()
                 Me.BringToFront()
-                WebBrowser1.Navigate(DirTemp & "\DevLog.htm")
+                WebBrowser1.Navigate(DirTemp & "/DevLog.htm")
                 Pbar_Progress.Value = 0
                 Lbl_Progress.Text = "0% of " & Format((CDbl(NewVerSize) / 1024000), "0.00") & "MB"
             End If
@@ -171,7 +171,7 @@ Public Class Frm_GetNewDraratiaBuild
         Try
 
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(DirTemp)
-                Dim intName As Integer = InStrRev(foundFile, "\")
+                Dim intName As Integer = LastSlash(foundFile)
                 Dim fileName As String = Microsoft.VisualBasic.Right(foundFile, Len(foundFile) - intName)
                 If fileName.StartsWith("DRARATIA_") Then
                     My.Computer.FileSystem.DeleteFile(foundFile)
@@ -195,8 +195,8 @@ Public Class Frm_GetNewDraratiaBuild
 
         ' Delete any previous installers which are in a strange state part-way through down-loading ...
 
-        If My.Computer.FileSystem.FileExists(DirTemp & "\DRARATIA") Then
-            My.Computer.FileSystem.DeleteFile(DirTemp & "\DRARATIA")
+        If My.Computer.FileSystem.FileExists(DirTemp & "/DRARATIA") Then
+            My.Computer.FileSystem.DeleteFile(DirTemp & "/DRARATIA")
         End If
 
         Try
@@ -210,7 +210,7 @@ Public Class Frm_GetNewDraratiaBuild
             MyFtp.Login("ftp_user_placeholder", "ftp_password_placeholder")
             MyFtp.ChangeFolder("draratia-online/draratia-v5")
             MsgTrigger = 3
-            MyFtp.Download(NewVerName, DirTemp & "\DRARATIA")
+            MyFtp.Download(NewVerName, DirTemp & "/DRARATIA")
             MyFtp.Close()
             MyFtp.Dispose()
             MsgTrigger = 4
@@ -262,8 +262,8 @@ Public Class Frm_GetNewDraratiaBuild
         End Try
 
         Try
-            If My.Computer.FileSystem.FileExists(DirTemp & "\" & NewVerName) Then
-                My.Computer.FileSystem.DeleteFile(DirTemp & "\" & NewVerName)
+            If My.Computer.FileSystem.FileExists(DirTemp & "/" & NewVerName) Then
+                My.Computer.FileSystem.DeleteFile(DirTemp & "/" & NewVerName)
             End If
         Catch ex As Exception
             MessageBox.Show("Can't delete a prior copy of the new installer - please visit" & vbNewLine & "the DRARATIA website at www.contest-results.example to download a fresh" & vbNewLine & "copy of the DRARATIA Installer", "Failed to delete ...", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -272,8 +272,8 @@ Public Class Frm_GetNewDraratiaBuild
         End Try
 
         Try
-            If My.Computer.FileSystem.FileExists(DirTemp & "\DRARATIA") Then
-                My.Computer.FileSystem.RenameFile(DirTemp & "\DRARATIA", NewVerName)
+            If My.Computer.FileSystem.FileExists(DirTemp & "/DRARATIA") Then
+                My.Computer.FileSystem.RenameFile(DirTemp & "/DRARATIA", NewVerName)
             End If
         Catch ex As Exception
             MessageBox.Show("Can't update the downloaded filename - please visit" & vbNewLine & "the DRARATIA website at www.contest-results.example to download" & vbNewLine & "a fresh copy of the DRARATIA Installer" & vbNewLine & ex.ToString(), "Failed to copy ...", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -282,14 +282,14 @@ Public Class Frm_GetNewDraratiaBuild
         End Try
 
         Try
-            NewVerName = DirTemp & "\" & NewVerName
+            NewVerName = DirTemp & "/" & NewVerName
             System.Diagnostics.Process.Start(NewVerName)
             Me.Close()
         Catch ex As Exception
             MessageBox.Show("It's possible that your computers' security system is preventing auto-run of the Windows DRARATIA installer. Close this box and a copy of the DRARATIA Installer will be placed on your Desktop. Double-click the Installer to re-start the process." & vbNewLine & vbNewLine & "If you need further advice then visit the the DRARATIA website at www.contest-results.example and read through 'What to do if you need help with a problem' for advice on updates and re-installations.", "Internal system failure ...", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dim DeskTop As String = My.Computer.FileSystem.SpecialDirectories.Desktop
-            Dim iName As Integer = InStrRev(NewVerName, "\")
-            Dim TargetName As String = DeskTop & "\" & Microsoft.VisualBasic.Right(NewVerName, Len(NewVerName) - iName)
+            Dim iName As Integer = LastSlash(NewVerName)
+            Dim TargetName As String = DeskTop & "/" & Microsoft.VisualBasic.Right(NewVerName, Len(NewVerName) - iName)
             Try
                 My.Computer.FileSystem.CopyFile(NewVerName, TargetName)
             Catch ex2 As Exception

@@ -51,16 +51,16 @@ Public Class Frm_HelpSysMain
         Dim LFntS, LFntE, MenuTopCount, MenuDpCount, PgCount As Integer
         Dim Line1 As String
 
-        CFile = "c:\aerobatics\filelocs5.ctx"
+        CFile = "c:/aerobatics/filelocs5.ctx"
         Line1 = File.ReadAllText(CFile)
         ' If the locations file has no application line, the Program Files default is appended so
         ' that later runs find it.
         If InStr(Line1, "<application>") = 0 Then
             Try
                 CFile = My.Computer.FileSystem.SpecialDirectories.ProgramFiles
-                CFile &= "\PriraLio\Aerobatic Contest Results Organiser"
+                CFile &= "/PriraLio/Aerobatic Contest Results Organiser"
                 Line1 &= "<application>" & CFile & vbCrLf
-                File.WriteAllText("c:\aerobatics\filelocs5.ctx", Line1)
+                File.WriteAllText("c:/aerobatics/filelocs5.ctx", Line1)
             Catch ex As Exception
                 MsgBox("DRARATIA Help System problem ...", MsgBoxStyle.OkOnly, "Can't locate the DRARATIA application!" & vbCrLf &
                     "Please re-install DRARATIA and try again")
@@ -73,7 +73,7 @@ Public Class Frm_HelpSysMain
         LFntE = InStr(LFntS, Line1, vbCrLf)
         ' "<application>" is 13 characters. For "<application>C:\X" + CRLF, Mid(Line1, 14, 4)
         ' gives "C:\X".
-        DirHelp = Mid(Line1, LFntS + 13, LFntE - LFntS - 13) & "\help"
+        DirHelp = Mid(Line1, LFntS + 13, LFntE - LFntS - 13) & "/help"
 
         LFntS = InStr(Line1, "<support>") + 9
         LFntE = InStr(LFntS, Line1, vbCrLf)
@@ -81,9 +81,9 @@ Public Class Frm_HelpSysMain
 
         ' This is set before any override of DirHelp. If no "DRARATIA Help Menu" file exists in an
         ' alternate folder, the menu still comes from the default folder.
-        MenuFilePath = DirHelp & "\DRARATIA Help Menu GBR.txt"
-        If My.Computer.FileSystem.FileExists(DirSupp & "\helpsystempath.txt") Then
-            CFile = File.ReadAllText(DirSupp & "\helpsystempath.txt")
+        MenuFilePath = DirHelp & "/DRARATIA Help Menu GBR.txt"
+        If My.Computer.FileSystem.FileExists(DirSupp & "/helpsystempath.txt") Then
+            CFile = File.ReadAllText(DirSupp & "/helpsystempath.txt")
             If My.Computer.FileSystem.DirectoryExists(CFile) Then
                 DirHelp = CFile
             Else
@@ -99,7 +99,7 @@ Public Class Frm_HelpSysMain
 
         ' The first matching file in GetFiles order is used.
         For Each EachHelpFile In My.Computer.FileSystem.GetFiles(DirHelp)
-            LFntS = InStrRev(EachHelpFile, "\")
+            LFntS = LastSlash(EachHelpFile)
             HFolderText = Microsoft.VisualBasic.Right(EachHelpFile, Len(EachHelpFile) - LFntS)
             If HFolderText.StartsWith("DRARATIA Help Menu") Then
                 MenuFilePath = EachHelpFile
@@ -201,7 +201,7 @@ Public Class Frm_HelpSysMain
         ' Trims the array to the entries that are filled, so IndexOf searches only real names.
         ReDim Preserve Mpages(PgCount - 1)
 
-        WebBrowser1.Navigate(DirHelp & "\index.htm")
+        WebBrowser1.Navigate(DirHelp & "/index.htm")
         MenuDone = True
 
     End Sub
@@ -227,7 +227,7 @@ Public Class Frm_HelpSysMain
 
         Dim PageTitle As String = CType(sender, ToolStripItem).Name
         Me.Text = "  The DRARATIA Help System"
-        WebBrowser1.Navigate(DirHelp & "\" & PageTitle)
+        WebBrowser1.Navigate(DirHelp & "/" & PageTitle)
 
     End Sub
 
@@ -264,9 +264,9 @@ Public Class Frm_HelpSysMain
         End If
 
         If PageTitle = "" Then
-            WebBrowser1.Navigate(DirHelp & "\index.htm")
+            WebBrowser1.Navigate(DirHelp & "/index.htm")
         Else
-            WebBrowser1.Navigate(DirHelp & "\" & PageTitle)
+            WebBrowser1.Navigate(DirHelp & "/" & PageTitle)
         End If
 
 
@@ -299,11 +299,11 @@ Public Class Frm_HelpSysMain
                     My.Computer.FileSystem.SpecialDirectories.MyDocuments
                 If VFolder.ShowDialog() = DialogResult.OK Then
                     DirHelp = VFolder.SelectedPath
-                    File.WriteAllText(DirSupp & "\helpsystempath.txt", DirHelp)
+                    File.WriteAllText(DirSupp & "/helpsystempath.txt", DirHelp)
                 End If
             Case 2
                 Try
-                    My.Computer.FileSystem.DeleteFile(DirSupp & "\helpsystempath.txt")
+                    My.Computer.FileSystem.DeleteFile(DirSupp & "/helpsystempath.txt")
                 Catch ex As Exception
 
                 End Try
