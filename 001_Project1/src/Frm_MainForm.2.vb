@@ -12,6 +12,8 @@ Partial Friend Class Frm_MainForm
     Private Sub Frm_MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Pan_FirstTimeInfo.Visible = False
         While Frm_ACROsplash.Visible = True
+            ' The splash may share this thread (as under Mono), so its timers must be let run.
+            Application.DoEvents()
         End While
 
 
@@ -28,14 +30,6 @@ Partial Friend Class Frm_MainForm
         Lab_UpdateCheck.Text = ""
         Lab_UpdateCheck.Visible = False
         DraratiaUpdate = "Start"
-
-        Try
-            ' A failure to delete this file is ignored so that startup always continues.
-            If My.Computer.FileSystem.FileExists(DirWork & "/UpdateInfo.txt") Then
-                My.Computer.FileSystem.DeleteFile(DirWork & "/UpdateInfo.txt")
-            End If
-        Catch ex As Exception
-        End Try
 
         DirAppc = My.Application.Info.DirectoryPath
         ConExmCtx = "DRARATIA v5 Example Contest File.ctx"
@@ -67,6 +61,14 @@ Partial Friend Class Frm_MainForm
         'Checks  the current version of the file ImportKPfile.bat in using \datax, and updates
         'if necessary. If this cant be done it reports problem here. 
         Call UpdateImportKPfile(sender, e)
+        ' DirWork is known only once GetStructureEstablished has read filelocs5.ctx.
+        Try
+            ' A failure to delete this file is ignored so that startup always continues.
+            If My.Computer.FileSystem.FileExists(DirWork & "/UpdateInfo.txt") Then
+                My.Computer.FileSystem.DeleteFile(DirWork & "/UpdateInfo.txt")
+            End If
+        Catch ex As Exception
+        End Try
         Call StartUpdateCheck(sender, e)
     End Sub
 

@@ -162,13 +162,13 @@ Module Module_Startup
         ' Each path is passed through uFolder and written back, so a folder the user picks inside
         ' EnsureFolderExists replaces the stored path. The first argument is the tag name in
         ' filelocs5.ctx.
-        EnsureFolderExists("backup", uFolder)
+        EnsureFolderExists("backups", uFolder)
         DirBack = uFolder
         uFolder = DirCont
         EnsureFolderExists("data", uFolder)
         DirCont = uFolder
         uFolder = DirConx
-        EnsureFolderExists("dataX", uFolder)
+        EnsureFolderExists("datax", uFolder)
         DirConx = uFolder
         uFolder = DirLogN
         EnsureFolderExists("logs", uFolder)
@@ -232,6 +232,113 @@ Module Module_Startup
         Frm_MainForm.Ctx_Timer.Interval = 500
         Frm_MainForm.Ctx_Timer.Stop()
     End Sub
+    '============================================================
+    Sub GetFileLocs()
+
+        'Load the working folder locations from 'c:\aerobatics\filelocs5.ctx', one "<tag>path" line each
+        Dim FileLocs As String = File.ReadAllText("c:/aerobatics/filelocs5.ctx")
+        DirCont = GetFx("data", FileLocs)
+        DirConx = GetFx("datax", FileLocs)
+        DirLogN = GetFx("logs", FileLocs)
+        DirPhot = GetFx("photos", FileLocs)
+        DirBack = GetFx("backups", FileLocs)
+        DirWork = GetFx("workfiles", FileLocs)
+        DirSupp = GetFx("support", FileLocs)
+        DirSeqs = GetFx("sequences", FileLocs)
+        DirTemp = GetFx("temp", FileLocs)
+    End Sub
+    '============================================================
+    Sub MakeFlagLists()
+
+        'Fill Flag_TLA() and Flag_Name() from the flag images "{Name}{TLA}16.png" in the application's \flags folder.
+        'Entry 0 stays empty: the lists are used from 1.
+        ReDim Flag_TLA(0), Flag_Name(0)
+        If Not Directory.Exists(DirAppc & "/flags") Then Exit Sub
+        Dim FlagFiles() As String = Directory.GetFiles(DirAppc & "/flags", "???*16.png")
+        Array.Sort(FlagFiles)
+        ReDim Flag_TLA(FlagFiles.Length), Flag_Name(FlagFiles.Length)
+        For n As Integer = 1 To FlagFiles.Length
+            Dim FlagFile As String = Path.GetFileName(FlagFiles(n - 1))
+            FlagFile = Left(FlagFile, Len(FlagFile) - 6)     'less "16.png"
+            Flag_TLA(n) = Right(FlagFile, 3)
+            Flag_Name(n) = Left(FlagFile, Len(FlagFile) - 3)
+        Next
+    End Sub
+    '============================================================
+    Sub FairPlayFileProb(ByRef FPrevised As Boolean)
+
+        'FPrevised is set when the \support 'fairplay.ctx' differs from the copy in this build (revised criteria)
+        FPrevised = False
+        Try
+            If File.ReadAllText(DirAppc & "/fairplay.ctx") <> File.ReadAllText(DirSupp & "/fairplay.ctx") Then FPrevised = True
+        Catch ex As Exception
+            Msg_Text = "Folder missing ..."
+            Msg_Text = Msg_Text & "¦Can't find DRARATIA support file '" & DirSupp & "/fairplay.ctx' - please check and re-try!"
+            Msg_BtnTxt = "O"
+            Msg_BtnDlg = "Y"
+            Msg_Type = "C"
+            ShowMessage(Nothing)
+        End Try
+    End Sub
+    '============================================================
+    Sub UpdateForPZ()
+
+        'Register the '.pz' file type to this program in the user's registry, if it is not already done.
+        'The registry is a Windows store: elsewhere there is nothing to update.
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
+        Try
+            Dim PzKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Classes\.pz")
+            If CStr(PzKey.GetValue("")) <> "DRARATIA.pz" Then
+                PzKey.SetValue("", "DRARATIA.pz")
+                Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Classes\DRARATIA.pz\shell\open\command").SetValue("",
+                    Invts & Application.ExecutablePath & Invts & " " & Invts & "%1" & Invts)
+            End If
+            PzKey.Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+    '============================================================
+    Sub UpdateToFPS2_SupportFile()
+
+        'A \support 'fairplay.ctx' from before FairPlay System 2 (no <fps2_on> tag) is replaced by the copy in
+        'this build; one that already holds FPS2 settings is the user's own and is kept.
+        Try
+            If Not File.ReadAllText(DirSupp & "/fairplay.ctx").Contains("<fps2_on>") Then
+                File.Copy(DirAppc & "/fairplay.ctx", DirSupp & "/fairplay.ctx", True)
+            End If
+        Catch ex As Exception
+            Msg_Text = "Update problem ..."
+            Msg_Text = Msg_Text & "¦Can't update 'fairplay.ctx' in " & DirSupp & "!"
+            Msg_BtnTxt = "O"
+            Msg_BtnDlg = "Y"
+            Msg_Type = "I"
+            ShowMessage(Nothing)
+        End Try
+    End Sub
+    '============================================================
+    Sub UpdateImportKPfile(sender As Object, e As EventArgs)
+
+        'Keep the \datax 'ImportKPfile.bat' the same as the copy in this build (when the build carries one)
+        If Not File.Exists(DirAppc & "/ImportKPfile.bat") Then Exit Sub
+        Try
+            If Not File.Exists(DirConx & "/ImportKPfile.bat") OrElse
+              File.ReadAllText(DirAppc & "/ImportKPfile.bat") <> File.ReadAllText(DirConx & "/ImportKPfile.bat") Then
+                File.Copy(DirAppc & "/ImportKPfile.bat", DirConx & "/ImportKPfile.bat", True)
+            End If
+        Catch ex As Exception
+            Msg_Text = "Update problem ..."
+            Msg_Text = Msg_Text & "¦Can't update 'ImportKPfile.bat' in " & DirConx & "!"
+            Msg_BtnTxt = "O"
+            Msg_BtnDlg = "Y"
+            Msg_Type = "I"
+            ShowMessage(Nothing)
+        End Try
+    End Sub
+    '============================================================
+    Function versn() As String
+        'The main version number of this build, e.g. "5"
+        Return My.Application.Info.Version.Major.ToString
+    End Function
     '============================================================
     Private Sub EnsureFolderExists(FolderName As String, ByRef FolderPath As String)
 
@@ -304,14 +411,13 @@ GetFolder:
                         insertpoint = InStr(ctsegment1, "<" & FolderName & ">")
                         insertpoint = insertpoint + (Len(FolderName) + 1)
                         ' Continuing the example, the CRLF after "old" is at 11. The head is
-                        ' Mid(1, 7) = "A<data>", and the tail is Mid(11, 15 - 11 - 1 = 3) = CRLF &
-                        ' "Z", so the result is "A<data>" & FolderPath & CRLF & "Z" and the last
-                        ' two characters of the file are not carried over.
+                        ' Mid(1, 7) = "A<data>", and the tail is Mid(11) = CRLF & "Z" & CRLF, so
+                        ' the result is "A<data>" & FolderPath & CRLF & "Z" & CRLF.
                         segmentdivider = InStr(insertpoint, ctsegment1, vbCrLf)
                         '  - isolate the previous part of the tag pair segment
                         ctsegment2 = Mid(ctsegment1, 1, insertpoint)
                         '  - isolate the closing part of the tag pair segment
-                        insertstring = Mid(ctsegment1, segmentdivider, Len(ctsegment1) - segmentdivider - 1)
+                        insertstring = Mid(ctsegment1, segmentdivider)
                         '  - construct the revised text to add into '.ctx' file
                         ctsegment1 = ctsegment2 & FolderPath & insertstring
                         '  - write the revised string to the '.ctx' file
