@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' What every test shares: a fresh working folder (the program roots its files at "c:/aerobatics"
 ''' under the current directory) and an answerer for the modal dialogs the program shows.
