@@ -47,7 +47,7 @@ Public Class Frm_TranslateCtfToCtx
                 MessageBox.Show("Initialise failure ...", _
                                 "The instruction from DRARATIA is not accepted, please try again!", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
-                IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
+                IO.File.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!")
                 Close()
             Case ""
                 ' user has not yet selected an .ctf file for translation
@@ -134,7 +134,7 @@ Public Class Frm_TranslateCtfToCtx
                                 "which are normally at c:\aerobatics\file_locs.ctd", _
                                 "File pointers issue ...", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
-                IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
+                IO.File.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!")
                 TransGood = False
                 OK = False
             End If
@@ -205,7 +205,7 @@ Public Class Frm_TranslateCtfToCtx
                                      "usable new .ctx file for you.", "Can't read this file", _
                                      MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     FileClose({Main_Fno})
-                    My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg", "Failed!", True)
+                    My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!", True)
                     Me.Close()
                     Exit Sub
                 Else
@@ -222,7 +222,7 @@ Public Class Frm_TranslateCtfToCtx
                             "in another application - perhaps DRARATIA itself?", "Can't read this file", _
                              MessageBoxButtons.OK, MessageBoxIcon.Warning)
             FileClose({Main_Fno})
-            My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg", "Failed!", True)
+            My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!", True)
             Me.Close()
             Exit Sub
         End Try
@@ -329,7 +329,7 @@ Public Class Frm_TranslateCtfToCtx
         FBD1.SelectedPath = S1
         If FBD1.ShowDialog() = DialogResult.OK Then
             PathToSaveCtx = FBD1.SelectedPath
-            Tbx_SaveFolder.Text = PathToSaveCtx + "/" + Cname + "x"
+            Tbx_SaveFolder.Text = PathToSaveCtx + "/" + Cname.Replace(".ctf", ".ctx")
         End If
     End Sub
 
@@ -1440,7 +1440,7 @@ Public Class Frm_TranslateCtfToCtx
                 If Mfile(K) > "" Then txt = txt + Mfile(K) & Chr(13) & Chr(10)
             Next K
         Catch ex As Exception
-            IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
+            IO.File.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!")
             MessageBox.Show("No data to save", _
                             "The file has not been translated successfully", _
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -1456,7 +1456,7 @@ Public Class Frm_TranslateCtfToCtx
                 If My.Computer.FileSystem.FileExists(Tbx_SaveFolder.Text) Then _
                 My.Computer.FileSystem.DeleteFile(Tbx_SaveFolder.Text)
             Catch ex2 As Exception
-                IO.File.WriteAllText(TempFolder & "/TransMsg", "Failed!")
+                IO.File.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!")
                 MessageBox.Show("Can't overwrite " & Tbx_SaveFolder.Text, _
                                 "The file has been translated but not Saved successfully", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
