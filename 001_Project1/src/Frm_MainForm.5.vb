@@ -81,6 +81,7 @@ Partial Friend Class Frm_MainForm
         Me.Ctx_Timer = New System.Windows.Forms.Timer(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.PageSetupDialog1 = New System.Windows.Forms.PageSetupDialog()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
         Me.MainMenu1.SuspendLayout()
         Me.ContextMenuStrip1.SuspendLayout()
         Me.Pan_FirstTimeInfo.SuspendLayout()
@@ -304,6 +305,10 @@ Partial Friend Class Frm_MainForm
         Me.Btn_Close1stTimeInfo.Name = "Btn_Close1stTimeInfo"
         Me.Btn_Close1stTimeInfo.Size = New System.Drawing.Size(85, 28)
         Me.Btn_Close1stTimeInfo.Text = "Close"
+        '
+        'PageSetupDialog1: its printer settings are those of PrintDocument1
+        '
+        Me.PageSetupDialog1.Document = Me.PrintDocument1
         '
         'Frm_MainForm
         '
