@@ -38,8 +38,8 @@ Public Class StartupTests
             "<logs>f/log" & vbCrLf & "<photos>f/pho" & vbCrLf & "<backups>f/bak" & vbCrLf & "<workfiles>f/wrk" & vbCrLf &
             "<support>f/sup" & vbCrLf & "<sequences>f/seq" & vbCrLf & "<temp>f/tmp" & vbCrLf)
         Project1.Module_Startup.GetFileLocs()
-        Assert.Equal({"f/ctf", "f/ctx", "f/log", "f/pho", "f/bak", "f/wrk", "f/sup", "f/seq", "f/tmp"},
-                     {DirCont, DirConx, DirLogN, DirPhot, DirBack, DirWork, DirSupp, DirSeqs, DirTemp})
+        Assert.Equal(New String() {"f/ctf", "f/ctx", "f/log", "f/pho", "f/bak", "f/wrk", "f/sup", "f/seq", "f/tmp"},
+                     New String() {DirCont, DirConx, DirLogN, DirPhot, DirBack, DirWork, DirSupp, DirSeqs, DirTemp})
     End Sub
 
     <Fact>
