@@ -254,7 +254,7 @@ Module Module_Startup
         'Entry 0 stays empty: the lists are used from 1.
         ReDim Flag_TLA(0), Flag_Name(0)
         If Not Directory.Exists(DirAppc & "/flags") Then Exit Sub
-        Dim FlagFiles() As String = Directory.GetFiles(DirAppc & "/flags", "???*16.png")
+        Dim FlagFiles() As String = Directory.GetFiles(DirAppc & "/flags", "*16.png")
         Array.Sort(FlagFiles)
         ReDim Flag_TLA(FlagFiles.Length), Flag_Name(FlagFiles.Length)
         For n As Integer = 1 To FlagFiles.Length
