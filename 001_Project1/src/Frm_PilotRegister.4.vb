@@ -36,7 +36,7 @@ Partial Public Class Frm_PilotRegister
         Dim i As Integer = 1
         Do
             Dim istr As String = "pilot" & i.ToString.PadLeft(3, "0") & "_"
-            If InStr(ACROctx, "<" & istr) < 1 Then PilotCount = LstV_Reg.Items.Count : Exit Do
+            If InStr(DraratiaCtx, "<" & istr) < 1 Then PilotCount = LstV_Reg.Items.Count : Exit Do
 
             pnum = i.ToString.PadLeft(3, "0") : PilotNumber = i
 

@@ -153,15 +153,15 @@ Partial Module Module_Functions
         ' This scans every "<scoreappr" tag and stops when InStr returns 0. cnt is reset, so
         ' HldPdat must have room for every held sheet of an active pilot.
         Do
-            k = InStr(j, acroctx, "<scoreappr")
+            k = InStr(j, DraratiaCtx, "<scoreappr")
             j = k + 18
-            reln = Mid(acroctx, k + 18, 1)
+            reln = Mid(DraratiaCtx, k + 18, 1)
             ' The tag is read at fixed offsets from its "<": a two-digit sequence number at 10, a
             ' three-digit pilot number at 14 and the approval flag at 18. Only flag "N" counts as
             ' held.
-            If k > 0 And Mid(acroctx, k + 18, 1) = "N" Then
-                sn = Val(Mid(acroctx, k + 10, 2))
-                pn = Val(Mid(acroctx, k + 14, 3))
+            If k > 0 And Mid(DraratiaCtx, k + 18, 1) = "N" Then
+                sn = Val(Mid(DraratiaCtx, k + 10, 2))
+                pn = Val(Mid(DraratiaCtx, k + 14, 3))
 
                 If GetX("pilot" & pn.ToString.PadLeft(3, "0") & "_active") = "A" Then
                     HldPdat(cnt) = "Sequence " & sn & " - "

@@ -20,7 +20,7 @@ Module Module_Messages
     ' Note the "¦" symbol after the end of each sentence (or before the beginning of a sentence) 
     ' this tells the routine to start a new line.
 
-    Public Function ShowMessage(ThisForm As Form)
+    Public Function ShowMessage(Optional ThisForm As Form = Nothing)
         ' Type "M" shows the default Frm_MsgBox instance without blocking and returns at once
         ' without setting Reply, so the caller gets whatever Reply already held. Any other type
         ' shows a new box as a modal dialog owned by ThisForm.

@@ -1,4 +1,4 @@
-Imports Microsoft.Win32
+﻿Imports Microsoft.Win32
 Imports Microsoft.Win32.Registry
 
 ''' <summary>
@@ -107,6 +107,7 @@ Module Module_Variables
     Public FootLine(10) As String
     Public FooterType, FooterOfst As Integer
     Public FPcodesEnter, FP_Used As Boolean
+    Public FPsetting As Integer               ' seqNN_fps of the sequence in hand (forms may hold their own)
     Public FPfigs As Double
     Public FPS2, FPS2_Recalc, FSS As Boolean
     Public FPSknown, FPSunkwn, FPSMinGrp, FPSNrmGrp As Integer
@@ -191,6 +192,7 @@ Module Module_Variables
 
     Public MainFile() As String
     Public MainFileArrayChanged As Boolean
+    Public MarksCols, MarksRows As Integer
     Public MaxFOnum As Integer
     Public Medals(8) As String
     Public MedalsIndex As String
@@ -388,6 +390,8 @@ Module Module_Variables
     Public TxStore2(1, 1) As String
     Public TxStore3(1, 1) As String
     Public TxStore4(1, 1) As String
+    Public txfi As String                     ' text of a contest file being imported from
+    Public Tseq As String                     ' "seqNN_" tag prefix of the sequence in hand
 
     Public UncLogFname As String
     Public Update_SeqData As Boolean
