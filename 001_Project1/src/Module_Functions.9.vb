@@ -1,0 +1,36 @@
+Partial Module Module_Functions
+
+    ''' <summary>
+    ''' Fills a combo with the results reports of the contest file, one line per reportNNN_title,
+    ''' as "RepNN  title" in report-number order.
+    ''' </summary>
+    Public Function ReportsComboBuild(ByVal ThisCombo As ComboBox) As Integer
+        Dim n As Integer = 0
+        ThisCombo.Items.Clear()
+        Do While InStr(DraratiaCtx, "<report" & CStr(n + 1).PadLeft(3, "0"c) & "_") > 0
+            n += 1
+            ThisCombo.Items.Add("Rep" & CStr(n).PadLeft(2, "0"c) & "  " & CStr(GetX("report" & CStr(n).PadLeft(3, "0"c) & "_title")))
+        Loop
+        Return n
+    End Function
+
+    ''' <summary>
+    ''' Orders the report lines by number when RadNumber is checked, else by title, keeping the
+    ''' selected report.
+    ''' </summary>
+    Public Function ReportsComboSort(ByVal ThisCombo As ComboBox, ByVal RadNumber As RadioButton) As Boolean
+        Dim Sel As Object = ThisCombo.SelectedItem
+        Dim Lines As New List(Of String)
+        For Each Itm In ThisCombo.Items : Lines.Add(Itm.ToString) : Next
+        If RadNumber.Checked Then
+            Lines.Sort(Function(a, b) String.CompareOrdinal(Strings.Left(a, 5), Strings.Left(b, 5)))
+        Else
+            Lines.Sort(Function(a, b) String.Compare(Mid(a, 8), Mid(b, 8), StringComparison.CurrentCultureIgnoreCase))
+        End If
+        ThisCombo.Items.Clear()
+        ThisCombo.Items.AddRange(Lines.ToArray)
+        If Sel IsNot Nothing Then ThisCombo.SelectedItem = Sel.ToString
+        Return True
+    End Function
+
+End Module
