@@ -11,7 +11,8 @@ Partial Module Module_Subs
     ''' (5 wide) + name, (0,7) chief judge's panel place, (0,8) fps, (0,9) level code + level name,
     ''' (0,10) total K, (0,11) K style, (0,14) pilot's nation, (0,16) sequence, (0,17) fly-order
     ''' place, (0,18) summary column (FPS 4), (0,19) HZ style, (0,21) "S"/"N" warm-up flag,
-    ''' (0,24) pilot number; (1,j) panel entries (4 characters, judge number first);
+    ''' (0,24) pilot number; (1,j) panel place j: clipboard number (2), flags (2), register
+    ''' number (2); (1,16) the chief judge's register number;
     ''' (2,1..3) overall K titles, (2,4..13) penalty titles, each "Pnn " + title; (3,a) their values;
     ''' (4,0) free figures of a K3 sequence, (4,f) figure K's; (5,f) figure codes, (5,21) FU version.
     ''' FailCode names what is missing ("NoSeqKs", "NoJudges", "NoCJ").
@@ -27,9 +28,12 @@ Partial Module Module_Subs
         n = 0
         For j = 1 To Len(Jd) Step 4
             Tx = Mid(Jd, j, 4)
-            If Trim(Tx) > "" AndAlso n < 24 Then
-                n += 1 : RawShtInf(1, n) = Tx
-                If Mid(Tx, 3, 2).StartsWith("C") AndAlso RawShtInf(0, 7) = "" Then RawShtInf(0, 7) = CStr(n)
+            If Trim(Tx) > "" AndAlso n < 15 Then
+                ' Panel place (clipboard number), the judge's flags, then the register number.
+                n += 1 : RawShtInf(1, n) = CStr(n).PadLeft(2, "0"c) & Mid(Tx, 3, 2) & Mid(Tx, 1, 2)
+                If Mid(Tx, 4, 1) = "C" AndAlso RawShtInf(0, 7) = "" Then
+                    RawShtInf(0, 7) = CStr(n) : RawShtInf(1, 16) = CStr(Val(Mid(Tx, 1, 2)))
+                End If
             End If
         Next
         RawShtInf(0, 0) = CStr(n)
