@@ -140,9 +140,8 @@ Partial Module Module_Functions
             .Lab_Edit.Visible = LabVis
             .Txt_Title.Text = Title
             .Txt_Title.Focus()
-            ' Shift+Home is queued before the dialog opens, so it selects the title text once the
-            ' dialog takes input.
-            SendKeys.Send("+{HOME}")
+            ' The title text is selected, ready to be typed over.
+            .Txt_Title.SelectAll()
             .Location = New Point(ThisForm.Location.X + OfstX, ThisForm.Location.Y + OfstY)
             .Lab_single_multi_team.Text = "multi_" & SeqDesc & vbCrLf &
                                           "single_" & SeqDesc & vbCrLf &
