@@ -46,7 +46,7 @@ Partial Module Module_Subs
         Tx = CStr(GetX(Sk & "level"))
         RawShtInf(0, 5) = Tx.PadRight(7) & CStr(GetX(Sk & "title"))
         Dim Lv As String = Tx : LevShToLong(Lv)
-        RawShtInf(0, 9) = Tx.PadRight(4) & Lv
+        RawShtInf(0, 9) = Tx.PadRight(4) & If(Lv = "???", "", Lv)
         RawShtInf(0, 16) = CStr(SeqNo)
         RawShtInf(0, 19) = CStr(GetX(Sk & "hzstyle"))
         RawShtInf(0, 21) = If(GetX(Sk & "inclwu") = "Y", "S", "N")

@@ -108,7 +108,7 @@ Partial Module Module_Subs
             Lv = CStr(GetX(Sk & "level")).PadRight(3)
             Dim LvName As String = Strings.Left(Lv, 3)
             LevShToLong(LvName)
-            SeqDesc(2, s) = Strings.Left(Lv, 3) & If(LvName = Strings.Left(Lv, 3), "", LvName)
+            SeqDesc(2, s) = Strings.Left(Lv, 3) & If(LvName = "???", "", LvName)
             SeqDesc(3, s) = CStr(GetX(Sk & "k123"))
             SeqDesc(4, s) = CStr(GetX(Sk & "rpthdr"))
             SeqDesc(5, s) = CStr(GetX(Sk & "kmaxsame"))

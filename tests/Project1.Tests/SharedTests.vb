@@ -1,0 +1,100 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports Project1
+Imports Project1.Module_Variables
+Imports Project1.Module_Subs
+
+''' <summary>
+''' The shared code most jobs rest on: file-name cleaning, the sequence combo order, the printed
+''' logo and footer, and choosing a contest file.
+''' </summary>
+Public Class SharedTests
+
+    Private Shared Sub NewContest()
+        NewWorkDir()
+        DirConx = "c:/aerobatics/datax" : DirCont = "c:/aerobatics/data" : DirSupp = "c:/aerobatics/support"
+        Directory.CreateDirectory(DirConx) : Directory.CreateDirectory(DirSupp)
+        DraratiaCtx = "<admin_title>Spring Open" & vbCrLf &
+            "<seq01_title>Zulu" & vbCrLf & "<seq01_active>A" & vbCrLf & "<seq01_level>UNL" & vbCrLf &
+            "<seq02_title>Alpha" & vbCrLf & "<seq02_active>A" & vbCrLf & "<seq02_level>INT" & vbCrLf &
+            "<seq03_title>Mike" & vbCrLf & "<seq03_active>A" & vbCrLf & "<seq03_level>ADV" & vbCrLf
+        NameEvent = "Spring Open" : ContestFilePath = DirConx & "/Spring Open.ctx"
+    End Sub
+
+    <Fact>
+    Public Sub FixBadChrs_ReplacesOnlyTheBadCharacters()
+        Dim s As String = "Open <2024>: A|B*C/D\E#F?""G & H.ctx"
+        FixBadChrs(s, False, True, False)
+        Assert.Equal("Open +2024++ A+B+C+D+E+F++G & H.ctx", s)      ' the dot of ".ctx" stays
+        s = "Smith & Jones/Open.ctx"
+        FixBadChrs(s, True, False, True)
+        Assert.Equal("Smith and JonesOpenctx", s)                 ' dropped, "&" spelt out, dots go
+    End Sub
+
+    <Fact>
+    Public Sub SequenceComboSort_OrdersByNumberTitleOrLevel()
+        NewContest()
+        Dim f As New Form With {.Name = "Frm_Test"}
+        Dim cbo As New ComboBox, rn As New RadioButton, rl As New RadioButton, rt As New RadioButton
+        f.Controls.AddRange({cbo, rn, rl, rt})
+        Dim Ids = Function() cbo.Items.Cast(Of Object).Select(Function(i) Strings.Left(i.ToString, 5)).ToArray()
+        rt.Checked = True
+        SequenceComboSort(f, cbo, rn, rl, rt, False)
+        Assert.Equal({"Seq02", "Seq03", "Seq01"}, Ids())               ' Alpha, Mike, Zulu
+        rl.Checked = True
+        SequenceComboSort(f, cbo, rn, rl, rt, False)
+        Assert.Equal({"Seq03", "Seq02", "Seq01"}, Ids())               ' ADV, INT, UNL
+        rn.Checked = True
+        SequenceComboSort(f, cbo, rn, rl, rt, False)
+        Assert.Equal({"Seq01", "Seq02", "Seq03"}, Ids())
+        Assert.Equal("N", Mid(CStr(Module_CtfToCtx.GetX("data")), 87, 1))  ' the choice is kept
+    End Sub
+
+    <Fact>
+    Public Sub PrintedPage_CarriesTheLogoOnlyWhenSwitchedOn_AndTheFooter()
+        NewContest()
+        Using logo As New Bitmap(40, 20)
+            Using g = Graphics.FromImage(logo) : g.Clear(Color.Red) : End Using
+            logo.Save(Path.GetFullPath(DirSupp & "/logo.png"))
+        End Using
+        PmrgT = 50 : PmrgL = 50 : PmrgR = 50 : Pwidth = 850 : Pheight = 1100 : Ptf = True
+        Dim PrintOnePage = Function(profile As String) As Bitmap
+                               File.WriteAllText(DirSupp & "/pagelogo.txt", profile & Path.GetFullPath(DirSupp & "/logo.png"))
+                               Dim bmp As New Bitmap(850, 1100)
+                               Using g = Graphics.FromImage(bmp)
+                                   g.Clear(Color.White) : g.PageUnit = GraphicsUnit.Pixel
+                                   Dim e As New PrintPageEventArgs(g, New Rectangle(50, 50, 750, 1000), New Rectangle(0, 0, 850, 1100), New PageSettings)
+                                   Page_Logo(Nothing, e)
+                                   Yadd = 900 : FooterType = 1 : FooterOfst = 0 : CalcType = ""
+                                   FooterBuild("")
+                                   FooterPrint(Nothing, e)
+                               End Using
+                               Return bmp
+                           End Function
+        Dim onPage = PrintOnePage("LogoPrint@100px")
+        Assert.Equal(Color.Red.ToArgb, onPage.GetPixel(790, 55).ToArgb)           ' top right, inside the margins
+        Assert.NotEqual(Color.White.ToArgb, onPage.GetPixel(400, 950).ToArgb)     ' the footer rule
+        Assert.Contains("Spring Open", FootLine(3))
+        Dim offPage = PrintOnePage("LogoBlank@100px")
+        Assert.Equal(Color.White.ToArgb, offPage.GetPixel(790, 55).ToArgb)
+    End Sub
+
+    <Fact>
+    Public Sub ContestFileExplore_GivesTheNewestFile_OrNothingWhenCancelled()
+        NewContest()
+        File.WriteAllText(DirConx & "/Old.ctx", DraratiaCtx)
+        File.SetLastWriteTime(DirConx & "/Old.ctx", Now.AddDays(-2))
+        File.WriteAllText(DirConx & "/New.ctx", DraratiaCtx)
+        Dim chosen As String = ""
+        Using TestEnv.Answer(DialogResult.OK)
+            Assert.True(SelectContestFile(chosen))
+        End Using
+        Assert.EndsWith("/New.ctx", chosen)
+        Assert.Equal(chosen, CopyString)
+        Using TestEnv.Answer(DialogResult.Cancel)
+            Assert.False(SelectContestFile(chosen))
+        End Using
+        Assert.Equal("", chosen)
+    End Sub
+
+End Class
