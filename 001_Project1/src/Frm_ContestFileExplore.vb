@@ -32,7 +32,9 @@ Public Class Frm_ContestFileExplore
         AcceptButton = Btn_Open : CancelButton = Btn_Cancel
     End Sub
 
-    Private Sub Frm_ContestFileExplore_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    ''' <summary>The list is rebuilt each time the chooser opens, so new files show.</summary>
+    Private Sub Frm_ContestFileExplore_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Not Visible Then Exit Sub
         OK = False : CopyString = ""
         Dim Found As New List(Of IO.FileInfo)
         For Each Fold In {DirConx, DirCont}
