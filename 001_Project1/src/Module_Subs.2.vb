@@ -150,7 +150,7 @@ Partial Module Module_Subs
     ''' title), keeping the choice in Flags position 87 ("N", "L", "T") and the selected line.
     ''' </summary>
     Public Function SequenceComboSort(ByVal ThisForm As Form, ByVal ThisCombo As ComboBox, ByVal RadNumber As RadioButton,
-                                      ByVal RadLevel As RadioButton, ByVal RadTitle As RadioButton, ByVal FPS_Only As Boolean) As Boolean
+                                      ByVal RadLevel As RadioButton, ByVal RadTitle As RadioButton, Optional ByVal FPS_Only As Boolean = False) As Boolean
         Dim Lines As Integer
         Dim Sel As String = ""
         If ThisCombo.SelectedItem IsNot Nothing Then Sel = Strings.Left(ThisCombo.SelectedItem.ToString, 5)

@@ -259,4 +259,31 @@ Partial Module Module_Subs
         Return PbxPilot.Image IsNot Nothing
     End Function
 
+    '-----------------------------------------------------------------------------
+    '- Results website
+    '-----------------------------------------------------------------------------
+
+    ''' <summary>
+    ''' Reads this contest's FTP data file (DirWork\FTPdata_...txt) into Copy; Folder is its first
+    ''' line (the web store folder) and FileDate its last save. All are "" when there is none.
+    ''' </summary>
+    Public Function GetFTPdatafileCopy(ByRef Folder As String, ByRef FileDate As String, ByRef Copy As String) As Boolean
+        Dim Fp As String = DirWork & "/" & CStr(MakeFtpDataFileName())
+        Folder = "" : FileDate = "" : Copy = ""
+        If Not File.Exists(Fp) Then Return False
+        Copy = File.ReadAllText(Fp)
+        Folder = Trim(Split(Copy, vbCrLf)(0))
+        FileDate = Format(File.GetLastWriteTime(Fp), "dd MMM yyyy HH:mm")
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Checks the web store folder (CheckWebStoreFolderMessage) and closes the calling form when
+    ''' it is missing.
+    ''' </summary>
+    Public Sub WebStoreFolderIsFalse(ByVal sender As Object, ByVal e As EventArgs)
+        CheckWebStoreFolderMessage()
+        If Not OK AndAlso TypeOf sender Is Form Then CType(sender, Form).Close()
+    End Sub
+
 End Module
