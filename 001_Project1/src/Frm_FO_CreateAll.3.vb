@@ -73,7 +73,6 @@ Partial Public Class Frm_FO_CreateAll
         DragSource = Nothing
         DragDest = Nothing
 
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
 
         ' These drag handlers are attached with AddHandler rather than Handles, so they are live
         ' only once load reaches this point.

@@ -97,7 +97,6 @@ Public Class Frm_FO_SeveralSeqPrint
             SaveOn_OutputOff(Nothing, Me.Btn_Output)
         End If
 
-        AddHandler KeyDown, AddressOf AnyTime_KeyDown
         Timer1.Interval = 100
 
     End Sub

@@ -17,7 +17,7 @@ Partial Public Class Frm_JudgeAsstRegister
         End Select
     End Sub
 
-    Private Sub ShowSaveList(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) '..……………………DropDown List_SaveOptions
+    Private Sub ShowSaveList(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Btn_CloseForm.MouseMove '..……………………DropDown List_SaveOptions
         If IsUpdated = True Then
             Menu_SaveStay.Enabled = True
             Menu_DiscardExit.Enabled = True
@@ -46,7 +46,7 @@ Partial Public Class Frm_JudgeAsstRegister
         Timer_DropList.Stop()
     End Sub
 
-    Private Sub ShowOutputList(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) '..……………………DropDown List_OutputOptions
+    Private Sub ShowOutputList(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Btn_Output.MouseMove '..……………………DropDown List_OutputOptions
         If OutputList.Visible = True Then GoTo line10
         OutputList.Show(Me.Btn_Output, 0, 0)
         AddHandler OutputList.MouseLeave, AddressOf HideOutputList
@@ -60,7 +60,7 @@ line10:
         Timer_DropList.Stop()
     End Sub
 
-    Private Sub Timer_DropList_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer_DropList_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_DropList.Tick
         CheckMousePos()
         ' Either list stays open while the pointer is over it. Otherwise the timer stops and both
         ' lists are hidden.
@@ -93,7 +93,7 @@ line100:
         End If
     End Sub
 
-    Private Sub InitialSetup(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub InitialSetup(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim j As Integer
         Me.Text = "DRARATIA Register of Judges and Assistants for " + NameEvent
         RepNameDef = "Register of Judges and Assistants"
@@ -610,7 +610,7 @@ line5:
     End Sub
 
     '................................................................................. DropDown menu items on "Save and Close" button
-    Private Sub Menu_SaveStay_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_SaveStay_Click(sender As Object, e As EventArgs) Handles Menu_SaveStay.Click
         SaveAllData(sender, e)
         If OK = True Then
             Btn_Output.Enabled = True
@@ -620,7 +620,7 @@ line5:
         End If
     End Sub
 
-    Private Sub Menu_SaveExit_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_SaveExit_Click(sender As Object, e As EventArgs) Handles Menu_SaveExit.Click
         SaveAllData(sender, e)
         If OK = True Then
             ' NameCJ is set here for FormIsClosing to copy to the main form. Left 50 drops the
@@ -630,7 +630,7 @@ line5:
         End If
     End Sub
 
-    Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs) Handles Menu_DiscardExit.Click
         ' Discard still offers to save when there are changes.
         If IsUpdated Then
             If SaveUpdatesYN() Then SaveAllData(sender, e)

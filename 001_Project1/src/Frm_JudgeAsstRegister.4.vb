@@ -499,12 +499,61 @@ Partial Public Class Frm_JudgeAsstRegister
         Next
     End Sub
 
+    Private Sub DoFlagSettings(sender As Object, e As EventArgs)
+        'Show the stored output settings on the check box and the menus
+        GetxFlags()
+        '   - officials flag
+        If Mid(Flags, 9, 1) <> "Y" Then
+            Chk_FAIflag.Checked = False
+            ToolStrip_FAIflags.Text = "Officials get own flag - click for FAI"
+            Menu_FAIflags.Text = "Officials get own flag - click for FAI"
+            Menu_FAIflags.Checked = False
+        Else
+            Chk_FAIflag.Checked = True
+            ToolStrip_FAIflags.Text = "Officials get FAI flag - click to turn OFF"
+            Menu_FAIflags.Text = "Officials get FAI flag - click to turn OFF"
+            Menu_FAIflags.Checked = True
+        End If
+        '   - MemChapt
+        If Mid(Flags, 68, 1) <> "N" Then
+            ToolStrip_MemChapt.Text = "Print Mem/Chapters on - click to turn off"
+            Menu_MemChapt.Text = "Print Mem/Chapters on - click to turn off"
+            Menu_MemChapt.CheckState = CheckState.Checked
+        Else
+            ToolStrip_MemChapt.Text = "Print Mem/Chapters off - click to turn on"
+            Menu_MemChapt.Text = "Print Mem/Chapters off - click to turn on"
+            Menu_MemChapt.CheckState = CheckState.Unchecked
+        End If
+        '   - Highlighter flag
+        If Mid(Flags, 71, 1) <> "N" Then
+            Toolstrip_Highlight.Text = "Print highlighter on - click to turn off"
+            Menu_Highlight.Text = "Print highlighter on - click to turn off"
+            Menu_Highlight.CheckState = CheckState.Checked
+            PrintBG = True
+        Else
+            Toolstrip_Highlight.Text = "Print highlighter off - click to turn on"
+            Menu_Highlight.Text = "Print highlighter off - click to turn on"
+            Menu_Highlight.CheckState = CheckState.Unchecked
+            PrintBG = False
+        End If
+        '   - National Flags flag
+        If Mid(Flags, 72, 1) = "Y" Then
+            ToolStrip_Flags.Text = "National flags on - click to turn off"
+            Menu_Flags.Text = "National flags on - click to turn off"
+            Menu_Flags.CheckState = CheckState.Checked
+        Else
+            ToolStrip_Flags.Text = "National flags off - click to turn on"
+            Menu_Flags.Text = "National flags off - click to turn on"
+            Menu_Flags.CheckState = CheckState.Unchecked
+        End If
+    End Sub
+
     ''' <summary>
     ''' Character 9 of Flags is toggled rather than set from Checked: "Y" becomes "N", and anything
     ''' else becomes "Y". Flags is read fresh before the change and written back after it, and it
     ''' must be at least 9 characters long.
     ''' </summary>
-    Private Sub Chk_FAIflag_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_FAIflag_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_FAIflag.Click, Menu_FAIflags.Click, ToolStrip_FAIflags.Click
         GetxFlags()
         Select Case Mid(Flags, 9, 1)
             Case "Y" : Mid(Flags, 9, 1) = "N"

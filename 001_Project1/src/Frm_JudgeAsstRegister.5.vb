@@ -91,7 +91,7 @@ Partial Public Class Frm_JudgeAsstRegister
     ''' Imports judges and assistants from TxStore1/TxStore2. Column 0 of each store holds the name,
     ''' and rows run from 1 to UBound(,2), so UBound(,2) is the number of imported names.
     ''' </summary>
-    Private Sub Btn_ImportJudges_Click(sender As Object, e As EventArgs)                          'Import from a CTF file checked to be a judge/asst file
+    Private Sub Btn_ImportJudges_Click(sender As Object, e As EventArgs) Handles Menu_Import.Click 'Import from a CTF file checked to be a judge/asst file
 
         Dim SearchString As String
         Dim ipaz, k, imp As Integer
@@ -442,7 +442,7 @@ Partial Public Class Frm_JudgeAsstRegister
 
     End Sub
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UserOptionsToolStripMenuItem.Click
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UserOptionsToolStripMenuItem.Click, Menu_Defaults.Click
         Frm_UserSettings.ShowDialog()
         Call DoFlagSettings(sender, e)
     End Sub
@@ -456,7 +456,7 @@ Partial Public Class Frm_JudgeAsstRegister
         Call DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Menu_Flags_Click(sender As System.Object, e As System.EventArgs) Handles Menu_Flags.Click, ToolStrip_Flags.Click
         NatFlag_OnOrOff()
         Call DoFlagSettings(sender, e)
     End Sub
@@ -464,7 +464,7 @@ Partial Public Class Frm_JudgeAsstRegister
     Private Sub Menu_MemChapt_CheckStateChanged(sender As Object, e As EventArgs) Handles Menu_Highlight.CheckStateChanged, Menu_MemChapt.CheckStateChanged
     End Sub
 
-    Private Sub Menu_TitleEdit_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_TitleEdit_Click(sender As Object, e As EventArgs) Handles Menu_TitleEdit.Click
         Menu_TitleEdit.Text = FlipOutputTitleText(Menu_TitleEdit)
     End Sub
 
@@ -473,25 +473,18 @@ Partial Public Class Frm_JudgeAsstRegister
         Call DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub HelpSystem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click
+    Private Sub HelpSystem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click, Menu_Info.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As System.EventArgs) Handles Ctx_PhotoManager.Click
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As System.EventArgs) Handles Ctx_PhotoManager.Click, Menu_PhotoManager.Click
         Frm_PhotoManager.ShowDialog()
     End Sub
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click, Menu_Margins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New System.EventArgs)
     End Sub
 
-    Private Sub PreviewToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PreviewToolStrip.Click, Menu_Preview.Click
-        Call Output_Preview_Click(e, New System.EventArgs)
-    End Sub
-
-    Private Sub PrintToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PrintToolStrip.Click, Menu_Print.Click
-        Call Output_Print_Click(e, New System.EventArgs)
-    End Sub
 
 #End Region
 

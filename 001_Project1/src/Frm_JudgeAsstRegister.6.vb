@@ -273,7 +273,7 @@ PointOfReEntry_here__5_5_retry:
         End If
     End Sub
 
-    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles PrintToolStrip.Click, Menu_Print.Click
+    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles PrintToolStrip.Click, Menu_Print.Click, OutputList_Print.Click, Menu_PrintDialog.Click, ToolStrip_PrintDialog.Click, OutputList_PrintDialog.Click
         Call ReviewReportTitle("admin_txtjdgastreg")
         SetOutputTitleText(Menu_TitleEdit)
         ' The title review can clear OK, which cancels the print before any settings are changed.
@@ -302,7 +302,7 @@ PointOfReEntry_here__5_5_retry:
         End Try             '08/02
     End Sub
 
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles PreviewToolStrip.Click, Menu_Preview.Click
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles PreviewToolStrip.Click, Menu_Preview.Click, OutputList_Preview.Click
         Call ReviewReportTitle("admin_txtjdgastreg")
         SetOutputTitleText(Menu_TitleEdit)
         If OK = False Then Exit Sub

@@ -1,6 +1,6 @@
 Partial Public Class Frm_JudgeAsstRegister : Inherits System.Windows.Forms.Form
 
-    Private Sub Output_CSV_Click(sender As Object, e As System.EventArgs) Handles Menu_CSV.Click, ToolStripMenuItemCSV.Click
+    Private Sub Output_CSV_Click(sender As Object, e As System.EventArgs) Handles Menu_CSV.Click, ToolStripMenuItemCSV.Click, OutputList_CSV.Click
 
         Dim Presult As String
         Dim Pfilename As String

@@ -33,7 +33,6 @@ Partial Public Class Frm_JudgeAsstsPanels
         AddHandler LstV_AstReg.DragOver, New DragEventHandler(AddressOf LstV_DragOver)
         AddHandler LstV_AstReg.DragDrop, New DragEventHandler(AddressOf LstV_DragDrop)
         '---
-        AddHandler Me.KeyDown, New KeyEventHandler(AddressOf AnyTime_KeyDown)
 
         MyBase.Show()
 

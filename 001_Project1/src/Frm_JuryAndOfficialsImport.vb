@@ -26,7 +26,7 @@ Public Class Frm_JuryAndOfficialsImport
             ' InStrRev gives 0 when there is no backslash, so the whole of CopyString is shown as
             ' the file name.
             J = LastSlash(CopyString)
-            HdrStrip_1.Text = "  File: " + Right(CopyString, Len(CopyString) - J)
+            HdrStrip_1.Text = "  File: " + Strings.Right(CopyString, Len(CopyString) - J)
             ' Starts with every box unticked, so only entries the organiser ticks are imported.
             Btn_Clear_Click(sender, e)
             Dim Lx As Label
@@ -36,7 +36,7 @@ Public Class Frm_JuryAndOfficialsImport
 
             ' The extension test is case-sensitive, so "CTX" or "CTF" matches neither case and no
             ' names are loaded.
-            Select Case Right(CopyString, 3)
+            Select Case Strings.Right(CopyString, 3)
 
                 Case "ctx"
                     ' read as a string that can be parsed

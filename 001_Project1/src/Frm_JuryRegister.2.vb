@@ -73,7 +73,6 @@ Partial Friend Class Frm_JuryRegister
         ' cleared.
         IsUpdated = False
         Lab_LongText.Visible = False
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
     End Sub
 
     Private Sub DoFlagSettings()

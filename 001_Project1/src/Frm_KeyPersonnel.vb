@@ -31,7 +31,6 @@ Friend Class Frm_KeyPersonnel
         ' Filling the boxes in InstallFormInfo fires TextChanged, so the updated flag is cleared
         ' only after they are filled.
         IsUpdated = False
-        AddHandler KeyDown, AddressOf AnyTime_KeyDown
     End Sub
     Private Sub DoFlagSettings()
         GetxFlags()
@@ -195,7 +194,7 @@ Friend Class Frm_KeyPersonnel
         Next
     End Sub
     Private Sub SomeTextChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) _
-        Handles Txt_Key01.TextChanged, Txt_Key02.TextChanged, Txt_Key03.TextChanged, Txt_Key04.TextChanged, Txt_Key05.TextChanged, Txt_Key06.TextChanged, Txt_Key07.TextChanged, Txt_Key09.TextChanged, Txt_Key09.TextChanged, Txt_Key10.TextChanged, Txt_Key11.TextChanged, Txt_Key12.TextChanged, Txt_Key13.TextChanged, Txt_Key14.TextChanged, Txt_Key15.TextChanged, Txt_Key16.TextChanged, Txt_Key17.TextChanged, Txt_Key18.TextChanged, Txt_Key19.TextChanged, Txt_Key20.TextChanged
+        Handles Txt_Key01.TextChanged, Txt_Key02.TextChanged, Txt_Key03.TextChanged, Txt_Key04.TextChanged, Txt_Key05.TextChanged, Txt_Key06.TextChanged, Txt_Key07.TextChanged, Txt_Key08.TextChanged, Txt_Key09.TextChanged, Txt_Key10.TextChanged, Txt_Key11.TextChanged, Txt_Key12.TextChanged, Txt_Key13.TextChanged, Txt_Key14.TextChanged, Txt_Key15.TextChanged, Txt_Key16.TextChanged, Txt_Key17.TextChanged, Txt_Key18.TextChanged, Txt_Key19.TextChanged, Txt_Key20.TextChanged
         ' Something has been entered - set the updated flag...
         IsUpdated = True
     End Sub
@@ -290,9 +289,6 @@ Friend Class Frm_KeyPersonnel
         ' menu captions.
         Highlighter_Setting()
         DoFlagSettings()
-    End Sub
-    Private Sub Btn_Help_Click(sender As System.Object, e As System.EventArgs) Handles HelpSystemToolStripMenuItem.Click, Menu_Info.Click
-        ShowHelpPage(Name.ToString)
     End Sub
     Private Sub PrintDocument1_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         If Ptf Then Page_Logo(sender, e)      '   Logo selection

@@ -61,9 +61,6 @@ Public Class Frm_PhotoPrintFormats
 
         Timer_DropList.Interval = 250
 
-        ' set up the KeyDown event capture
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
-        AddHandler Me.Shown, AddressOf SortWhenLoaded
 
     End Sub
 
@@ -588,7 +585,7 @@ brk:
             PsAdd = 0
 
             Nme = TxStore3(1, PrintItem)
-            Pos = Trim(TxStore3(3, PrintItem))
+            Pos = Strings.Trim(TxStore3(3, PrintItem))
             Dim TmpStr As String
             TmpStr = TxStore3(2, PrintItem)
             ' See if we should have a flag by the name, and if so, get the flag.
@@ -635,7 +632,7 @@ brk:
             End If
 
             '   Add the pilot number for non-Officials
-            If Trim(TxStore3(0, PrintItem)) <> "C" And Trim(TxStore3(0, PrintItem)) <> "-" Then
+            If Strings.Trim(TxStore3(0, PrintItem)) <> "C" And Strings.Trim(TxStore3(0, PrintItem)) <> "-" Then
                 Nme = "Pilot "
                 If Chk_PilotNumber.Checked Then Nme &= TxStore3(0, PrintItem)
                 Nme &= " - "
@@ -740,13 +737,13 @@ brk:
                         End Try
 
                         ' Add the Pilot number for non-Officials
-                        If Trim(TxStore3(0, PrintItem)) <> "C" And Trim(TxStore3(0, PrintItem)) <> "-" Then
+                        If Strings.Trim(TxStore3(0, PrintItem)) <> "C" And Strings.Trim(TxStore3(0, PrintItem)) <> "-" Then
                             If Chk_PilotNumber.Checked Then Nme = TxStore3(0, PrintItem) & " " & Nme
                         End If
 
                         Pos = TxStore3(2, PrintItem)
                         Dim TmP As String
-                        TmP = Trim(TxStore3(3, PrintItem))
+                        TmP = Strings.Trim(TxStore3(3, PrintItem))
 
                         ' See if we should have a flag by the name, and if so, get the flag.
                         If TmP > "" And Mid(Flags, 72, 1) = "Y" Then

@@ -158,8 +158,6 @@ Public Class Frm_PilotDisqualify
         AddHandler Shown, AddressOf NoSequences
 
 
-        '*** Handle anytime keyboard shortcuts *******************************************************************************
-        AddHandler Me.KeyDown, AddressOf Me.AnyTime_KeyDown
 
 
     End Sub
@@ -283,7 +281,7 @@ Public Class Frm_PilotDisqualify
         GetxFlags()
         ' Uses the same +31 single-character encoding at Flags position 12. Flags is re-read first
         ' so the change is applied to its current contents.
-        Microsoft.VisualBasic.Mid(Flags, 12, 1) = Microsoft.VisualBasic.Chr(SequenceNumber + 31)
+        Mid(Flags, 12, 1) = Microsoft.VisualBasic.Chr(SequenceNumber + 31)
         PutxFlags()
 
 
@@ -406,7 +404,7 @@ Public Class Frm_PilotDisqualify
                 GetxFlags()
                 ' The pilot number is stored as one character with code number + 31, so pilot 5 is
                 ' stored as Chr(36). Load reverses this with Asc - 31.
-                Microsoft.VisualBasic.Mid(Flags, 42, 1) = Microsoft.VisualBasic.Chr(PilotNumber + 31)
+                Mid(Flags, 42, 1) = Microsoft.VisualBasic.Chr(PilotNumber + 31)
                 PutxFlags()
 
 

@@ -213,7 +213,6 @@ Partial Public Class Frm_PilotRegister
 
         TxtNameFirst.Focus()   ' Initial focus set here
 
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
 
     End Sub
 

@@ -36,7 +36,7 @@ Partial Public Class Frm_PilotRegister
         Dim i As Integer = 1
         Do
             Dim istr As String = "pilot" & i.ToString.PadLeft(3, "0") & "_"
-            If InStr(ACROctx, "<" & istr) < 1 Then PilotCount = LstV_Reg.Items.Count : Exit Do
+            If InStr(DraratiaCtx, "<" & istr) < 1 Then PilotCount = LstV_Reg.Items.Count : Exit Do
 
             pnum = i.ToString.PadLeft(3, "0") : PilotNumber = i
 
@@ -248,7 +248,7 @@ skipstp:
 
 #Region "Deal with boths lists (Save list and Output List)"
 
-    Private Sub ShowSaveList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowSaveList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Btn_CloseForm.MouseMove
         ' listname.showitem.mouseleave does not seem to work, so hook into each of them manually
         Select Case IsUpdated
             Case True
@@ -277,7 +277,7 @@ skipstp:
         SaveList.Hide() : Timer_DropList.Stop()
     End Sub
 
-    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Btn_Output.MouseMove
 
         ' listname.showitem.mouseleave does not seem to work, so hook into each of them manually
         If OutputList.Visible = True Then GoTo write
@@ -297,7 +297,7 @@ write:
 
     End Sub
 
-    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs) Handles Timer_DropList.Tick
         CheckMousePos()     ' work around for listname.showitem.mouseleave not working properly
         ' A list stays open while the mouse is over it. Once neither list holds the mouse, both
         ' are hidden together.
@@ -339,7 +339,7 @@ write:
         Btn_Register.Enabled = True : Btn_Clear.Enabled = True
     End Sub
 
-    Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs) Handles Menu_DiscardExit.Click
         ' If changes are pending and the user agrees, they are saved before closing.
         If IsUpdated Then If SaveUpdatesYN() Then SaveEverything(sender, e)
         IsUpdated = False : Me.Close()
@@ -409,14 +409,14 @@ write:
 
     End Sub
 
-    Private Sub SaveUpdatesAndClose(Sender As Object, e As EventArgs) Handles Ctx_CloseForm.Click
+    Private Sub SaveUpdatesAndClose(Sender As Object, e As EventArgs) Handles Ctx_CloseForm.Click, Menu_SaveExit.Click
 
         ' If the checks fail, the form stays open so the reported items can be fixed.
         If IsUpdated Then SaveEverything(Sender, e) : If Not OK Then Exit Sub
         SetIsUpdated(False) : Me.Close()
     End Sub
 
-    Private Sub SaveEverything(Sender As Object, e As EventArgs)
+    Private Sub SaveEverything(Sender As Object, e As EventArgs) Handles Menu_SaveStay.Click
         Dim cd, gdp, padj, jnr, rook, mControl As String
         Dim h As Integer, x As ListViewItem
 

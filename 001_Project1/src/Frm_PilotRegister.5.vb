@@ -3,7 +3,7 @@ Partial Public Class Frm_PilotRegister
 
     Public WithEvents TxtNameLast As System.Windows.Forms.TextBox
 
-    Private Sub CtxMenuLevels_Opened(ByVal sender As System.Object, ByVal e As EventArgs)
+    Private Sub CtxMenuLevels_Opened(ByVal sender As System.Object, ByVal e As EventArgs) Handles CtxMenuStrip_Levels.Opened
         '-------------------------------------------------------------------------------------
         Const flip As Boolean = True
 
@@ -96,7 +96,7 @@ Partial Public Class Frm_PilotRegister
 
     End Sub
 
-    Private Sub ContextMenuStrip_Levels_Click(ByVal sender As System.Object, ByVal e As EventArgs)
+    Private Sub ContextMenuStrip_Levels_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles CtxMenuStrip_Levels.Click
         '-------------------------------------------------------------------------------------------
         Const flip As Boolean = True
 
@@ -184,7 +184,7 @@ Partial Public Class Frm_PilotRegister
     ''' The timer is stopped here, so it fires only once per start. The menu is rebuilt and shown
     ''' again only after a level toggle.
     ''' </summary>
-    Private Sub RestartCtxLevels(ByVal sender As System.Object, ByVal e As EventArgs)
+    Private Sub RestartCtxLevels(ByVal sender As System.Object, ByVal e As EventArgs) Handles Timer_RestartCtxLevels.Tick
 
         CtxMenuStrip_Levels.Hide()
         Timer_RestartCtxLevels.Stop()
@@ -228,7 +228,7 @@ Partial Public Class Frm_PilotRegister
 
     End Sub
 
-    Private Sub ClearSelections_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ClearSelections_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_ClearSelections.Click, Menu_ClearSelections.Click
 
         For NL As Integer = 0 To LstV_Reg.Items.Count - 1
             LstV_Reg.Items(NL).Selected = False

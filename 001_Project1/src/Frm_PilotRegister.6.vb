@@ -294,7 +294,7 @@ Partial Public Class Frm_PilotRegister
         Loop Until Adj > PilotCount
     End Sub
 
-    Private Sub Menu_TitleEdit_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_TitleEdit_Click(sender As Object, e As EventArgs) Handles Menu_TitleEdit.Click
         Menu_TitleEdit.Text = CStr(FlipOutputTitleText(Menu_TitleEdit))
     End Sub
 
@@ -364,7 +364,7 @@ Partial Public Class Frm_PilotRegister
     End Sub
 
     Private Sub Btn_ACROimport_Click(sender As Object, e As EventArgs) _
-        Handles Toolstrip_ACROimport.Click
+        Handles Toolstrip_ACROimport.Click, Menu_ACROimport.Click
         Dim Pv As Integer
         Dim orig As New Point(Location)
         If IsUpdated Then

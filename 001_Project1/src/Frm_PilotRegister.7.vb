@@ -95,7 +95,7 @@ Partial Public Class Frm_PilotRegister
         SortTheTable()
     End Sub
 
-    Private Sub Menu_CSVimport_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_CSVimport_Click(sender As Object, e As EventArgs) Handles ToolStrip_CSVimport.Click, Menu_ManageCSVimport.Click
         'Import DB from a Comma Separated Values file see Frm_CSVimport for more
         Dim Xtemp As Integer
         Dim NxtP As String
@@ -198,7 +198,7 @@ Partial Public Class Frm_PilotRegister
         End Select
     End Sub
 
-    Private Sub Btn_LinkPhoto_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_LinkPhoto_Click(sender As Object, e As EventArgs) Handles Menu_Photo.Click
         If IsUpdated Then
             Msg_Text = "Some changes have been made ..."
             Msg_Text &= "¦Your changes will be saved first."
@@ -215,7 +215,7 @@ Partial Public Class Frm_PilotRegister
         Frm_PhotoManager.ShowDialog()
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles Menu_Flags.Click, ToolStrip_Flags.Click
         NatFlag_OnOrOff()
         DoFlagSettings(sender, e) 'is in Form_Flags for general reference - not specific to this From ...
     End Sub
@@ -329,7 +329,7 @@ Partial Public Class Frm_PilotRegister
         Menu_SortBC.Text = "ID code number"
     End Sub
 
-    Private Sub Menu_SortingClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_SortingClick(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_SortPnum.Click, Menu_SortMF.Click, Menu_SortPname.Click, Menu_SortJunior.Click, Menu_SortRookie.Click, Menu_SortMembNum.Click, Menu_SortChapter.Click, Menu_SortPlaneType.Click, Menu_SortPlaneReg.Click, Menu_SortMulti.Click, Menu_SortLevel1.Click, Menu_SortStatus1.Click, Menu_SortLevel2.Click, Menu_SortStatus2.Click, Menu_SortNation.Click, Menu_SortActive.Click, Menu_SortBC.Click
         ' ToolStripMenuItem.ToString returns its Text, so the Select works on plain strings.
         Dim ChosenItem As String = sender.ToString 'This stops exceptions in the Select routine below ...
         ' The direction arrow on the current sort entry is stripped so the text matches a Case
@@ -350,10 +350,10 @@ Partial Public Class Frm_PilotRegister
             Case "Pilots Level 1" : SortBy = 9
             Case "Pilots Status 1" : SortBy = 10
             Case "Pilots Level 2" : SortBy = 11
-            Case "Pilots Status 2" : SortBy = 11
-            Case "Pilot Teams" : SortBy = 13
+            Case "Pilots Status 2" : SortBy = 12
+            Case "Pilots Nationality" : SortBy = 13
             Case "Active or not" : SortBy = 14
-            Case "ID code number" : SortBy = 15
+            Case "ID code №" : SortBy = 15
             Case "Multi ref. A, B, C ..." : SortBy = 16
         End Select
         SortTheTable()

@@ -165,11 +165,11 @@ lines:
 
     End Sub
 
-    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles ToolStripLogo.Click
+    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles ToolStripLogo.Click, Menu_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserOptionsToolStripMenuItem.Click
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserOptionsToolStripMenuItem.Click, Menu_Defaults.Click
 
         Frm_UserSettings.ShowDialog()
         ' Reloaded after the settings dialog because the registration prefix may have changed
@@ -182,12 +182,12 @@ lines:
 
     End Sub
 
-    Private Sub Menu_ShowMemChap_Click(sender As Object, e As EventArgs) Handles Menu_MemChap.Click
+    Private Sub Menu_ShowMemChap_Click(sender As Object, e As EventArgs) Handles Menu_MemChap.Click, ToolStrip_ShowMemChap.Click
         MembershipChapter()
         DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub Rad_Chapter_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Rad_Chapter_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Chapter.CheckedChanged
 
         GetxFlags()
 
@@ -261,7 +261,7 @@ lines:
 
     End Sub
 
-    Private Sub Menu_Level2_Click(sender As Object, e As EventArgs) Handles Menu_Level2.Click
+    Private Sub Menu_Level2_Click(sender As Object, e As EventArgs) Handles Menu_Level2.Click, ToolStrip_ShowLevel2.Click
 
         GetxFlags()
 
@@ -278,7 +278,7 @@ lines:
 
     End Sub
 
-    Private Sub Menu_ShowBcNum_Click(sender As Object, e As EventArgs) Handles Menu_ShowBcNum.Click
+    Private Sub Menu_ShowBcNum_Click(sender As Object, e As EventArgs) Handles Menu_ShowBcNum.Click, ToolStrip_ShowBcNum.Click
 
         GetxFlags()
 
@@ -294,7 +294,7 @@ lines:
 
     End Sub
 
-    Private Sub Menu_OnlineScoreSheet_Click(sender As Object, e As EventArgs) Handles Menu_OnlineScoreSheet.Click
+    Private Sub Menu_OnlineScoreSheet_Click(sender As Object, e As EventArgs) Handles Menu_OnlineScoreSheet.Click, ToolStrip_OnlineScoreSheet.Click
 
         GetxFlags()
 
@@ -310,7 +310,7 @@ lines:
 
     End Sub
 
-    Private Sub ToolStripMenuItemFlipActive_Click(sender As Object, e As EventArgs)     '  sub to toolstrip stuff
+    Private Sub ToolStripMenuItemFlipActive_Click(sender As Object, e As EventArgs) Handles ToolStrip_FlipActive.Click, Menu_ActiveReverse.Click '  sub to toolstrip stuff
 
         Dim n As Integer
 
@@ -336,7 +336,7 @@ lines:
 
     End Sub
 
-    Private Sub Menu_RevOnlineScoreSheetStatus_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_RevOnlineScoreSheetStatus_Click(sender As Object, e As EventArgs) Handles ToolStrip_FlipWebScoreSheetStatus.Click
 
         Dim n As Integer
 
@@ -363,17 +363,17 @@ lines:
 
     End Sub
 
-    Private Sub HelpSystem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click
+    Private Sub HelpSystem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click, Menu_Info.Click
         ShowHelpPage(Name.ToString)
     End Sub
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click, Menu_Margins.Click
         ' Uses the same page setup as the main form, so changes made from either place affect
         ' both.
         Frm_MainForm.PageSetUpForPrinting(e, New System.EventArgs)      ' Settings can be varied from the main form or from here too.
     End Sub
 
-    Private Sub ToolStripMenuItemPilotNum_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItemPilotNum_Click(sender As Object, e As EventArgs) Handles ToolStrip_PilotNum.Click, Menu_PilotNo.Click
 
         GetxFlags()
 
@@ -389,13 +389,13 @@ lines:
 
     End Sub
 
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs) Handles Toolstrip_Highlight.Click, Menu_Highlight.Click
         ' Column display is refreshed straight after the highlighter changes.
         Highlighter_Setting()                            'This turns the highlighter on or off
         DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub ToolStripMenuItemActInclude_Click(sender As Object, e As EventArgs) Handles ToolStrip_ActInclude.Click
+    Private Sub ToolStripMenuItemActInclude_Click(sender As Object, e As EventArgs) Handles ToolStrip_ActInclude.Click, Menu_ActiveOut.Click
         GetxFlags()
 
         If Mid(Flags, 60, 1) = "Y" Then
@@ -410,7 +410,7 @@ lines:
 
     End Sub
 
-    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs) Handles ToolStrip_ScoreAdjustment.Click
         ScoreFactors_Show(Me)
     End Sub
 

@@ -228,7 +228,7 @@ AC_FINI:
 
 	End Sub
 
-    Private Sub Output_CSV_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItemCSV.Click
+    Private Sub Output_CSV_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItemCSV.Click, Menu_CSV.Click, OutputCSV.Click
 
         Dim i, j As Integer
         Dim ResString, FName As String
