@@ -201,7 +201,7 @@ Partial Public Class Frm_JudgeAsstsPanels
 
     End Sub
     '-------------------------------------------
-    Private Sub ComboSeq_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboSeq_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboSeq.SelectedIndexChanged
 
         Dim Csj As String
         Dim RXtext As String
@@ -544,7 +544,7 @@ Partial Public Class Frm_JudgeAsstsPanels
 
     End Sub
     '—————————————————————————————
-    Private Sub ShowSaveList(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub ShowSaveList(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Btn_CloseForm.MouseMove
 
         Select Case IsUpdated
             Case True
@@ -583,7 +583,7 @@ Partial Public Class Frm_JudgeAsstsPanels
 
     End Sub
     '——————————
-    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Btn_Output.MouseMove
 
         If OutputList.Visible = False Then
             OutputList.Show(Btn_Output, 0, 0)

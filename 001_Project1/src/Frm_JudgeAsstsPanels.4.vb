@@ -38,7 +38,7 @@ Partial Public Class Frm_JudgeAsstsPanels
 #End Region
 
 #Region "Alternate Chief Judge Set/Clear Btn"
-    Private Sub Btn_AltCJset_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_AltCJset_Click(sender As Object, e As EventArgs) Handles Btn_AltCJset.Click
         '*
         '*   Code to set an Alternate Chief Judge when there is a substitute 
         '*   Chief Judge. This replaces any existing Alternate Chief Judge.
@@ -104,7 +104,7 @@ Partial Public Class Frm_JudgeAsstsPanels
         Btn_ClearSelections_Click(sender, e)
     End Sub
 
-    Private Sub Btn_AltCJclear_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_AltCJclear_Click(sender As Object, e As EventArgs) Handles Btn_AltCJclear.Click
         Dim IX As Integer
         Dim NewTxt As String
         For IX = 0 To LstV_JdgSeq.Items.Count - 1
@@ -168,7 +168,7 @@ Partial Public Class Frm_JudgeAsstsPanels
     End Sub
 
 #End Region
-    Private Sub Menu_SaveStay_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_SaveStay_Click(sender As Object, e As EventArgs) Handles Menu_SaveStay.Click
         ' This check runs before IsUpdated is tested because it can set IsUpdated itself when it
         ' reorders the panel.
         CheckChiefJudgeStatus(sender, e)
@@ -183,7 +183,7 @@ Partial Public Class Frm_JudgeAsstsPanels
         End If
         IsUpdated = False
     End Sub
-    Private Sub CloseAndExit(sender As Object, e As EventArgs)
+    Private Sub CloseAndExit(sender As Object, e As EventArgs) Handles Menu_SaveExit.Click
         '*
         '*   Code to close down the screen and exit, saving data if desired.
         '*
@@ -232,6 +232,9 @@ Partial Public Class Frm_JudgeAsstsPanels
         RemoveHandler LstV_JdgSeq.MouseDown, AddressOf LstV_MouseDown
         RemoveHandler LstV_JdgSeq.DragOver, AddressOf LstV_DragOver
         RemoveHandler LstV_JdgSeq.DragDrop, AddressOf LstV_DragDrop
+        RemoveHandler LstV_AstReg.MouseDown, AddressOf LstV_MouseDown
+        RemoveHandler LstV_AstReg.DragOver, AddressOf LstV_DragOver
+        RemoveHandler LstV_AstReg.DragDrop, AddressOf LstV_DragDrop
     End Sub
 
 #End Region
@@ -500,7 +503,7 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
     End Sub
 
 #Region "Copy/Paste Judges only"
-    Private Sub Btn_CopyJudges_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_CopyJudges_Click(sender As Object, e As EventArgs) Handles Btn_CopyJudges.Click
         '*
         '*   Code to copy the judges list. 
         '*   NOTE: Assistants may also be copied, but are ignored 
@@ -612,7 +615,7 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
         End If
     End Sub
 
-    Private Sub Btn_PasteJudges_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_PasteJudges_Click(sender As Object, e As EventArgs) Handles Btn_PasteJudges.Click
         '*
         '*   Only called after "Copy Judges" is used.
         '*   NOTE: Assistants may also be copied, but are ignored if the 
@@ -648,25 +651,25 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
 
 #Region "Flags Code ..."
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserOptions.Click, Menu_Defaults.Click
         Frm_UserSettings.ShowDialog()
         Call DoFlagSettings()
     End Sub
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click, Menu_Margins.Click
         Call Frm_MainForm.PageSetUpForPrinting(e, New System.EventArgs())
     End Sub
 
-    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles ToolStripLogo.Click, Menu_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs) Handles Toolstrip_Highlight.Click, Menu_Highlight.Click
         Call Highlighter_Setting()
         Call DoFlagSettings()
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles Menu_Flags.Click, ToolStrip_Flags.Click
         Call NatFlag_OnOrOff()
         Call DoFlagSettings()
     End Sub
@@ -682,11 +685,11 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
         Call DoFlagSettings()
     End Sub
 
-    Private Sub ToolStrip_MemChapt_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_MemChapt_Click(sender As Object, e As EventArgs) Handles ToolStrip_MemChapt.Click, Menu_MemChap.Click
         Call MembershipChapter()
         Call DoFlagSettings()
     End Sub
-    Private Sub ToolStripSeqLocking_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripSeqLocking_Click(sender As Object, e As EventArgs) Handles ToolStripSeqLocking.Click, Menu_Locking.Click
         '*
         '*   Code to open the Lock Sequences screen and set teh lock button colour
         '*
@@ -721,7 +724,7 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
         LstV_AstReg.Height = Me.Height - 388
     End Sub
 
-    Private Sub LockBtn_FlipStatus()
+    Private Sub LockBtn_FlipStatus() Handles Pbx_Lock.Click
         '*
         '*   Set and Set Lock image for Access to Sequence panel.
         '*

@@ -173,7 +173,7 @@ Partial Public Class Frm_JudgeAsstsPanels
 
     End Sub
 
-    Private Sub PrintDocument1_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Dim Bit1, Bit2 As String
         Dim Chop As Integer
@@ -465,7 +465,7 @@ PrintFoot:
 
     End Sub
 
-    Private Sub Output_Print_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Output_Print.Click, Menu_Print.Click, ToolStrip_Print.Click, Output_Dialog.Click, Menu_PrintDialog.Click, ToolStrip_PrintDialog.Click
         Menu_SaveStay_Click(sender, e)
         ' Stops if the save clears OK. The title step is checked the same way below.
         If Not OK Then Exit Sub

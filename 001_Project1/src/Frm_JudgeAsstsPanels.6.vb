@@ -3,7 +3,7 @@ Imports System.Drawing.Printing
 Partial Public Class Frm_JudgeAsstsPanels
     Inherits System.Windows.Forms.Form
 
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Output_Preview.Click, Menu_Preview.Click, ToolStrip_Preview.Click
         ' The form is saved first, and the export stops if the save or the title edit cleared OK.
         Call Menu_SaveStay_Click(sender, e)
         If Not OK Then Exit Sub
@@ -32,7 +32,7 @@ Partial Public Class Frm_JudgeAsstsPanels
         End Try
     End Sub
 
-    Private Sub PrintDocument1_BeginPrint(sender As Object, e As PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(sender As Object, e As PrintEventArgs) Handles PrintDocument1.BeginPrint
         Call ReleaseCapture()
         ' Page state is reset for every job, because preview and print each start a fresh print
         ' run.
@@ -52,11 +52,11 @@ Partial Public Class Frm_JudgeAsstsPanels
         End If
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(sender As Object, e As PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(sender As Object, e As PrintEventArgs) Handles PrintDocument1.EndPrint
         Call Frm_PreviewSheet.StartTimer()
     End Sub
 
-    Private Sub Output_CSV_Click(sender As Object, e As EventArgs)
+    Private Sub Output_CSV_Click(sender As Object, e As EventArgs) Handles OutputCSV.Click, Menu_CSV.Click, ToolStripMenuItemCSV.Click
         Call Menu_SaveStay_Click(sender, e)
         If Not OK Then Exit Sub
         Call ReviewReportTitle("admin_txtjdgastpanels")
