@@ -163,6 +163,39 @@ Public Class Frm_FO_MixedLevSelectSeqs
         Btn_SaveClose.Enabled = False
         IsUpdated = False
     End Sub
+    ''' <summary>
+    ''' Saves the group into the contest file: groupNN_title and groupNN_seqs (character n is "Y"
+    ''' when sequence n, a PaleGreen row, is in the group). A new group takes the next number.
+    ''' </summary>
+    Private Sub Btn_SaveClose_Click(sender As Object, e As EventArgs) Handles Btn_SaveClose.Click
+        Dim Sqs As String = New String("N"c, 48)
+        Dim Gk As String
+        Dim Cnt As Integer
+        SeqsSelected = 0
+        For Cnt = 0 To Lstv_Sequences.Items.Count - 1
+            If Lstv_Sequences.Items(Cnt).BackColor = System.Drawing.Color.PaleGreen Then
+                Mid(Sqs, CInt(Val(Lstv_Sequences.Items(Cnt).Text)), 1) = "Y"
+                SeqsSelected += 1
+            End If
+        Next
+        If SeqsSelected < 2 Or Trim(Txt_Title.Text) = "" Then
+            Msg_Text = "Group not complete ..."
+            Msg_Text &= "¦A group needs a title and at least two sequences."
+            Msg_BtnTxt = "O" : Msg_BtnDlg = "Y" : Msg_Type = "I"
+            ShowMessage(Me)
+            Exit Sub
+        End If
+        GetxSeqGrps()
+        If GrpNoToEdit < 1 Then GrpNoToEdit = UBound(GrpSeqInfo) + 1
+        Gk = "group" & CStr(GrpNoToEdit).PadLeft(2, "0"c) & "_"
+        PutX(Gk & "title", Trim(Txt_Title.Text))
+        PutX(Gk & "seqs", Sqs)
+        SaveCtxFile()
+        GetxSeqGrps()
+        IsUpdated = False
+        Close()
+    End Sub
+
     Private Sub Txt_Title_TextChanged(sender As Object, e As EventArgs) Handles Txt_Title.TextChanged
         ' Any non-empty text counts, and clearing the title does not reset IsUpdated.
         If Txt_Title.Text > "" Then
