@@ -7,7 +7,7 @@ Partial Public Class Frm_FO_CreateAll
     ''' Renders one page per call. TabLine, RestartHere, PageCount and PrintCopy keep their values
     ''' between calls, so the next call resumes at the row and heading stage where this one stopped.
     ''' </summary>
-    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         'NOTE - This line prints each page
         '      ==============================
         'Sub called (possibly recursively) by any print command.
@@ -307,14 +307,14 @@ Fin:    'Must be the end of the table .....
     ''' <summary>
     ''' Starts the preview sheet's timer once the job ends, whether it was previewed or printed.
     ''' </summary>
-    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         'Called when print job finished, ie after PrintDocument1_Print sub completes
         'This line - Frm_PreviewSheet.StartTimer()  - enables closure of Cancel window when all bits done.
         'This situation does not appear to occur for dirct printing
         Frm_PreviewSheet.StartTimer()  'Ensure its closed after use
     End Sub
 
-    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Menu_Dialog.Click, Output_Dialog.Click, ToolStrip_Dialog.Click
+    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Menu_Dialog.Click, Output_Dialog.Click, ToolStrip_Dialog.Click, Menu_Print.Click, Output_Print.Click, ToolStrip_Print.Click
         'Single print for individual sequence flying order.
         'This calls multiple printing - from 1 to many flying orders in a list
         'Callers:
@@ -382,7 +382,7 @@ Fin:    'Must be the end of the table .....
         PrintTheJob(SkipDialog, PrintDocument1, PrintDialog1, Mid$(Flags, 4, 1), False)
     End Sub
 
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Menu_Preview.Click, Output_Preview.Click, ToolStrip_Preview.Click
         'Preview individual Flying order - when not doing several sequences (which also call preview sub at end)
         'Callers:
         'Output_Preview.Click, Menu_Preview.Click
@@ -444,7 +444,7 @@ Fin:    'Must be the end of the table .....
         End Try
     End Sub
 
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         'Called when the print job is begun - before  PrintDocument1_Print sub.
         '---------------------------------------------------------------------------------------------------
         ReleaseCapture()
@@ -469,7 +469,7 @@ Fin:    'Must be the end of the table .....
         End If
     End Sub
 
-    Private Sub Output_Multiple_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Multiple_Click(sender As Object, e As EventArgs) Handles Menu_OutputMultiple.Click, OutputMultiple.Click, ToolStripMultipleFO.Click
         'Callers:
         'Output_Multiple.Click, Menu_Multiple.Click
         'Calls:
@@ -525,7 +525,7 @@ Fin:    'Must be the end of the table .....
 
     End Function
 
-    Private Sub Output_Web_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Web_Click(sender As Object, e As EventArgs) Handles Menu_WebFO.Click, OutputWeb.Click, ToolStrip_Web.Click
         'Output flying order for the web
         'Callers:
         'Output_Web.Click

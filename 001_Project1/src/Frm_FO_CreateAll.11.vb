@@ -7,7 +7,7 @@ Partial Public Class Frm_FO_CreateAll
 
 
 
-    Private Sub Output_CSV_Click(sender As Object, e As EventArgs)
+    Private Sub Output_CSV_Click(sender As Object, e As EventArgs) Handles Menu_CSV.Click, OutputCSV.Click, ToolStrip_CSV.Click
 
         CheckFoConsecutive()
         If OK = False Then

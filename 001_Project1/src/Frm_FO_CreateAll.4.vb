@@ -83,7 +83,7 @@ Partial Public Class Frm_FO_CreateAll
     ''' Handles a change of sequence or group in ComboSeq. It records the choice in flags, sets the
     ''' report names, then reloads the list.
     ''' </summary>
-    Public Sub SetFormForNewSeqGrp(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub SetFormForNewSeqGrp(ByVal sender As Object, ByVal e As EventArgs) Handles ComboSeq.SelectedIndexChanged
 
         Frm_MsgBox.Close()
 

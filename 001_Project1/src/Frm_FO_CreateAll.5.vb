@@ -398,7 +398,7 @@ Partial Public Class Frm_FO_CreateAll
 		SaveList.Hide() : Timer_DropList.Stop()
 	End Sub
 
-	Private Sub ShowOutputList(sender As Object, e As MouseEventArgs)
+	Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
 		If OutputList.Visible = False Then
 			OutputList.Show(Btn_Output, 0, 0)
 			AddHandler OutputList.MouseLeave, AddressOf HideOutputList
@@ -439,7 +439,7 @@ Partial Public Class Frm_FO_CreateAll
 		End If
 	End Sub
 
-	Private Sub LstV_FlyOrd_SelectedIndexChanged(sender As Object, e As EventArgs)
+	Private Sub LstV_FlyOrd_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LstV_FlyOrd.SelectedIndexChanged
 		If LstV_FlyOrd.SelectedItems.Count > 0 Then
 			Pan_FOchange.Enabled = True
 		Else
@@ -534,7 +534,12 @@ Partial Public Class Frm_FO_CreateAll
 		End Select
 	End Sub
 
-	Private Sub AnyTime_KeyPressed(sender As Object, e As KeyPressEventArgs)
+	Private Sub Timer_NotNow_Tick(sender As Object, e As EventArgs) Handles Timer_NotNow.Tick
+		' A held key moves the line (or opens the number entry) again once per tick.
+		NotNow = False
+	End Sub
+
+	Private Sub AnyTime_KeyPressed(sender As Object, e As KeyPressEventArgs) Handles LstV_FlyOrd.KeyPress
 		Dim i As Integer
 		If UCase(e.KeyChar) = "F" And LstV_FlyOrd.SelectedItems.Count = 1 Then
 			If NotNow Then Exit Sub
@@ -578,7 +583,7 @@ Partial Public Class Frm_FO_CreateAll
 		Check_MultiDat(sender, e)
 	End Sub
 
-	Private Sub Btn_UpOrDown_Clicked(sender As Object, e As EventArgs)
+	Private Sub Btn_UpOrDown_Clicked(sender As Object, e As EventArgs) Handles Btn_First.Click, Btn_Up.Click, Btn_Down.Click, Btn_Last.Click
 		Dim b As Button = CType(sender, Button)
 		Btn_Pressed = b.Name
 

@@ -236,7 +236,7 @@ Partial Public Class Frm_FO_CreateAll
         End If
     End Sub
 
-    Private Sub Delayed_LstVMouseDown(sender As Object, e As EventArgs)
+    Private Sub Delayed_LstVMouseDown(sender As Object, e As EventArgs) Handles Timer_DragStart.Tick
         Timer_DragStart.Enabled = False
         ' SelectedItems is a live collection, so LstV_sel changes whenever the selection does.
         LstV_sel = LstV_FlyOrd.SelectedItems
@@ -389,7 +389,7 @@ Partial Public Class Frm_FO_CreateAll
         End If
     End Sub
 
-    Private Sub ClearUp(sender As Object, e As EventArgs)
+    Private Sub ClearUp(sender As Object, e As EventArgs) Handles Timer_ClearUp.Tick
         Timer_ClearUp.Stop() : Timer_ClearUp.Enabled = False
         DoLineColours()
         Btn_Deselect_Click(sender, e)
@@ -404,7 +404,7 @@ Partial Public Class Frm_FO_CreateAll
 
 #Region "ADD ALL CUT PILOTS BACK "
 
-    Private Sub Btn_AddRank_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_AddRank_Click(sender As Object, e As EventArgs) Handles Btn_AddRank.Click
         'add cut pilots back into flybase and put back into consecutive order
         CheckFoConsecutive()
         ' When every flyer is cut, the failed order check is allowed through so the pilots can be
@@ -476,7 +476,7 @@ Partial Public Class Frm_FO_CreateAll
 
 #Region "CUT PILOTS"
 
-    Private Sub Btn_CutPilots_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_CutPilots_Click(sender As Object, e As EventArgs) Handles Btn_CutPilots.Click
         CheckFoConsecutive()
         If Not OK Then CantWorkProperlyMsg()
         If Not OK Then Exit Sub
@@ -568,7 +568,7 @@ Partial Public Class Frm_FO_CreateAll
 
 #Region "WARM UP PILOTS"
 
-    Private Sub Btn_WarmUp_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_WarmUp_Click(sender As Object, e As EventArgs) Handles Btn_WarmUp.Click
         CheckFoConsecutive()
         If Not OK Then CantWorkProperlyMsg()
         If Not OK Then Exit Sub
@@ -602,7 +602,7 @@ Partial Public Class Frm_FO_CreateAll
 
 #Region "REVERSE selected Pilots in the ORDER OF FLYING LISTVIEW"
 
-    Private Sub Btn_Reverse_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Reverse_Click(sender As Object, e As EventArgs) Handles Btn_Reverse.Click
         CheckFoConsecutive()
         If Not OK Then CantWorkProperlyMsg()
         If Not OK Then Btn_Deselect_Click(sender, e) : Exit Sub

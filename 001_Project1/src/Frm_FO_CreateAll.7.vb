@@ -10,7 +10,7 @@ Partial Public Class Frm_FO_CreateAll
     Inherits System.Windows.Forms.Form
 
 #Region "Randomise"
-    Private Sub Btn_Randomise_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Randomise_Click(sender As Object, e As EventArgs) Handles Btn_Randomise.Click
 
         Dim a, b, c, p As Integer
         Dim fo As String
@@ -507,7 +507,7 @@ RandomiseAgain:
 
     End Sub
 
-    Private Sub CopyLabelMsg()
+    Private Sub CopyLabelMsg() Handles Timer_LabCopyPaste.Tick
         Timer_LabCopyPaste.Stop()
         Lab_FoCopyPaste.Visible = False
     End Sub

@@ -15,7 +15,7 @@ Partial Public Class Frm_FO_CreateAll
 
 #End Region
 
-    Private Sub Btn_TestMulti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_TestMulti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_TestMulti.Click
         Dim Allfos() As String
         Dim MultiAs() As String
         Dim MultiDat() As String
@@ -432,7 +432,7 @@ Partial Public Class Frm_FO_CreateAll
     End Sub
 
 
-    Private Sub SetHC_RandomStyle(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SetHC_RandomStyle(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_RandHandle.SelectedIndexChanged
 
         Select Case Combo_RandHandle.SelectedIndex
             Case 0
@@ -451,7 +451,7 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub Btn_Info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Info.Click, ToolStrip_HelpSystem.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
     Private Sub DoFoNumbers()
@@ -579,7 +579,7 @@ Partial Public Class Frm_FO_CreateAll
     End Sub
 
 
-    Private Sub Menu_SaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_SaveExit.Click
+    Private Sub Menu_SaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_SaveExit.Click, ToolStrip_SaveClose.Click
         If IsUpdated = True Then Call SaveFlyOrder(CType(sender, Object), CType(e, System.EventArgs))
         Me.Close()
     End Sub
@@ -712,7 +712,7 @@ Partial Public Class Frm_FO_CreateAll
     End Sub
 
 
-    Private Sub Btn_Deselect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Deselect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Deselect.Click
         Dim Addr As Integer
 
         'Fly-Order Deselect
@@ -742,7 +742,7 @@ Partial Public Class Frm_FO_CreateAll
         ' Always returns False; callers use it only for its side effects.
         Return False
     End Function
-    Private Sub Btn_RandomiseText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_RandomiseText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_MultiPilot.CheckedChanged, NUD_SepPilots.ValueChanged
         'Multiple Pilots A/C separation
         NUD_SepPilots_ValueChanged(CType(sender, Object), CType(e, System.EventArgs))
         Btn_TestMulti.Enabled = True

@@ -28,7 +28,7 @@ Partial Public Class Frm_FO_CreateAll
     End Sub
 
     'Keep all Pilots
-    Private Sub Menu_AddAllCutPilots_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_AddAllCutPilots_Click(sender As Object, e As EventArgs) Handles Menu_AddAllCutPilots.Click, ToolStrip_AddAllCutPilots.Click
 
         'Here, the user will want to quickly restore a previously Cut pilot result back to a normal position
         'in the Fly Order. This resets the whole Fly order.
@@ -68,7 +68,7 @@ Partial Public Class Frm_FO_CreateAll
     End Sub
 
     'Rank ALL Pilots - this is a useful tool for creating a whole barge of pilots into a new order
-    Private Sub Menu_RebuildConsecutive_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_RebuildConsecutive_Click(sender As Object, e As EventArgs) Handles Menu_RebuildConsecutive.Click, ToolStripMenuItem2.Click
 
         'We need to select ALL ranked pilots and then rank them in sequence.
         Dim Ctr As Integer
@@ -96,7 +96,7 @@ Partial Public Class Frm_FO_CreateAll
     End Sub
 
     'Cut all pilots
-    Private Sub Menu_CutAllPilots_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_CutAllPilots_Click(sender As Object, e As EventArgs) Handles Menu_CutAllPilots.Click, ToolStrip_CutAllPilots.Click
 
         Dim SeqType As String = Strings.Left(ComboSeq.SelectedItem.ToString, 1)
 
@@ -118,7 +118,7 @@ Partial Public Class Frm_FO_CreateAll
         CutAllPilots(sender, e)
     End Sub
 
-    Private Sub Menu_DeleteThisFO_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_DeleteThisFO_Click(sender As Object, e As EventArgs) Handles Menu_DeleteThisFO.Click, ToolStrip_DeleteThisFO.Click
 
         'Ask if you want to delete the current F/O ... 
 
@@ -217,13 +217,13 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub Menu_Margins_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Margins_Click(sender As Object, e As EventArgs) Handles Menu_Margin.Click, ToolStrip_PrintPageSizeAndMargins.Click
 
         Frm_MainForm.PageSetUpForPrinting(e, New System.EventArgs)
 
     End Sub
 
-    Private Sub Menu_Defaults_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Defaults_Click(sender As Object, e As EventArgs) Handles Menu_Defaults.Click, ToolStrip_UserOptions.Click
 
         'Set the contest Defaults
         Frm_UserSettings.ShowDialog()
@@ -231,12 +231,12 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub Menu_Logo_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Logo_Click(sender As Object, e As EventArgs) Handles Menu_Logo.Click, ToolStrip_Logo.Click
         Frm_LogoControl.ShowDialog()
 
     End Sub
 
-    Private Sub Menu_InclCutPilots_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_InclCutPilots_Click(sender As Object, e As EventArgs) Handles Menu_InclCutPilots.Click, ToolStrip_InclCutPilots.Click
 
         'Allow 'Cut' Pilots to be included in results - Includes Pilot in .CTX -
         'but will cause an error if NOT FLAGGED.
@@ -249,7 +249,7 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles Menu_Flags.Click, ToolStrip_Flags.Click
 
         NatFlag_OnOrOff()
         SaveCtxFile()
@@ -257,7 +257,7 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub Menu_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Highlight_Click(sender As Object, e As EventArgs) Handles Menu_Highlight.Click, ToolStrip_Highlight.Click
 
         'Turn the highlighter on or off
 
@@ -266,7 +266,7 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub Menu_InclWUpilots_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_InclWUpilots_Click(sender As Object, e As EventArgs) Handles Menu_InclWUpilots.Click
         Dim seqstr As String
 
         'Toggle the warm-up pilot setting
@@ -448,7 +448,7 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub LockBtn_FlipStatus(sender As Object, e As EventArgs)
+    Private Sub LockBtn_FlipStatus(sender As Object, e As EventArgs) Handles Pbx_Lock.Click
 
         'Change the byte and then the .Image
         FlipSequenceLock()
@@ -460,7 +460,7 @@ Partial Public Class Frm_FO_CreateAll
 
     End Sub
 
-    Private Sub Pic_Locked_Click(sender As Object, e As EventArgs)
+    Private Sub Pic_Locked_Click(sender As Object, e As EventArgs) Handles Menu_Locking.Click, CtxMenu_Locking.Click
         GetMyPosition(Me)
         Frm_SequenceLocking.ShowDialog()
         LockBtn_SetImage()
@@ -483,14 +483,14 @@ Partial Public Class Frm_FO_CreateAll
         Chk_MultiPilot.Enabled = TrueFalse
     End Sub
 
-    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Number.Click
+    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Number.Click, Rad_Level.Click, Rad_Title.Click
         ' Showing the Seqs by Name, Code or Level or Number 
 
         SequenceComboSort(Me, ComboSeq, Rad_Number, Rad_Level, Rad_Title, False)
 
     End Sub
 
-    Private Sub Menu_ShowPnum_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_ShowPnum_Click(sender As Object, e As EventArgs) Handles Menu_ShowPnum.Click, ToolStrip_ShowPnum.Click
 
         'Toggle show Pilot Number instead of names in the Flyorder list view only
         'Used for blind judging effectively and to ensure rankings are the same on paper and on screen.
