@@ -181,7 +181,7 @@ Partial Friend Class Frm_JuryRegister
         Next
     End Sub
 
-    Private Sub SomeText_TextChanged(sender As Object, e As EventArgs)
+    Private Sub SomeText_TextChanged(sender As Object, e As EventArgs) Handles Txt_Jury1first.TextChanged, Txt_Jury1last.TextChanged, Txt_Jury2first.TextChanged, Txt_Jury2last.TextChanged, Txt_Jury3first.TextChanged, Txt_Jury3last.TextChanged, Txt_Jury4first.TextChanged, Txt_Jury4last.TextChanged, Combo_J1nat.SelectedIndexChanged, Combo_J2nat.SelectedIndexChanged, Combo_J3nat.SelectedIndexChanged, Combo_J4nat.SelectedIndexChanged
         'deal with changes to the text in any of the boxes
         Dim SenderType As String = sender.GetType().ToString()
         Dim U As String
@@ -254,7 +254,7 @@ Partial Friend Class Frm_JuryRegister
         End Select
     End Sub
 
-    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs)
+    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
         If Not OutputList.Visible Then
             OutputList.Show(Btn_Output, 0, 0)
             ' The handler is only added while the list is hidden, so it is never attached twice.
@@ -272,7 +272,7 @@ Partial Friend Class Frm_JuryRegister
         OutputList.Hide()
     End Sub
 
-    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs) Handles Timer_DropList.Tick
         CheckMousePos()
         ' Keep polling only while the list is open and the mouse is inside it.
         If OutputList.Visible And Olist Then
@@ -292,13 +292,13 @@ Partial Friend Class Frm_JuryRegister
         End If
     End Sub
 
-    Private Sub Btn_LinkPhoto_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_LinkPhoto_Click(sender As Object, e As EventArgs) Handles Btn_LinkPhoto.Click, Menu_Photo.Click
         Xloc = Me.Location.X
         Yloc = Me.Location.Y
         Frm_PhotoManager.ShowDialog()
     End Sub
 
-    Private Sub Chk_FAIflag_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_FAIflag_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_FAIflag.CheckedChanged
         If Chk_FAIflag.Checked Then
             ' The Mid statement overwrites the 9th character (1-based) of Flags in place, so Flags
             ' must be at least 9 characters long.
@@ -313,7 +313,7 @@ Partial Friend Class Frm_JuryRegister
         IsUpdated = True
     End Sub
 
-    Private Sub Menu_FAIflags_Click(sender As Object, e As EventArgs) Handles ToolStrip_FAIflags.Click
+    Private Sub Menu_FAIflags_Click(sender As Object, e As EventArgs) Handles ToolStrip_FAIflags.Click, Menu_FAIflags.Click
         If Chk_FAIflag.Checked = True Then
             ' Changing Checked raises CheckedChanged, so the menu item does the same work as
             ' clicking the box.
@@ -323,7 +323,7 @@ Partial Friend Class Frm_JuryRegister
         End If
     End Sub
 
-    Private Sub SaveClose_Click(sender As Object, e As EventArgs)
+    Private Sub SaveClose_Click(sender As Object, e As EventArgs) Handles Btn_CloseForm.Click
         Call SaveAndClose(sender, e)            ' make contest ACTIVE (store data in Ctx: in memory)
         If Not OK Then Exit Sub
         ' The contest is made active in memory first (SaveAndClose); this call then writes it to
@@ -443,12 +443,12 @@ Partial Friend Class Frm_JuryRegister
         Frm_MainForm.SetMainMenus_FileOpen(sender, e, True)
     End Sub
 
-    Private Sub ToolStrip_UserOptions_Click(sender As Object, e As EventArgs) Handles UserOptionsToolStripMenuItem.Click
+    Private Sub ToolStrip_UserOptions_Click(sender As Object, e As EventArgs) Handles UserOptionsToolStripMenuItem.Click, Menu_Defaults.Click
         Frm_UserSettings.ShowDialog()
         SetTheHeaderStripColours(Me)
     End Sub
 
-    Private Sub Help_ToolStrip_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click
+    Private Sub Help_ToolStrip_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click, Menu_Info.Click
         Call ShowHelpPage(Me.Name.ToString)
     End Sub
 
@@ -458,11 +458,11 @@ Partial Friend Class Frm_JuryRegister
         Frm_PhotoManager.ShowDialog()
     End Sub
 
-    Private Sub PrintPageSizeAndMargins_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click
+    Private Sub PrintPageSizeAndMargins_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click, Menu_Margins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New EventArgs)
     End Sub
 
-    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles ToolStripLogo.Click
+    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles ToolStripLogo.Click, Menu_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 

@@ -18,7 +18,7 @@ Partial Friend Class Frm_JuryRegister
     Private Sub Toolstrip_Highlight_Click(
                   sender As Object,
                   e As EventArgs) _
-              Handles Toolstrip_Highlight.Click      '!  Toolstrip
+              Handles Toolstrip_Highlight.Click, Menu_Highlight.Click '!  Toolstrip
         Highlighter_Setting()
         DoFlagSettings()
     End Sub
@@ -31,7 +31,7 @@ Partial Friend Class Frm_JuryRegister
     Private Sub Menu_Flags_Click(
                   sender As Object,
                   e As EventArgs) _
-              Handles ToolStrip_Flags.Click            '!  Toolstrip
+              Handles ToolStrip_Flags.Click, Menu_Flags.Click '!  Toolstrip
         NatFlag_OnOrOff()
         DoFlagSettings()
     End Sub
@@ -41,7 +41,7 @@ Partial Friend Class Frm_JuryRegister
     '   =========================================
     Private Sub PrintDocument1_Print(
                   sender As Object,
-                  e As Printing.PrintPageEventArgs)
+                  e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         If Ptf Then Page_Logo(sender, e)     ' When True, print the logo on this page
         ' Yadd is shared, so it must restart at zero for every page and copy.
@@ -265,7 +265,9 @@ Partial Friend Class Frm_JuryRegister
               Handles ToolStrip_Print.Click,
                       ToolStrip_PrintDialog.Click,
                       OutputPrint.Click,
-                      OutputList_PrintDialog.Click             '!    Dropdown or App Toolstrip ?
+                      OutputList_PrintDialog.Click,
+                      Menu_Print.Click,
+                      Menu_PrintDialog.Click                   '!    Dropdown or App Toolstrip ?
         ReviewReportTitle("admin_txtofficers")
         SetOutputTitleText(Menu_TitleEdit)
         ' Stop when the title step leaves OK False.
@@ -303,7 +305,8 @@ Partial Friend Class Frm_JuryRegister
                   sender As Object,
                   e As EventArgs) _
               Handles ToolStrip_Preview.Click,
-                      OutputPreview.Click                      '    Dropdown or App Toolstrip ?
+                      OutputPreview.Click,
+                      Menu_Preview.Click                       '    Dropdown or App Toolstrip ?
         ReviewReportTitle("admin_txtofficers")
         SetOutputTitleText(Menu_TitleEdit)
         If Not OK Then Exit Sub
@@ -443,7 +446,7 @@ Partial Friend Class Frm_JuryRegister
         IsUpdated = True
     End Sub
 
-    Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         ReleaseCapture()    'For closing the mainform dropdown menu
 
         PageCount = 1
@@ -464,7 +467,7 @@ Partial Friend Class Frm_JuryRegister
     End Sub
 
     Private Sub PrintDocument1_EndPrint(sender As Object,
-                  e As System.Drawing.Printing.PrintEventArgs)
+                  e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         ' Restarts the preview form's timer once spooling ends.
         My.Forms.Frm_PreviewSheet.StartTimer()
     End Sub

@@ -634,7 +634,7 @@ Public Class Frm_PhotoManager
 
 #Region " The Print preview button to display the print document on screen "
 
-    Private Sub Btn_ListStoredPreview_Click(sender As Object, e As EventArgs) Handles Menu_PrevList.Click
+    Private Sub Btn_ListStoredPreview_Click(sender As Object, e As EventArgs) Handles Menu_PrevList.Click, ToolStripMenu_ListPhotos.Click
         RepNameDef = "List of DRARATIA photos stored for this contest"
         SetPortrait(PrintDocument1)
 
