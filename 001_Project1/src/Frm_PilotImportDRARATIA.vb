@@ -74,7 +74,6 @@ Public Class Frm_PilotImportDRARATIA
                     End If
                 Next q
                 LstV_PltList.EndUpdate()
-                FileClose(fnum)
                 '===============================================================
             ElseIf Typ = "ctx" Then
                 Dim cntr As Integer
