@@ -1,0 +1,177 @@
+Imports Project1
+Imports Project1.Module_CtfToCtx
+Imports Project1.Module_Variables
+
+''' <summary>
+''' The Registration menu (issue 8): each job runs through its form's own handlers on the example
+''' contest, and what it writes is checked in the .ctx on disk (or the page written) after the
+''' contest is read back.
+''' </summary>
+Public Class RegistrationTests
+
+    Private Shared ReadOnly Frms As My.MyProject.MyForms = Project1.My.MyProject.Forms
+
+    ''' <summary>Starts the main window and opens the example contest.</summary>
+    Private Shared Sub OpenExample()
+        TestEnv.NewWorkDir()
+        Frms.Frm_MainForm.Show()
+        Frms.Frm_MainForm.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+    End Sub
+
+    ''' <summary>Reads the contest back from disk, as reopening it does, and returns one tag.</summary>
+    Private Shared Function Reopened(tag As String) As String
+        LoadCtxFile()
+        Return CStr(GetX(tag))
+    End Function
+
+    <Fact>
+    Public Sub RegisteringAPilotWritesItsTags()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_PilotRegister
+            f.Show()
+            f.TxtNameFirst.Text = "Eve"
+            f.TxtNameLast.Text = "Adams"
+            f.ComboLev1.SelectedIndex = 1
+            f.Combo_HC1.SelectedIndex = 1
+            f.Combo_AcType.Text = "Pitts S-1"
+            f.TxtAircraftReg.Text = "G-EVEA"
+            f.Btn_Register.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Assert.Equal("Eve", Reopened("pilot005_name1"))
+            Assert.Equal("Adams", Reopened("pilot005_name2"))
+            Assert.Equal("G-EVEA", Reopened("pilot005_acreg"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PilotRegisterWebPageListsThePilotsAndThePreviewRuns()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim web = Directory.CreateDirectory("web").FullName
+            PutX("web_wsfpath", web)
+            Dim f = Frms.Frm_PilotRegister
+            f.Show()
+            f.ToolStripMenuItemWebPage.PerformClick()
+            Dim page = File.ReadAllText(Path.Combine(web, "wregs_pilots.htm"))
+            Assert.Contains("John Smith", page)
+            Assert.Contains("Klaus Muller", page)
+            ' The preview sets the register up; its pages are then drawn again here and counted.
+            f.Output_Preview.PerformClick()
+            Dim pc As New Printing.PreviewPrintController
+            f.PrintDocument1.PrintController = pc
+            SkipDialog = True
+            f.PrintDocument1.Print()
+            Assert.True(pc.GetPreviewPageInfo().Length > 0)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegisteringAJudgeWritesItsTags()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_JudgeAsstRegister
+            f.Show()
+            f.Rad_Judge.Checked = True
+            f.TxtNameFirst.Text = "Ola"
+            f.TxtNameLast.Text = "Nordmann"
+            f.Btn_Register.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Assert.Equal("Ola", Reopened("judge04_name1"))
+            Assert.Equal("Nordmann", Reopened("judge04_name2"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PanelTakesAllJudgesAndLosesOneOnRemove()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_JudgeAsstsPanels
+            f.Show()
+            f.Btn_ClearList.PerformClick()
+            f.Btn_AllocateAll.PerformClick()
+            Assert.Equal(0, f.LstV_JdgReg.Items.Count)
+            ' The second line goes back to the register: its judge number is gone from the panel.
+            f.LstV_JdgSeq.Items(1).Selected = True
+            f.Btn_JdgRemove.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Dim jdgs = Reopened("seq01_judges")
+            Assert.StartsWith("01", jdgs)
+            Assert.Equal(2, (jdgs.Length - jdgs.Replace("J", "").Replace("C", "").Length))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JuryAndKeyPersonnelAreSavedWhenTheFormsClose()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim j = Frms.Frm_JuryRegister
+            j.Show()
+            j.Txt_Jury1first.Text = "Ann"
+            j.Txt_Jury1last.Text = "Jury"
+            j.Btn_CloseForm.PerformClick()
+            Dim k = Frms.Frm_KeyPersonnel
+            k.Show()
+            k.Txt_Key08.Text = "Safety Officer - Sue Safe"
+            k.Close()
+            Assert.Equal("Jury", Reopened("officer_jury1name2"))
+            Assert.Equal("Safety Officer - Sue Safe", Reopened("keystaff08"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MixedLevelGroupIsSavedWithItsSequences()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_FO_MixedLevSelectSeqs
+            f.GrpNoToEdit = 0
+            f.Show()
+            For Each it As ListViewItem In f.Lstv_Sequences.Items
+                it.BackColor = Color.PaleGreen
+            Next
+            f.Txt_Title.Text = "All levels"
+            f.Btn_SaveClose.PerformClick()
+            Assert.Equal("All levels", Reopened("group01_title"))
+            Assert.StartsWith("YY", Reopened("group01_seqs"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PhotoEditorStoresThePhotoUnderThePersonsName()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Using b As New Bitmap(1200, 900)
+                b.Save("in.png", Imaging.ImageFormat.Png)
+            End Using
+            Dim f = Frms.Frm_PhotoEditor
+            f.Show()
+            f.ShowPhoto(Path.GetFullPath("in.png"))
+            f.Combo_Names.Text = "John Smith"
+            f.Btn_Save.PerformClick()
+            Using img = Image.FromFile(DirPhot & "/John Smith.jpg")
+                Assert.Equal(New Size(600, 450), img.Size)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DisqualifyingAFigureIsRecorded()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_PilotDisqualify
+            f.Show()
+            f.Txt_DisQualFigNo.Text = "3"
+            f.Txt_DisqualReason.Text = "Wrong figure"
+            f.Btn_Disqualify.PerformClick()
+            Dim tag = "disqual" & SequenceNumber.ToString.PadLeft(2, "0"c) & "_p" & PilotNumber.ToString.PadLeft(3, "0"c)
+            SaveCtxFile()
+            f.Close()
+            Assert.Equal("03Wrong figure", Reopened(tag))
+        End Using
+    End Sub
+
+End Class
