@@ -10,13 +10,11 @@ Public Class Frm_FO_EnterNumber
         Me.SetDesktopLocation(FlocX, FlocY)
         Txt_FOnumber.Text = ""
         Btn_OK.Text = "Quit"
-        ' Focus is set in Shown, not Load, because the text box cannot take focus before the form
-        ' is visible.
-        AddHandler Me.Shown, AddressOf SetFocus
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
     End Sub
 
-    Private Sub SetFocus(sender As Object, e As EventArgs)
+    ' Focus is set in Shown, not Load, because the text box cannot take focus before the form
+    ' is visible.
+    Private Sub SetFocus(sender As Object, e As EventArgs) Handles Me.Shown
         Txt_FOnumber.Focus()
         Txt_FOnumber.Text = ""
         Txt_FOnumber.SelectionStart = 0
@@ -56,7 +54,7 @@ Public Class Frm_FO_EnterNumber
         End If
     End Sub
 
-    Private Sub AnyTime_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub AnyTime_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter And Btn_OK.Text = "OK" Then
             HandleTheFO()
         End If
