@@ -828,7 +828,10 @@ Partial Friend Class Frm_PilotMarkSheet
 
         Lab_ZeroPens.Visible = False
         ' The form-wide key and Shown handlers are attached only after every control has been
-        ' built.
+        ' built. A rerun of the load (after a swap) takes the earlier ones off first.
+        RemoveHandler KeyDown, AddressOf AnyTime_KeyDown
+        RemoveHandler KeyUp, AddressOf AnyTime_KeyUp
+        RemoveHandler Shown, AddressOf ShowWhenLoaded
         AddHandler KeyDown, AddressOf AnyTime_KeyDown
         AddHandler KeyUp, AddressOf AnyTime_KeyUp
         AddHandler Shown, AddressOf ShowWhenLoaded

@@ -69,9 +69,9 @@ Partial Friend Class Frm_PilotMarkSheet
             Next Fa
             If MarksGiven = False And PensGiven = False Then
                 ' A wholly blank sheet is only queried when the contest text already holds a marks
-                ' tag for this pilot, e.g. "<marks_03p007>" for sequence 3, pilot 7. Otherwise OK
+                ' tag for this pilot, e.g. "<marks_03p007J" for sequence 3, pilot 7. Otherwise OK
                 ' is set and nothing is stored.
-                If InStr(DraratiaCtx, "<marks_" & CStr(SequenceNumber).PadLeft(2, "0"c) & "p" & CStr(PilotNumber).PadLeft(3, "0"c) & ">") > 0 Then
+                If InStr(DraratiaCtx, "<marks_" & CStr(SequenceNumber).PadLeft(2, "0"c) & "p" & CStr(PilotNumber).PadLeft(3, "0"c) & "J") > 0 Then
                     Draratia913 = True
                     Response = DirBack & "/Backup " & CStr(GetTimeDateStamp()) & " - " & GetContestFilename(ContestFilePath) & ".ctx"
                     Msg_Text = "Important ..."
@@ -542,7 +542,7 @@ Partial Friend Class Frm_PilotMarkSheet
                     Try
                         ' When FP_setting is 2, the box of the judge in RawShtInf(0, 7) gets
                         ' focus, otherwise the CJnum box, both in the first queried figure.
-                        Select Case FP_setting
+                        Select Case FPsetting
                             Case 2
                                 Fic = "F" + Format(FirstChzFig, "00") + "J" + Format(Val(RawShtInf(0, 7)), "00")
                             Case Else

@@ -4,7 +4,7 @@ Partial Class Frm_PilotMarkSheet
     Public WithEvents Lab_Seq As Label
 
 
-    Private Sub Btn_SwapJ_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_SwapJ_Click(sender As Object, e As EventArgs) Handles Menu_SwapJudges.Click, Ctx_SwapJudges.Click
         Frm_PilotJudgeSwap.ShowDialog()
 
         ' A blank in either slot means nothing is swapped.
@@ -68,7 +68,7 @@ Partial Class Frm_PilotMarkSheet
 
     End Sub
 
-    Private Sub Btn_SwapMarksP_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_SwapMarksP_Click(sender As Object, e As EventArgs) Handles Menu_SwapPilots.Click, Ctx_SwapPilots.Click
         'Larger scope pilot-to-pilot mark swapper.
 
         Dim TB_Cx0, PilMark As String
@@ -171,7 +171,7 @@ Partial Class Frm_PilotMarkSheet
 
     End Sub
 
-    Private Sub Btn_ClearSheet_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_ClearSheet_Click(sender As Object, e As EventArgs) Handles Menu_Clear.Click, Ctx_Clear.Click
         'Delete ALL pilot marks from this pilot's sheet.
         Dim ML_Loop, Tx_Ln As Integer
 
@@ -222,33 +222,33 @@ Partial Class Frm_PilotMarkSheet
 
     End Sub
 
-    Private Sub Btn_Help_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Help_Click(sender As Object, e As EventArgs) Handles Menu_Info.Click, Ctx_Instructions.Click
         ShowHelpPage(Name.ToString)
     End Sub
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Defaults.Click, Ctx_ContestSettings.Click
         Frm_UserSettings.ShowDialog()
         DoFlagSettings()
     End Sub
 
-    Private Sub Output_NoPens_Click(sender As Object, e As EventArgs)
+    Private Sub Output_NoPens_Click(sender As Object, e As EventArgs) Handles Output_NoPens.Click, Menu_ZeroPens.Click, Ctx_ZeroPens.Click
         SetNoPenalties()
     End Sub
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Margins.Click, Ctx_PrintPageSizeAndMargins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New EventArgs())
     End Sub
 
-    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles Menu_Logo.Click, Ctx_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles Menu_Flags.Click, Ctx__Flags.Click
         NatFlag_OnOrOff()
         DoFlagSettings()
     End Sub
 
-    Private Sub TS_EntryVoice_Click(sender As Object, e As EventArgs)
+    Private Sub TS_EntryVoice_Click(sender As Object, e As EventArgs) Handles Menu_MarksEntryReadBack.Click, Ctx_MarksEntryReadBack.Click
         Dim Chk As String
         GetxFlags()
         Chk = Mid(Flags, 77, 1)
@@ -263,7 +263,7 @@ Partial Class Frm_PilotMarkSheet
         DoFlagSettings()
     End Sub
 
-    Private Sub TS_MarksReadBack_Click(sender As Object, e As EventArgs)
+    Private Sub TS_MarksReadBack_Click(sender As Object, e As EventArgs) Handles Menu_MarksReviewReadBack.Click, Ctx_MarksReviewReadBack.Click
         Dim Chk As String
         GetxFlags()
         Chk = Mid(Flags, 76, 1)
@@ -276,24 +276,24 @@ Partial Class Frm_PilotMarkSheet
         DoFlagSettings()
     End Sub
 
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs) Handles Menu_Highlight.Click, Ctx_Highlight.Click
         Highlighter_Setting()
         DoFlagSettings()
     End Sub
 
-    Private Sub Menu_Photo_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Photo_Click(sender As Object, e As EventArgs) Handles Menu_Photo.Click, Ctx_Photo.Click
         Photo_OnOrOff()
         DoFlagSettings()
     End Sub
 
-    Private Sub BatchPrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BatchPrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Batch.Click, Ctx_BatchPrintToolStripMenuItem.Click
         Frm_RawMarkSheets.ShowDialog()
         ' ReDim drops any earlier selection, leaving only this pilot at index 1.
         ReDim PSelected(1)
         PSelected(1) = Val(PilotNumber)
     End Sub
 
-    Private Sub DisqualifyPilot_Click(sender As Object, e As EventArgs)
+    Private Sub DisqualifyPilot_Click(sender As Object, e As EventArgs) Handles Menu_Disqual.Click, Ctx_DisqualifyPilot.Click
         ' Characters 8 to 12 of the header hold the pilot number.
         PilotNumber = Val(Mid(HdrStrip_PilotDetails.Text, 8, 5))
         Frm_PilotDisqualify.NumFigs = FigCount : Frm_PilotDisqualify.SeqToUse = Strings.Left(Lab_Seq.Text, 5)
@@ -312,11 +312,11 @@ Partial Class Frm_PilotMarkSheet
         SeqLock() 'NOP. 10.8.20. Put back in. 
     End Sub
 
-    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs) Handles Ctx_ScoreAdjustment.Click
         ScoreFactors_Show(Me)
     End Sub
 
-    Private Sub Output_Copies_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Copies_Click(sender As Object, e As EventArgs) Handles Output_Copies.Click
         Pan_Copies.Location = New Drawing.Point(Panel_Pens.Left + 64, Panel_Pens.Height - 49)
         Pan_Copies.Visible = True : Pan_Copies.BringToFront()
         ' The menu stays disabled while the copies panel is open, and closing the panel enables it
@@ -324,7 +324,7 @@ Partial Class Frm_PilotMarkSheet
         OutputList.Enabled = False
     End Sub
 
-    Private Sub Btn_CopiesClose_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_CopiesClose_Click(sender As Object, e As EventArgs) Handles Btn_CopiesClose.Click
         Pcopies = NUD_Copies.Value
         GetxFlags()
         ' Copies are stored as one character offset by 31, so 3 copies is written as Chr(34).
@@ -334,12 +334,12 @@ Partial Class Frm_PilotMarkSheet
         Pan_Copies.Visible = False : OutputList.Enabled = True
     End Sub
 
-    Private Sub KeyboardOperation_Click(sender As Object, e As EventArgs)
+    Private Sub KeyboardOperation_Click(sender As Object, e As EventArgs) Handles Menu_Keyboard.Click, Ctx_KeyboardOperation.Click
         Xloc = Me.Location.X + 75 : Yloc = Me.Location.Y + Height - 355 'Pop-up - push up menu by 3 lines.
         Frm_KeyMarkSettings.ShowDialog() : GetKeyboardDataFile()
     End Sub
 
-    Private Sub SequenceLocking_Click(sender As Object, e As EventArgs)
+    Private Sub SequenceLocking_Click(sender As Object, e As EventArgs) Handles Menu_Locking.Click, Ctx_SequenceLocking.Click
         Xloc = Me.Location.X : Yloc = Me.Location.Y
         Frm_SequenceLocking.ShowDialog()
         SeqLock()

@@ -141,11 +141,11 @@ Partial Friend Class Frm_PilotMarkSheet
 		For i = Figs + 1 To Figs + OvKs
 			TtOK += Val(RwMkTable(2,i))
 		Next i
-		FP_setting = Val(RawShtInf(0, 8))
+		FPsetting = Val(RawShtInf(0, 8))
 		p = Jdgs
 		Select Case FPsetting
 			Case 1, 2, 4
-                If FP_setting = 2 Or FP_setting = 4 Then
+                If FPsetting = 2 Or FPsetting = 4 Then
                     p = p - 1
                 End If
                 If HzAvTable(0, 0) > "" Or HzAvTable(1, 0) > "" Then

@@ -4,7 +4,7 @@ Partial Friend Class Frm_PilotMarkSheet
 
     Public Delegate Sub MarkEnteredEventHandler(kmark As String)
 
-    Private Sub Output_Textfile_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Textfile_Click(sender As Object, e As EventArgs) Handles Output_Textfile.Click, Menu_ASCII.Click
         'This proc will build a text file containing the marks sheet output - as though to printer
         Dim TxtFilename As String, FilePath As String, FigDesc As String, Item As String
         Dim I As Integer, K As Integer
@@ -14,6 +14,8 @@ Partial Friend Class Frm_PilotMarkSheet
             If IsUpdated Then 'current data has to be saved
                 'CALL ROUTINE TO SAVE DATA
                 OK = True
+                CheckMarksForm(sender, e)
+                If OK = False Or NoPrint Then Exit Sub
                 SaveTheFormData(sender, e)
                 If OK = False Or NoPrint Then Exit Sub
             End If
@@ -211,7 +213,8 @@ Partial Friend Class Frm_PilotMarkSheet
         End If
     End Sub
 
-    Public Sub Output_Print_Click(sender As Object, e As EventArgs)
+    Public Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Output_Print.Click, Menu_Print.Click, Ctx_Print.Click,
+            Output_PrintDialog.Click, Menu_PrintDialog.Click, Ctx_PrintDialog.Click
         'This is the code for the Print button
         OK = True
         CheckMarksForm(sender, e)     'User is done with marks entry
@@ -262,7 +265,7 @@ Partial Friend Class Frm_PilotMarkSheet
         End If
     End Sub
 
-    Public Sub Output_Preview_Click(sender As Object, e As EventArgs)
+    Public Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Output_Preview.Click, Menu_Preview.Click, Ctx_Preview.Click
         'This is the code for the Print Preview button
         'Use Call CheckMarksForm to make sure that current status is updated (ReadOnly) before printing
 
@@ -333,7 +336,7 @@ Partial Friend Class Frm_PilotMarkSheet
 
     End Sub
 
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         '	Sets the PrintDialog's Document property to the single document to be printed
         '	Set the AllowPrintToFile property to false, otherwise the print to file option is enabled and can cause errors (if not handled)
         '	Invokes a print dialog
@@ -341,8 +344,9 @@ Partial Friend Class Frm_PilotMarkSheet
 
         ReleaseCapture() 'To ensure the print dialog is shown on top
 
-        ' The page count is reset for each job.
+        ' The page count and the first pilot of PSelected are reset for each job.
         PageCount = 1
+        Pprint = 1
         ' SkipDialog suppresses the dialog for one job only, and is cleared so that the next job
         ' shows it.
         If SkipDialog Then        'Hasn't been shown
@@ -359,7 +363,7 @@ Partial Friend Class Frm_PilotMarkSheet
         End If
 
     End Sub
-    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         Frm_PreviewSheet.StartTimer()
     End Sub
 
