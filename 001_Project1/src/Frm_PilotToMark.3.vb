@@ -4,7 +4,7 @@ Partial Class Frm_PilotToMark
     Public WithEvents Lab_SeqStyle As System.Windows.Forms.Label
     Public WithEvents Lab_Status As System.Windows.Forms.Label
 
-    Private Sub ComboSeqGrp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ckb_AddPrefix.Click
+    Private Sub ComboSeqGrp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboSeqGrp.SelectedIndexChanged
 
         Dim SelGrp As Integer
         GetxFlags()

@@ -224,7 +224,8 @@ Partial Friend Class Frm_PilotToMark
         PilotCombo_SortData()
     End Sub
 
-    Private Sub PilotCombo_SortAndDisplay(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PilotCombo_SortAndDisplay(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rad_NameSortLast.CheckedChanged,
+            Rad_NameSortFirst.CheckedChanged, Rad_PsortBC.CheckedChanged, Rad_PsortPnum.CheckedChanged, Rad_PsortFO.CheckedChanged
         ' A sender with any other name changes neither setting, but the flags are still saved and
         ' the list is rebuilt.
         Select Case sender.name
@@ -493,7 +494,7 @@ Partial Friend Class Frm_PilotToMark
         AutoWebUpload = False
     End Sub
 
-    Private Sub Menu_OutputPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Menu_OutputPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_OutputPrint.Click
 
         ' PRINTING DIRECT FROM PSM3D?
 
@@ -646,13 +647,13 @@ Partial Friend Class Frm_PilotToMark
 #Region "Untouched Code"
 
 
-    Private Sub Menu_Locking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Locking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Locking.Click, ToolStripSeqLocking.Click
         'SET UP SEQUENCE LOCKING
         Frm_SequenceLocking.ShowDialog()
         SetLock()
     End Sub
 
-    Private Sub LockBtn_FlipStatus()
+    Private Sub LockBtn_FlipStatus() Handles Pbx_Lock.Click
 
         FlipSequenceLock()
 
@@ -666,7 +667,7 @@ Partial Friend Class Frm_PilotToMark
 
     End Sub
 
-    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Level.CheckedChanged, Rad_Title.CheckedChanged, Rad_Number.CheckedChanged
         SequenceComboSort(Me, ComboSeqGrp, Rad_Number, Rad_Level, Rad_Title, False)
     End Sub
 
@@ -689,7 +690,7 @@ Partial Friend Class Frm_PilotToMark
 
     End Sub
 
-    Private Sub Chk_Signature_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Chk_Signature_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_Signature.CheckedChanged
         GetxFlags()
         If Chk_Signature.Checked = True Then
             Mid(Flags, 30, 1) = "Y"
@@ -698,7 +699,7 @@ Partial Friend Class Frm_PilotToMark
         PutxFlags()
     End Sub
 
-    Private Sub Chk_FlyOrdNumber_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Chk_FlyOrdNumber_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_FlyOrdNumber.CheckedChanged
         GetxFlags()
         If Chk_FlyOrdNumber.Checked = True Then
             Mid(Flags, 45, 1) = "Y"
@@ -707,7 +708,7 @@ Partial Friend Class Frm_PilotToMark
         PutxFlags()
     End Sub
 
-    Private Sub Chk_PilotNumber_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Chk_PilotNumber_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_PilotNumber.CheckedChanged
         GetxFlags()
         If Chk_PilotNumber.Checked = True Then
             Mid(Flags, 43, 1) = "Y"

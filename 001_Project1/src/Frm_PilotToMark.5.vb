@@ -2,27 +2,27 @@ Partial Friend Class Frm_PilotToMark
     Inherits System.Windows.Forms.Form
 
     '===================================================================================================
-    Private Sub Menu_Photo_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Photo_Click(sender As Object, e As EventArgs) Handles ToolStrip_Photo.Click, Chk_Photo.Click
         Photo_OnOrOff()
         ' Each toggle is followed by DoFlagSettings so the new setting is applied.
         DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles ToolStrip_Flags.Click, Chk_Flags.Click
         NatFlag_OnOrOff()
         DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs) Handles Toolstrip_Highlight.Click
         Highlighter_Setting()
         DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub Menu_UpdateAutoHelp_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_UpdateAutoHelp_Click(sender As Object, e As EventArgs) Handles Menu_Info.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
 
-    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs) Handles ToolStrip_ScoreAdjustment.Click
         ScoreFactors_Show(Me)
     End Sub
 
@@ -39,7 +39,7 @@ Partial Friend Class Frm_PilotToMark
 
     End Sub
 
-    Private Sub Chk_BoxErrors_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_BoxErrors_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_BoxErrors.CheckedChanged
 
         ' Reload the flags first so only character 3 changes when they are written back.
         GetxFlags()
@@ -132,8 +132,15 @@ Partial Friend Class Frm_PilotToMark
                 End Try
 
                 Frm_PilotMarkSheet.ShowDialog()
+                Me.Enabled = True
                 Me.ControlBox = True                                    'Re-activate closure methods
                 ScoreSheetApproval(sender, e)
+                ' "Next pilot" on the sheet: selecting the next pilot opens his sheet
+                If NextPilot AndAlso ComboPilotName.SelectedIndex < ComboPilotName.Items.Count - 1 Then
+                    ComboPilotName.SelectedIndex += 1
+                Else
+                    NextPilot = False
+                End If
 
             Case "NoSeqKs"
                 Msg_Text = "Unable to proceed ..."
@@ -183,11 +190,11 @@ Partial Friend Class Frm_PilotToMark
     End Sub
     '===================================================================================================
 
-    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
 
-    Private Sub menu_Marks_KeySettings_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub menu_Marks_KeySettings_Click(sender As System.Object, e As System.EventArgs) Handles menu_Marks_KeySettings.Click
         GetMyPosition(Me)
         Frm_KeyMarkSettings.ShowDialog()
     End Sub

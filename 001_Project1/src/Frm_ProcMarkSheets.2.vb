@@ -20,11 +20,8 @@ Partial Public Class Frm_ProcMarkSheets
         Timer_DropList.Interval = 250
         Show()
         FillSeqGrpCombo(Me, ComboSeq, "", NumSeqs, True)
-        If OK = False Then
-            Close()
-        Else
-            AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
-        End If
+        ' AnyTime_KeyDown already handles Me.KeyDown
+        If OK = False Then Close()
 
     End Sub
     ''' <summary>

@@ -1,7 +1,7 @@
 Partial Public Class Frm_ProcMarkSheets
     Inherits System.Windows.Forms.Form
 
-    Private Sub ComboSeq_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboSeq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboSeq.SelectedIndexChanged
         Dim a, b, c, p As Integer,
             Seq As String,
             OrdString As String
@@ -240,7 +240,7 @@ Partial Public Class Frm_ProcMarkSheets
         Timer_LabAllSelected.Stop()
         Lab_AllSelected.Visible = False
     End Sub
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs) Handles Menu_Highlight.Click, ToolStrip_Highlight.Click
         Highlighter_Setting()
         DoFlagSettings(sender, e)
     End Sub
@@ -263,28 +263,28 @@ Partial Public Class Frm_ProcMarkSheets
         Photo_OnOrOff()
         DoFlagSettings(sender, e)
     End Sub
-    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles Menu_Logo.Click, ToolStrip_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles ToolStrip_Flags.Click
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles ToolStrip_Flags.Click, Menu_Flags.Click
         NatFlag_OnOrOff()
         DoFlagSettings(sender, e)
     End Sub
-    Private Sub Btn_LinkPhoto_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_LinkPhoto_Click(sender As Object, e As EventArgs) Handles Menu_PhotoManager.Click, ToolStrip_PhotoManager.Click
         Xloc = Me.Location.X
         Yloc = Me.Location.Y
         With Frm_PhotoManager
             .ShowDialog()
         End With
     End Sub
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Defaults.Click, ToolStrip_UserOptions.Click
         Frm_UserSettings.ShowDialog()
         DoFlagSettings(sender, e)
     End Sub
-    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Info.Click, ToolStrip_Help.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles Menu_Lock.Click, ToolStrip_SeqLocking.Click
         Xloc = Me.Location.X
         Yloc = Me.Location.Y
         Frm_SequenceLocking.ShowDialog()
@@ -298,13 +298,13 @@ Partial Public Class Frm_ProcMarkSheets
         End If
         Me.Refresh()
     End Sub
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Margins.Click
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Margins.Click, ToolStrip_Margins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New EventArgs)
     End Sub
-    Private Sub FairPlayProcessLogsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FairPlayProcessLogsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Logs.Click, ToolStrip_FairPlay.Click
         Frm_MainForm.menu_results_processlogs_Click(e, New EventArgs)
     End Sub
-    Private Sub Btn_SelectAll_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_SelectAll_Click(sender As Object, e As EventArgs) Handles Btn_SelectAll.Click
         Dim a As Integer
         For a = 0 To LstV_Pmark.Items.Count - 1
             ' Cut pilots are skipped.
@@ -316,14 +316,14 @@ Partial Public Class Frm_ProcMarkSheets
 
         ShowAllSelectedLabel(sender, e)
     End Sub
-    Private Sub Btn_ClearAll_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_ClearAll_Click(sender As Object, e As EventArgs) Handles Btn_ClearAll.Click
         Dim a As Integer
         For a = 0 To LstV_Pmark.Items.Count - 1
             LstV_Pmark.Items(a).Checked = False
         Next a
         SaveOn_OutputOff(Nothing, Btn_Output)
     End Sub
-    Private Sub LstV_Pmark_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs)
+    Private Sub LstV_Pmark_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles LstV_Pmark.ItemSelectionChanged
         Dim a As Integer
         For a = 0 To LstV_Pmark.Items.Count - 1
             ' Cut rows are forced off. Every other selected row flips its check, and the selection
@@ -386,7 +386,7 @@ Partial Public Class Frm_ProcMarkSheets
             End With
         End If
     End Sub
-    Private Sub Opt_PsortFname_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Opt_PsortFname_CheckedChanged(sender As Object, e As EventArgs) Handles Opt_PsortFname.CheckedChanged
         GetxFlags()
         ' Character 16 of the flags holds the sort choice: 1 first name, 2 surname, 3
         ' registration, 4 pilot number, 5 fly order.
@@ -396,7 +396,7 @@ Partial Public Class Frm_ProcMarkSheets
         LstV_Pmark.Sorting = SortOrder.Ascending
         LstV_Pmark.ListViewItemSorter = New LvSortCol_FirstName
     End Sub
-    Private Sub Opt_PsortSname_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Opt_PsortSname_CheckedChanged(sender As Object, e As EventArgs) Handles Opt_PsortSname.CheckedChanged
         GetxFlags()
         Mid(Flags, 16, 1) = "2"
         PutxFlags()
@@ -404,7 +404,7 @@ Partial Public Class Frm_ProcMarkSheets
         LstV_Pmark.Sorting = SortOrder.Ascending
         LstV_Pmark.ListViewItemSorter = New LvSortCol_LastName
     End Sub
-    Private Sub Opt_PsortAcReg_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Opt_PsortAcReg_CheckedChanged(sender As Object, e As EventArgs) Handles Opt_PsortAcReg.CheckedChanged
         GetxFlags()
         Mid(Flags, 16, 1) = "3"
         PutxFlags()
@@ -412,7 +412,7 @@ Partial Public Class Frm_ProcMarkSheets
         LstV_Pmark.Sorting = SortOrder.Ascending
         LstV_Pmark.ListViewItemSorter = New LvSortCol_AllText
     End Sub
-    Private Sub Opt_PsortPnum_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Opt_PsortPnum_CheckedChanged(sender As Object, e As EventArgs) Handles Opt_PsortPnum.CheckedChanged
         GetxFlags()
         Mid(Flags, 16, 1) = "4"
         PutxFlags()
@@ -428,7 +428,7 @@ Partial Public Class Frm_ProcMarkSheets
         LstV_Pmark.Sorting = SortOrder.Ascending
         LstV_Pmark.ListViewItemSorter = New RegPilotSortFlyOrd
     End Sub
-    Private Sub Chk_BoxErrors_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_BoxErrors_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_BoxErrors.CheckedChanged
         GetxFlags()
         If Chk_BoxErrors.Checked Then
             ' Character 3 holds the box-errors option, B or N.
@@ -448,7 +448,7 @@ Partial Public Class Frm_ProcMarkSheets
         End If
         PutxFlags()
     End Sub
-    Private Sub Chk_PilotNumber_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_PilotNumber_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_PilotNumber.CheckedChanged
         GetxFlags()
         If Chk_PilotNumber.Checked Then
             ' Character 43 holds the pilot-number option, Y or N.

@@ -8,7 +8,7 @@ Partial Public Class Frm_ProcMarkSheets
     Inherits System.Windows.Forms.Form
 
     '---------------------------------------------------------------------------- print the document
-    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         ' Handles one PrintPage call for one pilot's processed-marks sheet. PageCount, PrintCopy
         ' and MarkedP carry over between calls. They decide whether to repeat the copy, move to

@@ -340,11 +340,11 @@ SER:
         WebSheets = False
         ReportNmbr = Nothing
 
-        Dim SeqNo As Integer
         Dim SK As String
 
         'And ID name for the result (in TxStore1)
         ReportSeqs = Mid(ComboSeq.SelectedItem.ToString, 4, 2)
+        Dim SeqNo As Integer = Val(ReportSeqs)
         SK = "seq" & CStr(SeqNo).PadLeft(2, "0"c) & "_"      ' Seq Key
 
         ReDim TxStore1(4, 1)
@@ -426,7 +426,7 @@ SER:
     End Sub
 
     Private Sub Output_Print_Click(sender As Object, e As EventArgs) _
-              Handles Output_Print.Click,
+              Handles Output_Print.Click, Menu_Print.Click, ToolStrip_Print.Click,
                       Output_PrintDialog.Click,
                       Menu_PrintDialog.Click,
                       ToolStrip_PrintDialog.Click
@@ -503,6 +503,7 @@ SER:
         ' -----------------------------------------------------------------------------
 
         Dim n, Ind, jc, JgCl As Integer
+        Dim FPsetting As Integer = Val(RawShtInf(0, 8))     ' the sequence's processing code, as on the marks sheet
         n = Val(RawShtInf(0, 0))
 
         ' Under FPsetting 4 the column comes straight from RawShtInf(0, 18), with no judge lookup.

@@ -1,7 +1,7 @@
 Partial Public Class Frm_ProcMarkSheets
     Inherits System.Windows.Forms.Form
 
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Output_Preview.Click
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Output_Preview.Click, Menu_Preview.Click, ToolStrip_Preview.Click
 
         Call CountMarkedPilots()
 
@@ -134,7 +134,7 @@ Partial Public Class Frm_ProcMarkSheets
         Return Nothing
     End Function
 
-    Private Sub PrintDocument1_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 
         Call ReleaseCapture()           '<mouse fix
 
@@ -165,7 +165,7 @@ Partial Public Class Frm_ProcMarkSheets
         End If
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         Call Frm_PreviewSheet.StartTimer()
     End Sub
 
