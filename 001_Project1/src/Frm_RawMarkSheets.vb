@@ -70,13 +70,12 @@ Public Class Frm_RawMarkSheets
 
         FillSeqGrpCombo(Me, ComboSeq, "", NumSeqs, False)
 
-        ' With no sequences to choose from, the form closes and the key handler is never added.
+        ' With no sequences to choose from, the form closes. AnyTime_KeyDown already handles Me.KeyDown.
         If NumSeqs = 0 Then
             Me.Close()
         Else
             DoFlagSettings(sender, e)
             Timer_DropList.Interval = 250
-            AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
         End If
     End Sub
 
