@@ -540,7 +540,7 @@ Partial Friend Class Frm_PilotMarkSheet
                     ' If the target box cannot be found or focused, the method ends without
                     ' setting OK.
                     Try
-                        ' When FP_setting is 2, the box of the judge in RawShtInf(0, 7) gets
+                        ' When FPsetting is 2, the box of the judge in RawShtInf(0, 7) gets
                         ' focus, otherwise the CJnum box, both in the first queried figure.
                         Select Case FPsetting
                             Case 2

@@ -198,7 +198,7 @@ Partial Friend Class Frm_PilotMarkSheet
         ' CtrlDown is cleared only after the file has been opened, and the saved-file message is
         ' skipped.
         If CtrlDown Then       'Open the file
-            Process.Start(FilePath)
+            OpenWithHost(FilePath)
             CtrlDown = False   'Reset
         Else
             Msg_Text = "Your textfile has been filed ..."
