@@ -325,6 +325,7 @@ Partial Friend Class Frm_PilotMarkSheet
     Private Sub CheckDataToOutput()
         'If there's nothing to output, tell user, and set OK to False
         OK = True
+        GetxSeqPilMrks(SequenceNumber, PilotNumber)     ' the marks lines now stored for this pilot
         ' An upper bound of 0 means there are no mark entries for this sequence and pilot.
         If UBound(SeqPilMrks) = 0 Then 'all marks are blank, NO mark entries for this Seq/Pilot
             Msg_Text = "Nothing to do ..."

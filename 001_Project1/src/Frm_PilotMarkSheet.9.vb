@@ -158,13 +158,13 @@ Partial Friend Class Frm_PilotMarkSheet
         If Mark = "PZ" And Tb.Name.StartsWith("K") Then DoSound("ting") : Exit Sub
         Tb.Text = Mark
         RaiseEvent MarkEntered(Mark)
+        SelectNextControl(Tb, True, True, True, True)        ' entry moves on down the column
     End Sub
 
     Private Sub MarkIsEntered(kmark As String) Handles Me.MarkEntered
-        ' A key became a mark: the sheet has changes to save, and entry moves on down the column
+        ' A key became a mark: the sheet has changes to save
         IsUpdated = True
         Ctx_Save.Enabled = (Slock <> "Y")
-        SelectNextControl(ActiveControl, True, True, True, True)
     End Sub
 
     Private Sub PZhandler(sender As Object, e As KeyPressEventArgs)

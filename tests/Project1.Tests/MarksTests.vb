@@ -1,0 +1,132 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+Imports Project1
+
+''' <summary>
+''' The Marks menu (issue 9): the marks sheet of the example contest typed through its own key
+''' handler, checked, saved into the .ctx and read back; the sheet's extras; the key settings.
+''' </summary>
+Public Class MarksTests
+
+    ''' <summary>Starts the program, opens the example contest and returns the path of its .ctx.</summary>
+    Private Function OpenExample() As String
+        TestEnv.NewWorkDir()
+        Dim f = My.MyProject.Forms.Frm_MainForm
+        f.Show()
+        f.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+        Return ContestFilePath
+    End Function
+
+    ''' <summary>Opens the marks sheet of a pilot of sequence 1, as Frm_PilotToMark does.</summary>
+    Private Function OpenSheet(Pilot As Integer) As Frm_PilotMarkSheet
+        SequenceNumber = 1 : PilotNumber = Pilot
+        SetRawShtInf(SequenceNumber, PilotNumber)
+        Dim s = My.MyProject.Forms.Frm_PilotMarkSheet
+        s.Show()
+        Return s
+    End Function
+
+    ''' <summary>Presses a key in a box of the sheet (its KeyDown handlers turn keys into marks).</summary>
+    Private Sub Press(s As Frm_PilotMarkSheet, Box As String, K As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(s.TB_Ctrls(Box), {New KeyEventArgs(K)})
+    End Sub
+
+    ''' <summary>Types one key for every figure and K box of each judge, and zero penalties.</summary>
+    Private Sub TypeSheet(s As Frm_PilotMarkSheet, ParamArray JudgeKeys() As Keys)
+        For Each Tb As TextBox In s.TB_Ctrls
+            If Tb.Name.StartsWith("F") Or Tb.Name.StartsWith("K") Then Press(s, Tb.Name, JudgeKeys(Val(Mid(Tb.Name, 5, 2)) - 1))
+        Next
+        s.Menu_ZeroPens.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub MarksTypedForTwoPilotsAreSavedInTheCtxAndReadBack()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim Ctx = OpenExample()
+            TypeSheet(OpenSheet(1), Keys.D8, Keys.I, Keys.D7)      ' 8.0, 8.5, 7.0
+            My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
+            TypeSheet(OpenSheet(2), Keys.D6, Keys.H, Keys.P)       ' 6.0, HZ, 10.0
+            My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
+            Dim Txt = File.ReadAllText(Ctx)
+            Assert.Contains("<marks_01p001J02>" & StrDup(10, "85"), Txt)
+            Assert.Contains("<marks_01p002J02>" & StrDup(10, "HZ"), Txt)
+            Assert.Contains("<marks_01p002J03>" & StrDup(10, "Tn"), Txt)
+            Dim s = OpenSheet(1)
+            Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F04J02").Text)
+            Assert.Equal("7" & Dc & "0", s.TB_Ctrls("F10J03").Text)
+            Assert.False(s.IsUpdated)
+            s.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WrongKeysAndBlankOrAllAverageMarksGetTheSheetsWarnings()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim Ctx = OpenExample()
+            Dim s = OpenSheet(1)
+            Press(s, "F01J01", Keys.Z)                               ' no mark on Z
+            Assert.Equal("", s.TB_Ctrls("F01J01").Text)
+            TypeSheet(s, Keys.A, Keys.A, Keys.A)                     ' every judge AV
+            s.Btn_SaveAndClose.PerformClick()
+            Assert.StartsWith("Unacceptable entries detected", Msg_Text)
+            Assert.DoesNotContain("<marks_01p001", File.ReadAllText(Ctx))
+            Press(s, "F01J01", Keys.D8)
+            Press(s, "F02J01", Keys.Delete)                          ' one blank mark
+            s.Btn_SaveAndClose.PerformClick()
+            Assert.Equal("This marks sheet has 1 blank mark", Tab5Dat(0, 1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSheetPrintsToThePreviewAndToATextFileWithItsMarks()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim s = OpenSheet(1)
+            TypeSheet(s, Keys.D8, Keys.I, Keys.D7)
+            s.Menu_Preview.PerformClick()                            ' saves, then shows the preview
+            Assert.Same(s.PrintDocument1, Frm_PreviewSheet.PrintPrevCtrl.Document)
+            Dim Pc As New PreviewPrintController
+            s.PrintDocument1.PrintController = Pc
+            SkipDialog = True
+            s.PrintDocument1.Print()
+            Assert.Single(Pc.GetPreviewPageInfo())
+            Assert.Equal({"8" & Dc & "0", "8" & Dc & "5", "7" & Dc & "0"}, {Dtab(7, 4), Dtab(7, 5), Dtab(7, 6)})
+            s.Menu_ASCII.PerformClick()
+            Dim Txt = File.ReadAllText(Directory.GetFiles(DirWork, "RawMarks_*.txt").Single())
+            Assert.Contains("Sports Known", Txt)
+            Assert.Contains("8" & Dc & "5", Txt)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JudgesSwapAndTheSheetClears()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim Ctx = OpenExample()
+            Dim s = OpenSheet(1)
+            TypeSheet(s, Keys.D8, Keys.I, Keys.D7)
+            JudgeSwap(1) = "01" : JudgeSwap(2) = "02"                ' as Frm_PilotJudgeSwap leaves them
+            s.Menu_SwapJudges.PerformClick()
+            Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F01J01").Text)
+            Assert.Equal("8" & Dc & "0", s.TB_Ctrls("F01J02").Text)
+            s.Ctx_Save.PerformClick()
+            Assert.Contains("<marks_01p001J01>85", File.ReadAllText(Ctx))
+            s.Menu_Clear.PerformClick()
+            Assert.DoesNotContain("<marks_01p001", File.ReadAllText(Ctx))
+            Assert.Equal("", s.TB_Ctrls("F01J01").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KeySettingsAreSavedIntoKeybdTxt()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim k = My.MyProject.Forms.Frm_KeyMarkSettings
+            k.Show()
+            k.Txt_85.Text = "K"
+            k.Btn_Save.PerformClick()
+            Assert.Equal("75   ", Mid(File.ReadAllText(DirSupp & "/keybd.txt"), 86, 5))
+        End Using
+    End Sub
+
+End Class
