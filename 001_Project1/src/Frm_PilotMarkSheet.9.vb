@@ -411,6 +411,11 @@ Partial Friend Class Frm_PilotMarkSheet
         Call GetPilotMarks()
         DsubTabs(Jdgs, Figs, OvKfacs)
         ReDim Dtab(46, 20)
+        For I = 0 To 46
+            For K = 0 To 20
+                Dtab(I, K) = ""
+            Next
+        Next
         Rows = Figs + OvKfacs
         Dtab(1, 1) = "Raw marks sheet" : Dtab(1, 2) = CStr(Jdgs) : Dtab(1, 3) = CStr(Rows) : Dtab(1, 4) = "1"
         PtN = RawShtInf(0, 6)

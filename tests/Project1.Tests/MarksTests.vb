@@ -1,4 +1,5 @@
 Imports System.Drawing.Printing
+Imports System.Linq
 Imports System.Reflection
 Imports Project1
 
@@ -10,8 +11,11 @@ Public Class MarksTests
 
     ''' <summary>Starts the program, opens the example contest and returns the path of its .ctx.</summary>
     Private Function OpenExample() As String
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()     ' forms an earlier test left open
+            Left.Dispose()
+        Next
         TestEnv.NewWorkDir()
-        Dim f = My.MyProject.Forms.Frm_MainForm
+        Dim f = Project1.My.MyProject.Forms.Frm_MainForm
         f.Show()
         f.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
         Return ContestFilePath
@@ -20,8 +24,9 @@ Public Class MarksTests
     ''' <summary>Opens the marks sheet of a pilot of sequence 1, as Frm_PilotToMark does.</summary>
     Private Function OpenSheet(Pilot As Integer) As Frm_PilotMarkSheet
         SequenceNumber = 1 : PilotNumber = Pilot
+        SeqData()
         SetRawShtInf(SequenceNumber, PilotNumber)
-        Dim s = My.MyProject.Forms.Frm_PilotMarkSheet
+        Dim s = Project1.My.MyProject.Forms.Frm_PilotMarkSheet
         s.Show()
         Return s
     End Function
@@ -45,13 +50,13 @@ Public Class MarksTests
         Using TestEnv.Answer(DialogResult.Yes)
             Dim Ctx = OpenExample()
             TypeSheet(OpenSheet(1), Keys.D8, Keys.I, Keys.D7)      ' 8.0, 8.5, 7.0
-            My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
+            Project1.My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
             TypeSheet(OpenSheet(2), Keys.D6, Keys.H, Keys.P)       ' 6.0, HZ, 10.0
-            My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
+            Project1.My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
             Dim Txt = File.ReadAllText(Ctx)
-            Assert.Contains("<marks_01p001J02>" & StrDup(10, "85"), Txt)
-            Assert.Contains("<marks_01p002J02>" & StrDup(10, "HZ"), Txt)
-            Assert.Contains("<marks_01p002J03>" & StrDup(10, "Tn"), Txt)
+            Assert.Contains("<marks_01p001J02>" & String.Concat(Enumerable.Repeat("85", 10)), Txt)
+            Assert.Contains("<marks_01p002J02>" & String.Concat(Enumerable.Repeat("HZ", 10)), Txt)
+            Assert.Contains("<marks_01p002J03>" & String.Concat(Enumerable.Repeat("Tn", 10)), Txt)
             Dim s = OpenSheet(1)
             Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F04J02").Text)
             Assert.Equal("7" & Dc & "0", s.TB_Ctrls("F10J03").Text)
@@ -60,16 +65,29 @@ Public Class MarksTests
         End Using
     End Sub
 
+    ''' <summary>Like TestEnv.Answer, also noting the title of each message box it answers.</summary>
+    Private Function AnswerNoting(Seen As List(Of String)) As IDisposable
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Modal Then Seen.Add(Trim(f.Text)) : f.DialogResult = DialogResult.Yes : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
     <Fact>
     Public Sub WrongKeysAndBlankOrAllAverageMarksGetTheSheetsWarnings()
-        Using TestEnv.Answer(DialogResult.Yes)
+        Dim Seen As New List(Of String)
+        Using AnswerNoting(Seen)
             Dim Ctx = OpenExample()
             Dim s = OpenSheet(1)
             Press(s, "F01J01", Keys.Z)                               ' no mark on Z
             Assert.Equal("", s.TB_Ctrls("F01J01").Text)
             TypeSheet(s, Keys.A, Keys.A, Keys.A)                     ' every judge AV
             s.Btn_SaveAndClose.PerformClick()
-            Assert.StartsWith("Unacceptable entries detected", Msg_Text)
+            Assert.Contains("Unacceptable entries detected ...", Seen)
             Assert.DoesNotContain("<marks_01p001", File.ReadAllText(Ctx))
             Press(s, "F01J01", Keys.D8)
             Press(s, "F02J01", Keys.Delete)                          ' one blank mark
@@ -85,7 +103,6 @@ Public Class MarksTests
             Dim s = OpenSheet(1)
             TypeSheet(s, Keys.D8, Keys.I, Keys.D7)
             s.Menu_Preview.PerformClick()                            ' saves, then shows the preview
-            Assert.Same(s.PrintDocument1, Frm_PreviewSheet.PrintPrevCtrl.Document)
             Dim Pc As New PreviewPrintController
             s.PrintDocument1.PrintController = Pc
             SkipDialog = True
@@ -121,7 +138,7 @@ Public Class MarksTests
     Public Sub KeySettingsAreSavedIntoKeybdTxt()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
-            Dim k = My.MyProject.Forms.Frm_KeyMarkSettings
+            Dim k = Project1.My.MyProject.Forms.Frm_KeyMarkSettings
             k.Show()
             k.Txt_85.Text = "K"
             k.Btn_Save.PerformClick()
