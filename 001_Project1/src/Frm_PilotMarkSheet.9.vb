@@ -425,7 +425,7 @@ Partial Friend Class Frm_PilotMarkSheet
         Dtab(2, 5) = GetX("pilot" & Format(PilotNumber, "000") & "_acreg")
         Dtab(3, 1) = LevShToLong(Mid(RawShtInf(0, 5), 1, 3)) : Dtab(3, 2) = Lab_Seq.Text
         Dtab(4, 1) = GetX("admin_title") : Dtab(4, 2) = GetX("admin_place") : Dtab(4, 3) = GetX("admin_dates")
-        Dtab(5, 1) = GetX("officer_cjname") : Dtab(5, 2) = GetX("officer_cjnat")
+        Dtab(5, 1) = Trim(GetX("officer_cjname1") & " " & GetX("officer_cjname2")) : Dtab(5, 2) = GetX("officer_cjnat")
         Dtab(6, 1) = "Fig" : Dtab(6, 2) = "K"
         If RawShtInf(0, 11) = "K2" And RawShtInf(0, 8) <> "3" Then Dtab(6, 3) = "SF"
         For K = 1 To Jdgs
@@ -517,7 +517,12 @@ Partial Friend Class Frm_PilotMarkSheet
         Y += 12
         For I = 30 To 41
             If Dtab(I, 1) > "" Then
-                G.DrawString(Dtab(I, 1), FntArial_08R, Brushes.Black, X, Y)
+                ' the penalty lines without their "P01 " numbers, as on the screen
+                If I > 30 And Len(Dtab(I, 1)) > 4 And Dtab(I, 1) <> "Total penalties awarded:" Then
+                    G.DrawString(Trim(Mid(Dtab(I, 1), 4)), FntArial_08R, Brushes.Black, X + 10, Y)
+                Else
+                    G.DrawString(Dtab(I, 1), FntArial_08R, Brushes.Black, X, Y)
+                End If
                 For K = 2 To 4
                     G.DrawString(Dtab(I, K), FntArial_08R, Brushes.Black, X + 200 + (K - 2) * 60, Y)
                 Next
