@@ -69,9 +69,9 @@ Partial Friend Class Frm_PilotMarkSheet
             Next Fa
             If MarksGiven = False And PensGiven = False Then
                 ' A wholly blank sheet is only queried when the contest text already holds a marks
-                ' tag for this pilot, e.g. "<marks_03p007>" for sequence 3, pilot 7. Otherwise OK
+                ' tag for this pilot, e.g. "<marks_03p007J" for sequence 3, pilot 7. Otherwise OK
                 ' is set and nothing is stored.
-                If InStr(DraratiaCtx, "<marks_" & CStr(SequenceNumber).PadLeft(2, "0"c) & "p" & CStr(PilotNumber).PadLeft(3, "0"c) & ">") > 0 Then
+                If InStr(DraratiaCtx, "<marks_" & CStr(SequenceNumber).PadLeft(2, "0"c) & "p" & CStr(PilotNumber).PadLeft(3, "0"c) & "J") > 0 Then
                     Draratia913 = True
                     Response = DirBack & "/Backup " & CStr(GetTimeDateStamp()) & " - " & GetContestFilename(ContestFilePath) & ".ctx"
                     Msg_Text = "Important ..."
