@@ -9,7 +9,7 @@ Partial Public Class Frm_ResultsCalculate
     '               Tab3Dat, figure marks into Tab4Dat (FairPlay part-1 or raw), judges' sequence
     '               scores into Tab6Dat, processed scores into Tab7Dat (FairPlay part-2 or raw),
     '               then the final table FinMtx (and FctMtx with score factors), ranked.
-    '               FinMtx rows: 0 pilot id, 1 pilot no, 2 name, 3 nat, 4 HC, 5 ac type, 6 ac reg,
+    '               FinMtx rows: 0 pilot id (P + number), 1 position, 2 name, 3 nat, 4 HC, 5 ac type, 6 ac reg,
     '               7 .. 6+NumSeqs sequence scores, then total, percent and rank; column 0 = titles.
     '===================================================================================================
     Private Sub CalcBase(sender As Object, e As EventArgs)
@@ -47,6 +47,19 @@ Partial Public Class Frm_ResultsCalculate
             NumP = 0
             For p = 1 To 128
                 HasMks(p) = InStr(DraratiaCtx, "<marks_" & SS & "p" & CStr(p).PadLeft(3, "0"c)) > 0
+            Next
+            ' rank tracking recalculates with only the first PilotsToReCalc pilots of the flying order
+            If RepeatCalc Then
+                Dim Pfo As Integer
+                Dim InFO(128) As Boolean
+                GetxSeqFO(Pfo, SeqNum)
+                For n = 1 To Math.Min(Pfo, PilotsToReCalc)
+                    p = CInt(Val(Strings.Right(FoSqn(n), 2)))
+                    If p >= 1 And p <= 128 Then InFO(p) = True
+                Next
+                For p = 1 To 128 : HasMks(p) = HasMks(p) And InFO(p) : Next
+            End If
+            For p = 1 To 128
                 If HasMks(p) Then NumP += 1 : Rw = p
             Next
             If NumP = 0 Then Continue For
@@ -118,15 +131,23 @@ Partial Public Class Frm_ResultsCalculate
             Next
             Call Log_RawGrades()
 
-            ' Tab2Dat: a chief judge's HZ makes the figure a hard zero for every judge
+            ' Tab2Dat: under FairPlay the chief judge's HZ makes the figure a hard zero for every judge;
+            ' under raw grades (3) a majority of HZ's does, and a minority HZ takes the judges' average
             Tab2Dat = CType(Tab1Dat.Clone, String(,))
-            If CJ > 0 Then
-                For r = 1 To Tline - 1
-                    If Tab2Dat(CJ, r) = "HZ" Then
-                        For c = 1 To NumJdgs : Tab2Dat(c, r) = "HZ" : Next
-                    End If
+            For r = 1 To Tline - 1
+                n = 0
+                For c = 1 To NumJdgs
+                    If Tab2Dat(c, r) = "HZ" Then n += 1
                 Next
-            End If
+                If n = 0 Then Continue For
+                If (FP <> 3 And CJ > 0 AndAlso Tab2Dat(CJ, r) = "HZ") Or (FP = 3 And 2 * n > NumJdgs) Then
+                    For c = 1 To NumJdgs : Tab2Dat(c, r) = "HZ" : Next
+                ElseIf FP = 3 Then
+                    For c = 1 To NumJdgs
+                        If Tab2Dat(c, r) = "HZ" Then Tab2Dat(c, r) = "AVGE"
+                    Next
+                End If
+            Next
             Call Log_RawHZfixed()
             Tab3Dat = CType(Tab2Dat.Clone, String(,))
             ReDim Tab4Dat(NumJdgs, Tline - 1)
@@ -146,7 +167,7 @@ Partial Public Class Frm_ResultsCalculate
             For r = 1 To Tline - 1
                 Sm = 0 : n = 0
                 For c = 1 To NumJdgs
-                    If IsNumeric(Tab2Dat(c, r)) And Not (FP <> 1 And c = CJ) Then Sm += CDbl(Tab2Dat(c, r)) : n += 1
+                    If IsNumeric(Tab2Dat(c, r)) And Not ((FP = 2 Or FP = 4) And c = CJ) Then Sm += CDbl(Tab2Dat(c, r)) : n += 1
                 Next
                 For c = 1 To NumJdgs
                     If Not IsNumeric(Tab4Dat(c, r)) Then
@@ -185,8 +206,7 @@ Partial Public Class Frm_ResultsCalculate
                         End If
                     Next
                     Tab6Dat(c, m) = CStr(Sm)
-                    If Not (FP <> 1 And c = CJ) Then Tot += Sm : n += 0
-                Next
+                                    Next
                 If 10 * Kf > SeqMax(Sq) Then SeqMax(Sq) = 10 * Kf
             Next
 
@@ -203,13 +223,13 @@ Partial Public Class Frm_ResultsCalculate
             End If
             n = 0
             For c = 1 To NumJdgs
-                If Not (FP <> 1 And c = CJ) Then n += 1
+                If Not ((FP = 2 Or FP = 4) And c = CJ) Then n += 1
             Next
             For m = 1 To PwithMks
                 Tab7Dat(0, m) = Tab6Dat(0, m)
                 Sm = 0
                 For c = 1 To NumJdgs
-                    If Not (FP <> 1 And c = CJ) Then Sm += Val(Tab7Dat(c, m))
+                    If Not ((FP = 2 Or FP = 4) And c = CJ) Then Sm += Val(Tab7Dat(c, m))
                 Next
                 p = CInt(Val(Strings.Right(Tab6Dat(0, m), 3)))
                 Sm = If(n > 0, Sm / n, 0) - PilPens(p)
@@ -257,7 +277,7 @@ Partial Public Class Frm_ResultsCalculate
             Next
         Next
         ReDim FinMtx(Last, Cols.Count)
-        FinMtx(0, 0) = "Pos" : FinMtx(1, 0) = "No" : FinMtx(2, 0) = "Pilot" : FinMtx(3, 0) = "Nat"
+        FinMtx(0, 0) = "Pilot No" : FinMtx(1, 0) = "Pos" : FinMtx(2, 0) = "Pilot" : FinMtx(3, 0) = "Nat"
         FinMtx(4, 0) = "HC" : FinMtx(5, 0) = "Type" : FinMtx(6, 0) = "Reg"
         For Sq = 1 To NumSeqs
             FinMtx(6 + Sq, 0) = GetX("seq" & Mid(ReportSeqs, 1 + (Sq - 1) * 2, 2) & "_title")
@@ -267,7 +287,6 @@ Partial Public Class Frm_ResultsCalculate
             p = Cols(n - 1)
             Dim PK As String = "pilot" & CStr(p).PadLeft(3, "0"c) & "_"
             FinMtx(0, n) = "P" & CStr(p).PadLeft(3, "0"c)
-            FinMtx(1, n) = CStr(p)
             FinMtx(2, n) = GetxSomeName("pilot", p)
             FinMtx(3, n) = GetX(PK & "nat")
             FinMtx(5, n) = GetX(PK & "actype")
@@ -284,14 +303,25 @@ Partial Public Class Frm_ResultsCalculate
             FinMtx(Last - 2, n) = CStr(Tot)
             FinMtx(Last - 1, n) = CStr(If(Poss > 0, 100 * Tot / Poss, 0))
         Next
-        ' rank on the total (or the percentage when the report ranks by percent); equal scores share a rank
+        ' rank on the total (or the percentage when the report ranks by percent); equal scores share a rank,
+        ' and the columns are put in rank order
         Dim Rk As Integer = If(Mid(Flags, 12, 1) = "P", Last - 1, Last - 2)
         For n = 1 To Cols.Count
             R = 1
             For c = 1 To Cols.Count
                 If CDbl(FinMtx(Rk, c)) > CDbl(FinMtx(Rk, n)) + 0.0000000001 Then R += 1
             Next
-            FinMtx(Last, n) = CStr(R)
+            FinMtx(Last, n) = CStr(R) : FinMtx(1, n) = CStr(R)
+        Next
+        Dim Tmp As String
+        For n = 1 To Cols.Count - 1
+            For c = 1 To Cols.Count - n
+                If Val(FinMtx(Last, c)) > Val(FinMtx(Last, c + 1)) Then
+                    For R = 0 To Last
+                        Tmp = FinMtx(R, c) : FinMtx(R, c) = FinMtx(R, c + 1) : FinMtx(R, c + 1) = Tmp
+                    Next
+                End If
+            Next
         Next
     End Sub
 
