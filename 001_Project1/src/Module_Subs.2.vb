@@ -115,9 +115,10 @@ Partial Module Module_Subs
 
     ''' <summary>
     ''' Loads PilotMarks for SequenceNumber and PilotNumber from the &lt;marks_SSpPPPJrr&gt; lines:
-    ''' row r (1-15) is the r-th panel place of RawShtInf, two characters per column 1-33
-    ''' (figures 1-20, overall K's 21-23, penalty counts 24-31, times 32-33), column 0 the judge
-    ''' number. Row 0 ("J00") holds the status code (3) and the disqualification reason;
+    ''' row r (1-15) is the r-th panel place of RawShtInf ("J50" for the summary column in place
+    ''' 15): file codes two characters a column for 1-23 (figures 1-20 in tenths, "Tn", "HZ" ...,
+    ''' then the overall K's), three a column for 24-33 (penalty counts, times); column 0 the
+    ''' judge's clipboard number. Row 0 ("J00") holds the status code (3) and the disqualification reason;
     ''' PilotMarks(0, 0) is the count of rows found plus "c" (complete) or "b" (some missing), ""
     ''' when none.
     ''' </summary>
@@ -131,10 +132,14 @@ Partial Module Module_Subs
         For r = 1 To Math.Min(Nj, 15)
             PilotMarks(r, 0) = CStr(Val(Strings.Left(RawShtInf(1, r), 2)))
             Ln = CStr(GetX(Mk & CStr(r).PadLeft(2, "0"c)))
+            If Ln = "" And r = 15 Then Ln = CStr(GetX(Mk & "50"))
             If Ln > "" Then
                 Found += 1
-                For c = 1 To 33
+                For c = 1 To 23
                     PilotMarks(r, c) = Trim(Mid(Ln, 2 * c - 1, 2))
+                Next
+                For c = 24 To 33
+                    PilotMarks(r, c) = Trim(Mid(Ln, 47 + (c - 24) * 3, 3))
                 Next
             End If
         Next
