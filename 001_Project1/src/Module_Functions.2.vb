@@ -1,4 +1,4 @@
-Imports System.Drawing.Printing
+﻿Imports System.Drawing.Printing
 Imports System.IO
 
 Partial Module Module_Functions
@@ -362,8 +362,9 @@ Partial Module Module_Functions
         Dim SoundFile As String = Type.Replace("!", "")
         Try
             ' Play runs in the background and returns before the sound ends. A missing file is
-            ' ignored, and OK is returned unchanged.
-            My.Computer.Audio.Play(DirAppc & "/" & SoundFile & ".wav")
+            ' skipped (under Mono its background load would end the program), and OK is returned
+            ' unchanged.
+            If IO.File.Exists(DirAppc & "/" & SoundFile & ".wav") Then My.Computer.Audio.Play(DirAppc & "/" & SoundFile & ".wav")
         Catch ex As Exception
             ' Do nohing;
         End Try
