@@ -97,4 +97,17 @@ Public Class SharedTests
         Assert.Equal("", chosen)
     End Sub
 
+    <Fact>
+    Public Sub FileOpen_OpensTheContestChosenInTheExplorer()
+        NewWorkDir()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim f = Project1.My.MyProject.Forms.Frm_MainForm
+            f.Show()
+            f.menu_file.DropDownItems("menu_file_open").PerformClick()
+            Assert.Equal("DRARATIA v5 Example Contest File.ctx", f.TextFilename.Text)
+            Assert.True(f.menu_sequence.Enabled)
+            f.Close()
+        End Using
+    End Sub
+
 End Class
