@@ -64,6 +64,7 @@ rsa_private_key_file=$KEY
 force_local_logins_ssl=NO
 force_local_data_ssl=NO
 require_ssl_reuse=NO
+strict_ssl_read_eof=NO
 ssl_ciphers=HIGH
 xferlog_enable=NO
 CFG

@@ -1,5 +1,8 @@
 ' Stand-in for the commercial Limilabs FTP client (Ftp.dll), which no registry serves: only the
-' members that the parts call. Work in progress: the transfers are written by the FTP issue.
+' members that the parts call, each doing its real work through FluentFTP (NuGet, MIT).
+' One Ftp is one control connection, so several may run at once on different threads.
+Imports FluentFTP
+
 Namespace Limilabs.FTP
     Public Class Log
         Public Shared Enabled As Boolean
@@ -40,41 +43,79 @@ Namespace Limilabs.FTP.Client
         Public ReadOnly Property SSLConfiguration As New SslConfiguration
         Public Event ServerCertificateValidate As EventHandler(Of ServerCertificateValidateEventArgs)
         Public Event Progress As EventHandler(Of ProgressEventArgs)
+        Private ReadOnly Client As New FtpClient()
+
+        Public Sub New()
+            ' A certificate passes when the platform finds no fault, unless a handler decides otherwise.
+            AddHandler Client.ValidateCertificate,
+                Sub(c, e)
+                    Dim args As New ServerCertificateValidateEventArgs With {.SslPolicyErrors = e.PolicyErrors, .IsValid = (e.PolicyErrors = System.Net.Security.SslPolicyErrors.None)}
+                    RaiseEvent ServerCertificateValidate(Me, args)
+                    e.Accept = args.IsValid
+                End Sub
+        End Sub
 
         Public Sub Connect(host As String)
             Connect(host, 21)
         End Sub
+        ''' <summary>Reaches the server; the session itself opens at Login, after any AuthTLS.</summary>
         Public Sub Connect(host As String, port As Integer)
-            Throw New NotImplementedException()
+            Using probe As New System.Net.Sockets.TcpClient(host, port)
+            End Using
+            Client.Host = host
+            Client.Port = port
         End Sub
         Public Sub AuthTLS()
-            Throw New NotImplementedException()
+            Client.Config.EncryptionMode = FtpEncryptionMode.Explicit
+            If SSLConfiguration.EnabledSslProtocols <> 0 Then Client.Config.SslProtocols = SSLConfiguration.EnabledSslProtocols
         End Sub
+        ''' <summary>Throws when the server refuses the user or password.</summary>
         Public Sub Login(user As String, password As String)
-            Throw New NotImplementedException()
+            Client.Credentials = New System.Net.NetworkCredential(user, password)
+            Client.Config.DataConnectionType = If(Mode = FtpMode.Active, FtpDataConnectionType.AutoActive, FtpDataConnectionType.AutoPassive)
+            Client.Connect()
         End Sub
+        ''' <summary>Relative (may be several levels, "a/b") or absolute.</summary>
         Public Sub ChangeFolder(folder As String)
-            Throw New NotImplementedException()
+            Client.SetWorkingDirectory(folder)
         End Sub
+        ''' <summary>The current folder's entries, "." and ".." first, as the servers list them.</summary>
         Public Function GetList() As List(Of FtpItem)
-            Throw New NotImplementedException()
+            Dim items As New List(Of FtpItem) From {New FtpItem With {.Name = "."}, New FtpItem With {.Name = ".."}}
+            For Each i As FtpListItem In Client.GetListing()
+                If i.Name = "." OrElse i.Name = ".." Then Continue For
+                Dim isFile As Boolean = (i.Type = FtpObjectType.File)
+                items.Add(New FtpItem With {.Name = i.Name, .IsFile = isFile, .ModifyDate = i.Modified, .Size = If(isFile, i.Size, CType(Nothing, Long?))})
+            Next
+            Return items
         End Function
+        ''' <summary>Overwrites the local file; raises Progress as it goes.</summary>
         Public Sub Download(remotePath As String, localPath As String)
-            Throw New NotImplementedException()
+            If Client.DownloadFile(localPath, remotePath, FtpLocalExists.Overwrite, FtpVerify.None, AddressOf OnProgress) = FtpStatus.Failed Then
+                Throw New System.IO.IOException("Download failed: " & remotePath)
+            End If
         End Sub
+        ''' <summary>Overwrites the remote file.</summary>
         Public Sub Upload(remotePath As String, localPath As String)
-            Throw New NotImplementedException()
+            If Client.UploadFile(localPath, remotePath, FtpRemoteExists.Overwrite, False, FtpVerify.None, AddressOf OnProgress) = FtpStatus.Failed Then
+                Throw New System.IO.IOException("Upload failed: " & remotePath)
+            End If
         End Sub
         Public Sub DeleteFile(remotePath As String)
-            Throw New NotImplementedException()
+            Client.DeleteFile(remotePath)
         End Sub
         Public Function FileExists(remotePath As String) As Boolean
-            Throw New NotImplementedException()
+            Return Client.FileExists(remotePath)
         End Function
         Public Sub Close()
+            If Client.IsConnected Then Client.Disconnect()
         End Sub
         Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
+            Client.Dispose()
+        End Sub
+
+        Private Sub OnProgress(p As FtpProgress)
+            If p.Progress >= 0 Then RaiseEvent Progress(Me, New ProgressEventArgs With {.Percentage = Math.Round(p.Progress)})
         End Sub
     End Class
 End Namespace
