@@ -4,7 +4,6 @@ Imports System.Drawing.Printing
 Imports System.Text.Encoding
 Imports System.Data.OleDb
 
-Imports FTP
 
 Partial Public Class Frm_FO_CreateAll
     Inherits System.Windows.Forms.Form

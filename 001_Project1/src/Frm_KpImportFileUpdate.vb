@@ -1,7 +1,6 @@
 Imports System.IO
 
 Imports Limilabs.FTP.Client
-Imports Type = Limilabs.FTP.Client.Type
 
 ' K+P import file update from DRARATIA-online
 Public Class Frm_KpImportFileUpdate
@@ -51,7 +50,7 @@ Private Sub Frm_ArchiveContestFiles_Shown(sender As Object, e As EventArgs) Hand
             Lab_Progress.Refresh()
             Try
                 MyList = Myftp.GetList
-                For FIle = 0 To MyList.Count
+                For FIle = 0 To MyList.Count - 1
                     If MyList.Item(FIle).Name = "impexpkp.ctx" Then
                         Lab_FileDate.Text = "Date of available K+P file: " _
                             & Format(MyList.Item(FIle).ModifyDate, "dd/MM/yyyy")

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports Ftp
 Partial Public Class Frm_ResultsCalculate
     Inherits System.Windows.Forms.Form
 

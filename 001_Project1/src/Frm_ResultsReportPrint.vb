@@ -1,7 +1,6 @@
 Imports System.Drawing.Printing
 Imports System.IO
 Imports MigraDoc.DocumentObjectModel.Shapes
-Imports Ftp
 Imports System.Drawing.Imaging
 Imports System.ComponentModel
 

@@ -4,7 +4,6 @@ Imports System.Drawing.Printing
 Imports System.Runtime.InteropServices.Marshal
 Imports Microsoft.Win32
 Imports System.Drawing.Drawing2D
-Imports Ftp
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Friend Class Frm_ResultsReportsCreate

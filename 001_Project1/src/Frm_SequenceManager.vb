@@ -1,6 +1,5 @@
 Imports System.Drawing.Printing
 Imports System.Runtime.InteropServices
-Imports Ftp.Utilities
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Frm_SequenceManager

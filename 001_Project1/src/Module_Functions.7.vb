@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.IO.File
-Imports Ftp
 Imports System.Runtime.InteropServices
 Imports System.Drawing.Printing
 
