@@ -856,8 +856,9 @@ Module Module_ftp
         End Select
 
         PwArrayBuild()
-        ftp_host = "ftp.results-host.example"
-        ftp_username = "<ftp-username>"
+        Dim FtpServer() As String = System.IO.File.ReadAllLines(DirAppc & "/ftpserver.txt")   ' host, user
+        ftp_host = FtpServer(0)
+        ftp_username = FtpServer(1)
         ftp_password = DeCrypt(PwArray(0))
         ftp_type = "f"
         ftp_portnum = ""
@@ -935,13 +936,14 @@ Module Module_ftp
 
         Try
 
-            ftp_host = "ftp.results-host.example"
+            Dim FtpServer() As String = System.IO.File.ReadAllLines(DirAppc & "/ftpserver.txt")   ' host, user
+            ftp_host = FtpServer(0)
 
             MyftpC.SSLConfiguration.EnabledSslProtocols = Security.Authentication.SslProtocols.Tls12
             MyftpC.Connect(ftp_host)                                        '  connect without port number.
             MyftpC.AuthTLS()
 
-            MyftpC.Login("<ftp-username>", "<ftp-password>")
+            MyftpC.Login(FtpServer(1), "<ftp-password>")
             MyftpC.ChangeFolder("draratia-online/draratia-v5")
 
             Dim folderItems = MyftpC.GetList()
@@ -987,11 +989,12 @@ Module Module_ftp
 
         If (NewVerSize > 0 And NewVerName > "") Then
 
-            Dim VINaNewPart As String = Right(SoftVer, Len(SoftVer) - 24)
-            Dim NewVerString As String = Right(SoftVer, Len(SoftVer) - 24)   ' seems that this may long in Feb 2022
+            Dim VINaNewPart As String = Right(SoftVer, 8)   ' the build date, dd/mm/yy
+            Dim NewVerString As String = Mid(VINaNewPart, 4, 3) & Mid(VINaNewPart, 1, 2) & "/" + Mid(VINaNewPart, 7, 2)   ' mm/dd/yy
 
-            Dim VNAdate As String = Mid(NewVerName, 6, 2) & "/" & Mid(NewVerName, 9, 2) & "/" & Mid(NewVerName, 12, 2)   '    day/month/year
-            Dim NewVer As String = Mid(VNAdate, 5, 3) & Mid(VNAdate, 2, 2) & "/" + Mid(VNAdate, 8, 2)
+            ' "DRARATIA_dd-mm-yy..install.exe"
+            Dim VNAdate As String = Mid(NewVerName, 10, 2) & "/" & Mid(NewVerName, 13, 2) & "/" & Mid(NewVerName, 16, 2)   '    day/month/year
+            Dim NewVer As String = Mid(VNAdate, 4, 3) & Mid(VNAdate, 1, 2) & "/" + Mid(VNAdate, 7, 2)
 
             Try
                 OldVerDate = CDate(VINaNewPart)
@@ -1033,6 +1036,7 @@ Module Module_ftp
             Frm_MainForm.Lab_UpdateCheck.Text = "There is an update"
             Frm_GetNewDraratiaBuild.NewVerDate = NewVerDate ' set module level variables for showing dialog
             Frm_GetNewDraratiaBuild.NewVerSize = NewVerSize ' set module level variables for showing dialog
+            Frm_GetNewDraratiaBuild.OldVerDate = SoftVer
             Frm_GetNewDraratiaBuild.ShowDialog()
 
         ElseIf DraratiaUpdate = "False" Then

@@ -12,6 +12,7 @@ Public Class Frm_GetNewDraratiaBuild
     Friend GotDev, GotDraratia, GotTemp As Boolean
     Dim MyFtp As Ftp
     Friend MsgStyle = MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground
+    Friend NewVerDate As Date, NewVerSize As Integer, OldVerDate As String  ' set by the caller; OldVerDate is the version text
 
     Sub Frm_Update_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -26,6 +27,7 @@ Public Class Frm_GetNewDraratiaBuild
 
         If OldVerDate = "None" Then
             Close()
+            Exit Sub
         End If
 
         DirTemp = My.Computer.FileSystem.SpecialDirectories.Temp
@@ -59,8 +61,9 @@ Public Class Frm_GetNewDraratiaBuild
         AddHandler MyFtp.ServerCertificateValidate, AddressOf ValidateCerificate
         Try
 
-            MyFtp.Connect("ftp.update-host.example")
-            MyFtp.Login("ftp_user_placeholder", "ftp_password_placeholder")
+            Dim FtpServer() As String = File.ReadAllLines(DirAppc & "/ftpserver.txt")   ' host, user
+            MyFtp.Connect(FtpServer(0))
+            MyFtp.Login(FtpServer(1), "ftp_password_placeholder")
             MyFtp.ChangeFolder("draratia-online/draratia-v5")
             Dim MyFtpItems As Generic.List(Of FtpItem) = MyFtp.GetList()
 
@@ -93,9 +96,10 @@ Public Class Frm_GetNewDraratiaBuild
         If Not GotDev Or Not GotDraratia Then
             Close()
         Else
-            OldS = "#" & Microsoft.VisualBasic.Right(OldVerDate, Len(OldVerDate) - 24) & "#"
-            Old2S = "#" & OldVerDate & "#"
-            NewS = "#" & Mid(NewVerName, 6, 2) & "/" & Mid(NewVerName, 9, 2) & "/" & Mid(NewVerName, 12, 2) & "#"
+            OldS = "#" & Microsoft.VisualBasic.Right(OldVerDate, 8) & "#"   ' the build date, dd/mm/yy
+            Old2S = "#" & Mid(OldS, 5, 3) & Mid(OldS, 2, 2) & "/" & Mid(OldS, 8, 2) & "#"
+            ' "DRARATIA_dd-mm-yy..install.exe"
+            NewS = "#" & Mid(NewVerName, 10, 2) & "/" & Mid(NewVerName, 13, 2) & "/" & Mid(NewVerName, 16, 2) & "#"
             New2S = "#" & Mid(NewS, 5, 3) & Mid(NewS, 2, 2) & "/" & Mid(NewS, 8, 2) & "#"
             Try
                 OldD = CDate(OldS)
@@ -205,9 +209,10 @@ Public Class Frm_GetNewDraratiaBuild
             AddHandler MyFtp.ServerCertificateValidate, AddressOf ValidateCerificate
             AddHandler MyFtp.Progress, AddressOf Ftp_Progress
             MsgTrigger = 1
-            MyFtp.Connect("ftp.update-host.example")
+            Dim FtpServer() As String = File.ReadAllLines(DirAppc & "/ftpserver.txt")   ' host, user
+            MyFtp.Connect(FtpServer(0))
             MsgTrigger = 2
-            MyFtp.Login("ftp_user_placeholder", "ftp_password_placeholder")
+            MyFtp.Login(FtpServer(1), "ftp_password_placeholder")
             MyFtp.ChangeFolder("draratia-online/draratia-v5")
             MsgTrigger = 3
             MyFtp.Download(NewVerName, DirTemp & "/DRARATIA")
@@ -251,7 +256,7 @@ Public Class Frm_GetNewDraratiaBuild
             ' For collision avoidance, check that DRARATIA isn't running and kill it if it is ...
             For Each clProc As Process In AllProcs
                 Dim clProcName As String = Trim(clProc.ProcessName)
-                If clProcName = "DRARATIA - Aerobatic Contest Results Organiser" Then
+                If clProcName = "DRARATIA - Aerobatic Contest Results Organiser" And clProc.Id <> Process.GetCurrentProcess().Id Then
                     MessageBox.Show("DRARATIA will now be closed and new build " & NewVerDate & " installed.", "Ready to Install ...", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     clProc.Kill()
                 End If
