@@ -9,7 +9,7 @@ Public Class Frm_FlagImports
         Yadd = Frm_FlagSetTLAs.Location.Y
         Me.SetDesktopLocation(Xadd, Yadd)
 
-        Me.Text = "  Assign National/Team flag to line " & Val(Right(Ident1, 2))
+        Me.Text = "  Assign National/Team flag to line " & Val(Strings.Right(Ident1, 2))
         ImageList_AddFlags(ImageList_NatFlags)
         Dim objLstVitem As ListViewItem
         If LstV_Flags.Items.Count > 0 Then                     'Remove any existing items

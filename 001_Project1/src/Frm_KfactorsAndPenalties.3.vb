@@ -228,7 +228,7 @@ Partial Public Class Frm_KfactorsAndPenalties
 
         ' The last character of SeqDesc(3) selects the layout, 1, 2 or 3. With any other value the
         ' Select below sets no header or info texts, so those from the previous sequence stay.
-        K123 = Right(SeqDesc(3, SeqNum), 1)
+        K123 = Strings.Right(SeqDesc(3, SeqNum), 1)
 
         'Next coding is to Setup K-factors area per type of event and/or screen layout:        
         Lab_SFleft.Enabled = False

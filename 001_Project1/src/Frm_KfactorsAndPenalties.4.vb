@@ -28,7 +28,7 @@ Partial Public Class Frm_KfactorsAndPenalties
                 End If
             Next
         End If
-        Dim pIL As String = Left(ComboPilotName.SelectedItem.ToString, 3)
+        Dim pIL As String = Strings.Left(ComboPilotName.SelectedItem.ToString, 3)
         If IsNumeric(pIL) Then
             PilotNumber = Val(pIL)
             GetxFlags()
@@ -40,7 +40,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         End If
         ' When K123 is 1, only the pilot choice is recorded in Flags and the form is not refilled.
         If K123 = 1 Then Exit Sub
-        LastPil = Val(Left(ComboPilotName.SelectedItem.ToString, 3))
+        LastPil = Val(Strings.Left(ComboPilotName.SelectedItem.ToString, 3))
         ' ComboFUident_SelectedIndexChanged returns early while the combo is disabled, so clearing
         ' its selection here neither copies the data nor marks it updated.
         ComboFUident.Enabled = False

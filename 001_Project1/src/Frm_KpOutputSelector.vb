@@ -544,14 +544,14 @@ SnextSeq:
         Select Case Rname
             Case "Print"
                 Pset.Landscape = True
-                PrintTheJob(SkipDialog, PrintDocument1, PrintDialog1, Mid(Flags, 4, 1))
+                PrintTheJob(SkipDialog, PrintDocument1, PrintDialog1, Mid(Flags, 4, 1), False)
                 ' The flag array is replaced after printing, so TxStore3 entries from index 2 on
                 ' are gone.
                 TxStore3 = New String(1, 1) {}
                 Me.Close()
             Case "dialog"
                 PrintDialogShow(SkipDialog, PrintDocument1, PrintDialog1)
-                If OK = True Then PrintTheJob(SkipDialog, PrintDocument1, PrintDialog1, Mid(Flags, 4, 1))
+                If OK = True Then PrintTheJob(SkipDialog, PrintDocument1, PrintDialog1, Mid(Flags, 4, 1), False)
             Case "Preview"
                 Pset.PrinterSettings.PrinterName = GetDefaultPrinter()
                 Pset.Landscape = True

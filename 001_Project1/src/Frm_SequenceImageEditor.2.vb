@@ -261,7 +261,7 @@ Partial Public Class Frm_SequenceImageEditor
 
         ' The last character of SeqDesc(3, SeqNum) must be a digit, or CInt throws. Values 1 and 3
         ' mean no pilot or ident letter applies to the image.
-        K123 = CInt(Right(SeqDesc(3, SeqNum), 1))
+        K123 = CInt(Strings.Right(SeqDesc(3, SeqNum), 1))
         If K123 = 1 Or K123 = 3 Then                                                                ' VdFc6 or judges composite
             ComboPilotName.Enabled = False
             ComboPilotName.SelectedIndex = -1
@@ -433,7 +433,7 @@ Partial Public Class Frm_SequenceImageEditor
         tx = tx.Replace(" ≡", "")
         ' After the " ≡" marker is stripped, the last character is the ident letter. "... B ≡"
         ' gives "Free Unknown B".
-        ImgTitle2 = "Free Unknown " & Right(tx, 1)                                                              ' v4.4.8643.20276 - just copy the ident letter part of the string
+        ImgTitle2 = "Free Unknown " & Strings.Right(tx, 1)                                                              ' v4.4.8643.20276 - just copy the ident letter part of the string
         If HdrStrip_2.Text = ImgSrc6 _
            Then                                                                                                 ' set pre-selected status
             WorkStarted = False

@@ -210,9 +210,6 @@ Partial Public Class Frm_SequenceManager
             End If
         End If
 
-        '--- Tell the form keydown handler to call routine AnyTime_KeyDown when ANY key is pressed
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
-
         ' The list is filled earlier in Load, so K1UpdateReqd is already set by the time Shown
         ' fires.
         AddHandler Shown, AddressOf K1_LegacyNotice
@@ -259,7 +256,7 @@ Partial Public Class Frm_SequenceManager
                 '--- SeqDesc 10  O Known/Unknown style manoeuvres
 
                 '--- Class -----------------------------------------------
-                ShortTitle = Left(SeqDesc(2, Lnum), 3)
+                ShortTitle = Strings.Left(SeqDesc(2, Lnum), 3)
                 ' Sub-item positions are fixed by the order of the Add calls: 1 class, 3 active, 7
                 ' scoring, 8 sequence number. AddBadLevels and DoTheLineColours read them by
                 ' index, so each section must add exactly one sub-item.
@@ -281,7 +278,7 @@ Partial Public Class Frm_SequenceManager
                     Me.Close()
                     Exit Sub
                 End If
-                ShortTitle = Left(SeqDesc(1, Lnum), 3)
+                ShortTitle = Strings.Left(SeqDesc(1, Lnum), 3)
                 ' Only values starting with "Act" show "Yes", and DoTheLineColours tests for that
                 ' exact text.
                 If ShortTitle = "Act" Then ShortTitle = "Yes" Else ShortTitle = "No"

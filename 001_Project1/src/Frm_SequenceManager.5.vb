@@ -1,7 +1,7 @@
 Partial Public Class Frm_SequenceManager
     Inherits Form
 
-    Private Sub ShowSaveList(sender As Object, e As MouseEventArgs)
+    Private Sub ShowSaveList(sender As Object, e As MouseEventArgs) Handles Btn_CloseForm.MouseMove
 
         ' Show the State-Change droplist popup menu ...
 
@@ -46,7 +46,7 @@ Partial Public Class Frm_SequenceManager
         Timer_DropList.Stop()
     End Sub
 
-    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs)
+    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
 
         ' Show the Output droplist popup menu ...
 
@@ -65,7 +65,7 @@ Partial Public Class Frm_SequenceManager
         Timer_DropList.Stop()
     End Sub
 
-    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs) Handles Timer_DropList.Tick
 
         CheckMousePos()
 
@@ -181,13 +181,13 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub SomethingHasChanged(sender As Object, e As EventArgs)
+    Private Sub SomethingHasChanged(sender As Object, e As EventArgs) Handles ComboSeqLevel.SelectedIndexChanged, Combo_SeqName.TextChanged, Combo_RepHdr.TextChanged
 
         SetAddBtn()
 
     End Sub
 
-    Private Sub ComboK1K2K3_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboK1K2K3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboK1K2K3.SelectedIndexChanged
 
         Select Case ComboK1K2K3.SelectedIndex
 
@@ -226,7 +226,7 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub Txt_MaxK2_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Txt_MaxK2_GotFocus(sender As Object, e As EventArgs) Handles Txt_MaxK2.GotFocus
 
         ' Only display the MaxK instructions if it matters ...
 
@@ -242,11 +242,11 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub Txt_MaxK2_LostFocus(sender As Object, e As EventArgs)
+    Private Sub Txt_MaxK2_LostFocus(sender As Object, e As EventArgs) Handles Txt_MaxK2.LostFocus
         Pan_MaxKinst1.Visible = False
     End Sub
 
-    Private Sub Txt_MaxK2_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Txt_MaxK2_TextChanged(sender As Object, e As EventArgs) Handles Txt_MaxK2.TextChanged
 
         Dim MaxK2, TempN As String
         MaxK2 = Trim(Txt_MaxK2.Text)
@@ -313,7 +313,7 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub Menu_SortingClick(sender As Object, e As EventArgs)
+    Private Sub Menu_SortingClick(sender As Object, e As EventArgs) Handles Menu_SortLock.Click, Menu_SortLevel.Click, Menu_SortTitle.Click, Menu_SortActive.Click, Menu_SortHeader.Click, Menu_SortKstyle.Click, Menu_SortMaxK.Click, Menu_SortCalcMethod.Click, Menu_SortSeqNo.Click, Menu_SortWarmUp.Click
 
         ' Set the file sort order here from the Context-menu's returned string ...
         Dim RtnStr As String = sender.ToString
@@ -353,7 +353,7 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub LstV_seq_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub LstV_seq_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles LstV_Seq.ColumnClick
 
         ' Set the file sort order here from the column header clicked ...
         GetxFlags()
@@ -426,14 +426,14 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub LstV_Seq_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub LstV_Seq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LstV_Seq.SelectedIndexChanged
 
         Get_LstV_Seq_LineClicked(sender, e)
         If LstV_Seq.SelectedItems.Count = 0 Then Exit Sub
 
     End Sub
 
-    Private Sub LasV_Seq_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub LasV_Seq_DoubleClick(sender As Object, e As EventArgs) Handles LstV_Seq.DoubleClick
 
         Get_LstV_Seq_LineClicked(sender, e)
         Btn_EditSeq_Click(sender, e)
@@ -457,7 +457,7 @@ Partial Public Class Frm_SequenceManager
             Clicked_at = SeqList(0)
             ' The sequence number comes from the last two characters of column 8; Val gives 0 when
             ' they hold no digits, e.g. a text ending "07" gives 7.
-            SeqNo = CInt(Val(Right(LstV_Seq.Items(Clicked_at).SubItems(8).Text, 2)))
+            SeqNo = CInt(Val(Strings.Right(LstV_Seq.Items(Clicked_at).SubItems(8).Text, 2)))
 
             Select Case LstV_Seq.Items(Clicked_at).ImageIndex
 
@@ -527,7 +527,7 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub TimerLockedLineDeselect()
+    Private Sub TimerLockedLineDeselect() Handles Timer_LineSel.Tick
 
         ' The timer is stopped first so the deselect happens once per start.
         Timer_LineSel.Stop()
@@ -539,7 +539,7 @@ Partial Public Class Frm_SequenceManager
 
     End Sub
 
-    Private Sub Btn_EditSeq_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_EditSeq_Click(sender As Object, e As EventArgs) Handles Btn_EditSeq.Click
 
         'Switching the Add button to edit mode also ...
         Dim SelectedSeqs As ListView.SelectedListViewItemCollection = LstV_Seq.SelectedItems

@@ -8,7 +8,7 @@ Partial Public Class Frm_SequenceManager
     ''' Adds a new sequence, or saves the one being edited, in both LstV_Seq and SeqDesc. In
     ''' SeqDesc, column 0 is never used for a sequence.
     ''' </summary>
-    Private Sub Btn_SeqAdd_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_SeqAdd_Click(sender As Object, e As EventArgs) Handles Btn_SeqAdd.Click
         Dim SeqsSoFar, N As Integer
         Dim FirstTime As Boolean = True
         Dim LN As String

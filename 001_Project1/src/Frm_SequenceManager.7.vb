@@ -11,7 +11,7 @@ Partial Public Class Frm_SequenceManager
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs) Handles Menu_DiscardExit.Click, ToolStrip_DiscardExit.Click
         IsUpdated = False
         Frm_MainForm.SetMainMenus_FileOpen(sender, e, True)
         Me.Close()
@@ -37,7 +37,7 @@ Partial Public Class Frm_SequenceManager
     ''' Runs once per page. ReStartHere, Level and SeqCount are fields so the next call resumes
     ''' where a page break left off. Case 0 resets them at the start of each document or copy.
     ''' </summary>
-    Private Sub PrintDocument1_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         PrintBGthisline = False
         Dim lines As Integer
         Dim nxt As String
@@ -239,7 +239,7 @@ Partial Public Class Frm_SequenceManager
         End If
     End Sub
 
-    Private Sub Output_Print_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Output_Print.Click, Output_PrintDialog.Click, Menu_Print.Click, Menu_PrintDialog.Click, Toolstrip_Print.Click, ToolStrip_PrintDialog.Click
         Dim TitleTag As String = "admin_txtseqs"
         ReviewReportTitle(TitleTag)
         SetOutputTitleText(Menu_TitleEdit)
@@ -266,7 +266,7 @@ Partial Public Class Frm_SequenceManager
             ShowMessage(Me)
         End Try
     End Sub
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Output_Preview.Click, Menu_Preview.Click, Toolstrip_Preview.Click
         Dim TitleTag As String = "admin_txtseqs"
         ReviewReportTitle(TitleTag)
         SetOutputTitleText(Menu_TitleEdit)
@@ -295,7 +295,7 @@ Partial Public Class Frm_SequenceManager
         End Try
 
     End Sub
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         Dim PrintDlg As PrintDialog
 
         ReleaseCapture() 'Release the mouse
@@ -316,7 +316,7 @@ Partial Public Class Frm_SequenceManager
         End If
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         Frm_PreviewSheet.StartTimer()
     End Sub
 
