@@ -548,6 +548,10 @@ Partial Public Class Frm_FO_CreateAll
 
     Private Sub Frm_FO_CreateAll_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim SeqNumb As Integer
+        ' Load adds the drag handlers again on every opening, so they are removed here.
+        RemoveHandler LstV_FlyOrd.MouseDown, AddressOf LstV_MouseDown
+        RemoveHandler LstV_FlyOrd.DragOver, AddressOf LstV_DragOver
+        RemoveHandler LstV_FlyOrd.DragDrop, AddressOf LstV_DragDrop
         ' ' We do this from a button click separately, so create vars for that ..
         If ComboSeq.Items.Count = 0 Then Exit Sub
         ' Pending changes are saved first. Flags is then reloaded before only character 12 is
