@@ -153,7 +153,7 @@ Friend Class Frm_PilotMarksSwap
                     Exit Sub
                 ElseIf Pilot1FigCount = 0 And Pilot2FigCount > 0 Then
                     'the only thing to do is load all the Pilot-2 figure marks into the P1 file
-                    For SlNo = 1 To NumPils
+                    For SlNo = 1 To Pilot2FigCount
                         'load the P2 marks into the P1 file
                         Pilot2Marks = P2PilMrks(SlNo).Remove(0, 17)
                         ' Each record holds its 15-character key from character 2, the figure
@@ -165,7 +165,7 @@ Friend Class Frm_PilotMarksSwap
                     Next
                 ElseIf Pilot1FigCount > 0 And Pilot2FigCount = 0 Then
                     'the only thing to do is load all the Pilot-1 figure marks into the P2 file
-                    For SlNo = 1 To NumPils
+                    For SlNo = 1 To Pilot1FigCount
                         'load the P1 marks into the P2 file
                         Pilot1Marks = P1PilMrks(SlNo).Remove(0, 17)
                         PutX(Pilot2Key + Mid(P1PilMrks(SlNo), 14, 3), Pilot1Marks)
