@@ -65,17 +65,33 @@ Public Class MarksTests
         End Using
     End Sub
 
-    ''' <summary>Like TestEnv.Answer, also noting the title of each message box it answers.</summary>
+    ''' <summary>
+    ''' Like TestEnv.Answer(Yes), also noting the title of each box it answers; in the pilots' swap
+    ''' dialog it clicks Swap.
+    ''' </summary>
     Private Function AnswerNoting(Seen As List(Of String)) As IDisposable
         Dim t As New Timer With {.Interval = 150}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal Then Seen.Add(Trim(f.Text)) : f.DialogResult = DialogResult.Yes : Exit For
-                               Next
+                               Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing OrElse f.Tag IsNot Nothing Then Exit Sub
+                               Seen.Add(Trim(f.Text))
+                               If TypeOf f Is Frm_PilotMarksSwap Then
+                                   f.Tag = "clicked" : f.BeginInvoke(Sub() CType(f, Frm_PilotMarksSwap).Btn_Swap.PerformClick())
+                               Else
+                                   f.DialogResult = DialogResult.Yes
+                               End If
                            End Sub
         t.Start()
         Return t
     End Function
+
+    ''' <summary>Stores marks lines for pilots 1 and 2 of sequence 1 (judges 01-03).</summary>
+    Private Sub StoreMarks(ParamArray Lines() As String)
+        For Each L In Lines
+            DraratiaCtx &= L & vbCrLf
+        Next
+        SaveCtxFile()
+    End Sub
 
     <Fact>
     Public Sub WrongKeysAndBlankOrAllAverageMarksGetTheSheetsWarnings()
@@ -131,6 +147,59 @@ Public Class MarksTests
             s.Menu_Clear.PerformClick()
             Assert.DoesNotContain("<marks_01p001", File.ReadAllText(Ctx))
             Assert.Equal("", s.TB_Ctrls("F01J01").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingASequenceAndPilotOpensHisSheet()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim p = Project1.My.MyProject.Forms.Frm_PilotToMark
+            p.Show()
+            p.ComboSeqGrp.SelectedIndex = p.ComboSeqGrp.Items.IndexOf(p.ComboSeqGrp.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            p.ComboPilotName.SelectedIndex = p.ComboPilotName.FindString("Smith John")
+            p.Btn_MakeSheet.PerformClick()                           ' the sheet shows until answered
+            Assert.Equal({1, 1}, {SequenceNumber, PilotNumber})
+            Assert.Equal(39, Project1.My.MyProject.Forms.Frm_PilotMarkSheet.TB_Ctrls.Count)   ' 3 judges x (10 figures + K), 6 penalties
+            Assert.True(p.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PilotsMarksSwap()
+        Dim Seen As New List(Of String)
+        Using AnswerNoting(Seen)
+            Dim Ctx = OpenExample()
+            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p001J02>85858585858585858585", "<marks_01p001J03>70707070707070707070")
+            Project1.My.MyProject.Forms.Frm_PilotToMark.Show()        ' its pilot list feeds the swap dialog
+            Dim s = OpenSheet(1)
+            s.Menu_SwapPilots.PerformClick()
+            Assert.Contains("Check ...", Seen)
+            Assert.Contains("<marks_01p002J02>85858585858585858585", File.ReadAllText(Ctx))
+            Assert.Contains("<marks_01p001J02>" & vbCrLf, File.ReadAllText(Ctx))
+            Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F01J02").Text)      ' the sheet now shows pilot 2
+            Assert.Equal(2, PilotNumber)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RawSheetsBatchPrintOnePagePerPilot()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
+            Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
+            r.Show()
+            r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            For Each It As ListViewItem In r.LstV_Pmark.Items
+                It.Checked = True
+            Next
+            r.Menu_Preview.PerformClick()                            ' the selected pilots go to the marks sheet's document
+            Dim Doc = Project1.My.MyProject.Forms.Frm_PilotMarkSheet.PrintDocument1
+            Doc.PrintController = New PreviewPrintController : SkipDialog = True
+            Doc.Print()                                              ' as the preview draws it
+            Assert.Equal({1, 2}, PSelected.Skip(1))
+            Assert.Equal(2, CType(Doc.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+            Assert.Equal("6" & Dc & "0", Dtab(7, 4))
         End Using
     End Sub
 
