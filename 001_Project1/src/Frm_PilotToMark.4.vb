@@ -224,8 +224,8 @@ Partial Friend Class Frm_PilotToMark
         PilotCombo_SortData()
     End Sub
 
-    Private Sub PilotCombo_SortAndDisplay(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rad_NameSortLast.CheckedChanged,
-            Rad_NameSortFirst.CheckedChanged, Rad_PsortBC.CheckedChanged, Rad_PsortPnum.CheckedChanged, Rad_PsortFO.CheckedChanged
+    Private Sub PilotCombo_SortAndDisplay(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rad_NameSortLast.Click,
+            Rad_NameSortFirst.Click, Rad_PsortBC.Click, Rad_PsortPnum.Click, Rad_PsortFO.Click
         ' A sender with any other name changes neither setting, but the flags are still saved and
         ' the list is rebuilt.
         Select Case sender.name
@@ -667,7 +667,7 @@ Partial Friend Class Frm_PilotToMark
 
     End Sub
 
-    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Level.CheckedChanged, Rad_Title.CheckedChanged, Rad_Number.CheckedChanged
+    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Level.Click, Rad_Title.Click, Rad_Number.Click
         SequenceComboSort(Me, ComboSeqGrp, Rad_Number, Rad_Level, Rad_Title, False)
     End Sub
 
