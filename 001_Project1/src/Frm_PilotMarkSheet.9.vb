@@ -135,7 +135,7 @@ Partial Friend Class Frm_PilotMarkSheet
     Private Sub KF_MarkTrans(sender As Object, e As KeyEventArgs)
         Dim Tb As TextBox = CType(sender, TextBox)
         Dim Mark As String
-        If Tb.ReadOnly Then Exit Sub
+        If Tb.ReadOnly Or Slock = "Y" Then e.SuppressKeyPress = True : Exit Sub     ' a locked sequence takes no marks
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Down
                 SelectNextControl(Tb, True, True, True, True) : e.SuppressKeyPress = True : Exit Sub
@@ -153,8 +153,9 @@ Partial Friend Class Frm_PilotMarkSheet
             DoSound("ting")
             Exit Sub
         End If
-        ' The chief judge's (or summary sheet's) hard zero is the CHZ
-        If Mark = "HZ" And Tb.BackColor = CJcolour Then Mark = "CHZ"
+        ' The chief judge's (or summary sheet's) hard zero is the CHZ, as the load shows it
+        Dim Jdg As Integer = Val(Mid(Tb.Name, 5, 2))
+        If Mark = "HZ" And ((Jdg = CJnum And FPsetting < 3) Or (Jdg = Val(Strings.Left(J15_FP4, 2)) And FPsetting = 4)) Then Mark = "CHZ"
         If Mark = "PZ" And Tb.Name.StartsWith("K") Then DoSound("ting") : Exit Sub
         Tb.Text = Mark
         RaiseEvent MarkEntered(Mark)
@@ -195,6 +196,7 @@ Partial Friend Class Frm_PilotMarkSheet
     '   Penalty boxes
     '================
     Private Sub Pen_MarkInput(sender As Object, e As KeyEventArgs)
+        If Slock = "Y" Then e.SuppressKeyPress = True : Exit Sub
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Down
                 SelectNextControl(CType(sender, Control), True, True, True, True) : e.SuppressKeyPress = True
