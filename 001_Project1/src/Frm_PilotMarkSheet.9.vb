@@ -350,9 +350,10 @@ Partial Friend Class Frm_PilotMarkSheet
 
     Private Sub SaveTheFormData(sender As Object, e As EventArgs)
         ' Writes PilotMarks (as CheckMarksForm left them) into the .ctx: one line per judge
-        ' <marks_SSpPPPJjj> with columns 1-23 (figures, then the extra K's) two characters each in
-        ' tenths ("85", "Tn", "HZ", "Bk", two spaces where there is no figure), then the penalty
-        ' columns 24-33 three characters each (three spaces for a blank)
+        ' <marks_SSpPPPJjj> (jj the panel place, 50 for the summary column) with columns 1-23
+        ' (figures, then the extra K's) two characters each in tenths ("85", "Tn", "HZ", "Bk", two
+        ' spaces where there is no figure), then the penalty columns 24-33 three characters each
+        ' (three spaces for a blank)
         Dim Fi, Col As Integer
         Dim Line, Cell, Jno As String
         If Slock = "Y" Then OK = False : Exit Sub
@@ -374,6 +375,10 @@ Partial Friend Class Frm_PilotMarkSheet
             If Fi = 15 And Array.IndexOf(JdgMatrix, 50) > 0 Then Jno = "50"
             PutX("marks_" & Format(SequenceNumber, "00") & "p" & Format(PilotNumber, "000") & "J" & Jno, Line)
         Next
+        ' A disqualification goes in row 0 ("J00"): status code D + figure, then the reason
+        If PilotMarks(0, 1) Like "D##" Then
+            PutX("marks_" & Format(SequenceNumber, "00") & "p" & Format(PilotNumber, "000") & "J00", PilotMarks(0, 1) & PilotMarks(0, 2))
+        End If
         OK = SaveCtxFile()
         IsUpdated = False
         Ctx_Save.Enabled = False
