@@ -204,6 +204,32 @@ Public Class MarksTests
     End Sub
 
     <Fact>
+    Public Sub ADisqualifiedPilotsSheetShowsAndSavesTheDisqualification()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim Ctx = OpenExample()
+            PutX("disqual01_p001", "03Low flying")                   ' as Frm_PilotDisqualify stores it
+            Dim s = OpenSheet(1)
+            Assert.True(s.Pnl_DisQual.Visible)
+            TypeSheet(s, Keys.D8, Keys.I, Keys.D7)
+            s.Ctx_Save.PerformClick()
+            Assert.Contains("<marks_01p001J00>D03Low flying", File.ReadAllText(Ctx))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSheetsApprovalFlips()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim s = OpenSheet(1)
+            s.ValidityToolStripMenuItem.PerformClick()
+            Assert.True(s.Panel_Scoresheet.Visible)
+            s.Btn_SetValidity.PerformClick()
+            Assert.Equal("N", GetX("scoreappr01_p001"))
+            Assert.Contains("NOT Approved", s.Lab_Validity.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KeySettingsAreSavedIntoKeybdTxt()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
