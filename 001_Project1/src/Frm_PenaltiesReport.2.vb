@@ -38,13 +38,14 @@ Partial Public Class Frm_PenaltiesReport
         ' One row per pilot in the fly order with marks: the counts are in the chief judge's row of PilotMarks
         GetxSeqFO(Pfo, Seq)
         For p As Integer = 1 To Pfo
-            PilotNumber = CInt(Val(Strings.Right(FoSqn(p), 2)))
+            PilotNumber = CInt(Val(FoSqn(p)))
             If PilotNumber = 0 Or InStr(DraratiaCtx, "<marks_" & CStr(Seq).PadLeft(2, "0"c) & "p" & CStr(PilotNumber).PadLeft(3, "0"c)) = 0 Then Continue For
             SetRawShtInf(Seq, PilotNumber)
             SequenceNumber = Seq
             GetPilotMarks()
-            Dim ChzRow As Integer = CInt(Val(Strings.Left(RawShtInf(1, 1), 2)))
-            If ChzRow < 0 Or ChzRow > UBound(PilotMarks, 1) Then ChzRow = 1
+            ' the counts are on the chief judge's row (the first panel place when there is none)
+            Dim ChzRow As Integer = CInt(Val(RawShtInf(0, 7)))
+            If ChzRow < 1 Or ChzRow > UBound(PilotMarks, 1) Then ChzRow = 1
             AnyPen = False
             For J = 1 To 10
                 If Cols(J) Then

@@ -54,7 +54,7 @@ Partial Public Class Frm_ResultsCalculate
                 Dim InFO(128) As Boolean
                 GetxSeqFO(Pfo, SeqNum)
                 For n = 1 To Math.Min(Pfo, PilotsToReCalc)
-                    p = CInt(Val(Strings.Right(FoSqn(n), 2)))
+                    p = CInt(Val(FoSqn(n)))
                     If p >= 1 And p <= 128 Then InFO(p) = True
                 Next
                 For p = 1 To 128 : HasMks(p) = HasMks(p) And InFO(p) : Next
@@ -72,8 +72,9 @@ Partial Public Class Frm_ResultsCalculate
             For Jx = 1 To CInt(Val(RawShtInf(0, 0)))
                 If RawShtInf(1, Jx) > "" Then
                     NumJdgs += 1
-                    n = CInt(Val(Strings.Left(RawShtInf(1, Jx), 2)))
-                    If n = CInt(Val(RawShtInf(0, 7))) Then
+                    ' RawShtInf(1, Jx): panel place (2), flags (2), register number (2)
+                    n = CInt(Val(Mid(RawShtInf(1, Jx), 5, 2)))
+                    If Val(Strings.Left(RawShtInf(1, Jx), 2)) = Val(RawShtInf(0, 7)) Then
                         Tab1Dat(NumJdgs, 0) = "ChJudge" & n : CJ = NumJdgs
                     Else
                         Tab1Dat(NumJdgs, 0) = "Judge" & n
@@ -104,7 +105,8 @@ Partial Public Class Frm_ResultsCalculate
                 ' penalties: counts in the chief judge's row (cols 24-31) times their values
                 PilPens(p) = 0
                 If Val(RawShtInf(0, 3)) > 0 Then
-                    n = CInt(Val(Strings.Left(RawShtInf(1, 1), 2)))
+                    n = CInt(Val(RawShtInf(0, 7)))
+                    If n = 0 Then n = 1
                     If n >= 0 And n <= 15 Then
                         For Jx = 1 To 8
                             PilPens(p) += Val(PilotMarks(n, 23 + Jx)) * Val(RawShtInf(3, 3 + Jx))
@@ -174,8 +176,12 @@ Partial Public Class Frm_ResultsCalculate
                         tl = Trim(Tab2Dat(c, r))
                         If IsNumeric(tl) Then
                             Tab4Dat(c, r) = tl
-                        ElseIf tl = "AVGE" Or tl = "CAVG" Or tl = "" Then
+                        ElseIf tl = "AVGE" Or tl = "CAVG" Then
                             Tab4Dat(c, r) = CStr(If(n > 0, Sm / n, 0))
+                        ElseIf tl = "" And Not ((FP = 2 Or FP = 4) And c = CJ) Then
+                            ' a scoring judge's blank mark: zero is used and the problem listed
+                            Tab4Dat(c, r) = "0"
+                            Call FigWithNoMarks(CInt(Val(Strings.Right(Tab2Dat(0, r), 3))), GetxSomeName("pilot", CInt(Val(Strings.Right(Tab2Dat(0, r), 3)))), CInt(Val(Mid(Strings.Right(Tab2Dat(0, r), 6), 1, 2))))
                         Else
                             Tab4Dat(c, r) = "0"
                         End If

@@ -42,7 +42,6 @@ Partial Friend Class Frm_ResultsReportPrint
 		Timer_WarmUp.Interval = 3000
 		ValidatexFPSstatus() 'this must be done before FPS_Status is set, in next line
 		Set_FPSstatus(sender, e)
-		AddHandler Me.KeyDown, AddressOf Me.AnyTime_KeyDown
 
 	End Sub
 
@@ -133,7 +132,7 @@ Partial Friend Class Frm_ResultsReportPrint
 			Case Else : Rad_IncludeUnmarked.Checked = True
 		End Select
 	End Sub
-	Private Sub Combo_Reports_SelectedIndexChanged(sender As Object, e As EventArgs)
+	Private Sub Combo_Reports_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Combo_Reports.SelectedIndexChanged
 		' Does nothing until the form has been shown; Form_Showing sets FormIsShowing first and
 		' then calls this directly.
 		If Not FormIsShowing Then Exit Sub
@@ -174,7 +173,7 @@ Partial Friend Class Frm_ResultsReportPrint
 		End Select
 	End Sub
 
-	Private Sub ShowOutputList(sender As Object, e As MouseEventArgs)
+	Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
 		If OutputList.Visible = False Then
 			OutputList.Show(Btn_Output, 0, 0)
 			AddHandler OutputList.MouseLeave, AddressOf HideOutputList
@@ -218,7 +217,7 @@ Partial Friend Class Frm_ResultsReportPrint
 		GetxFlags() : Mid(Flags, 39, 1) = Chr(ReportNmbr + 32) : SaveCtxFile()
 	End Sub
 
-	Private Sub Chk_ProvFinal_click(sender As Object, e As EventArgs)
+	Private Sub Chk_ProvFinal_click(sender As Object, e As EventArgs) Handles Chk_ProvFinal.Click
 		GetxFlags()
 		If Chk_ProvFinal.CheckState = CheckState.Checked Then Mid(Flags, 10, 1) = "Y" Else Mid(Flags, 10, 1) = "N"
 		PutxFlags()
@@ -226,7 +225,7 @@ Partial Friend Class Frm_ResultsReportPrint
 		DoFlagSettings()
 	End Sub
 
-	Private Sub Rad_HCbelow_Click(sender As Object, e As EventArgs)
+	Private Sub Rad_HCbelow_Click(sender As Object, e As EventArgs) Handles Rad_HcWithin.Click, Rad_HcBelow.Click, Rad_HcExcluded.Click
 		Dim HCopt As String
 		' When neither of the first two radios is checked, the option is stored as "E".
 		If Rad_HcWithin.Checked Then HCopt = "R" Else If Rad_HcBelow.Checked Then HCopt = "B" Else HCopt = "E"

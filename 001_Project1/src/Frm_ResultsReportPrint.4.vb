@@ -2,7 +2,7 @@ Partial Class Frm_ResultsReportPrint
     Inherits System.Windows.Forms.Form
 
 #Region "CONTROL FUNCTIONS"
-    Private Sub Rad_DisqIncluded_Click(sender As Object, e As EventArgs) Handles Lab_DisqAsText.Click
+    Private Sub Rad_DisqIncluded_Click(sender As Object, e As EventArgs) Handles Lab_DisqAsText.Click, Rad_DisqAsText.Click, Rad_DisqAsBlank.Click, Rad_DisqExcluded.Click
         Dim d As String
 
         ' The label caption includes literal double quotes, so clicking the "Disq." label checks
@@ -25,7 +25,7 @@ Partial Class Frm_ResultsReportPrint
         End If
         SaveCtxFile()
     End Sub
-    Private Sub Rad_UnmarkedIncluded_Click(sender As Object, e As EventArgs)
+    Private Sub Rad_UnmarkedIncluded_Click(sender As Object, e As EventArgs) Handles Rad_IncludeUnmarked.Click, Rad_ExcludeUnmarked.Click
         Dim e1 As String
         If Rad_IncludeUnmarked.Checked Then
             e1 = "I"
@@ -35,7 +35,7 @@ Partial Class Frm_ResultsReportPrint
         PutX(trpt & "unmarked", e1)
         SaveCtxFile()
     End Sub
-    Private Sub Rad_TxtOnly_click(sender As Object, e As EventArgs)
+    Private Sub Rad_TxtOnly_click(sender As Object, e As EventArgs) Handles Rad_TxtOnly.Click, Rad_PhotoTxt.Click, Pbx_TxtOnly.Click, Pbx_PhotoTxt.Click
         Dim t1, t2 As String
         t1 = sender.name.ToString
         t2 = sender.name.ToString
@@ -51,10 +51,10 @@ Partial Class Frm_ResultsReportPrint
         PutxFlags()
         SaveCtxFile()
     End Sub
-    Private Sub Rad_RepSort_Click(sender As Object, e As EventArgs)
+    Private Sub Rad_RepSort_Click(sender As Object, e As EventArgs) Handles Rad_RepSortAlph.Click, Rad_RepSortNum.Click
         ReportsComboSort(Combo_Reports, Rad_RepSortNum)
     End Sub
-    Private Sub Chk_Footer_click(sender As Object, e As EventArgs)
+    Private Sub Chk_Footer_click(sender As Object, e As EventArgs) Handles Chk_Footer.Click
         ' Flags are reloaded first so the write-back keeps the current values of the other
         ' positions.
         GetxFlags()
@@ -66,7 +66,7 @@ Partial Class Frm_ResultsReportPrint
         PutxFlags()
         SaveCtxFile()
     End Sub
-    Private Sub ReportsDesignerToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ReportsDesignerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToolStrip_Designer.Click, Menu_Designer.Click
         Frm_ResultsReportsCreate.ShowDialog()
         LoadCtxFile()
         Xloc = Xwas
@@ -79,18 +79,18 @@ Partial Class Frm_ResultsReportPrint
         ReportNmbr = Asc(Mid(Flags, 39, 1)) - 32
         Combo_Reports.SelectedIndex = ReportNmbr - 1
     End Sub
-    Private Sub ShowFPScriteriaForm(sender As Object, e As EventArgs)
+    Private Sub ShowFPScriteriaForm(sender As Object, e As EventArgs) Handles ToolStrip_ShowFPScriteria.Click
         Frm_FPS_Criteria.ShowDialog()
         Set_FPSstatus(sender, e)
     End Sub
-    Private Sub ToolStrip_Locking_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_Locking_Click(sender As Object, e As EventArgs) Handles ToolStrip_SeqLock.Click, Menu_SeqLock.Click
         Frm_SequenceLocking.ShowDialog()
         SeqData()
     End Sub
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles Ctx_PhotoManager.Click, Menu_Photo.Click
         Frm_PhotoManager.ShowDialog()
     End Sub
-    Private Sub LinkedSequences_Review(sender As Object, e As EventArgs) Handles OutputCheck.Click, Btn_RptInfo.Click, Menu_OutputCheck.Click
+    Private Sub LinkedSequences_Review(sender As Object, e As EventArgs) Handles OutputCheck.Click, Btn_RptInfo.Click, Menu_OutputCheck.Click, CtxMenu_LinkedSequences.Click
         ' Characters 4 and 5 of the combo item hold the report number; Val turns "07" into 7.
         ReportNmbr = Val(Mid(Combo_Reports.SelectedItem.ToString, 4, 2))
         ' ReportsComboBuild below rebuilds the list, so the item text is kept to reselect the same
@@ -117,31 +117,31 @@ Partial Class Frm_ResultsReportPrint
             Rad_RepSortNum.Focus()
         End If
     End Sub
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserOptionsToolStripMenuItem.Click, Menu_Defaults.Click
         Frm_UserSettings.ShowDialog()
         DoFlagSettings()
     End Sub
     Private Sub Menu_HeldScoreSheetList_Click(sender As Object, e As EventArgs) Handles Menu_HeldScoreSheetList.Click
         HeldScoreSheetList(sender, e)
     End Sub
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs) Handles Toolstrip_Highlight.Click, Menu_Highlight.Click
         Highlighter_Setting()
         DoFlagSettings()
     End Sub
-    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click, Menu_Info.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
-    Private Sub ToolStrip_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_Flags_Click(sender As Object, e As EventArgs) Handles ToolStrip_Flags.Click
         NatFlag_OnOrOff()
         DoFlagSettings()
     End Sub
-    Private Sub ToolStripMenu_LogoPrinting_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenu_LogoPrinting_Click(sender As Object, e As EventArgs) Handles ToolStripMenu_LogoPrinting.Click, Menu_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToolStrip_Margins.Click, Menu_Margins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New EventArgs())
     End Sub
-    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs) Handles ToolStrip_ScoreAdjustment.Click
         ScoreFactors_Show(Me)
     End Sub
     Private Sub Set_FPSstatus(sender As Object, e As EventArgs)
@@ -161,7 +161,7 @@ Partial Class Frm_ResultsReportPrint
             Lab_FPS2status.Text = ""
         End If
     End Sub
-    Private Sub FPStracking_YN(sender As Object, e As EventArgs)
+    Private Sub FPStracking_YN(sender As Object, e As EventArgs) Handles ToolStrip_RankTrack.Click
         Dim Tmp As String
 
         ' Any stored value other than "Y" counts as off, so the first toggle always turns tracking
@@ -189,10 +189,10 @@ Partial Class Frm_ResultsReportPrint
         SaveCtxFile()
         DoFlagSettings()
     End Sub
-    Private Sub ToolStrip_FPSlogs_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_FPSlogs_Click(sender As Object, e As EventArgs) Handles ToolStrip_FPSlogs.Click
         Frm_MainForm.menu_results_processlogs_Click(sender, e)
     End Sub
-    Private Sub ToolStrip_CreateFPSgrades_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_CreateFPSgrades_Click(sender As Object, e As EventArgs) Handles ToolStrip_CreateFPSgrades.Click
         Frm_ResultsCSVmarksfile.ShowDialog()
     End Sub
 #End Region
@@ -300,7 +300,7 @@ Partial Class Frm_ResultsReportPrint
         SetCheckBoxes()
         Timer_Repeats.Start()
     End Sub
-    Private Sub Txt_MinMaxPilots_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Txt_MinMaxPilots_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Txt_MinPilots.KeyPress, Txt_MaxPilots.KeyPress
         Dim strt As Integer
         Dim ThisbxName As String
 
@@ -337,7 +337,7 @@ Partial Class Frm_ResultsReportPrint
 
         Timer_Repeats.Start()
     End Sub
-    Private Sub Txt_MinMaxPilots_ValCheck(sender As Object, e As EventArgs)
+    Private Sub Txt_MinMaxPilots_ValCheck(sender As Object, e As EventArgs) Handles Timer_Repeats.Tick
         Timer_Repeats.Stop()
         ' Val normalises the text, so an empty box becomes 0 and "012" becomes 12. The minimum is
         ' then raised to at least 3.
@@ -379,7 +379,7 @@ Partial Class Frm_ResultsReportPrint
         OutputText.Enabled = False
         OutputCSV.Enabled = False
     End Sub
-    Private Sub Chk_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Text.Click, Chk_Graphic.Click, Chk_Scores.Click
         ' The three boxes are packed into one digit from 0 to 7 under recycle_type. SetCheckBoxes
         ' decodes it with the same table, so both must change together.
         If Not Chk_Text.Checked And Not Chk_Graphic.Checked And Not Chk_Scores.Checked Then

@@ -329,7 +329,7 @@ Partial Friend Class Frm_ResultsReportPrint
     ''' Writes the OutBlk table to a user-chosen file. Despite the .csv filter, cells are
     ''' tab-separated.
     ''' </summary>
-    Private Sub MakeCSVResultsReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputCSV.Click
+    Private Sub MakeCSVResultsReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutputCSV.Click, Menu_CSV.Click, ToolStripMenu_ExcelFile.Click
 
         CJAseq = 0
         ReportNmbr = Val(Mid(Combo_Reports.SelectedItem.ToString, 4, 2)) ' Set appropriate report number for each type

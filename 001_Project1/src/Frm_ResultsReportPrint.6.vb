@@ -3,7 +3,7 @@ Imports System.Drawing.Printing
 Partial Friend Class Frm_ResultsReportPrint
     Inherits System.Windows.Forms.Form
 
-    Private Sub Print_RankProgressReports(sender As System.Object, e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub Print_RankProgressReports(sender As System.Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles Print_RankProgReport.PrintPage
         Dim J As Integer
         Dim K As Integer
         Dim Nmtx As String
