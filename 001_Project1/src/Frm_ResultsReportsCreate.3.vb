@@ -1,7 +1,7 @@
 Partial Friend Class Frm_ResultsReportsCreate
     Inherits System.Windows.Forms.Form
 #Region " Code specific to the DRARATIA Sequence Manager Form "
-    Private Sub Combo_Reports_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub Combo_Reports_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles Combo_Reports.SelectionChangeCommitted
         If Combo_Reports.Items.Count = 0 Then Exit Sub 'There are no reports - nothing can be further set up here
         GetxFlags()
         ReportNmbr = Val(Mid(Combo_Reports.SelectedItem.ToString, 4, 2)) 'Selected report number
@@ -371,7 +371,7 @@ BestXDone:
         Menu_SortIncluded.Text = "Included or not"
         Menu_SortSeqNo.Text = "Sequence number"
     End Sub
-    Private Sub Menu_SortingClick(sender As Object, e As EventArgs)
+    Private Sub Menu_SortingClick(sender As Object, e As EventArgs) Handles Menu_SortSeqNo.Click, Menu_SortLevel.Click, Menu_SortTitle.Click, Menu_SortHeader.Click, Menu_SortCalcMethod.Click, Menu_SortColOrder.Click, Menu_SortIncluded.Click
         ' The menu item's text arrives with any arrow added by SortSequences, so the arrow is
         ' stripped before matching.
         Dim S1 As String = sender.ToString
@@ -397,7 +397,7 @@ BestXDone:
         End Select
         SortSequences()
     End Sub
-    Private Sub LstvSeq_HdrClick(sender As Object, e As ColumnClickEventArgs) 'Any click sorts the column
+    Private Sub LstvSeq_HdrClick(sender As Object, e As ColumnClickEventArgs) 'Any click sorts the column Handles LstV_Seq.ColumnClick
         'A single click in any col begins here in LstvSeq_HdrClick then completes in SortSequences() below ....
         SortBy = e.Column
         ' Position 88 stores the sort column as a letter, "A" for column 0 through "G" for column
@@ -457,7 +457,7 @@ BestXDone:
         End Select
         LstV_Seq.Refresh()
     End Sub
-    Private Sub LstV_Seq_Click(sender As Object, e As EventArgs) 'sc014
+    Private Sub LstV_Seq_Click(sender As Object, e As EventArgs) 'sc014 Handles LstV_Seq.Click
         Dim n As Integer
         For n = 0 To LstV_Seq.Items.Count - 1 'For any item that is selected ...
             ' A selected grey item is deselected unless its background is Chartreuse.

@@ -5,7 +5,7 @@ Partial Friend Class Frm_ResultsReportsCreate
     ''' Renames the selected report, keeping its number, after checking that the new title is not
     ''' used by any other report.
     ''' </summary>
-    Private Sub Btn_EditName_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_EditName_Click(sender As Object, e As EventArgs) Handles Btn_EditName.Click, Menu_EditTitle.Click, ToolStrip_EditTitle.Click
         'Edit a report name
 
         If Combo_Reports.Items.Count = 0 Then
@@ -123,7 +123,7 @@ endofproc:
         Call AdjustForm(Me, 343, LstV_Seq)
     End Sub
 
-    Private Sub LstV_Seq_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub LstV_Seq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LstV_Seq.SelectedIndexChanged
         'Make the chk inclusion the same as the last selected one.
 
         If Combo_Reports.Items.Count = 0 Then
@@ -147,7 +147,7 @@ endofproc:
         End If
     End Sub
 
-    Private Sub Lstv_Seq_ItemSelectedOrNot(sender As Object, e As EventArgs)
+    Private Sub Lstv_Seq_ItemSelectedOrNot(sender As Object, e As EventArgs) Handles LstV_Seq.ItemSelectionChanged
         'set availability of chk inclusion
 
         If LstV_Seq.SelectedItems.Count > 0 Then
@@ -157,7 +157,7 @@ endofproc:
         End If
     End Sub
 
-    Private Sub Chk_InclSeq_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_InclSeq_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_InclSeq.Click
         'Set the include if checked mark for the selected item if linked.
 
         Dim x, y As Integer
@@ -219,7 +219,7 @@ endofproc:
         End If
     End Sub
 
-    Private Sub StatusChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub StatusChanged(sender As System.Object, e As System.EventArgs) Handles Rad_RankPC.Click, Rad_RankScores.Click, Chk_Sponsor.Click, Chk_Trophy.Click, Chk_FlagIOC.Click, Chk_Jury.Click, Chk_Assistants.Click, Chk_FlightDirector.Click, Chk_AcReg.Click, Chk_AcType.Click, Chk_Header.Click, Chk_OtherKeyStaff.Click, Chk_Sex.Click, Chk_PilotNumber.Click, Chk_MemChap.Click, Chk_AllSeqK.Click, Rad_Percent.Click, Rad_Score.Click
         'a change to the status of a radio button.
         Dim ctlname As String
 
@@ -244,7 +244,7 @@ endofproc:
         Call SetIsupdated(True)
 
     End Sub
-    Private Sub Menu_TitleEdit_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_TitleEdit_Click(sender As Object, e As EventArgs) Handles Menu_TitleEdit.Click
 
         Menu_TitleEdit.Text = FlipOutputTitleText(Menu_TitleEdit)
     End Sub
@@ -279,7 +279,7 @@ endofproc:
         Pan_BestXseqs.BringToFront()
         Pan_BestXseqs.Visible = True
     End Sub
-    Private Sub Btn_BestXgo_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_BestXgo_Click(sender As System.Object, e As System.EventArgs) Handles Btn_BestXgo.Click
         Dim controlname, ctxsetting As String
 
         ' Only gives the same key as the padded "report###_" keys when characters 4 and 5 are two
@@ -447,7 +447,7 @@ endofproc:
         End Select
     End Sub
 
-    Private Sub Btn_MFgo_Click(sender As System.Object, e As System.EventArgs) Handles Btn_MFExit.Click
+    Private Sub Btn_MFgo_Click(sender As System.Object, e As System.EventArgs) Handles Btn_MFExit.Click, Btn_MFgo.Click
         Dim codestr, MFcode, MFtext As String
 
         'Are we exiting???
@@ -617,7 +617,7 @@ endofproc:
         End Select
     End Sub
 
-    Private Sub Btn_JuniorRookieGo_Click(sender As System.Object, e As System.EventArgs) Handles Btn_JuniorRookieExit.Click
+    Private Sub Btn_JuniorRookieGo_Click(sender As System.Object, e As System.EventArgs) Handles Btn_JuniorRookieExit.Click, Btn_JuniorRookieGo.Click
         Dim jrrky_setting, controlname As String
 
         'Are we exiting???
@@ -754,7 +754,7 @@ endofproc:
         Pan_Footer.Enabled = TF
     End Sub
 
-    Private Sub Chk_ProvFinal_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Chk_ProvFinal_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Chk_ProvFinal.Click
         'Prov/Final results changed - update flags and run status.
 
         GetxFlags()

@@ -5,7 +5,7 @@ Partial Friend Class Frm_ResultsReportsCreate
     Inherits System.Windows.Forms.Form
 
     'Control button - close this form
-    Private Sub CloseExit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CloseExit_Click(sender As System.Object, e As System.EventArgs) Handles Menu_SaveStay.Click, Menu_SaveExit.Click, Menu_DiscardExit.Click, ToolStrip_SaveStay.Click, ToolStrip_SaveExit.Click, ToolStrip_DiscardExit.Click
         'File_Save - 1, RestOfFormsControlButtons - 2 and 4
 
         'If sender is Save (Save options),
@@ -74,7 +74,7 @@ Partial Friend Class Frm_ResultsReportsCreate
     ''' changes it tries a save, and on failure asks whether to close anyway. "N" cancels the close.
     ''' </summary>
     Private Sub FormIsClosing(ByVal sender As Object, _
-                            ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+                            ByVal e As System.Windows.Forms.FormClosingEventArgs)
         'Scenario - form already updated when this happens!
         '---------------------------------------------------
 
@@ -1070,7 +1070,7 @@ SkipRunmarked:
 
     End Sub
 
-    Private Sub Menu_SeqLock_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Menu_SeqLock_Click(sender As System.Object, e As System.EventArgs) Handles Menu_SeqLock.Click, ToolStrip_SequenceLocking.Click
 
         Frm_SequenceLocking.ShowDialog()
         ' Medal graphics are refreshed once the locking dialog closes.
@@ -1078,7 +1078,7 @@ SkipRunmarked:
 
     End Sub
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles Menu_Defaults.Click, ToolStrip_UserOptions.Click
 
         Frm_UserSettings.ShowDialog()
         ' Header strip colours are reapplied in case the settings dialog changed them.
@@ -1087,7 +1087,7 @@ SkipRunmarked:
     End Sub
 
 
-    Private Sub HelpSystem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub HelpSystem_Click(sender As System.Object, e As System.EventArgs) Handles Menu_Info.Click, ToolStrip_HelpSystem.Click
 
         ShowHelpPage(Me.Name.ToString)
 

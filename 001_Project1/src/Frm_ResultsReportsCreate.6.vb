@@ -6,22 +6,22 @@ Partial Friend Class Frm_ResultsReportsCreate
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_Margins.Click, Toolstrip_Margins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New EventArgs())
     End Sub
 
-    Private Sub ToolStrip_LogoPrinting_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStrip_LogoPrinting_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStrip_LogoPrinting.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
-    Private Sub ToolStripLogo_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripLogo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
     '* Print_Document control
     '* -=-=-=-=-=-=-=-=-=-=-=-
 
-    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Dim Dta As String
         Dim Rep As String
@@ -509,7 +509,7 @@ EndOfReports:
 
     End Sub
 
-    Private Sub Output_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Output_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Print.Click, ToolStrip_Print.Click, Output_Print.Click, OutputPrint.Click, Menu_PrintDialog.Click, Output_PrintDialog.Click, ToolStrip_PrintDialog.Click
         '* PreConditions
         '*
         PageNum = 1
@@ -549,7 +549,7 @@ EndOfReports:
 
     End Sub
 
-    Private Sub Output_Preview_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Output_Preview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Preview.Click, ToolStrip_Preview.Click, Output_Preview.Click, OutputPreview.Click
         '* PreConditions
         '*
         PageNum = 1
@@ -606,7 +606,7 @@ EndOfReports:
     ''' Counters are reset here as well as in the click handlers, because preview and print each run
     ''' the document from the start.
     ''' </summary>
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.BeginPrint
         '* (Notes: "PCs reset to default = True" by RunREPs calling routine)
         ReleaseCapture()
 
@@ -634,7 +634,7 @@ EndOfReports:
 
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrintDocument1.EndPrint
         '* to prevent lingering effect of the PrintDialog control when Preview Window closed by USeR
         Frm_PreviewSheet.StartTimer()
     End Sub

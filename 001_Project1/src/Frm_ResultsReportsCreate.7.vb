@@ -45,5 +45,108 @@ Partial Friend Class Frm_ResultsReportsCreate
         Next
         If Linked = 1 Then Lab_MedalsInfo.Text = "Sequence medals" Else Lab_MedalsInfo.Text = "Consolidated Report medals"
     End Sub
+    Private Sub Btn_AddNew_Click(sender As Object, e As EventArgs) Handles Btn_AddNew.Click, Menu_NewReport.Click, ToolStrip_AddNewReport.Click
+        'Make a new report with the next free number and a unique title; its sequences are linked next
+        Dim Nmbr As Integer = 1
+        If IsUpdated And Combo_Reports.Items.Count > 0 Then
+            SaveTheReport(Val(Mid$(Combo_Reports.SelectedItem.ToString, 4, 2)), sender, e)
+            If OK = False Then Exit Sub
+        End If
+        Do While InStr(DraratiaCtx, "<report" & CStr(Nmbr).PadLeft(3, "0"c) & "_") > 0
+            Nmbr += 1
+        Loop
+        CopyString = TitleCreateEdit(Me, "Create a new Report...", "Enter the title of the new Report here.", True, "", 50, 130, 310, "")
+        If Trim(CopyString) = "" Then Exit Sub
+        For x As Integer = 0 To Combo_Reports.Items.Count - 1
+            If Module_Functions.ReportTitle_Clean(Combo_Reports.Items(x).ToString) = Trim(CopyString) Then
+                Msg_Text = "Title not acceptable ..."
+                Msg_Text &= "¦The title: " & Invts & CopyString & Invts & " already exists!¦ "
+                Msg_Text &= "¦You must enter a unique title."
+                Msg_BtnTxt = "O" : Msg_BtnDlg = "Y" : Msg_Type = "I"
+                ShowMessage(Me)
+                Exit Sub
+            End If
+        Next
+        PutX("report" & CStr(Nmbr).PadLeft(3, "0"c) & "_title", Trim(CopyString))
+        PutX("report" & CStr(Nmbr).PadLeft(3, "0"c) & "_seqs", "")
+        SaveCtxFile()
+        ReportsComboBuild(Combo_Reports)
+        ReportsComboSort(Combo_Reports, Rad_RepSortNum)
+        For x As Integer = 0 To Combo_Reports.Items.Count - 1
+            If Val(Mid$(Combo_Reports.Items(x).ToString, 4, 2)) = Nmbr Then Combo_Reports.SelectedIndex = x
+        Next
+        SetEditAndDeleteBtns()
+        Combo_Reports_SelectionChangeCommitted(sender, e)
+    End Sub
+
+    Private Sub Btn_LinkSeq_Click(sender As Object, e As EventArgs) Handles Btn_LinkSeq.Click
+        'Link the selected sequences to the report, after those already linked
+        Dim Lkd As Integer = 0
+        For Each Itm As ListViewItem In LstV_Seq.Items
+            If Val(Itm.SubItems(4).Text) > Lkd Then Lkd = CInt(Val(Itm.SubItems(4).Text))
+        Next
+        For Each Itm As ListViewItem In LstV_Seq.SelectedItems
+            If Itm.SubItems(4).Text = "" And Itm.ForeColor <> Color.Gray Then
+                Lkd += 1
+                Itm.SubItems(4).Text = CStr(Lkd) : Itm.SubItems(5).Text = "Yes"
+                Itm.BackColor = Color.Chartreuse : Itm.Selected = False
+            End If
+        Next
+        RelinkDone(sender, e)
+    End Sub
+
+    Private Sub Btn_UnlinkSeq_Click(sender As Object, e As EventArgs) Handles Btn_UnlinkSeq.Click
+        'Unlink the selected sequences and close up the report order of the rest
+        For Each Itm As ListViewItem In LstV_Seq.SelectedItems
+            If Itm.SubItems(4).Text > "" Then
+                Dim Was As Integer = CInt(Val(Itm.SubItems(4).Text))
+                Itm.SubItems(4).Text = "" : Itm.SubItems(5).Text = ""
+                Itm.BackColor = Color.Ivory : Itm.ForeColor = Color.Black : Itm.Selected = False
+                For Each Oth As ListViewItem In LstV_Seq.Items
+                    If Val(Oth.SubItems(4).Text) > Was Then Oth.SubItems(4).Text = CStr(Val(Oth.SubItems(4).Text) - 1)
+                Next
+            End If
+        Next
+        RelinkDone(sender, e)
+    End Sub
+
+    Private Sub RelinkDone(sender As Object, e As EventArgs)
+        Dim Lkd As Integer = 0
+        For Each Itm As ListViewItem In LstV_Seq.Items
+            If Itm.SubItems(4).Text > "" Then Lkd += 1
+        Next
+        ' one linked sequence offers no consolidated medals
+        If Lkd <= 1 Then GSB = "000" Else If GSB = "000" Then GSB = "YYY"
+        SetWebRefLabel(sender, e)
+        SetMedalGraphics(sender, e)
+        SetIsupdated(True)
+    End Sub
+
+    Private Sub Btn_Discard_Click(sender As Object, e As EventArgs) Handles Btn_Discard.Click
+        'Drop the changes and show the report as it is saved
+        SetIsupdated(False)
+        Combo_Reports_SelectionChangeCommitted(sender, e)
+    End Sub
+
+    Private Sub Medal_Click(sender As Object, e As EventArgs) Handles Pbox_Gold.Click, Pbox_Silver.Click, Pbox_Bronze.Click
+        'Click a medal to award it or not
+        If GSB = "000" Then Exit Sub
+        Dim n As Integer = If(sender Is Pbox_Gold, 1, If(sender Is Pbox_Silver, 2, 3))
+        Mid(GSB, n, 1) = If(Mid(GSB, n, 1) = "Y", "N", "Y")
+        SetMedalGraphics(sender, e)
+        SetIsupdated(True)
+    End Sub
+
+    Private Sub Btn_Output_Click(sender As Object, e As EventArgs) Handles Btn_Output.Click
+        OutputList.Show(Btn_Output, 0, 0)
+    End Sub
+
+    Private Sub Rad_RepSort_Click(sender As Object, e As EventArgs) Handles Rad_RepSortNum.Click, Rad_RepSortAlph.Click
+        ReportsComboSort(Combo_Reports, Rad_RepSortNum)
+    End Sub
+
+    Private Sub Btn_CloseForm_Click(sender As Object, e As EventArgs) Handles Btn_CloseForm.Click
+        Me.Close()
+    End Sub
 
 End Class
