@@ -34,7 +34,6 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         Call OutputOn_SaveOff(Nothing, Btn_Output)
         NotNow = False
         Vp = 0
-        AddHandler KeyDown, AddressOf AnyTime_KeyDown
     End Sub
 
     Private Sub DoFlagSettings()
@@ -84,7 +83,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         SetTheHeaderStripColours(Me)
     End Sub
 
-    Private Sub ComboSeq_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboSeq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboSeq.SelectedIndexChanged
         Dim Jnmbr As Integer
         Dim SeqText As String
         Dim Jcnt As Integer = 0
@@ -226,7 +225,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         OutputPreview.Enabled = Stat : OutputPrint.Enabled = Stat
     End Sub
 
-    Private Sub Chks_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chks_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Main.Click, Chk_Sub1.Click, Chk_Sub2.Click, Chk_WarmUp.Click
         If NotNow Then Exit Sub
         GetxFlags()
         If Chk_Main.Checked And Chk_Sub1.Checked And Chk_Sub2.Checked Then
@@ -267,7 +266,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         End Select
     End Sub
 
-    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs)
+    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
         If Not OutputList.Visible Then
             OutputList.Show(Btn_Output, 0, 0)
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
@@ -283,7 +282,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         OutputList.Hide()
     End Sub
 
-    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs) Handles Timer_DropList.Tick
         CheckMousePos()
         If OutputList.Visible And Olist Then Exit Sub
         Timer_DropList.Stop() : HideOutputList(sender, e)
@@ -315,7 +314,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         Frm_MainForm.SetMainMenus_FileOpen(sender, e, True)
     End Sub
 
-    Private Sub LstV_JdgSeq_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs)
+    Private Sub LstV_JdgSeq_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles LstV_JdgSeq.ItemSelectionChanged
         ValidateJudgeSelection()
     End Sub
 
@@ -334,7 +333,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         ValidateJudgeSelection()
     End Sub
 
-    Private Sub Btn_ClearAll_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_ClearAll_Click(sender As Object, e As EventArgs) Handles Btn_ClearAll.Click
         Jcnt = LstV_JdgSeq.Items.Count
         For I = 0 To Jcnt - 1
             LstV_JdgSeq.Items(I).Checked = False
@@ -376,7 +375,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         Timer_ItemsChecked.Start()
     End Sub
 
-    Private Sub Timer2_Tick()
+    Private Sub Timer2_Tick() Handles Timer_ItemsChecked.Tick
         Timer_ItemsChecked.Stop()
         OK = False
         For I = 0 To LstV_JdgSeq.Items.Count - 1
@@ -393,27 +392,27 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         My.Application.DoEvents()
     End Sub
 
-    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Number.Click
+    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Number.Click, Rad_Level.Click, Rad_Title.Click
         SequenceComboSort(Me, ComboSeq, Rad_Number, Rad_Level, Rad_Title, True)
     End Sub
 
-    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles ToolStripLogo.Click, Menu_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserOptionsToolStripMenuItem.Click, Menu_Defaults.Click
         Frm_UserSettings.ShowDialog() : DoFlagSettings()
     End Sub
 
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As EventArgs) Handles Toolstrip_Highlight.Click, Menu_Highlight.Click
         Highlighter_Setting() : DoFlagSettings()
     End Sub
 
-    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click, Menu_Info.Click
         ShowHelpPage(Name.ToString)
     End Sub
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMargins.Click, Menu_Margins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New System.EventArgs)
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
     ''' next page" exit must set RestartHere, or leave it already set, to the label that
     ''' finishes that work.
     ''' </summary>
-    Private Sub PrintDocument1_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         '''''''''''''''''''''''''''''''''''' Page set-up printing '''''''''''''''''''''''''''''''''''
 

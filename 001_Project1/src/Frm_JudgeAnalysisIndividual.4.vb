@@ -108,7 +108,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         Frm_ResultsCalculate.ShowDialog()
     End Sub
 
-    Private Sub Output_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Output_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Print.Click, PrintToolStripMenuItem.Click, OutputPrint.Click
 
         Jcnt = LstV_JdgSeq.CheckedItems.Count()
 
@@ -188,7 +188,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
 
     End Sub
 
-    Private Sub Output_Preview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Output_Preview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Preview.Click, PreviewToolStripMenuItem.Click, OutputPreview.Click
 
         Jcnt = LstV_JdgSeq.CheckedItems.Count()
 
@@ -325,7 +325,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
     End Sub
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, _
-     ByVal e As System.Drawing.Printing.PrintEventArgs)
+     ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 
         ' Reset for every job, so a preview followed by a print both start at page 1.
         PageCount = 1           'Needed at this level so NEXT PAGE works
@@ -406,7 +406,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         End If
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
 
         'Start the timer here instead of in form.activate
         Frm_PreviewSheet.StartTimer()

@@ -43,7 +43,6 @@ Partial Friend Class Frm_JudgeAnalysisOverall
         ' empty list.
         Call DoFlagSettings()
         ' make the following work on top of all other KeyPreview = True events
-        AddHandler KeyDown, AddressOf AnyTime_KeyDown
         ' While the output list is open, the timer checks every 250 ms whether the pointer has
         ' left it.
         Timer_DropList.Interval = 250
@@ -504,7 +503,7 @@ Partial Friend Class Frm_JudgeAnalysisOverall
         Call FillListView(sender, e)                ' if the judge has been switched to another job, refresh the sequence info
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles Menu_Flags.Click
         Call NatFlag_OnOrOff()              ' put on/off text in UtilitiesMenu
         Call DoFlagSettings()
     End Sub

@@ -68,7 +68,6 @@ Public Class Frm_LogoControl
         ' SetOnOffMenu sets IsUpdated, and SetMargins can move the trackbar, which also sets it.
         ' The flag is cleared again here so that just opening the form counts as unchanged.
         IsUpdated = False
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
         ' The message waits for Shown so that it appears over the visible form.
         AddHandler Shown, AddressOf BadImageMessages
     End Sub

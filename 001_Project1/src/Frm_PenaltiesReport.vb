@@ -109,7 +109,6 @@ Public Class Frm_PenaltiesReport
             Timer_Startup.Interval = 500                        ' Allows short time delay when the form is loaded
             Timer_Startup.Start()
 
-            AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
         End If
     End Sub
 

@@ -54,7 +54,6 @@ Partial Public Class Frm_ResultsTeamPrint
             Me.Close()
         Else
             DoFlagSettings()
-            AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
         End If
 
     End Sub
