@@ -352,6 +352,12 @@ Partial Public Class Frm_ResultsCalculate
             y = "seq" & Mid(ReportSeqs, 1 + ((Sq - 1) * 2), 2) & "_"
             If GetX(y & "k123") = "K1" Then             ' loop to check K1 seq indexes have types
                 If GetX(y & "type") = "" Then
+                    ' ask for the missing type first; it is filed when given
+                    My.Forms.Frm_ResultsSeqIdent.SeqNum = CInt(Val(Mid(ReportSeqs, 1 + ((Sq - 1) * 2), 2)))
+                    My.Forms.Frm_ResultsSeqIdent.ShowDialog()
+                    If OK Then SaveCtxFile()
+                End If
+                If GetX(y & "type") = "" Then
                     Msg_Text = "Some extra sequence data is required ..."
                     Msg_Text += "¦The sequence '" & SeqDesc(0, Sq) & "' has an old-style K1 setting. Please re-visit"
                     Msg_Text += "¦the Sequence Design form and reset all of the K1 sequences to new style designations."

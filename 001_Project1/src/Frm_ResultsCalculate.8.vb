@@ -93,6 +93,8 @@ Partial Public Class Frm_ResultsCalculate
                 Lab_PilotsName.Text = GetxSomeName("pilot", p) : UpdateMe("Raw marks ...")
                 If Calc_Abort Then OK = False : Exit Sub
                 Rw = Tline
+                ' GetPilotMarks (called by RawMarksIn) reads the pilot from PilotNumber
+                PilotNumber = p
                 Call RawMarksIn(p, SeqNum)
                 If OK = False Then
                     ' blanks in the marks sheet: the pilot is left out and the problem listed
@@ -153,6 +155,7 @@ Partial Public Class Frm_ResultsCalculate
             Call Log_RawHZfixed()
             Tab3Dat = CType(Tab2Dat.Clone, String(,))
             ReDim Tab4Dat(NumJdgs, Tline - 1)
+            ReDim RI_Norm(NumJdgs, Tline - 1)
             For c = 0 To NumJdgs : Tab4Dat(c, 0) = Tab3Dat(c, 0) : Next
             For r = 1 To Tline - 1 : Tab4Dat(0, r) = Tab3Dat(0, r) : Next
             If JdgAnalysis AndAlso (UBound(AVsAndSDs, 1) < 98 Or UBound(AVsAndSDs, 2) < CJAseq) Then ReDim AVsAndSDs(98, Math.Max(CJAseq, 2))

@@ -1,0 +1,110 @@
+Imports System.Drawing.Printing
+Imports System.Linq
+Imports Project1
+
+''' <summary>
+''' The Results menu (issue 10): the calculation from the marks in the example contest, raw and
+''' FairPlay, and each report through its form's own output handlers.
+''' </summary>
+Public Class ResultsTests
+
+    Private Function OpenExample() As String
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Left.Dispose()
+        Next
+        TestEnv.NewWorkDir()
+        Dim f = Project1.My.MyProject.Forms.Frm_MainForm
+        f.Show()
+        f.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+        Return ContestFilePath
+    End Function
+
+    ''' <summary>
+    ''' Enters sequence 1's marks as the marks sheet stores them: one line per pilot and judge
+    ''' panel place, two characters per column in tenths (10 figures, then the positioning K in
+    ''' column 21). Marks(p)(j) is pilot p's mark from judge j for every figure.
+    ''' </summary>
+    Private Sub EnterMarks(Fps As String, ParamArray Marks()() As String)
+        PutX("seq01_fps", Fps) : PutX("seq01_type", "Knwn")
+        For p = 1 To Marks.Length
+            For j = 1 To Marks(p - 1).Length
+                Dim m As String = Marks(p - 1)(j - 1)
+                PutX("marks_01p" & CStr(p).PadLeft(3, "0"c) & "J" & CStr(j).PadLeft(2, "0"c),
+                     String.Concat(Enumerable.Repeat(m, 10)) & Space(20) & m)
+            Next
+        Next
+        PutX("report001_title", "Overall") : PutX("report001_seqs", "01")
+        SaveCtxFile()
+    End Sub
+
+    ''' <summary>Runs the calculation of report 1 as the report forms do.</summary>
+    Private Sub Calculate()
+        ReportNmbr = 1 : ReportSeqs = "" : Calc_Abort = False : Calc_FpKer = False
+        Project1.My.MyProject.Forms.Frm_ResultsCalculate.ShowDialog()
+    End Sub
+
+    ' K's of sequence 1: 18 24 17 14 22 20 19 16 10 8 = 168, positioning 20: 188 in all.
+    <Fact>
+    Public Sub RawGradesGiveTheJudgesMeanOfKTimesMarkAndTheRanks()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ' pilot 1: 8.0 from all; pilot 2: 7.0, 6.0, 7.0
+            EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})
+            Calculate()
+            Dim L = UBound(FinMtx, 1)
+            Assert.Equal("P001", FinMtx(0, 1))
+            Assert.Equal(1504, CDbl(FinMtx(L - 2, 1)), 6)                     ' 8 x 188
+            Assert.Equal((1316 + 1128 + 1316) / 3, CDbl(FinMtx(L - 2, 2)), 6)
+            Assert.Equal(80, CDbl(FinMtx(L - 1, 1)), 6)                       ' 1504 of 1880
+            Assert.Equal({"1", "2"}, {FinMtx(L, 1), FinMtx(L, 2)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RawGradesTakeAMajorityHzAsZeroAndAMinorityHzAsTheAverage()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            PutX("marks_01p001J03", "HZ" & String.Concat(Enumerable.Repeat("80", 9)) & Space(20) & "80")
+            PutX("marks_01p002J02", "HZ" & String.Concat(Enumerable.Repeat("70", 9)) & Space(20) & "70")
+            PutX("marks_01p002J03", "HZ" & String.Concat(Enumerable.Repeat("70", 9)) & Space(20) & "70")
+            SaveCtxFile()
+            Calculate()
+            Dim L = UBound(FinMtx, 1)
+            Assert.Equal(1504, CDbl(FinMtx(L - 2, 1)), 6)                     ' HZ -> 8.0
+            Assert.Equal(1316 - 7 * 18, CDbl(FinMtx(L - 2, 2)), 6)            ' figure 1 scores 0
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FairPlayNormalisesTheJudgesOffsetsAndRanksThePilots()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ' FairPlay (FPS1), scoring chief judge. Judge 2 marks each pilot 1.0 higher and judge 3 0.5
+            ' higher than judge 1: normalising takes each judge to the panel's mean and spread,
+            ' so every judge's mark becomes the pilot's mark + 0.5 and no score is an anomaly.
+            EnterMarks("1", {"80", "90", "85"}, {"70", "80", "75"}, {"90", "Tn", "95"})
+            PutX("fps2_on", "N") : PutX("pilot003_active", "A") : PutX("seq01_flyorder", "001002003") : SaveCtxFile()
+            Calculate()
+            Dim L = UBound(FinMtx, 1)
+            Assert.Equal({"P003", "P001", "P002"}, {FinMtx(0, 1), FinMtx(0, 2), FinMtx(0, 3)})
+            Assert.Equal(9.5 * 188, CDbl(FinMtx(L - 2, 1)), 3)
+            Assert.Equal(8.5 * 188, CDbl(FinMtx(L - 2, 2)), 3)
+            Assert.Equal(7.5 * 188, CDbl(FinMtx(L - 2, 3)), 3)
+            Assert.Equal({"1", "2", "3"}, {FinMtx(L, 1), FinMtx(L, 2), FinMtx(L, 3)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMissingMarksSheetGetsTheProblemListAndThePilotIsLeftOut()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70"})                 ' pilot 2 lacks judge 3
+            Calculate()
+            Assert.Equal(1, UBound(FinMtx, 2))
+            Assert.Contains(Project1.My.MyProject.Forms.Frm_ResultsErrorInfo.Lbox_ProbList.Items.Cast(Of Object).Select(Function(o) o.ToString),
+                            Function(s) s.Contains("has at least one blank mark"))
+        End Using
+    End Sub
+
+End Class
