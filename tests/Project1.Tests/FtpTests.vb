@@ -1,0 +1,154 @@
+Imports System.Drawing
+Imports Limilabs.FTP.Client
+Imports Project1
+Imports Project1.Module_Variables
+
+''' <summary>
+''' The FTP jobs against the local server that .ci/ftp.sh starts (127.0.0.1, named in the
+''' application folder's ftpserver.txt): the update check, the contest-file archive, the K+P
+''' library update and the photo archive.
+''' </summary>
+Public Class FtpTests
+
+    ''' <summary>Places a file on the server, as another user of the archive would.</summary>
+    Private Shared Sub PutOnServer(folder As String, name As String, content As Byte())
+        Dim local As String = Path.GetTempFileName()
+        File.WriteAllBytes(local, content)
+        Using f As New Ftp
+            f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(folder)
+            f.Upload(name, local)
+            f.Close()
+        End Using
+    End Sub
+
+    Private Shared Sub NewFolders()
+        NewWorkDir()
+        DirTemp = "c:/aerobatics/temp" : DirConx = "c:/aerobatics/datax" : DirCont = "c:/aerobatics/data"
+        DirSupp = "c:/aerobatics/support" : DirWork = "c:/aerobatics/workfiles" : DirPhot = "c:/aerobatics/photos"
+        DirBack = "c:/aerobatics/backups" : ConExmCtx = "DRARATIA v5 Example Contest File.ctx"    ' as start-up sets them
+        For Each d In {DirTemp, DirConx, DirCont, DirSupp, DirWork, DirPhot, DirBack} : Directory.CreateDirectory(d) : Next
+    End Sub
+
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub WaitFor(done As Func(Of Boolean), seconds As Integer)
+        Dim stopAt As Date = Now.AddSeconds(seconds)
+        Do Until done() OrElse Now > stopAt
+            Application.DoEvents() : Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCheck_FindsTheNewerInstaller_AndTheUpdateFormFetchesIt()
+        NewFolders()
+        File.WriteAllText("c:/aerobatics/filelocs5.ctx", "<workfiles>c:/aerobatics/workfiles" & vbCrLf)
+        Dim installer As Byte() = New Byte(199999) {}
+        installer(0) = 77 : installer(199999) = 90
+        PutOnServer("draratia-online/draratia-v5", "DevLog.htm", System.Text.Encoding.ASCII.GetBytes("<html>Changes</html>"))
+        PutOnServer("draratia-online/draratia-v5", "DRARATIA_31-12-29_install.exe", installer)
+        Dim fetched As String = Path.Combine(Path.GetTempPath(), "DRARATIA_31-12-29_install.exe")
+        File.Delete(fetched)
+        SoftVer = "DRARATIA Version 5.2 Build: 14/12/26"
+
+        ' The update form opens modally from the check; press its download button, then answer
+        ' the message that the installer can't be started here.
+        Dim clicker As New Timer With {.Interval = 200}
+        AddHandler clicker.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                         Dim u = TryCast(f, Frm_GetNewDraratiaBuild)
+                                         If u IsNot Nothing Then
+                                             If u.Btn_Install.Enabled And u.Opacity = 1 Then u.Btn_Install.PerformClick()
+                                         ElseIf f.Modal Then
+                                             f.DialogResult = DialogResult.OK
+                                         End If
+                                     Next
+                                 End Sub
+        clicker.Start()
+        Module_ftp.StartUpdateReview()            ' what Help > check update does
+        WaitFor(Function() File.Exists(fetched) AndAlso Not Application.OpenForms.OfType(Of Frm_GetNewDraratiaBuild).Any(), 60)
+        clicker.Stop()
+
+        Assert.Equal("There is an update", Project1.My.MyProject.Forms.Frm_MainForm.Lab_UpdateCheck.Text)
+        Assert.Equal(New Date(2029, 12, 31), Module_ftp.NewVerDate)
+        Assert.Equal("Success", File.ReadAllText("c:/aerobatics/workfiles/UpdateInfo.txt"))
+        Assert.Equal(installer, File.ReadAllBytes(fetched))
+    End Sub
+
+    <Fact>
+    Public Sub ContestArchive_ListsDownloadsAndOpensTheFile()
+        NewFolders()
+        Dim ctx As Byte() = File.ReadAllBytes(DirAppc & "/DRARATIA v5 Example Contest File.ctx")
+        PutOnServer("draratia-online/contest_datafiles", "Archive Open.ctx", ctx)
+        Using Answer(DialogResult.OK)
+            Dim f As New Frm_ContestFilesArchive
+            f.Show()
+            WaitFor(Function() f.LstV_ArchivedFiles.Items.Count > 1, 20)
+            Dim item = f.LstV_ArchivedFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Archive Open.ctx")
+            item.Selected = True
+            Click(f.LstV_ArchivedFiles)                 ' the user's click on the name enables the button
+            f.Btn_FetchAndRun.PerformClick()
+        End Using
+        Assert.Equal(ctx, File.ReadAllBytes(DirConx & "/Archive Open.ctx"))
+        Assert.Equal(DirConx & "/Archive Open.ctx", ContestFilePath)       ' and it is the open contest
+    End Sub
+
+    <Fact>
+    Public Sub KpUpdate_ListsTheTitles_AndPutsTheFileInSupport()
+        NewFolders()
+        Dim kp As String = "<DRARATIA_2026>" & vbCrLf & "<title>Known figures" & vbCrLf & "<fig>1" & vbCrLf & "<title>Spins" & vbCrLf
+        PutOnServer("draratia-online/draratia-v5", "impexpkp.ctx", System.Text.Encoding.ASCII.GetBytes(kp))
+        Dim f As New Frm_KpImportFileUpdate
+        f.Show()
+        WaitFor(Function() f.Btn_ImportFile.Enabled, 20)
+        Assert.Equal({"Known figures", "Spins"}, f.LstV_KPdatafile.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        f.Btn_ImportFile.PerformClick()
+        Assert.Equal(kp, File.ReadAllText(DirSupp & "/impexpkp.ctx"))
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableServer_GivesTheConnectionMessage()
+        NewFolders()
+        Dim setting As String = DirAppc & "/ftpserver.txt", kept As String = File.ReadAllText(setting)
+        Dim shown As String = ""
+        Dim reader As New Timer With {.Interval = 150}
+        AddHandler reader.Tick, Sub()
+                                    For Each m In Application.OpenForms.OfType(Of Frm_MsgBox).Where(Function(x) x.Modal).ToArray()
+                                        shown &= String.Join(" ", m.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                                        m.DialogResult = DialogResult.OK
+                                    Next
+                                End Sub
+        Try
+            File.WriteAllText(setting, "127.0.0.2" & vbCrLf & "aero" & vbCrLf)    ' nothing listens there
+            reader.Start()
+            Dim f As New Frm_ContestFilesArchive
+            f.Show()
+            WaitFor(Function() shown > "", 20)
+            f.Close()
+        Finally
+            reader.Stop()
+            File.WriteAllText(setting, kept)
+        End Try
+        Assert.Contains("Please check your online connection status", shown)
+    End Sub
+
+    <Fact>
+    Public Sub PhotoArchive_FetchesTheArchiveThumbnails()
+        NewFolders()
+        Dim jpg As New MemoryStream
+        Using b As New Bitmap(71, 101) : b.Save(jpg, Imaging.ImageFormat.Jpeg) : End Using
+        Dim baseName As String = NameToHex("jane doe") & "GBR"
+        PutOnServer("draratia-online/photo_archive", baseName & "s.jpg", jpg.ToArray())
+        PutOnServer("draratia-online/photo_archive", baseName & "b.jpg", jpg.ToArray())
+        Dim thumb As String = DirWork & "/photoarchive_thumbs/" & baseName & "s.jpg"
+        Module_Startup.MakeFlagLists()                  ' as the program's start does
+        Using Answer(DialogResult.OK)
+            Dim f As New Frm_PhotoArchive With {.ImpExp_Show = 0}
+            f.Show()
+            WaitFor(Function() File.Exists(thumb), 30)
+            f.Close()
+        End Using
+        Assert.Equal(jpg.ToArray(), File.ReadAllBytes(thumb))
+    End Sub
+End Class
