@@ -24,6 +24,8 @@ if [ ! -f "$CERT" ]; then
   cp "$CERT" /usr/local/share/ca-certificates/aeroftp-local.crt
   update-ca-certificates >/dev/null 2>&1 || true
 fi
+# Mono keeps its own store: bring it up to date too (Mono may have come after the certificate).
+if command -v cert-sync >/dev/null; then cert-sync --quiet /etc/ssl/certs/ca-certificates.crt >/dev/null 2>&1 || true; fi
 
 # Any password for the user "aero"; no other login.
 cat > /etc/pam.d/vsftpd-aero <<'PAM'

@@ -14,8 +14,9 @@ Public Class FtpTests
     Private Shared Sub PutOnServer(folder As String, name As String, content As Byte())
         Dim local As String = Path.GetTempFileName()
         File.WriteAllBytes(local, content)
+        Dim server() As String = File.ReadAllLines(DirAppc & "/ftpserver.txt")    ' host, user
         Using f As New Ftp
-            f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(folder)
+            f.Connect(server(0)) : f.Login(server(1), "any") : f.ChangeFolder(folder)
             f.Upload(name, local)
             f.Close()
         End Using
