@@ -72,6 +72,9 @@ Partial Module Module_Subs
                 Next
             End If
             ReDim .FO_Table(13, Math.Max(Lv.Items.Count, Gs.Count))
+            For r = 0 To 13
+                For c = 0 To UBound(.FO_Table, 2) : .FO_Table(r, c) = "" : Next
+            Next
             If IsGrp Then
                 .FO_Table(1, 1) = CStr(GetX("group" & Nn & "_title"))
                 For i = 0 To Gs.Count - 1 : .FO_Table(2, i + 1) = Gs(i) : Next
