@@ -233,7 +233,6 @@ Partial Module Module_Subs
     ''' FooterOfst): a rule, then each non-blank line.
     ''' </summary>
     Public Function FooterPrint(ByVal sender As Object, ByVal e As PrintPageEventArgs) As Boolean
-        If Not Ptf Then Return False
         Dim Y As Integer = CInt(PmrgT + Yadd + FooterOfst)
         e.Graphics.DrawLine(Pens.DarkGray, CInt(PmrgL), Y, CInt(Pwidth - PmrgR), Y)
         Y += 2

@@ -57,7 +57,7 @@ Public Class SharedTests
             Using g = Graphics.FromImage(logo) : g.Clear(Color.Red) : End Using
             logo.Save(Path.GetFullPath(DirSupp & "/logo.png"))
         End Using
-        PmrgT = 50 : PmrgL = 50 : PmrgR = 50 : Pwidth = 850 : Pheight = 1100 : Ptf = True
+        PmrgT = 50 : PmrgL = 50 : PmrgR = 50 : Pwidth = 850 : Pheight = 1100
         Dim PrintOnePage = Function(profile As String) As Bitmap
                                File.WriteAllText(DirSupp & "/pagelogo.txt", profile & Path.GetFullPath(DirSupp & "/logo.png"))
                                Dim bmp As New Bitmap(850, 1100)
