@@ -72,8 +72,8 @@ Partial Public Class Frm_ResultsCalculate
             For Jx = 1 To CInt(Val(RawShtInf(0, 0)))
                 If RawShtInf(1, Jx) > "" Then
                     NumJdgs += 1
-                    ' RawShtInf(1, Jx): panel place (2), flags (2), register number (2)
-                    n = CInt(Val(Mid(RawShtInf(1, Jx), 5, 2)))
+                    ' RawShtInf(6, Jx): the judge's register number
+                    n = CInt(Val(RawShtInf(6, Jx)))
                     If Val(Strings.Left(RawShtInf(1, Jx), 2)) = Val(RawShtInf(0, 7)) Then
                         Tab1Dat(NumJdgs, 0) = "ChJudge" & n : CJ = NumJdgs
                     Else

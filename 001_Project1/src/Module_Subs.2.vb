@@ -11,8 +11,8 @@ Partial Module Module_Subs
     ''' (5 wide) + name, (0,7) chief judge's panel place, (0,8) fps, (0,9) level code + level name,
     ''' (0,10) total K, (0,11) K style, (0,14) pilot's nation, (0,16) sequence, (0,17) fly-order
     ''' place, (0,18) summary column (FPS 4), (0,19) HZ style, (0,21) "S"/"N" warm-up flag,
-    ''' (0,24) pilot number; (1,j) panel place j: clipboard number (2), flags (2), register
-    ''' number (2); (1,16) the chief judge's register number;
+    ''' (0,24) pilot number; (1,j) panel place j as "NN Name (NAT)" (NN the clipboard number),
+    ''' (6,j) its judge register number, (1,16) the chief judge's register number;
     ''' (2,1..3) overall K titles, (2,4..13) penalty titles, each "Pnn " + title; (3,a) their values;
     ''' (4,0) free figures of a K3 sequence, (4,f) figure K's; (5,f) figure codes, (5,21) FU version.
     ''' FailCode names what is missing ("NoSeqKs", "NoJudges", "NoCJ").
@@ -29,10 +29,16 @@ Partial Module Module_Subs
         For j = 1 To Len(Jd) Step 4
             Tx = Mid(Jd, j, 4)
             If Trim(Tx) > "" AndAlso n < 15 Then
-                ' Panel place (clipboard number), the judge's flags, then the register number.
-                n += 1 : RawShtInf(1, n) = CStr(n).PadLeft(2, "0"c) & Mid(Tx, 3, 2) & Mid(Tx, 1, 2)
+                ' "NN Name (NAT)": the panel place (clipboard number), the judge's name and team;
+                ' the register number goes in row 6.
+                Dim Rg As Integer = CInt(Val(Mid(Tx, 1, 2)))
+                Dim Jk As String = "judge" & CStr(Rg).PadLeft(2, "0"c) & "_"
+                n += 1
+                RawShtInf(1, n) = CStr(n).PadLeft(2, "0"c) & " " & If(Rg = 50, "Summary", Trim(CStr(GetxSomeName("jg", Rg)))) &
+                                  " (" & Strings.Left(CStr(GetX(Jk & "nat")), 3).PadRight(3) & ")"
+                RawShtInf(6, n) = CStr(Rg)
                 If Mid(Tx, 4, 1) = "C" AndAlso RawShtInf(0, 7) = "" Then
-                    RawShtInf(0, 7) = CStr(n) : RawShtInf(1, 16) = CStr(Val(Mid(Tx, 1, 2)))
+                    RawShtInf(0, 7) = CStr(n) : RawShtInf(1, 16) = CStr(Rg)
                 End If
             End If
         Next
@@ -118,7 +124,7 @@ Partial Module Module_Subs
     ''' row r (1-15) is the r-th panel place of RawShtInf ("J50" for the summary column in place
     ''' 15): file codes two characters a column for 1-23 (figures 1-20 in tenths, "Tn", "HZ" ...,
     ''' then the overall K's), three a column for 24-33 (penalty counts, times); column 0 the
-    ''' judge's clipboard number. Row 0 ("J00") holds the status code (3) and the disqualification reason;
+    ''' judge's register number. Row 0 ("J00") holds the status code (3) and the disqualification reason;
     ''' PilotMarks(0, 0) is the count of rows found plus "c" (complete) or "b" (some missing), ""
     ''' when none.
     ''' </summary>
@@ -130,7 +136,7 @@ Partial Module Module_Subs
         SeqPil = "<" & Mk
         ReDim PilotMarks(15, 33)
         For r = 1 To Math.Min(Nj, 15)
-            PilotMarks(r, 0) = CStr(Val(Strings.Left(RawShtInf(1, r), 2)))
+            PilotMarks(r, 0) = RawShtInf(6, r)
             Ln = CStr(GetX(Mk & CStr(r).PadLeft(2, "0"c)))
             If Ln = "" And r = 15 Then Ln = CStr(GetX(Mk & "50"))
             If Ln > "" Then

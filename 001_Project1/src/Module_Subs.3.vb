@@ -14,7 +14,7 @@ Partial Module Module_Subs
         If Clp = 50 Then Clp = 15
         IndNo = 0
         If Clp < 1 Or Clp > 15 Then Return False
-        IndNo = CInt(Val(Mid(RawShtInf(1, Clp) & "", 5, 2)))
+        IndNo = CInt(Val(RawShtInf(6, Clp)))
         Return IndNo > 0
     End Function
 
@@ -22,7 +22,7 @@ Partial Module Module_Subs
     Public Function JdgRegToJdgClpNo(ByVal RegNo As Integer, ByRef ClpNo As Integer) As Boolean
         ClpNo = 0
         For j = 1 To 15
-            If RegNo > 0 AndAlso Val(Mid(RawShtInf(1, j) & "", 5, 2)) = RegNo Then ClpNo = j : Exit For
+            If RegNo > 0 AndAlso Val(RawShtInf(6, j)) = RegNo Then ClpNo = j : Exit For
         Next
         If RegNo = 50 And ClpNo = 0 Then ClpNo = 15
         Return ClpNo > 0

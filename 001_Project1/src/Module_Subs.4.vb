@@ -26,12 +26,18 @@ Partial Module Module_Subs
         Return OK And Not Calc_Abort
     End Function
 
-    ''' <summary>Column of Tab1Dat/Tab6Dat headed with clipboard number JdgCpb (0 if none).</summary>
+    ''' <summary>
+    ''' Column of Tab1Dat/Tab6Dat of the judge on clipboard JdgCpb: the column headed with his
+    ''' register number, else the panel place itself (0 if none).
+    ''' </summary>
     Private Function JudgeColumn(ByVal JdgCpb As Integer) As Integer
+        Dim Reg As Integer
+        JdgClpToJdgIndNo(JdgCpb, Reg, True)
         For c = 1 To UBound(Tab6Dat, 1)
             Dim H As String = Tab6Dat(c, 0) & ""
-            If (H.StartsWith("Judge") Or H.StartsWith("ChJudge")) AndAlso Val(H.Replace("ChJudge", "").Replace("Judge", "")) = JdgCpb Then Return c
+            If (H.StartsWith("Judge") Or H.StartsWith("ChJudge")) AndAlso Val(H.Replace("ChJudge", "").Replace("Judge", "")) = Reg Then Return c
         Next
+        If JdgCpb >= 1 And JdgCpb <= UBound(Tab6Dat, 1) AndAlso (Tab6Dat(JdgCpb, 0) & "").Contains("Judge") Then Return JdgCpb
         Return 0
     End Function
 
