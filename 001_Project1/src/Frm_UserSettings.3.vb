@@ -459,8 +459,8 @@ TryAgain2:
 
         Dim wrk1, wrk2 As String
 
-        wrk1 = Chr$(Trk_Preview.Value Mod 26 + 64)
-        wrk2 = Chr$(Int(Trk_Preview.Value / 26) + 64)
+        wrk1 = Chr(Trk_Preview.Value Mod 26 + 64)
+        wrk2 = Chr(Int(Trk_Preview.Value / 26) + 64)
         Mid$(Flags, 56, 2) = wrk1 & wrk2
         PutxFlags()
 
@@ -525,7 +525,7 @@ TryAgain2:
             ' The delimiter is stored as three digits, so "9" becomes "009". Val reads only
             ' leading digits, so text that does not start with a number gives Chr(0).
             PutX("admin_rtsdelimiter", (Txt_RtsDelimeter.Text).PadLeft(3, CType("0", Char)))
-            RTsep = Chr$(Val(Txt_RtsDelimeter.Text))
+            RTsep = Chr(Val(Txt_RtsDelimeter.Text))
         End If
 
         PutX("admin_resprefix", Txt_ResRepPrefix.Text)
