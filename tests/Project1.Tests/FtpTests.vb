@@ -10,16 +10,20 @@ Imports Project1.Module_Variables
 ''' </summary>
 Public Class FtpTests
 
-    ''' <summary>Places a file on the server, as another user of the archive would.</summary>
-    Private Shared Sub PutOnServer(folder As String, name As String, content As Byte())
-        Dim local As String = Path.GetTempFileName()
-        File.WriteAllBytes(local, content)
+    ''' <summary>Works in a folder of the server, as another user of the archive would.</summary>
+    Private Shared Sub OnServer(folder As String, work As Action(Of Ftp))
         Dim server() As String = File.ReadAllLines(DirAppc & "/ftpserver.txt")    ' host, user
         Using f As New Ftp
             f.Connect(server(0)) : f.Login(server(1), "any") : f.ChangeFolder(folder)
-            f.Upload(name, local)
+            work(f)
             f.Close()
         End Using
+    End Sub
+
+    Private Shared Sub PutOnServer(folder As String, name As String, content As Byte())
+        Dim local As String = Path.GetTempFileName()
+        File.WriteAllBytes(local, content)
+        OnServer(folder, Sub(f) f.Upload(name, local))
     End Sub
 
     Private Shared Sub NewFolders()
@@ -67,9 +71,13 @@ Public Class FtpTests
                                      Next
                                  End Sub
         clicker.Start()
-        Module_ftp.StartUpdateReview()            ' what Help > check update does
-        WaitFor(Function() File.Exists(fetched) AndAlso Not Application.OpenForms.OfType(Of Frm_GetNewDraratiaBuild).Any(), 60)
-        clicker.Stop()
+        Try
+            Module_ftp.StartUpdateReview()            ' what Help > check update does
+            WaitFor(Function() File.Exists(fetched) AndAlso Not Application.OpenForms.OfType(Of Frm_GetNewDraratiaBuild).Any(), 60)
+        Finally
+            clicker.Stop()
+            OnServer("draratia-online/draratia-v5", Sub(f) f.DeleteFile("DRARATIA_31-12-29_install.exe"))   ' no update for later starts
+        End Try
 
         Assert.Equal("There is an update", Project1.My.MyProject.Forms.Frm_MainForm.Lab_UpdateCheck.Text)
         Assert.Equal(New Date(2029, 12, 31), Module_ftp.NewVerDate)
@@ -151,5 +159,32 @@ Public Class FtpTests
             f.Close()
         End Using
         Assert.Equal(jpg.ToArray(), File.ReadAllBytes(thumb))
+    End Sub
+
+    <Fact>
+    Public Sub PhotoArchive_UploadsAStoredPhoto()
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList() : Left.Dispose() : Next
+        NewWorkDir()
+        Dim name As String, sent As New List(Of String)
+        Using Answer(DialogResult.Yes)
+            Dim main = Project1.My.MyProject.Forms.Frm_MainForm
+            main.Show()
+            main.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+            name = Trim(CStr(GetxSomeName("pilot", 1)))
+            Using b As New Bitmap(120, 160) : b.Save(DirPhot & "/" & name & ".jpg", Imaging.ImageFormat.Jpeg) : End Using
+            Dim f As New Frm_PhotoArchive With {.ImpExp_Show = 1}
+            f.Show()
+            Dim chk As Control = f.Flp_Export.Controls.Cast(Of Control).SelectMany(Function(p) p.Controls.Cast(Of Control)).First(Function(c) c.Name.EndsWith(name))
+            Click(chk)                                  ' tick the photo
+            f.Btn_UploadPhotos.PerformClick()
+            f.Close()
+        End Using
+        Dim hexName As String = NameToHex(LCase(name))
+        OnServer("draratia-online/photo_archive", Sub(f)
+                                                      sent.AddRange(f.GetList().Select(Function(i) i.Name).Where(Function(n) n.StartsWith(hexName)))
+                                                      For Each n In sent : f.DeleteFile(n) : Next
+                                                  End Sub)
+        Assert.Equal(2, sent.Count)                     ' the thumbnail and the photo
+        Assert.Contains(sent, Function(n) n.EndsWith("b.jpg"))
     End Sub
 End Class
