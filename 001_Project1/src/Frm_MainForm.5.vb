@@ -226,7 +226,7 @@ Partial Friend Class Frm_MainForm
         SetMenuItem(Me.menu_help_civanews, "menu_help_civanews", "CIVA news")
         SetMenuItem(Me.menu_help_checkupdate, "menu_help_checkupdate", "Check for an update")
         SetMenuItem(Me.menu_help_about, "menu_help_about", "About DRARATIA")
-        SetMenuItem(Me.menu_version5, "menu_version5", "What's new in version 5")
+        SetMenuItem(Me.menu_version5, "menu_version5", "New in v5")
         '
         'ContextMenuStrip1
         '
