@@ -224,10 +224,14 @@ Module Module_Startup
         'the default page setup details
         Pset.PrinterSettings = Frm_MainForm.PageSetupDialog1.PrinterSettings
         ' Margin values are in hundredths of an inch, so 150 is 1.5 inches and 200 is 2 inches.
-        Pset.Margins.Left = 150
-        Pset.Margins.Right = 150
-        Pset.Margins.Top = 150
-        Pset.Margins.Bottom = 200
+        ' Where the page settings need an installed printer (Mono) and there is none, start-up carries on.
+        Try
+            Pset.Margins.Left = 150
+            Pset.Margins.Right = 150
+            Pset.Margins.Top = 150
+            Pset.Margins.Bottom = 200
+        Catch ex As Printing.InvalidPrinterException
+        End Try
         'set the control for the visual refresh timer
         Frm_MainForm.Ctx_Timer.Interval = 500
         Frm_MainForm.Ctx_Timer.Stop()
