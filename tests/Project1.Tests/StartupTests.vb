@@ -60,4 +60,20 @@ Public Class StartupTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub APreFps2FairplayFileIsReplacedAndARevisedOneIsKeptAndFlagged()
+        TestEnv.NewWorkDir()
+        DirSupp = Directory.CreateDirectory("sup").FullName
+        File.WriteAllText(DirSupp & "/fairplay.ctx", "<fps1_figsd>2.24" & vbCrLf)
+        Project1.Module_Startup.UpdateToFPS2_SupportFile()
+        Assert.Equal(File.ReadAllText(DirAppc & "/fairplay.ctx"), File.ReadAllText(DirSupp & "/fairplay.ctx"))
+        Dim Revised As String = File.ReadAllText(DirSupp & "/fairplay.ctx").Replace("<fps1_trigger>30", "<fps1_trigger>25")
+        File.WriteAllText(DirSupp & "/fairplay.ctx", Revised)
+        Dim FPrevised As Boolean
+        Project1.Module_Startup.UpdateToFPS2_SupportFile()
+        Project1.Module_Startup.FairPlayFileProb(FPrevised)
+        Assert.Equal(Revised, File.ReadAllText(DirSupp & "/fairplay.ctx"))
+        Assert.True(FPrevised)
+    End Sub
+
 End Class
