@@ -135,7 +135,7 @@ Partial Friend Class Frm_PilotMarkSheet
     Private Sub KF_MarkTrans(sender As Object, e As KeyEventArgs)
         Dim Tb As TextBox = CType(sender, TextBox)
         Dim Mark As String
-        If Tb.ReadOnly Then Exit Sub
+        If Tb.ReadOnly Or Slock = "Y" Then e.SuppressKeyPress = True : Exit Sub     ' a locked sequence takes no marks
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Down
                 SelectNextControl(Tb, True, True, True, True) : e.SuppressKeyPress = True : Exit Sub
@@ -153,8 +153,9 @@ Partial Friend Class Frm_PilotMarkSheet
             DoSound("ting")
             Exit Sub
         End If
-        ' The chief judge's (or summary sheet's) hard zero is the CHZ
-        If Mark = "HZ" And Tb.BackColor = CJcolour Then Mark = "CHZ"
+        ' The chief judge's (or summary sheet's) hard zero is the CHZ, as the load shows it
+        Dim Jdg As Integer = Val(Mid(Tb.Name, 5, 2))
+        If Mark = "HZ" And ((Jdg = CJnum And FPsetting < 3) Or (Jdg = Val(Strings.Left(J15_FP4, 2)) And FPsetting = 4)) Then Mark = "CHZ"
         If Mark = "PZ" And Tb.Name.StartsWith("K") Then DoSound("ting") : Exit Sub
         Tb.Text = Mark
         RaiseEvent MarkEntered(Mark)
@@ -195,6 +196,7 @@ Partial Friend Class Frm_PilotMarkSheet
     '   Penalty boxes
     '================
     Private Sub Pen_MarkInput(sender As Object, e As KeyEventArgs)
+        If Slock = "Y" Then e.SuppressKeyPress = True : Exit Sub
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Down
                 SelectNextControl(CType(sender, Control), True, True, True, True) : e.SuppressKeyPress = True
@@ -348,9 +350,10 @@ Partial Friend Class Frm_PilotMarkSheet
 
     Private Sub SaveTheFormData(sender As Object, e As EventArgs)
         ' Writes PilotMarks (as CheckMarksForm left them) into the .ctx: one line per judge
-        ' <marks_SSpPPPJjj> with columns 1-23 (figures, then the extra K's) two characters each in
-        ' tenths ("85", "Tn", "HZ", "Bk", two spaces where there is no figure), then the penalty
-        ' columns 24-33 three characters each (three spaces for a blank)
+        ' <marks_SSpPPPJjj> (jj the panel place, 50 for the summary column) with columns 1-23
+        ' (figures, then the extra K's) two characters each in tenths ("85", "Tn", "HZ", "Bk", two
+        ' spaces where there is no figure), then the penalty columns 24-33 three characters each
+        ' (three spaces for a blank)
         Dim Fi, Col As Integer
         Dim Line, Cell, Jno As String
         If Slock = "Y" Then OK = False : Exit Sub
@@ -372,6 +375,10 @@ Partial Friend Class Frm_PilotMarkSheet
             If Fi = 15 And Array.IndexOf(JdgMatrix, 50) > 0 Then Jno = "50"
             PutX("marks_" & Format(SequenceNumber, "00") & "p" & Format(PilotNumber, "000") & "J" & Jno, Line)
         Next
+        ' A disqualification goes in row 0 ("J00"): status code D + figure, then the reason
+        If PilotMarks(0, 1) Like "D##" Then
+            PutX("marks_" & Format(SequenceNumber, "00") & "p" & Format(PilotNumber, "000") & "J00", PilotMarks(0, 1) & PilotMarks(0, 2))
+        End If
         OK = SaveCtxFile()
         IsUpdated = False
         Ctx_Save.Enabled = False
