@@ -119,7 +119,6 @@ Partial Public Class Frm_KfactorsAndPenalties
 
         Slist = False
         Olist = False
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
         AddHandler CtxMenuFPtags.Opened, AddressOf CtxMenuStarts
         AddHandler CtxMenuFPtags.Click, AddressOf CtxMenuResponse
     End Sub

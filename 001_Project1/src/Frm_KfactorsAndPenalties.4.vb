@@ -84,7 +84,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         Txt_Kf01.Focus()
     End Sub
 
-    Private Sub ComboFUident_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboFUident_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboFUident.SelectedIndexChanged
         If NotNow Then Exit Sub
         If ComboFUident.Enabled And ComboFUident.SelectedIndex >= 0 And Val(Lab_Total.Text) > 0 Then
             Dim xData$ = ComboFUident.SelectedItem.ToString
@@ -151,7 +151,7 @@ Partial Public Class Frm_KfactorsAndPenalties
     '***********  Set_Menus SUB ... Set Menu options   ****************************************************
     '******************************************************************************************************
 
-    Private Sub Set_Menus()
+    Private Sub Set_Menus() Handles Timer_SetMenus.Tick
 
         ' MainPageUp is always True, so the first Case matches only when IsUpdated is True.
         Dim MainPageUp As Boolean = True
@@ -516,7 +516,7 @@ Partial Public Class Frm_KfactorsAndPenalties
     '******************************************************************************************************
     '***********  SUB - Show Save List Click  *************************************************************
     '******************************************************************************************************
-    Private Sub ShowSaveList(sender As Object, e As MouseEventArgs)
+    Private Sub ShowSaveList(sender As Object, e As MouseEventArgs) Handles Btn_SaveClose.MouseMove
         Dim PageUp As Boolean = True
         '*********  Set Save and Not Saved *************************************
 
@@ -562,7 +562,7 @@ Partial Public Class Frm_KfactorsAndPenalties
     End Sub
 
 
-    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs)
+    Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
         If OutputList.Visible = False Then
             OutputList.Show(Btn_Output, 0, 0)
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
@@ -605,7 +605,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         IsUpdated = True
     End Sub
 
-    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_DropList_Tick(sender As Object, e As EventArgs) Handles Timer_DropList.Tick
         ' Both lists are hidden unless the mouse is over one that is still visible.
         CheckMousePos()
         If SaveList.Visible = True And Slist = True Then Exit Sub
@@ -628,11 +628,11 @@ Partial Public Class Frm_KfactorsAndPenalties
         End If
     End Sub
 
-    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Rad_Level_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Level.CheckedChanged, Rad_Number.CheckedChanged, Rad_Title.CheckedChanged
         SequenceComboSort(Me, ComboSeq, Rad_Number, Rad_Level, Rad_Title, False)
     End Sub
 
-    Private Sub Rad_SortPnum_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Rad_SortPnum_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_SortPnum.CheckedChanged, Rad_SortPname.CheckedChanged, Rad_SortNat.CheckedChanged
         GetxFlags()
         If Rad_SortPnum.Checked Then
             ' Flags position 11 stores the pilot sort order: "N" by number, "n" by nationality,

@@ -209,7 +209,7 @@ Partial Public Class Frm_KfactorsAndPenalties
 
     End Sub
 
-    Private Sub ImportOpenAeroKs_Click(sender As Object, e As EventArgs)
+    Private Sub ImportOpenAeroKs_Click(sender As Object, e As EventArgs) Handles BtnMenu_ImportOpenAeroK.Click, Ctx_ImportOpenAero.Click, MainMenu_ImportOpenAeroKs.Click
         ' Nothing is imported while Slock is "Y".
         If Slock = "Y" Then Exit Sub
 
@@ -279,7 +279,7 @@ Partial Public Class Frm_KfactorsAndPenalties
 
     End Sub
 
-    Private Sub Btn_ImpExp_Functions(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Btn_ImpExp_Functions(ByVal sender As Object, ByVal e As EventArgs) Handles BtnMenu_ImportStoredKP.Click, BtnMenu_ExportStoredKP.Click, Ctx_ImportKP.Click, Ctx_ExportKP.Click, MainMenu_ImportKP.Click, MainMenu_ExportKP.Click
         Dim I As Integer
         Dim txt1, txt2 As String
 

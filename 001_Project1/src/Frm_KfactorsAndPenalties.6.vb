@@ -134,7 +134,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub Btn_Truncate_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Btn_Truncate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_DelFigs.Click, Ctx_DelFigs.Click
 
         '<CREATE>  ¦  Create drawing board thumbnail
         '<DEFINE>  ¦  Truncate and thumbnail drawing board image
@@ -151,7 +151,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         DoFlagSettings()
     End Sub
 
-    Private Sub Menu_CheckPilotsMasterKs_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_CheckPilotsMasterKs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_CheckPilotsMasterKs.Click
         '-<FIND>
         ' This is called from the "Menu_Bar" only if the current sequence is a Known/Unknown type
         ' It checks the normal mandatory Kseq-fixed figure K-factors in the Kpy.ini file "pilot's K-factor 
@@ -383,7 +383,7 @@ Partial Public Class Frm_KfactorsAndPenalties
 
     End Sub
 
-    Private Sub Timer_MaxK_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_MaxK_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_MaxK.Tick
         ' This is a one-shot timer: it stops itself and hides the warning on the first tick.
         Timer_MaxK.Stop()
         Lab_MaxKexceeded.Visible = False

@@ -28,25 +28,25 @@ Partial Public Class Frm_KfactorsAndPenalties
         ShowHelpPage(Me.Name.ToString)
     End Sub
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Defaults.Click, Ctx_UserOptions.Click
         Frm_UserSettings.ShowDialog()
         DoFlagSettings()
     End Sub
 
-    Private Sub Toolstrip_Highlight_Click(sender As Object, e As System.EventArgs)
+    Private Sub Toolstrip_Highlight_Click(sender As Object, e As System.EventArgs) Handles Menu_Highlight.Click, Ctx_Highlight.Click
         Highlighter_Setting()
         DoFlagSettings()
     End Sub
 
-    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HelpSystemToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Info.Click, Ctx_HelpSystem.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Margins.Click, Ctx_PrintPageSizeAndMargins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New EventArgs())
     End Sub
 
-    Private Sub SequenceLockingToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SequenceLockingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Menu_Locking.Click, Ctx_SeqLocking.Click
         Xloc = Location.X : Yloc = Location.Y
         Frm_SequenceLocking.ShowDialog()
         ' The lock image and lock state are refreshed after the dialog closes, so they reflect
@@ -55,7 +55,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         SequenceLock()
     End Sub
 
-    Private Sub menu_webseqdiags_Click(sender As Object, e As EventArgs)
+    Private Sub menu_webseqdiags_Click(sender As Object, e As EventArgs) Handles Menu_webseqdiags.Click
         'WebSeqDiagrams
         Frm_SequenceImageEditor.WorkStarted = False
         GetMyPosition(Me)
@@ -67,7 +67,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         SetLockImage(Pbx_Lock)
     End Sub
 
-    Private Sub LockBtn_FlipStatus()
+    Private Sub LockBtn_FlipStatus() Handles Pbx_Lock.Click
         Dim m, p As Boolean
         p = True
         ' Val reads characters 4 and 5 of the selected item, e.g. "xxx12" gives 12. Non-digits
@@ -93,7 +93,7 @@ StatusIsNO: Slock = "N"
         Output_Print_Click(e, New EventArgs())
     End Sub
 
-    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripLogo_Click(sender As Object, e As EventArgs) Handles Menu_Logo.Click, Ctx_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
@@ -418,7 +418,7 @@ Lab_FP16.TextChanged, Lab_FP17.TextChanged, Lab_FP18.TextChanged, Lab_FP19.TextC
         End Select
     End Sub
 
-    Private Sub ShowRegPilotsMsg() 'was 'NOTREGPILOTS MSG'
+    Private Sub ShowRegPilotsMsg() Handles Timer_NoPilot.Tick 'was 'NOTREGPILOTS MSG'
         ' Stopping Timer_NoPilot shows this message once for each start of the timer.
         Timer_NoPilot.Stop()
         Lab_NoPilotsRegd.Text = ""
@@ -430,7 +430,7 @@ Lab_FP16.TextChanged, Lab_FP17.TextChanged, Lab_FP18.TextChanged, Lab_FP19.TextC
         If Lab_NoPilotsRegd.Text > "" Then DoSound("ting") : Lab_NoPilotsRegd.Refresh() : Lab_NoPilotsRegd.Visible = True : Timer_MsgOff.Start()
     End Sub
 
-    Private Sub TurnRegPilotsMsgOff() ' was NOTREGPILOTS MSG OFF
+    Private Sub TurnRegPilotsMsgOff() Handles Timer_MsgOff.Tick ' was NOTREGPILOTS MSG OFF
         Timer_MsgOff.Stop() : Lab_NoPilotsRegd.Visible = False
     End Sub
 

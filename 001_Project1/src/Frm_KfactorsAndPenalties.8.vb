@@ -459,7 +459,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         End If
     End Sub
 
-    Private Sub Output_Print_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Menu_Print.Click, Menu_PrintDialog.Click, Ctx_Print.Click, Ctx_PrintDialog.Click, OutputPrint.Click, Output_PrintDialog.Click
         If ComboSeq.SelectedIndex >= 0 Then
             ' Pending edits are saved before the output choice is shown.
             If IsUpdated = True Then
@@ -479,7 +479,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         End If
     End Sub
 
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Menu_Preview.Click, Ctx_Preview.Click, OutputPreview.Click
         If ComboSeq.SelectedIndex >= 0 Then
             Xloc = (Me.Location.X)                ' for printing output
             Yloc = (Me.Location.Y)

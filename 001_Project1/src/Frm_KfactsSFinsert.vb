@@ -9,7 +9,7 @@ Public Class Frm_KfactsSFinsert
         MaxLinks = Frm_KfactorsAndPenalties.MaxLinks
         NumLinks = Frm_KfactorsAndPenalties.NumLinks
         Dim UBfta As Integer
-        RefreshFPtagsArray(UBfta)
+        Frm_KfactorsAndPenalties.RefreshFPtagsArray(UBfta)
         SetLabelText()
         ' Focus is set on Shown because a control cannot take focus before the form is visible.
         AddHandler Me.Shown, AddressOf SetFocus
@@ -53,7 +53,7 @@ Public Class Frm_KfactsSFinsert
             Pan_CodeBG.Height = 160 : Pan_CodeBG.Width = 330
         End If
         If FreeF Or FreeKU Then
-            RefreshFPtagsArray(UBfta)
+            Frm_KfactorsAndPenalties.RefreshFPtagsArray(UBfta)
             ' Called before the loop, which reads StoKdat and FUinfo.
             Frm_KfactorsAndPenalties.SetupStoFdatStoKdat(True)
             If FreeF = True Then FKorUK = "Free Known figure code:  " Else FKorUK = "Free Unknown figure code:  "
