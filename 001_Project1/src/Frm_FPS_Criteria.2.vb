@@ -5,7 +5,7 @@ Partial Friend Class Frm_FPS_Criteria
     Inherits System.Windows.Forms.Form
 
 #Region " Form Load and Related Code "
-    Private Sub Frm_FPtags_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm_FPtags_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         LocateForm(Me, Xloc, 70, Yloc, 35)
         Me.Text = "FairPlay system operating criteria at " & NameEvent
         RepNameDef = "FairPlay SuperFamilies report"
@@ -69,7 +69,6 @@ Partial Friend Class Frm_FPS_Criteria
         Btn_CIVA.Enabled = False
         Txt_SF00.Select(48, 1)
         DoFlagSettings()
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
         ' Setting the text boxes and radio buttons above may fire the change handlers; clearing
         ' the flags here opens the form unchanged, with Save disabled until the user edits.
         IsUpdated = False
@@ -98,7 +97,7 @@ Partial Friend Class Frm_FPS_Criteria
         SetTheHeaderStripColours(Me) 'Print Highlighter
     End Sub
 
-    Private Sub AnyTime_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) 'HANDLES MANY COMBOS
+    Private Sub AnyTime_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown 'HANDLES MANY COMBOS
         'This  procedure handles the numerous key-down actions that are availeble at permanent times on this form
         'namely Ctrl-P(Preview), Ctrl-W(Print) and Ctrl-Shft-W(showPrint Dialog), Ctrl-S (Save data and exit) and F1 (Help/Tutorials)
         Dim kbdAction As String = HandleKeyDownResponse(sender, e)
@@ -114,7 +113,7 @@ Partial Friend Class Frm_FPS_Criteria
         If e.Modifiers = (Keys.Control Or Keys.Shift) Then ShftCtrl = True Else ShftCtrl = False
     End Sub
 
-    Private Sub Txt_Grp_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_Grp_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Txt_FPSgroupMin.KeyPress, Txt_FPS1seqSD.KeyPress, Txt_FPS1figSD.KeyPress, Txt_FPS1Punknown.KeyPress, Txt_FPS1Pknown.KeyPress, Txt_FPS1PcutNo.KeyPress, Txt_FPS2figSDlower.KeyPress, Txt_FPS2figSDupper.KeyPress, Txt_FPS2seqSDlower.KeyPress, Txt_FPS2seqSDupper.KeyPress
         '... limits text box entries to numerals and the decimal character
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         ' More than one decimal character can still be typed; the range checks reject such entries
@@ -133,13 +132,13 @@ Partial Friend Class Frm_FPS_Criteria
     ''' <summary>
     ''' Reporting stays disabled while edits are unsaved, so output always reflects stored values.
     ''' </summary>
-    Private Sub Changes(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Changes(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_FPSgroupMin.TextChanged, Txt_FPS1seqSD.TextChanged, Txt_FPS1figSD.TextChanged, Txt_FPS1Punknown.TextChanged, Txt_FPS1Pknown.TextChanged, Txt_FPS1PcutNo.TextChanged, Txt_FPS2figSDlower.TextChanged, Txt_FPS2figSDupper.TextChanged, Txt_FPS2seqSDlower.TextChanged, Txt_FPS2seqSDupper.TextChanged, Txt_SF00.TextChanged, Txt_SF01.TextChanged, Txt_SF02.TextChanged, Txt_SF03.TextChanged, Txt_SF04.TextChanged, Txt_SF05.TextChanged, Txt_SF06.TextChanged, Txt_SF07.TextChanged, Txt_SF08.TextChanged, Txt_SF09.TextChanged
         IsUpdated = True
         Btn_Output.Enabled = False
         Btn_SaveClose.Enabled = True
     End Sub
 
-    Private Sub Rad_FPS_set(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Rad_FPS_set(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rad_FPS1.Click, Rad_FPS2.Click
         If Rad_FPS1.Checked Then
             ' Choosing FPS1 also clears FPS2_Recalc; choosing FPS2 leaves it as it was.
             FPS2 = False : FPS2_Recalc = False
@@ -183,7 +182,7 @@ Partial Friend Class Frm_FPS_Criteria
         End If
     End Sub
 
-    Private Sub SaveAndExit(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveAndExit(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_SaveClose.Click
         Dim TrueValue As Boolean = True
         OK = True
         ' SDandGrpRowsTest has already shown its own message, so nothing is saved if any field
@@ -375,7 +374,7 @@ Partial Friend Class Frm_FPS_Criteria
     ''' The flag is cleared whether or not it was set, so the prompt appears once for each flagged
     ''' problem.
     ''' </summary>
-    Private Sub FPS_Criteria_Error(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FPS_Criteria_Error(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If FPS2prob Then
             Call Btn_ShowCIVA_Click(sender, e)
             Msg_Text = "Check your FPS settings ..."
@@ -390,7 +389,7 @@ Partial Friend Class Frm_FPS_Criteria
         FPS2prob = False
     End Sub
 
-    Private Sub BtnDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_SetAsDefault.Click, ToolStrip_SetAsDefault.Click
         '----------------- apply the current FPS switch settings to all new contests and make these the defaults
         Msg_Text = "Important note!"
         Msg_Text += "¦This will make the FPS set-up here the default one for ALL new"
@@ -400,28 +399,29 @@ Partial Friend Class Frm_FPS_Criteria
         Msg_Type = "I"
         If ShowMessage(Me) <> "Y" Then Exit Sub
         Dim dataline As String
-        ' The file holds bare trimmed values, one per line, in this fixed order and without keys;
-        ' the FPS2 on/off switch is not included.
-        dataline = Trim(Txt_SF00.Text) & vbCrLf
-        dataline += Trim(Txt_SF01.Text) & vbCrLf
-        dataline += Trim(Txt_SF02.Text) & vbCrLf
-        dataline += Trim(Txt_SF03.Text) & vbCrLf
-        dataline += Trim(Txt_SF04.Text) & vbCrLf
-        dataline += Trim(Txt_SF05.Text) & vbCrLf
-        dataline += Trim(Txt_SF06.Text) & vbCrLf
-        dataline += Trim(Txt_SF07.Text) & vbCrLf
-        dataline += Trim(Txt_SF08.Text) & vbCrLf
-        dataline += Trim(Txt_SF09.Text) & vbCrLf
-        dataline += Trim(Txt_FPS1figSD.Text) & vbCrLf
-        dataline += Trim(Txt_FPS1seqSD.Text) & vbCrLf
-        dataline += Trim(Txt_FPSgroupMin.Text) & vbCrLf
-        dataline += Trim(Txt_FPS1PcutNo.Text) & vbCrLf
-        dataline += Trim(Txt_FPS1Pknown.Text) & vbCrLf
-        dataline += Trim(Txt_FPS1Punknown.Text) & vbCrLf
-        dataline += Trim(Txt_FPS2figSDlower.Text) & vbCrLf
-        dataline += Trim(Txt_FPS2figSDupper.Text) & vbCrLf
-        dataline += Trim(Txt_FPS2seqSDlower.Text) & vbCrLf
-        dataline += Trim(Txt_FPS2seqSDupper.Text) & vbCrLf
+        ' The file holds the same tagged lines as the contest file, which a new contest file
+        ' takes in as they stand.
+        dataline = "<sfam00>" & Trim(Txt_SF00.Text) & vbCrLf
+        dataline += "<sfam01>" & Trim(Txt_SF01.Text) & vbCrLf
+        dataline += "<sfam02>" & Trim(Txt_SF02.Text) & vbCrLf
+        dataline += "<sfam03>" & Trim(Txt_SF03.Text) & vbCrLf
+        dataline += "<sfam04>" & Trim(Txt_SF04.Text) & vbCrLf
+        dataline += "<sfam05>" & Trim(Txt_SF05.Text) & vbCrLf
+        dataline += "<sfam06>" & Trim(Txt_SF06.Text) & vbCrLf
+        dataline += "<sfam07>" & Trim(Txt_SF07.Text) & vbCrLf
+        dataline += "<sfam08>" & Trim(Txt_SF08.Text) & vbCrLf
+        dataline += "<sfam09>" & Trim(Txt_SF09.Text) & vbCrLf
+        dataline += "<fps1_figsd>" & Trim(Txt_FPS1figSD.Text) & vbCrLf
+        dataline += "<fps1_seqsd>" & Trim(Txt_FPS1seqSD.Text) & vbCrLf
+        dataline += "<fps1_mingroup>" & Trim(Txt_FPSgroupMin.Text) & vbCrLf
+        dataline += "<fps1_trigger>" & Trim(Txt_FPS1PcutNo.Text) & vbCrLf
+        dataline += "<fps1_knownpc>" & Trim(Txt_FPS1Pknown.Text) & vbCrLf
+        dataline += "<fps1_unkwnpc>" & Trim(Txt_FPS1Punknown.Text) & vbCrLf
+        dataline += "<fps2_figsdlo>" & Trim(Txt_FPS2figSDlower.Text) & vbCrLf
+        dataline += "<fps2_figsdhi>" & Trim(Txt_FPS2figSDupper.Text) & vbCrLf
+        dataline += "<fps2_seqsdlo>" & Trim(Txt_FPS2seqSDlower.Text) & vbCrLf
+        dataline += "<fps2_seqsdhi>" & Trim(Txt_FPS2seqSDupper.Text) & vbCrLf
+        dataline += "<fps2_on>" & If(Rad_FPS2.Checked, "Y", "N") & vbCrLf
         Try
             ' WriteAllText creates the file or replaces any existing copy in full.
             File.WriteAllText(DirSupp & "/fairplay.ctx", dataline)
@@ -438,11 +438,11 @@ Partial Friend Class Frm_FPS_Criteria
     End Sub
 
     Private Sub Btn_Help_Click(ByVal sender As Object, _
-    ByVal e As System.EventArgs)
+    ByVal e As System.EventArgs) Handles Menu_Info.Click, HelpSystemToolStripMenuItem.Click
         Call ShowHelpPage(Me.Name.ToString)
     End Sub
 
-    Private Sub Btn_ShowCIVA_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_ShowCIVA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_ShowCIVA.Click, Menu_ShowCIVA.Click, ToolStrip_ShowCIVA.Click
         Xinf = Left + Width : Yinf = Top
         Call Frm_FPS_ContestDefaults.Show()
         ' The reset button is disabled at load and only enabled here, so the official values are
@@ -450,7 +450,7 @@ Partial Friend Class Frm_FPS_Criteria
         Btn_CIVA.Enabled = True
     End Sub
 
-    Private Sub Btn_CIVA_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_CIVA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_CIVA.Click, Menu_UseCIVA.Click, ToolStrip_UseCIVA.Click
         ' The official values are shown first so they can be compared before the overwrite is
         ' confirmed.
         Call Btn_ShowCIVA_Click(sender, e)
@@ -510,7 +510,7 @@ Partial Friend Class Frm_FPS_Criteria
     ''' Closing is cancelled whenever any entry fails the range checks, even with no unsaved edits,
     ''' so the window cannot be closed until every field passes.
     ''' </summary>
-    Private Sub FormIsClosing(ByVal Sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormIsClosing(ByVal Sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SDandGrpRowsTest()
         If OK = False Then
             e.Cancel = True
@@ -533,7 +533,7 @@ Partial Friend Class Frm_FPS_Criteria
 
 #Region " Output List Display "
 
-    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Btn_Output.MouseMove
         If OutputList.Visible = False Then
             Call OutputList.Show(Btn_Output, 0, 0)
             ' The handler is added on each show and removed on each hide, so only one MouseLeave
@@ -549,12 +549,12 @@ Partial Friend Class Frm_FPS_Criteria
 
 #End Region
 
-    Private Sub UserOptionsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UserOptionsToolStripMenuItem.Click, Menu_Defaults.Click
         Frm_UserSettings.ShowDialog()
         SetTheHeaderStripColours(Me)
     End Sub
 
-    Private Sub Toolstrip_Highlight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Toolstrip_Highlight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Highlight.Click, ToolStrip_Highlight.Click
         Highlighter_Setting()
         ' Re-reading the flag refreshes the captions, check state and PrintBG to match the new
         ' setting.

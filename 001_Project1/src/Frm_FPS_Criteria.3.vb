@@ -2,25 +2,25 @@ Partial Friend Class Frm_FPS_Criteria
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Menu_Logo_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Logo_Click(sender As Object, e As EventArgs) Handles Menu_Logo.Click
         Frm_LogoControl.ShowDialog()
     End Sub
 
-    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPageSizeAndMarginsToolStripMenuItem.Click, Menu_Margins.Click
         Frm_MainForm.PageSetUpForPrinting(e, New System.EventArgs)
     End Sub
 
-    Private Sub PreviewToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PreviewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreviewToolStripMenuItem.Click
         Output_Preview_Click(e, New System.EventArgs)
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         ' EventArgs is passed as the sender, and its ToString never contains "dialog", so this
         ' menu always prints on the default printer.
         Output_Print_Click(e, New System.EventArgs)
     End Sub
 
-    Private Sub PrintDocument1_Print(sender As Object, e As Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Dim OriginalYadd As Integer
         Dim RecordText As String
@@ -154,7 +154,7 @@ Partial Friend Class Frm_FPS_Criteria
 
     End Sub
 
-    Private Sub Output_Print_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Menu_Print.Click, Output_Print.Click, Menu_PrintDialog.Click, OutputList_PrintDialog.Click, ToolStripMenuItem1.Click
 
         ' check whether this form has unsaved updates and offer the opportunity to cancel and save updates
         If Me.IsUpdated Then
@@ -188,7 +188,7 @@ Partial Friend Class Frm_FPS_Criteria
         PrintTheJob(SkipDialog, PrintDocument1, PrintDialog1, Mid(Flags, 4, 1), False)
 
     End Sub
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Menu_Preview.Click, Output_Preview.Click
 
         ' check whether this form has unsaved updates and offer the opportunity to cancel and save updates
         If Me.IsUpdated Then
@@ -236,7 +236,7 @@ Partial Friend Class Frm_FPS_Criteria
         End Try
     End Sub
 
-    Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         Dim ShowPrintDialog As DialogResult
 
         ' only do all this if not previously printed
@@ -258,7 +258,7 @@ Partial Friend Class Frm_FPS_Criteria
         End If
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(sender As Object, e As Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         ' This runs at the end of every job, whether it was previewed or printed.
         Frm_PreviewSheet.StartTimer()
     End Sub

@@ -5,7 +5,7 @@ Partial Public Class Frm_KfactorsAndPenalties
 
     ' Kfactors Panel ... Keypress trapping and sundry other subroutines '
     '==================================================================='
-    Friend Sub KF_MarkTrans(o As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub KF_MarkTrans(o As Object, e As System.Windows.Forms.KeyEventArgs)
         Dim KeAsc As Integer
         Dim AddOne As Boolean
         Dim Setlink As Boolean
