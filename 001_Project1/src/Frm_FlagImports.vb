@@ -28,7 +28,6 @@ Public Class Frm_FlagImports
         Btn_Transfer.Enabled = False
         ' Stays empty unless a flag is picked before the form closes.
         FlagSelected = ""
-        AddHandler Me.KeyPress, AddressOf ShowCountry
     End Sub
 
     Private Sub ShowCountry(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

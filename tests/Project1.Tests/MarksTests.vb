@@ -1,0 +1,244 @@
+Imports System.Drawing.Printing
+Imports System.Linq
+Imports System.Reflection
+Imports Project1
+
+''' <summary>
+''' The Marks menu (issue 9): the marks sheet of the example contest typed through its own key
+''' handler, checked, saved into the .ctx and read back; the sheet's extras; the key settings.
+''' </summary>
+Public Class MarksTests
+
+    ''' <summary>Starts the program, opens the example contest and returns the path of its .ctx.</summary>
+    Private Function OpenExample() As String
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()     ' forms an earlier test left open
+            Left.Dispose()
+        Next
+        TestEnv.NewWorkDir()
+        Dim f = Project1.My.MyProject.Forms.Frm_MainForm
+        f.Show()
+        f.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+        Return ContestFilePath
+    End Function
+
+    ''' <summary>Opens the marks sheet of a pilot of sequence 1, as Frm_PilotToMark does.</summary>
+    Private Function OpenSheet(Pilot As Integer) As Frm_PilotMarkSheet
+        SequenceNumber = 1 : PilotNumber = Pilot
+        SeqData()
+        SetRawShtInf(SequenceNumber, PilotNumber)
+        Dim s = Project1.My.MyProject.Forms.Frm_PilotMarkSheet
+        s.Show()
+        Return s
+    End Function
+
+    ''' <summary>Presses a key in a box of the sheet (its KeyDown handlers turn keys into marks).</summary>
+    Private Sub Press(s As Frm_PilotMarkSheet, Box As String, K As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(s.TB_Ctrls(Box), {New KeyEventArgs(K)})
+    End Sub
+
+    ''' <summary>Types one key for every figure and K box of each judge, and zero penalties.</summary>
+    Private Sub TypeSheet(s As Frm_PilotMarkSheet, ParamArray JudgeKeys() As Keys)
+        For Each Tb As TextBox In s.TB_Ctrls
+            If Tb.Name.StartsWith("F") Or Tb.Name.StartsWith("K") Then Press(s, Tb.Name, JudgeKeys(Val(Mid(Tb.Name, 5, 2)) - 1))
+        Next
+        s.Menu_ZeroPens.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub MarksTypedForTwoPilotsAreSavedInTheCtxAndReadBack()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim Ctx = OpenExample()
+            TypeSheet(OpenSheet(1), Keys.D8, Keys.I, Keys.D7)      ' 8.0, 8.5, 7.0
+            Project1.My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
+            TypeSheet(OpenSheet(2), Keys.D6, Keys.H, Keys.P)       ' 6.0, HZ, 10.0
+            Project1.My.MyProject.Forms.Frm_PilotMarkSheet.Btn_SaveAndClose.PerformClick()
+            Dim Txt = File.ReadAllText(Ctx)
+            Assert.Contains("<marks_01p001J02>" & String.Concat(Enumerable.Repeat("85", 10)), Txt)
+            Assert.Contains("<marks_01p002J02>" & String.Concat(Enumerable.Repeat("HZ", 10)), Txt)
+            Assert.Contains("<marks_01p002J03>" & String.Concat(Enumerable.Repeat("Tn", 10)), Txt)
+            Dim s = OpenSheet(1)
+            Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F04J02").Text)
+            Assert.Equal("7" & Dc & "0", s.TB_Ctrls("F10J03").Text)
+            Assert.False(s.IsUpdated)
+            s.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Like TestEnv.Answer(Yes), also noting the title of each box it answers; in the pilots' swap
+    ''' dialog it clicks Swap.
+    ''' </summary>
+    Private Function AnswerNoting(Seen As List(Of String)) As IDisposable
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing OrElse f.Tag IsNot Nothing Then Exit Sub
+                               Seen.Add(Trim(f.Text))
+                               If TypeOf f Is Frm_PilotMarksSwap Then
+                                   f.Tag = "clicked" : f.BeginInvoke(Sub() CType(f, Frm_PilotMarksSwap).Btn_Swap.PerformClick())
+                               Else
+                                   f.DialogResult = DialogResult.Yes
+                               End If
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Stores marks lines for pilots 1 and 2 of sequence 1 (judges 01-03).</summary>
+    Private Sub StoreMarks(ParamArray Lines() As String)
+        For Each L In Lines
+            DraratiaCtx &= L & vbCrLf
+        Next
+        SaveCtxFile()
+    End Sub
+
+    <Fact>
+    Public Sub WrongKeysAndBlankOrAllAverageMarksGetTheSheetsWarnings()
+        Dim Seen As New List(Of String)
+        Using AnswerNoting(Seen)
+            Dim Ctx = OpenExample()
+            Dim s = OpenSheet(1)
+            Press(s, "F01J01", Keys.Z)                               ' no mark on Z
+            Assert.Equal("", s.TB_Ctrls("F01J01").Text)
+            TypeSheet(s, Keys.A, Keys.A, Keys.A)                     ' every judge AV
+            s.Btn_SaveAndClose.PerformClick()
+            Assert.Contains("Unacceptable entries detected ...", Seen)
+            Assert.DoesNotContain("<marks_01p001", File.ReadAllText(Ctx))
+            Press(s, "F01J01", Keys.D8)
+            Press(s, "F02J01", Keys.Delete)                          ' one blank mark
+            s.Btn_SaveAndClose.PerformClick()
+            Assert.Equal("This marks sheet has 1 blank mark", Tab5Dat(0, 1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSheetPrintsToThePreviewAndToATextFileWithItsMarks()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim s = OpenSheet(1)
+            TypeSheet(s, Keys.D8, Keys.I, Keys.D7)
+            s.Menu_Preview.PerformClick()                            ' saves, then shows the preview
+            Dim Pc As New PreviewPrintController
+            s.PrintDocument1.PrintController = Pc
+            SkipDialog = True
+            s.PrintDocument1.Print()
+            Assert.Single(Pc.GetPreviewPageInfo())
+            Assert.Equal({"8" & Dc & "0", "8" & Dc & "5", "7" & Dc & "0"}, {Dtab(7, 4), Dtab(7, 5), Dtab(7, 6)})
+            s.Menu_ASCII.PerformClick()
+            Dim Txt = File.ReadAllText(Directory.GetFiles(DirWork, "RawMarks_*.txt").Single())
+            Assert.Contains("Sports Known", Txt)
+            Assert.Contains("8" & Dc & "5", Txt)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JudgesSwapAndTheSheetClears()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim Ctx = OpenExample()
+            Dim s = OpenSheet(1)
+            TypeSheet(s, Keys.D8, Keys.I, Keys.D7)
+            JudgeSwap(1) = "01" : JudgeSwap(2) = "02"                ' as Frm_PilotJudgeSwap leaves them
+            s.Menu_SwapJudges.PerformClick()
+            Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F01J01").Text)
+            Assert.Equal("8" & Dc & "0", s.TB_Ctrls("F01J02").Text)
+            s.Ctx_Save.PerformClick()
+            Assert.Contains("<marks_01p001J01>85", File.ReadAllText(Ctx))
+            s.Menu_Clear.PerformClick()
+            Assert.DoesNotContain("<marks_01p001", File.ReadAllText(Ctx))
+            Assert.Equal("", s.TB_Ctrls("F01J01").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingASequenceAndPilotOpensHisSheet()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim p = Project1.My.MyProject.Forms.Frm_PilotToMark
+            p.Show()
+            p.ComboSeqGrp.SelectedIndex = p.ComboSeqGrp.Items.IndexOf(p.ComboSeqGrp.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            p.ComboPilotName.SelectedIndex = p.ComboPilotName.FindString("Smith John")
+            p.Btn_MakeSheet.PerformClick()                           ' the sheet shows until answered
+            Assert.Equal({1, 1}, {SequenceNumber, PilotNumber})
+            Assert.Equal(39, Project1.My.MyProject.Forms.Frm_PilotMarkSheet.TB_Ctrls.Count)   ' 3 judges x (10 figures + K), 6 penalties
+            Assert.True(p.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PilotsMarksSwap()
+        Dim Seen As New List(Of String)
+        Using AnswerNoting(Seen)
+            Dim Ctx = OpenExample()
+            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p001J02>85858585858585858585", "<marks_01p001J03>70707070707070707070")
+            Project1.My.MyProject.Forms.Frm_PilotToMark.Show()        ' its pilot list feeds the swap dialog
+            Dim s = OpenSheet(1)
+            s.Menu_SwapPilots.PerformClick()
+            Assert.Contains("Check ...", Seen)
+            Assert.Contains("<marks_01p002J02>85858585858585858585", File.ReadAllText(Ctx))
+            Assert.Contains("<marks_01p001J02>" & vbCrLf, File.ReadAllText(Ctx))
+            Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F01J02").Text)      ' the sheet now shows pilot 2
+            Assert.Equal(2, PilotNumber)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RawSheetsBatchPrintOnePagePerPilot()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
+            Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
+            r.Show()
+            r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            For Each It As ListViewItem In r.LstV_Pmark.Items
+                It.Checked = True
+            Next
+            r.Menu_Preview.PerformClick()                            ' the selected pilots go to the marks sheet's document
+            Dim Doc = Project1.My.MyProject.Forms.Frm_PilotMarkSheet.PrintDocument1
+            Doc.PrintController = New PreviewPrintController : SkipDialog = True
+            Doc.Print()                                              ' as the preview draws it
+            Assert.Equal({1, 2}, PSelected.Skip(1))
+            Assert.Equal(2, CType(Doc.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+            Assert.Equal("6" & Dc & "0", Dtab(7, 4))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADisqualifiedPilotsSheetShowsAndSavesTheDisqualification()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim Ctx = OpenExample()
+            PutX("disqual01_p001", "03Low flying")                   ' as Frm_PilotDisqualify stores it
+            Dim s = OpenSheet(1)
+            Assert.True(s.Pnl_DisQual.Visible)
+            TypeSheet(s, Keys.D8, Keys.I, Keys.D7)
+            s.Ctx_Save.PerformClick()
+            Assert.Contains("<marks_01p001J00>D03Low flying", File.ReadAllText(Ctx))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSheetsApprovalFlips()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim s = OpenSheet(1)
+            s.ValidityToolStripMenuItem.PerformClick()
+            Assert.True(s.Panel_Scoresheet.Visible)
+            s.Btn_SetValidity.PerformClick()
+            Assert.Equal("N", GetX("scoreappr01_p001"))
+            Assert.Contains("NOT Approved", s.Lab_Validity.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KeySettingsAreSavedIntoKeybdTxt()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim k = Project1.My.MyProject.Forms.Frm_KeyMarkSettings
+            k.Show()
+            k.Txt_85.Text = "K"
+            k.Btn_Save.PerformClick()
+            Assert.Equal("75   ", Mid(File.ReadAllText(DirSupp & "/keybd.txt"), 86, 5))
+        End Using
+    End Sub
+
+End Class
