@@ -44,7 +44,7 @@ Public Class Frm_CategorySettings
         For n As Integer = 1 To 12
             ' A level needs its 3-letter code and a name (GetAdminData skips shorter entries).
             If Len(Trim(Txt_Short(n).Text)) = 3 And Trim(Txt_Long(n).Text) > "" Then
-                PutX("level_" & Format(n, "00"), Trim(Txt_Short(n).Text) & Trim(Txt_Long(n).Text))
+                PutX("level_" & Format(n, "00"), UCase(Trim(Txt_Short(n).Text)) & Trim(Txt_Long(n).Text))
             Else
                 PutX("level_" & Format(n, "00"), "")
             End If

@@ -1,0 +1,148 @@
+Imports System.Drawing.Printing
+Imports Project1
+Imports Project1.Module_CtfToCtx
+Imports Project1.Module_Variables
+
+''' <summary>
+''' The Sequence menu (issue 7): each job runs through its form's own handlers on the example
+''' contest, and what it writes is checked in the .ctx on disk after the contest is read back.
+''' </summary>
+Public Class SequenceTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Frms As Project1.My.MyProject.MyForms = Project1.My.MyProject.Forms
+
+    Private Shared Sub OpenExample()
+        TestEnv.NewWorkDir()
+        Frms.Frm_MainForm.Show()
+        Frms.Frm_MainForm.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+    End Sub
+
+    ''' <summary>Closes every form a test left open, so the next one starts from the program's start.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+            f.Close()
+        Next
+    End Sub
+
+    Private Shared Function Reopened(tag As String) As String
+        LoadCtxFile()
+        Return CStr(GetX(tag))
+    End Function
+
+    <Fact>
+    Public Sub DefiningASequenceSavesItsTags_AndTheListPrints()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_SequenceManager
+            f.Show()
+            Dim Before As Integer = f.LstV_Seq.Items.Count
+            f.ComboSeqLevel.SelectedIndex = f.ComboSeqLevel.FindString("BEG")
+            f.Combo_SeqName.Text = "Free Unknown Sequence"
+            f.Combo_RepHdr.Text = "Unknown"
+            f.ComboK1K2K3.SelectedItem = f.T2_FreeUnkP
+            f.Txt_MaxK2.Text = "40"
+            f.Rad_RawMarks.Checked = True
+            f.Btn_SeqAdd.PerformClick()
+            Assert.Equal(Before + 1, f.LstV_Seq.Items.Count)
+            Assert.Equal("", f.Combo_SeqName.Text)                       ' cleared for the next one
+            f.Menu_SaveStay.PerformClick()
+            Dim Sk As String = "seq" & Format(Before + 1, "00") & "_"
+            Assert.Equal("Free Unknown Sequence", Reopened(Sk & "title"))
+            Assert.Equal("BEG", Reopened(Sk & "level"))
+            Assert.Equal("K2", Reopened(Sk & "k123"))
+            Assert.Equal("U", Reopened(Sk & "freetype"))
+            Assert.Equal("P", Reopened(Sk & "porg"))
+            Assert.Equal("40", Reopened(Sk & "kmaxdiff"))
+            Assert.Equal("3", Reopened(Sk & "fps"))
+            ' The list prints one page per copy through its own PrintPage.
+            Dim Preview As New PreviewPrintController
+            f.PrintDocument1.PrintController = Preview
+            PmrgT = 50 : PmrgL = 50 : PrintMaxWidth = 750 : PrintMaxHeight = 1000
+            SkipDialog = True : PrintFirstPage = 1 : PrintLastPage = 9 : PrintCopy = 1 : PrintCopies = 1
+            f.PrintDocument1.Print()
+            Assert.Single(Preview.GetPreviewPageInfo())
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LevelNamesAreSavedInTheContest()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_CategorySettings
+            f.Show()
+            Assert.Equal("SPT", f.Txt_Short(3).Text)
+            f.Txt_Short(7).Text = "elt" : f.Txt_Long(7).Text = "Elite"
+            f.Btn_Save.PerformClick()
+            Assert.Equal("ELTElite", Reopened("level_07"))
+            Assert.Equal("SPTSports", Reopened("level_03"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TeamsComeFromTheCIVAListAndAreSaved()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_FlagSetTLAs
+            f.Show()
+            YesNo = "CIVA"
+            Frms.Frm_FlagTeamsImport.Show()
+            Frms.Frm_FlagTeamsImport.Btn_Import.PerformClick()
+            Assert.Equal("AUT", Strings.Left(f.ImpFlagTLA, 3))
+            f.Txt_TLA(1).Text = "AUT" : f.Txt_Desc(1).Text = "Austria"
+            f.Txt_TLA(2).Text = "" : f.Txt_Desc(2).Text = ""
+            f.Btn_Save.PerformClick()
+            Assert.Equal("AUTAustria", Reopened("team_01"))
+            Assert.Equal("", Reopened("team_02"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KfactorsAndPenaltiesAreSavedForTheSequence()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KfactorsAndPenalties
+            f.Show()
+            Assert.Equal("18", f.Txt_Kf01.Text)                          ' seq01_knownkfacts
+            Assert.Equal("Positioning", f.Txt_Ot01.Text)
+            f.Txt_Kf01.Text = "25"
+            f.Txt_Va02.Text = "7"
+            f.Menu_SaveStay.PerformClick()
+            Assert.Equal(" 25 24 17", Strings.Left(Reopened("seq01_knownkfacts"), 9))
+            Assert.Equal("7", Reopened("seq01_pen02value"))
+            Assert.Equal("A", Reopened("seq01_oak1active"))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FairPlayCriteriaSetAsDefaultAreWhatANewContestReads()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_FPS_Criteria
+            f.Show()
+            f.Txt_SF08.Text = "Rolling circles"
+            f.Menu_SetAsDefault.PerformClick()
+            Dim Dflt As String = File.ReadAllText(DirSupp & "/fairplay.ctx")
+            Assert.Equal("Rolling circles", GetFx("sfam08", Dflt))
+            Assert.Equal(f.Txt_FPS1figSD.Text, GetFx("fps1_figsd", Dflt))
+            f.Btn_SaveClose.PerformClick()
+            Assert.Equal("Rolling circles", Reopened("sfam08"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LockingEverySequenceIsKept()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_SequenceLocking
+            f.Show()
+            f.Btn_LockAll.PerformClick()
+            f.Close()
+            Assert.Equal("Y", Reopened("seq01_lock"))
+            Assert.Equal("Y", Reopened("seq02_lock"))
+        End Using
+    End Sub
+
+End Class
