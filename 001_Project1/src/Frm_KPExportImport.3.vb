@@ -130,7 +130,7 @@ Partial Public Class Frm_KPExportImport
         SetUp_KPimpexpFile(sender, e, KP_usingthisdata)
     End Sub
 
-    Private Sub Menu_CheckForUpdate_Click(sender As Object, e As EventArgs) Handles Menu_CheckForUpdate.Click
+    Private Sub Menu_CheckForUpdate_Click(sender As Object, e As EventArgs) Handles Menu_CheckForUpdate.Click, ToolStrip_CheckForUpdate.Click
         Dim itmp0, itmp1 As Integer
         itmp0 = Xloc : itmp1 = Yloc
         ' Xloc and Yloc become this form's position minus the 170 and 155 offsets, the same

@@ -78,7 +78,7 @@ Partial Public Class Frm_KPExportImport
             End With
         Next
     End Sub
-    Private Sub Tab_ImportExportSqData_Click(sender As Object, e As EventArgs)
+    Private Sub Tab_ImportExportSqData_Click(sender As Object, e As EventArgs) Handles Tab_ImportExportSqData.SelectedIndexChanged
         UpdateExportData()
         PreviewExp()
         ExpKstyles_CheckedChanged(sender, e)
@@ -94,7 +94,7 @@ Partial Public Class Frm_KPExportImport
         Lab_ImpToSeq.Text = level & " - " & header
         Lab_ExpFromSeq.Text = level & " - " & header
     End Sub
-    Private Sub Combo_StoredData_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Combo_StoredData_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Combo_StoredData.SelectedIndexChanged
         PreviewImp(sender, e)
         Btn_Import.Enabled = True
         Btn_Export.Enabled = False
@@ -338,7 +338,7 @@ Partial Public Class Frm_KPExportImport
     ''' The import codes follow the radio order: 1 is K and P, 2 is K only, and 3 is P only. They
     ''' match the RadSet cases in ExtgKsAndPsMsg, where "K only" covers figure K-factors alone.
     ''' </summary>
-    Private Sub Btn_Import_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Import_Click(sender As Object, e As EventArgs) Handles Btn_Import.Click
         If Rad_ImpKandP.Checked Then
             Frm_KfactorsAndPenalties.Import = 1
         ElseIf Rad_ImpKonly.Checked Then

@@ -13,7 +13,7 @@ Partial Public Class Frm_KPExportImport
     ''' Appends one record to impexp_my.ctx: a "&lt;title&gt;" line, the K line, three Open K's and
     ''' ten penalties. Then closes the form.
     ''' </summary>
-    Private Sub Btn_Export_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Btn_Export_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Export.Click
 
         ' A title of only spaces is rejected, and the stored title is trimmed.
         If Trim(Txt_ExpName.Text) = "" Then
@@ -197,7 +197,7 @@ Pens1:
     ''' <summary>
     ''' Each radio button in the group raises this, so only the checked one's style is applied.
     ''' </summary>
-    Private Sub ImpKstyles_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImpKstyles_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rad_ImpKandP.CheckedChanged, Rad_ImpKonly.CheckedChanged, Rad_ImpPonly.CheckedChanged
 
         If Rad_ImpKandP.Checked Then Show_ImpKP()
 
@@ -243,7 +243,7 @@ Pens1:
         Return Nothing
     End Function
 
-    Private Sub ExpKstyles_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExpKstyles_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rad_ExpKandP.CheckedChanged, Rad_ExpKonly.CheckedChanged, Rad_ExpPonly.CheckedChanged
 
         If Rad_ExpKandP.Checked Then Show_ExpKP()
 
@@ -274,7 +274,7 @@ Pens1:
         PanelStatus(Pan_ExpOK, True)
     End Sub
 
-    Private Sub Txt_Expname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Txt_Expname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_ExpName.TextChanged
 
         ' Any non-empty text, even spaces, enables Export. Btn_Export_Click rejects blank titles
         ' itself.
@@ -287,7 +287,7 @@ Pens1:
     ''' Removes the selected set's block from whichever file is chosen, DRARATIA or personal, and
     ''' rewrites the whole file.
     ''' </summary>
-    Private Sub Btn_DeleteSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_DeleteSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_DeleteKP.Click, ToolStrip_DeleteOneKP.Click
 
         'Delete this set; if its active it will be set Inactive -------------------
 
@@ -390,7 +390,7 @@ Pens1:
     ''' <summary>
     ''' Empties the chosen library after a confirm. Nothing happens when the list is empty.
     ''' </summary>
-    Private Sub DeleteAllKP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteAllKP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu_DeleteAllKP.Click, ToolStrip_DeleteAllKP.Click
 
         If Combo_StoredData.Items.Count = 0 Then Exit Sub  '--- no data -----------
 
@@ -446,7 +446,7 @@ Pens1:
 
     End Sub
 
-    Private Sub Menu_EditStoredKP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStrip_EditStoredKP.Click
+    Private Sub Menu_EditStoredKP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStrip_EditStoredKP.Click, Menu_EditStoredKP.Click
 
         Frm_KpFileEditCreate.ShowDialog()
         '-- re-load to show updates in the info display startup file -----------------------------------
@@ -515,7 +515,7 @@ Pens1:
 
     End Sub
 
-    Private Sub Btn_CloseExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Btn_CloseExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_CloseExit.Click
         Close()
     End Sub
 
@@ -527,11 +527,11 @@ Pens1:
         SaveCtxFile()
     End Sub
 
-    Private Sub Backup_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Backup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Backup.Click, ToolStrip_Backup.Click
         MakeCtxBackup()
     End Sub
 
-    Private Sub Menu_Info_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Info_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Info.Click, ToolStrip_Help.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
 End Class

@@ -162,7 +162,7 @@ Public Class Frm_SequenceImageGrab
     End Sub
 
     '-----------------------------------------------------------------------------------Exit Cross------
-    Private Sub ExitGrabRect(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitGrabRect(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pan_Exit.Click
         Cursor = Cursors.Default : IsCross = False
     End Sub
 
