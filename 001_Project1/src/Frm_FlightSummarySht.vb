@@ -25,7 +25,6 @@ Public Class Frm_FlightSummarySht
         SetTheHeaderStripColours(Me)
         FSS = True
         OutputOn_SaveOff(Nothing, Btn_Output)
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
 
     End Sub
 
@@ -334,9 +333,8 @@ Public Class Frm_FlightSummarySht
 
     Private Sub Output_CIVA_FSS_Click(sender As Object, e As EventArgs
                                       ) Handles Output_PDF.Click, PBox_CIVA_FSS.Click
-        ' Opens the PDF through its shell file association; the file must sit in DirAppc under
-        ' this exact name.
-        System.Diagnostics.Process.Start(DirAppc & "/CIVA Chief Judges Flight Summary Sheet.pdf")
+        ' Hands the PDF to the machine's opener; the file must sit in DirAppc under this exact name.
+        OpenWithHost(DirAppc & "/CIVA Chief Judges Flight Summary Sheet.pdf")
     End Sub
 
     Private Sub Output_Print_Click(sender As Object, e As EventArgs) Handles Menu_PrintDialog.Click,

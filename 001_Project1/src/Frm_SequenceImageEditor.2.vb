@@ -116,8 +116,6 @@ Partial Public Class Frm_SequenceImageEditor
         Rad_WindLeft.Enabled = False                                                                ' until a sequence image is active                                 ' v4.6.8528.35734
         Rad_WindRight.Enabled = False                                                               ' do not forget the Undo button
 
-        AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown                                            ' v4.7.8886.31585   NEW
-        AddHandler Me.KeyUp, AddressOf AnyTime_KeyUp                                                ' v4.7.8886.31585   NEW
     End Sub
     ''' <summary>
     ''' Marks the form open and shows the first image through the combo handlers, which are called

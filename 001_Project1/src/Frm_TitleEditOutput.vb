@@ -46,7 +46,6 @@ Public Class Frm_TitleEditOutput
                     End If                                          ' Label at TOP of
                 End If                                              ' available size
                 Location = New Point(ScreenX, ScreenY)
-                Show()
 
                 'Set the edit Disable button and default title label
 
