@@ -292,7 +292,7 @@ Unravel:
 
     End Sub
 
-    Private Sub Combo_DataSets_Change(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Combo_DataSets_Change(ByVal sender As Object, ByVal e As System.EventArgs) Handles Combo_DataSets.SelectedIndexChanged
 
 
         If NotNow Then Exit Sub

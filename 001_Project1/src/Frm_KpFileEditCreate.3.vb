@@ -422,7 +422,7 @@ Partial Public Class Frm_KpFileEditCreate
         Next
     End Sub
 
-    Private Sub CtxMenuResponse(sender As Object, e As EventArgs)
+    Private Sub CtxMenuResponse(sender As Object, e As EventArgs) Handles Ctx_Fcodes.ItemClicked
         Dim Tbox As TextBox = Pan_Kf.Controls(Kf_Over)
         ' Kf_Over ends in the figure number, so "Txt_Kf07" pairs with "Lab_Fcode07".
         Dim Flabx As String = "Lab_Fcode" & Microsoft.VisualBasic.Right(Kf_Over, 2)
@@ -521,7 +521,7 @@ Partial Public Class Frm_KpFileEditCreate
 
     End Sub
 
-    Private Sub Menu_PasteKsOnly_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_PasteKsOnly_Click(sender As Object, e As EventArgs) Handles Menu_PasteKsOnly.Click
         'Paste Kfacts only option. 'Kfacts, f-codes and well designated free-known     
         Dim SetNum As Integer
         If DataSetCopy > "" Then

@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class Frm_KpFileEditCreate
   Inherits System.Windows.Forms.Form
 
-  Private Sub Menu_PasteOKsAndPs_Click(sender As Object, e As EventArgs)
+  Private Sub Menu_PasteOKsAndPs_Click(sender As Object, e As EventArgs) Handles Menu_PasteOKsAndPs.Click
 
     Dim str, StrN As String
     Dim t, p As TextBox
@@ -120,7 +120,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Btn_AddNewSet_Click(sender As Object, e As EventArgs)
+  Private Sub Btn_AddNewSet_Click(sender As Object, e As EventArgs) Handles Btn_AddNewSet.Click, Menu_AddNewDataSet.Click
 
     ' The flag makes the shared title editor start blank and add rather than rename. The Done
     ' handler clears it.
@@ -129,7 +129,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Btn_EditDataSetTitle_Click(sender As Object, e As EventArgs)
+  Private Sub Btn_EditDataSetTitle_Click(sender As Object, e As EventArgs) Handles Btn_EditDataSetTitle.Click, Menu_EditDataSetTitle.Click
 
     Dim Wkg_Title As String
     Dim i As Integer
@@ -154,8 +154,6 @@ Partial Public Class Frm_KpFileEditCreate
       .Visible = True
       .BringToFront()
     End With
-
-    AddHandler NewBtn.Click, AddressOf Btn_OK_DataSetTitle_Click
 
     With NewBtn
       .Name = "Btn_OK_DataSetTitle"
@@ -241,7 +239,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Menu_SetFigCodesAtoE_Click(sender As Object, e As EventArgs)
+  Private Sub Menu_SetFigCodesAtoE_Click(sender As Object, e As EventArgs) Handles Menu_SetFigCodesAtoE.Click
 
     Menu_ClearFigCodes_Click(sender, e)
     Dim WkgStr As String
@@ -263,7 +261,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Menu_SetFigCodesAtoJ_Click(sender As Object, e As EventArgs)
+  Private Sub Menu_SetFigCodesAtoJ_Click(sender As Object, e As EventArgs) Handles Menu_SetFigCodesAtoJ.Click
 
     Menu_ClearFigCodes_Click(sender, e)
     Dim WkgStr As String
@@ -285,7 +283,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Menu_ClearFigCodes_Click(sender As Object, e As EventArgs)
+  Private Sub Menu_ClearFigCodes_Click(sender As Object, e As EventArgs) Handles Menu_ClearAllFigCodes.Click
 
     For Each Item In Pan_Kf.Controls
       If Item.Name.StartsWith("Lab_") Then
@@ -299,7 +297,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Menu_ClearKfactors_Click(sender As Object, e As EventArgs)
+  Private Sub Menu_ClearKfactors_Click(sender As Object, e As EventArgs) Handles Menu_ClearKfactors.Click
 
     For Each Item In Pan_Kf.Controls
       If Item.Name.StartsWith("Txt_") Then
@@ -317,7 +315,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Menu_ClearOallKandP_Click(sender As Object, e As EventArgs)
+  Private Sub Menu_ClearOallKandP_Click(sender As Object, e As EventArgs) Handles Menu_ClearOallKsandPs.Click
 
     For Each Item In Pan_Ok.Controls
       If Item.Name.StartsWith("Chk_") Then
@@ -346,7 +344,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Btn_DeleteThisDataSet_Click(sender As Object, e As EventArgs)
+  Private Sub Btn_DeleteThisDataSet_Click(sender As Object, e As EventArgs) Handles Menu_DeleteThisDataSet.Click
 
     Dim DestinationSet, Counter, StartPosition, NextStartPosition, StartDelete, EndDelete As Integer
 
@@ -426,7 +424,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub MenuSaveAsImportFolder_Click(sender As Object, e As EventArgs)
+  Private Sub MenuSaveAsImportFolder_Click(sender As Object, e As EventArgs) Handles MenuSaveAsImportFolder.Click
 
     Dim TextStr As String = Txt_ImportFrom.Text
     Dim Cnt As Integer = LastSlash(TextStr)
@@ -436,7 +434,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub MenuSaveNameAsImportFrom_Click(sender As Object, e As EventArgs)
+  Private Sub MenuSaveNameAsImportFrom_Click(sender As Object, e As EventArgs) Handles MenuSaveNameAsImportFrom.Click
 
     Dim Str1, Str2 As String
     Dim Cnt As Integer
@@ -457,7 +455,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub MenuSetCurrentYear_Click(sender As Object, e As EventArgs)
+  Private Sub MenuSetCurrentYear_Click(sender As Object, e As EventArgs) Handles MenuSetCurrentYear.Click
 
     Dim Str1 As String = DateString()
 
@@ -466,7 +464,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Menu_SetFileCriteria_Click(sender As Object, e As EventArgs)
+  Private Sub Menu_SetFileCriteria_Click(sender As Object, e As EventArgs) Handles Menu_SetFileCriteria.Click
 
     MenuSaveAsImportFolder.PerformClick()
     MenuSaveNameAsImportFrom.PerformClick()
@@ -476,7 +474,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Restore_LastDataSet(sender As Object, e As EventArgs)
+  Private Sub Restore_LastDataSet(sender As Object, e As EventArgs) Handles Menu_RestoreLastDataSet.Click
 
     Msg_Text = "Note -"
     Msg_Text &= "¦This will restore the deleted data set with title:¦"
@@ -503,7 +501,7 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
-  Private Sub Btn_SaveTheFile_Click(sender As Object, e As EventArgs)
+  Private Sub Btn_SaveTheFile_Click(sender As Object, e As EventArgs) Handles Btn_SaveTheFile.Click
 
     Dim Reply As String
 

@@ -145,4 +145,21 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AKandPDataSetFileIsSavedForTheTargetYear()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            Assert.True(f.Combo_DataSets.Items.Count > 0)              ' the sets of impexpkp.ctx
+            f.Txt_SaveTarget.Text = Directory.CreateDirectory("kpsets").FullName
+            f.Txt_SaveFileName.Text = "MySets"
+            f.Txt_TargetYear.Text = "2031"
+            f.Btn_SaveTheFile.PerformClick()
+            Dim Saved As String = File.ReadAllText("kpsets/mysets.ctx")
+            Assert.Equal("2031", Mid(Saved, 7, 4))
+            Assert.Contains("<title>", Saved)
+        End Using
+    End Sub
+
 End Class
