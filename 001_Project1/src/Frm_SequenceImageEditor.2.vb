@@ -213,7 +213,7 @@ Partial Public Class Frm_SequenceImageEditor
     ''' <summary>
     ''' One-shot paint. Each Start of Timer_ImgRefresh produces a single paint 100 ms later.
     ''' </summary>
-    Private Sub PaintThePicture(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PaintThePicture(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_ImgRefresh.Tick
         Timer_ImgRefresh.Stop()                                                                     ' stop the timer
         PaintPicture()
     End Sub
@@ -230,7 +230,7 @@ Partial Public Class Frm_SequenceImageEditor
     ''' Rebuilds the pilot and ident combos and the Save and edit enables for the selected
     ''' sequence's type, then saves the sequence in Flags.
     ''' </summary>
-    Private Sub ComboSeq_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboSeq_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboSeq.SelectionChangeCommitted
         Dim ty As String
 
         If ComboSeq.Items.Count = 0 Then Exit Sub
@@ -389,7 +389,7 @@ Partial Public Class Frm_SequenceImageEditor
     ''' Updates the title and WorkStarted for the chosen pilot, then queues a repaint. A cleared
     ''' selection (index -1) is ignored.
     ''' </summary>
-    Private Sub ComboPilotName_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboPilotName_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboPilotName.SelectionChangeCommitted
         WorkStarted = False
         If ComboPilotName.SelectedIndex < 0 Then Exit Sub                                                       ' v4.4.8643.20276
 
@@ -419,7 +419,7 @@ Partial Public Class Frm_SequenceImageEditor
     ''' Same as the pilot handler, but titles the image with the Free Unknown ident letter. A
     ''' cleared selection is ignored.
     ''' </summary>
-    Private Sub ComboFUident_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboFUident_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboFUident.SelectionChangeCommitted
         WorkStarted = False
 
         If ComboFUident.SelectedIndex < 0 Then Exit Sub                                                       ' v4.4.8643.20276

@@ -391,7 +391,7 @@ Partial Public Class Frm_SequenceImageEditor
 
 #Region "Set up Zoom slider control"
 
-  Private Sub ZoomUpDn_ValueChanged()
+  Private Sub ZoomUpDn_ValueChanged() Handles Size_Zoom.ValueChanged
 
     ' The slider holds thousandths, e.g. 800 gives Zoom 0.8, shown as "80.0%".
     Zoom = Size_Zoom.Value / 1000
@@ -452,7 +452,7 @@ Partial Public Class Frm_SequenceImageEditor
 
 #Region "Mouse controlled Image Erasure"
 
-  Private Sub Pbx_Image_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+  Private Sub Pbx_Image_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pbx_Image.MouseDown
 
     ' The flag is set even when panning is refused, so that erasing still sees the button held.
     PbxMouseDown = True
@@ -464,26 +464,26 @@ Partial Public Class Frm_SequenceImageEditor
 
   End Sub
 
-  Private Sub Pbx_Image_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub Pbx_Image_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Pbx_Image.MouseEnter
 
     If Btn_Undo.Enabled Then Cursor = CurHandOpen : CurHand = True Else Cursor = Cursors.Default
 
   End Sub
 
-  Private Sub Pbx_Image_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub Pbx_Image_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles Pbx_Image.MouseLeave
 
     Cursor = Cursors.Default : CurHand = False
 
   End Sub
 
-  Private Sub Pbx_Image_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+  Private Sub Pbx_Image_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Pbx_Image.MouseUp
 
     If CurHand Then Cursor = CurHandOpen Else Cursor = Cursors.Default
     PbxMouseDown = False
 
   End Sub
 
-  Private Sub Frm_SeqImgEditor_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+  Private Sub Frm_SeqImgEditor_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pbx_Image.MouseMove
 
     Select Case Cursor
       Case Cursors.Default, CurHandOpen
@@ -629,7 +629,7 @@ Partial Public Class Frm_SequenceImageEditor
     End If
   End Sub
 
-  Private Sub Btn_Restore_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Undo.Click
+  Private Sub Btn_Restore_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_Undo.Click, Menu_Undo.Click, ToolStrip_Undo.Click
     If WorkStarted Then
       ' Clone gives the working image its own copy, so later erasing does not alter SeqImg, which
       ' undo restores from.
@@ -700,7 +700,7 @@ Partial Public Class Frm_SequenceImageEditor
 
 #End Region
 
-  Private Sub HorizScrollBarValueChanged()
+  Private Sub HorizScrollBarValueChanged() Handles Hscrollbar.ValueChanged
 
     If System.Windows.Forms.Cursor.Current = Cursors.SizeAll Then Exit Sub
     ' Maps 0..100 to a centre of 250..0, e.g. value 0 gives 375 - 125 = 250. SetScrollBars does
@@ -710,7 +710,7 @@ Partial Public Class Frm_SequenceImageEditor
 
   End Sub
 
-  Private Sub VertScrollBarValueChanged()
+  Private Sub VertScrollBarValueChanged() Handles Vscrollbar.ValueChanged
 
     If System.Windows.Forms.Cursor.Current = Cursors.SizeAll Then Exit Sub
     ' Value 0 gives 580 - 187.5, which rounds to 392. Value 100 gives 18.
@@ -752,7 +752,7 @@ Partial Public Class Frm_SequenceImageEditor
 #Region "Show / Hide Output List"
 
   ' ReSharper disable once UnusedParameter.Local
-  Private Sub ShowOutputList(ByVal sender As Object, ByVal e As MouseEventArgs)
+  Private Sub ShowOutputList(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Btn_Output.MouseMove
 
     ' The handler is added only when the list is shown and is removed on hide, so it is never
     ' attached twice.

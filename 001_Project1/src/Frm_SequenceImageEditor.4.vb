@@ -45,7 +45,7 @@ Partial Public Class Frm_SequenceImageEditor
 
    End Sub
 
-   Private Sub Btn_GrabNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub Btn_GrabNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_GrabNew.Click
       Dim tempimage As Bitmap = Nothing
       ' -------------------------------------------
       ' Grab an image from the file system
@@ -342,11 +342,11 @@ Partial Public Class Frm_SequenceImageEditor
       End Select
    End Sub
 
-   Private Sub Btn_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub Btn_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Info.Click, ToolStrip_Help.Click
       ShowHelpPage(Me.Name.ToString)
    End Sub
 
-   Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Margins.Click
+   Private Sub PrintPageSizeAndMarginsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Margins.Click, ToolStrip_PageSizeAndMargins.Click
       Frm_MainForm.PageSetUpForPrinting(e, New EventArgs())
    End Sub
 
@@ -695,7 +695,7 @@ Partial Public Class Frm_SequenceImageEditor
       End If
    End Sub
 
-   Private Sub Menu_DeleteImage_Click(sender As Object, e As EventArgs)
+   Private Sub Menu_DeleteImage_Click(sender As Object, e As EventArgs) Handles Menu_DeleteImage.Click, ToolStrip_DeleteImage.Click
       ' -------------------------------------------------------------------
       ' Sub to handle deleting an image from the user image directory
       ' -------------------------------------------------------------------

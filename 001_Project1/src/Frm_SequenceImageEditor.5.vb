@@ -7,7 +7,7 @@ Partial Public Class Frm_SequenceImageEditor
     Inherits Form
 
     Private Sub Btn_Save_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
-                                                                   Handles Menu_Save.Click, Ctx_Save.Click
+                                                                   Handles Menu_Save.Click, Ctx_Save.Click, Btn_Save.Click
         ' Nothing is saved without a first title line.
         If ImgTitle1 = "" Then
             Msg_Text = "Add a title please ..."
@@ -359,7 +359,7 @@ Partial Public Class Frm_SequenceImageEditor
     End Sub
 
     ' *** THIS COULD ALSO BE PLACED IN FUNCTIONS ...
-    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' RestartHere: 0 starts a run and loads the list, 1 continues on a later page, 2 means the
         ' run has ended.
         If RestartHere = 2 Then Exit Sub
@@ -594,7 +594,8 @@ Partial Public Class Frm_SequenceImageEditor
     Private Sub Output_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
                                              Handles Menu_Dialog4Up.Click, Menu_DialogList.Click, ToolStrip_Dialog4Up.Click,
                                                      ToolStrip_DialogList.Click, Output_Dialog4Up.Click, Output_DialogList.Click,
-                                                     Menu_Print4Up.Click, ToolStrip_Print4Up.Click
+                                                     Menu_Print4Up.Click, ToolStrip_Print4Up.Click, Output_Print4Up.Click, Output_PrintList.Click,
+                                                     Menu_PrintList.Click, ToolStrip_PrintList.Click
         Dim Step1 As String = "admin_txtseqs"
         ReviewReportTitle(Step1)
         SetOutputTitleText(Menu_TitleEdit)

@@ -2,7 +2,7 @@ Partial Public Class Frm_SequenceImageEditor
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Output_PreviewList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip_Prev4Up.Click, Menu_Preview4Up.Click
+    Private Sub Output_PreviewList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip_Prev4Up.Click, Menu_Preview4Up.Click, Output_Prev4Up.Click, Menu_PrevList.Click, ToolStrip_PrevList.Click, Output_PrevList.Click
 
         '******************QUERY TITLE
         ReviewReportTitle("admin_txtseqs")
@@ -56,7 +56,7 @@ Partial Public Class Frm_SequenceImageEditor
 
     '##### card printing module
 
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         ReleaseCapture()         'releases the mouse capture
         PageCount = 1
         RestartHere = 0     'starts at comp 1
@@ -82,7 +82,7 @@ Partial Public Class Frm_SequenceImageEditor
         End If
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         Frm_PreviewSheet.StartTimer()
     End Sub
 
