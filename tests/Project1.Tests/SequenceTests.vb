@@ -162,4 +162,27 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ASequenceDiagramFromTheClipboardIsSavedAsPng()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Using Bmp As New Drawing.Bitmap(400, 300)
+                Using G = Drawing.Graphics.FromImage(Bmp)
+                    G.Clear(Drawing.Color.White) : G.DrawEllipse(Drawing.Pens.Black, 50, 50, 200, 150)
+                End Using
+                Clipboard.SetImage(Bmp)
+            End Using
+            Dim f = Frms.Frm_SequenceImageEditor
+            f.Show()
+            Application.DoEvents()
+            Assert.StartsWith("SeqImg_s01_", f.Lab_Ident.Text)
+            f.Btn_GrabClipboard.PerformClick()
+            f.Btn_Save.PerformClick()
+            Assert.True(File.Exists(DirSeqs & "/" & f.Lab_Ident.Text))
+            Using Saved = Drawing.Image.FromFile(DirSeqs & "/" & f.Lab_Ident.Text)
+                Assert.Equal(313, Saved.Width)
+            End Using
+        End Using
+    End Sub
+
 End Class
