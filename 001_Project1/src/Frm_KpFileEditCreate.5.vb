@@ -7,6 +7,13 @@ Partial Public Class Frm_KpFileEditCreate
 
     '--- Makes the control named Name (through its WithEvents field when it has one, so that the
     '--- Handles clauses are joined) and places it on Parent
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private Function Place(ByVal C As Control, ByVal Name As String, ByVal Parent As Control, ByVal X As Integer, ByVal Y As Integer,
                            ByVal W As Integer, ByVal H As Integer, Optional ByVal Txt As String = "", Optional ByVal IsField As Boolean = True) As Control
         C.Name = Name : C.Location = New Point(X, Y) : C.Size = New Size(W, H) : C.Text = Txt

@@ -7,6 +7,13 @@ Partial Public Class Frm_SequenceImageEditor
 
   '--- Sets a control, menu item or component into its WithEvents field, so that the Handles
   '--- clauses are joined to it
+  'Form overrides dispose to clean up the component list.
+  <System.Diagnostics.DebuggerNonUserCode()> _
+  Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+    If disposing AndAlso components IsNot Nothing Then components.Dispose()
+    MyBase.Dispose(disposing)
+  End Sub
+
   Private Function Make(ByVal Name As String, ByVal C As Object) As Object
     Me.GetType().GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).SetValue(Me, C)
     If TypeOf C Is Control Then CType(C, Control).Name = Name

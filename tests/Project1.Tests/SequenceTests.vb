@@ -163,25 +163,35 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
-    Public Sub ASequenceDiagramFromTheClipboardIsSavedAsPng()
+    Public Sub ASequenceDiagramFromTheLibraryIsSavedAsPng()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
-            Using Bmp As New Drawing.Bitmap(400, 300)
-                Using G = Drawing.Graphics.FromImage(Bmp)
-                    G.Clear(Drawing.Color.White) : G.DrawEllipse(Drawing.Pens.Black, 50, 50, 200, 150)
-                End Using
-                Clipboard.SetImage(Bmp)
+        End Using
+        Using Bmp As New Drawing.Bitmap(313, 300)
+            Using G = Drawing.Graphics.FromImage(Bmp)
+                G.Clear(Drawing.Color.White) : G.DrawEllipse(Drawing.Pens.Black, 50, 50, 200, 150)
             End Using
-            Dim f = Frms.Frm_SequenceImageEditor
-            f.Show()
-            Application.DoEvents()
-            Assert.StartsWith("SeqImg_s01_", f.Lab_Ident.Text)
-            f.Btn_GrabClipboard.PerformClick()
+            Bmp.Save(DirSeqs & "/SeqImg_s02_Other Contest.png", Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim f = Frms.Frm_SequenceImageEditor
+        f.Show()
+        Application.DoEvents()
+        Assert.StartsWith("SeqImg_s01_", f.Lab_Ident.Text)
+        ' The library dialog: the stored image is picked and transferred.
+        Dim Pick As New Timer With {.Interval = 100}
+        AddHandler Pick.Tick, Sub()
+                                  Dim L = Frms.Frm_SequenceImagesLibrary
+                                  If L.Visible And L.LstV_ImageList.Items.Count > 0 Then
+                                      Pick.Stop() : L.LstV_ImageList.Items(0).Selected = True : L.Btn_CopyTransfer.PerformClick()
+                                  End If
+                              End Sub
+        Pick.Start()
+        f.Menu_ShowLibrary.PerformClick()
+        Using TestEnv.Answer(DialogResult.Yes)
             f.Btn_Save.PerformClick()
-            Assert.True(File.Exists(DirSeqs & "/" & f.Lab_Ident.Text))
-            Using Saved = Drawing.Image.FromFile(DirSeqs & "/" & f.Lab_Ident.Text)
-                Assert.Equal(313, Saved.Width)
-            End Using
+        End Using
+        Using Saved = Drawing.Image.FromFile(DirSeqs & "/" & f.Lab_Ident.Text)
+            Assert.Equal(313, Saved.Width)
         End Using
     End Sub
 
