@@ -195,4 +195,31 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    ''' <summary>Runs a form's print document through a preview controller and counts the pages.</summary>
+    Private Shared Function PagesPrinted(Doc As PrintDocument) As Integer
+        Dim Preview As New PreviewPrintController
+        Doc.PrintController = Preview
+        PmrgT = 50 : PmrgL = 50 : PrintMaxWidth = 1000 : PrintMaxHeight = 750
+        SkipDialog = True : PrintFirstPage = 1 : PrintLastPage = 9 : PrintCopy = 1 : PrintCopies = 1
+        Doc.Print()
+        Return Preview.GetPreviewPageInfo().Length
+    End Function
+
+    <Fact>
+    Public Sub TheKandPReportAndTheFlightSummarySheetsPrint()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Frms.Frm_KfactorsAndPenalties.Show()
+            ReDim TxStore3(1, 5) : TxStore3(1, 4) = "Preview"
+            Dim r = Frms.Frm_KpOutputSelector
+            r.Show()
+            r.Chk_Knwn.Checked = True
+            r.Btn_MakeReport.PerformClick()
+            Assert.True(PagesPrinted(r.PrintDocument1) >= 1)
+            Dim s = Frms.Frm_FlightSummarySht
+            s.Show()
+            Assert.True(PagesPrinted(s.PrintDocument1) >= 1)
+        End Using
+    End Sub
+
 End Class
