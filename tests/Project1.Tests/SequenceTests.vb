@@ -222,4 +222,33 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ASequenceIsImportedFromAnotherContest()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        File.Copy(ContestFilePath, DirConx & "/Other Contest.ctx")
+        Dim f = Frms.Frm_SequenceManager
+        f.Show()
+        Dim Before As Integer = f.LstV_Seq.Items.Count
+        ' The contest chooser takes the newest file; the import list hands its first sequence back.
+        Dim Pick As New Timer With {.Interval = 50}
+        AddHandler Pick.Tick, Sub()
+                                  If Frms.Frm_ContestFileExplore.Visible Then Frms.Frm_ContestFileExplore.DialogResult = DialogResult.OK
+                                  Dim i = Frms.Frm_SequenceImport
+                                  If i.Visible AndAlso i.LstV_Seq.Items.Count > 0 Then
+                                      Pick.Stop() : i.LstV_Seq.Items(0).Selected = True : i.Btn_Import.PerformClick()
+                                  End If
+                              End Sub
+        Pick.Start()
+        f.Menu_Import.PerformClick()
+        Assert.Equal(Before + 1, f.LstV_Seq.Items.Count)
+        Using TestEnv.Answer(DialogResult.Yes)
+            f.Menu_SaveStay.PerformClick()
+        End Using
+        Dim Sk As String = "seq" & Format(Before + 1, "00") & "_"
+        Assert.Equal(CStr(GetFx("seq01_title", File.ReadAllText(DirConx & "/Other Contest.ctx"))), Reopened(Sk & "title"))
+        Assert.Equal("SPT", Reopened(Sk & "level"))
+    End Sub
+
 End Class
