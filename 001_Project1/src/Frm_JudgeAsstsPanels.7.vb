@@ -192,11 +192,16 @@ Partial Public Class Frm_JudgeAsstsPanels
     End Sub
 
     Private Sub Btn_AllocateAll_Click(sender As Object, e As EventArgs) Handles Btn_AllocateAll.Click
-        Dim Ln As Integer
+        Dim Ln, Lo As Integer
+        ' Judges go onto the panel in register number order.
         Do While LstV_JdgReg.Items.Count > 0
             Ln = FirstEmptyPanelLine()
             If Ln < 0 Then Exit Do
-            JudgeToPanel(0, Ln)
+            Lo = 0
+            For i As Integer = 1 To LstV_JdgReg.Items.Count - 1
+                If Val(LstV_JdgReg.Items(i).SubItems(2).Text) < Val(LstV_JdgReg.Items(Lo).SubItems(2).Text) Then Lo = i
+            Next
+            JudgeToPanel(Lo, Ln)
         Loop
         Btn_ClearSelections_Click(sender, e)
         SetJdgSeqColours()

@@ -1,3 +1,6 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Linq
 Imports Project1
 Imports Project1.Module_CtfToCtx
 Imports Project1.Module_Variables
@@ -9,10 +12,13 @@ Imports Project1.Module_Variables
 ''' </summary>
 Public Class RegistrationTests
 
-    Private Shared ReadOnly Frms As My.MyProject.MyForms = Project1.My.MyProject.Forms
+    Private Shared ReadOnly Frms As Project1.My.MyProject.MyForms = Project1.My.MyProject.Forms
 
     ''' <summary>Starts the main window and opens the example contest.</summary>
     Private Shared Sub OpenExample()
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()     ' forms an earlier test left open
+            Left.Dispose()
+        Next
         TestEnv.NewWorkDir()
         Frms.Frm_MainForm.Show()
         Frms.Frm_MainForm.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
@@ -53,13 +59,14 @@ Public Class RegistrationTests
             PutX("web_wsfpath", web)
             Dim f = Frms.Frm_PilotRegister
             f.Show()
+            f.Menu_TitleEdit.PerformClick()         ' title editing off: no title dialog before output
             f.ToolStripMenuItemWebPage.PerformClick()
             Dim page = File.ReadAllText(Path.Combine(web, "wregs_pilots.htm"))
             Assert.Contains("John Smith", page)
             Assert.Contains("Klaus Muller", page)
             ' The preview sets the register up; its pages are then drawn again here and counted.
             f.Output_Preview.PerformClick()
-            Dim pc As New Printing.PreviewPrintController
+            Dim pc As New PreviewPrintController
             f.PrintDocument1.PrintController = pc
             SkipDialog = True
             f.PrintDocument1.Print()
@@ -70,7 +77,8 @@ Public Class RegistrationTests
 
     <Fact>
     Public Sub RegisteringAJudgeWritesItsTags()
-        Using TestEnv.Answer(DialogResult.Yes)
+        ' "No" lets the save go on past the question about the judges' missing nationalities.
+        Using TestEnv.Answer(DialogResult.No)
             OpenExample()
             Dim f = Frms.Frm_JudgeAsstRegister
             f.Show()
@@ -166,7 +174,7 @@ Public Class RegistrationTests
             f.Show()
             f.Txt_DisQualFigNo.Text = "3"
             f.Txt_DisqualReason.Text = "Wrong figure"
-            f.Btn_Disqualify.PerformClick()
+            f.Menu_Disqualify.PerformClick()
             Dim tag = "disqual" & SequenceNumber.ToString.PadLeft(2, "0"c) & "_p" & PilotNumber.ToString.PadLeft(3, "0"c)
             SaveCtxFile()
             f.Close()
