@@ -496,6 +496,9 @@ Partial Public Class Frm_FO_CreateAll
         Level = "" : CheckOrder = ""
         Call Refresh_FoSeq(MultiPilot, SepPilots, NumWups, 1, 1)
         Chk_MultiPilot.Checked = MultiPilot
+        ' A sequence whose order was never saved has no separation yet: it starts at 3, as a new
+        ' group order does.
+        If SepPilots < NUD_SepPilots.Minimum Then SepPilots = 3
         NUD_SepPilots.Value = SepPilots
 
         Call GetxPilotCount()

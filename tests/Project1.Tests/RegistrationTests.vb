@@ -182,4 +182,22 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RandomisedFlyingOrderIsSavedForTheSequence()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_FO_CreateAll
+            f.Show()
+            f.ComboSeq.SelectedIndex = 0
+            f.Btn_Randomise.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            ' Sequence 1 is flown by the two Sports pilots, 001 and 002, in either order.
+            Dim Fo = Reopened("seq01_flyorder")
+            Assert.Equal(6, Fo.Length)
+            Assert.Contains("001", Fo)
+            Assert.Contains("002", Fo)
+        End Using
+    End Sub
+
 End Class
