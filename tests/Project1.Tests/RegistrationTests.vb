@@ -200,4 +200,29 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PilotImportedFromAnotherContestIsRegistered()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ' The other contest is the newest file, so the contest chooser offers it first.
+            Dim Other = DirConx & "/Other Contest.ctx"
+            File.WriteAllText(Other, File.ReadAllText(ContestFilePath).Replace("<pilot001_name1>John", "<pilot001_name1>Zed"))
+            File.SetLastWriteTime(Other, Date.Now.AddMinutes(1))
+            Dim Imp = Frms.Frm_PilotImportDRARATIA
+            AddHandler Imp.Shown, Sub()
+                                      For Each It As ListViewItem In Imp.LstV_PltList.Items
+                                          It.Selected = It.Text.StartsWith("Zed")
+                                      Next
+                                      Imp.Btn_Import.PerformClick()
+                                  End Sub
+            Dim f = Frms.Frm_PilotRegister
+            f.Show()
+            f.Menu_ACROimport.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Assert.Equal("Zed", Reopened("pilot005_name1"))
+            Assert.Equal("Smith", Reopened("pilot005_name2"))
+        End Using
+    End Sub
+
 End Class
