@@ -1,6 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Linq
+Imports System.Reflection
 Imports Project1
 Imports Project1.Module_CtfToCtx
 Imports Project1.Module_Variables
@@ -222,6 +223,33 @@ Public Class RegistrationTests
             f.Close()
             Assert.Equal("Zed", Reopened("pilot005_name1"))
             Assert.Equal("Smith", Reopened("pilot005_name2"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JudgeImportedFromAnotherContestIsRegistered()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim Other = DirConx & "/Other Contest.ctx"
+            File.WriteAllText(Other, File.ReadAllText(ContestFilePath).Replace("<judge03_name1>Hans", "<judge03_name1>Zoe"))
+            File.SetLastWriteTime(Other, Date.Now.AddMinutes(1))
+            Dim Imp = Frms.Frm_JudgeAsstImport
+            AddHandler Imp.Shown, Sub()
+                                      For Each It As ListViewItem In Imp.LstV_JdgList.Items
+                                          It.Selected = It.Text.StartsWith("Zoe")
+                                      Next
+                                      ' A click on the list counts the selection and enables Import.
+                                      GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+                                          Invoke(Imp.LstV_JdgList, {EventArgs.Empty})
+                                      Imp.Btn_Import.PerformClick()
+                                  End Sub
+            Dim f = Frms.Frm_JudgeAsstRegister
+            f.Show()
+            f.Menu_Import.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Assert.Equal("Zoe", Reopened("judge04_name1"))
+            Assert.Equal("GER", Reopened("judge04_nat"))
         End Using
     End Sub
 
