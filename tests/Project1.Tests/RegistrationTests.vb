@@ -31,6 +31,15 @@ Public Class RegistrationTests
         Return CStr(GetX(tag))
     End Function
 
+    ''' <summary>Draws a print document's pages again, as a preview does, and counts them.</summary>
+    Private Shared Function PagesOf(Doc As PrintDocument) As Integer
+        Dim Pc As New PreviewPrintController
+        Doc.PrintController = Pc
+        SkipDialog = True
+        Doc.Print()
+        Return Pc.GetPreviewPageInfo().Length
+    End Function
+
     <Fact>
     Public Sub RegisteringAPilotWritesItsTags()
         Using TestEnv.Answer(DialogResult.Yes)
@@ -67,11 +76,7 @@ Public Class RegistrationTests
             Assert.Contains("Klaus Muller", page)
             ' The preview sets the register up; its pages are then drawn again here and counted.
             f.Output_Preview.PerformClick()
-            Dim pc As New PreviewPrintController
-            f.PrintDocument1.PrintController = pc
-            SkipDialog = True
-            f.PrintDocument1.Print()
-            Assert.True(pc.GetPreviewPageInfo().Length > 0)
+            Assert.True(PagesOf(f.PrintDocument1) > 0)
             f.Close()
         End Using
     End Sub
@@ -164,6 +169,23 @@ Public Class RegistrationTests
             Using img = Image.FromFile(DirPhot & "/John Smith.jpg")
                 Assert.Equal(New Size(600, 450), img.Size)
             End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BadgeSheetsOfThePeopleWithAPhotoArePrinted()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Using b As New Bitmap(300, 400)
+                b.Save(DirPhot & "/John Smith.jpg", Imaging.ImageFormat.Jpeg)
+            End Using
+            Dim p = Frms.Frm_PhotoPrintFormats
+            p.Show()
+            p.Menu_TitleEdit.PerformClick()
+            p.Btn_SelectAll.PerformClick()
+            p.Menu_Preview.PerformClick()
+            p.PrintItem = 0
+            Assert.True(PagesOf(p.PrintDocument1) > 0)
         End Using
     End Sub
 
