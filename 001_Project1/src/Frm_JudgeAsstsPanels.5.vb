@@ -110,7 +110,7 @@ Partial Public Class Frm_JudgeAsstsPanels
                         ARef = Cval(Mid(Aopt, 1 + (Jclip - 1) * 2, 2))
                         Thing = AsstsReg(0, ARef)
                         OutBlk(3, OutRow) = Thing
-                        Thing = GetX("asst" & CStr(ARef).PadRight(2, "0") & "+nat")
+                        Thing = GetX("asst" & CStr(ARef).PadLeft(2, "0") & "_nat")
                         OutBlk(4, OutRow) = Thing
                         OutRow += 1
                     End If
@@ -298,7 +298,7 @@ Resume1:
                     e.Graphics.DrawString(Bit2, FntArial_10R, Brushes.Black,
                                           PmrgL + 190 + i, PmrgT + Yadd) ' Judge Nat
                     e.Graphics.DrawString(OutBlk(3, OutLn), FntArial_09R, Brushes.Black, PmrgL + GotoX, PmrgT + Yadd) ' Asst
-                    Bit2 = Trim(OutBlk(2, OutLn))
+                    Bit2 = Trim(OutBlk(4, OutLn))
                     i = Array.IndexOf(Flag_TLA, Bit2)
                     If i > 0 And Mid(Flags, 72, 1) = "Y" Then
                         Dim myImage As Image = Image.FromFile(DirAppc & "/flags/" & Flag_Name(i) & Flag_TLA(i) & "16.png")
