@@ -265,11 +265,9 @@ Partial Public Class Frm_FO_CreateAll
 
         System.IO.File.WriteAllText(DirWork & "/" & "Flying Order " & contName & ".txt", Rec)
 
-        Try
-            ' The file is already written, so a failure to open the viewer is ignored.
-            Process.Start(DirWork & "/" & "Flying Order " & contName & ".txt")
-        Catch
-        End Try
+        ' The file is already written; the machine's own opener shows it, and a failure to open
+        ' the viewer is ignored.
+        OpenWithHost(DirWork & "/" & "Flying Order " & contName & ".txt")
 
         ' Shown after the viewer opens, only when characters were replaced in the name.
         If contName <> i Then
