@@ -1,3 +1,7 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Linq
+Imports System.Reflection
 Imports Project1
 Imports Project1.Module_CtfToCtx
 Imports Project1.Module_Variables
@@ -9,10 +13,13 @@ Imports Project1.Module_Variables
 ''' </summary>
 Public Class RegistrationTests
 
-    Private Shared ReadOnly Frms As My.MyProject.MyForms = Project1.My.MyProject.Forms
+    Private Shared ReadOnly Frms As Project1.My.MyProject.MyForms = Project1.My.MyProject.Forms
 
     ''' <summary>Starts the main window and opens the example contest.</summary>
     Private Shared Sub OpenExample()
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()     ' forms an earlier test left open
+            Left.Dispose()
+        Next
         TestEnv.NewWorkDir()
         Frms.Frm_MainForm.Show()
         Frms.Frm_MainForm.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
@@ -22,6 +29,15 @@ Public Class RegistrationTests
     Private Shared Function Reopened(tag As String) As String
         LoadCtxFile()
         Return CStr(GetX(tag))
+    End Function
+
+    ''' <summary>Draws a print document's pages again, as a preview does, and counts them.</summary>
+    Private Shared Function PagesOf(Doc As PrintDocument) As Integer
+        Dim Pc As New PreviewPrintController
+        Doc.PrintController = Pc
+        SkipDialog = True
+        Doc.Print()
+        Return Pc.GetPreviewPageInfo().Length
     End Function
 
     <Fact>
@@ -53,24 +69,22 @@ Public Class RegistrationTests
             PutX("web_wsfpath", web)
             Dim f = Frms.Frm_PilotRegister
             f.Show()
+            f.Menu_TitleEdit.PerformClick()         ' title editing off: no title dialog before output
             f.ToolStripMenuItemWebPage.PerformClick()
             Dim page = File.ReadAllText(Path.Combine(web, "wregs_pilots.htm"))
             Assert.Contains("John Smith", page)
             Assert.Contains("Klaus Muller", page)
             ' The preview sets the register up; its pages are then drawn again here and counted.
             f.Output_Preview.PerformClick()
-            Dim pc As New Printing.PreviewPrintController
-            f.PrintDocument1.PrintController = pc
-            SkipDialog = True
-            f.PrintDocument1.Print()
-            Assert.True(pc.GetPreviewPageInfo().Length > 0)
+            Assert.True(PagesOf(f.PrintDocument1) > 0)
             f.Close()
         End Using
     End Sub
 
     <Fact>
     Public Sub RegisteringAJudgeWritesItsTags()
-        Using TestEnv.Answer(DialogResult.Yes)
+        ' "No" lets the save go on past the question about the judges' missing nationalities.
+        Using TestEnv.Answer(DialogResult.No)
             OpenExample()
             Dim f = Frms.Frm_JudgeAsstRegister
             f.Show()
@@ -159,6 +173,23 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub BadgeSheetsOfThePeopleWithAPhotoArePrinted()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Using b As New Bitmap(300, 400)
+                b.Save(DirPhot & "/John Smith.jpg", Imaging.ImageFormat.Jpeg)
+            End Using
+            Dim p = Frms.Frm_PhotoPrintFormats
+            p.Show()
+            p.Menu_TitleEdit.PerformClick()
+            p.Btn_SelectAll.PerformClick()
+            p.Menu_Preview.PerformClick()
+            p.PrintItem = 0
+            Assert.True(PagesOf(p.PrintDocument1) > 0)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DisqualifyingAFigureIsRecorded()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
@@ -166,11 +197,81 @@ Public Class RegistrationTests
             f.Show()
             f.Txt_DisQualFigNo.Text = "3"
             f.Txt_DisqualReason.Text = "Wrong figure"
-            f.Btn_Disqualify.PerformClick()
+            f.Menu_Disqualify.PerformClick()
             Dim tag = "disqual" & SequenceNumber.ToString.PadLeft(2, "0"c) & "_p" & PilotNumber.ToString.PadLeft(3, "0"c)
             SaveCtxFile()
             f.Close()
             Assert.Equal("03Wrong figure", Reopened(tag))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RandomisedFlyingOrderIsSavedForTheSequence()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_FO_CreateAll
+            f.Show()
+            f.ComboSeq.SelectedIndex = 0
+            f.Btn_Randomise.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            ' Sequence 1 is flown by the two Sports pilots, 001 and 002, in either order.
+            Dim Fo = Reopened("seq01_flyorder")
+            Assert.Equal(6, Fo.Length)
+            Assert.Contains("001", Fo)
+            Assert.Contains("002", Fo)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PilotImportedFromAnotherContestIsRegistered()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ' The other contest is the newest file, so the contest chooser offers it first.
+            Dim Other = DirConx & "/Other Contest.ctx"
+            File.WriteAllText(Other, File.ReadAllText(ContestFilePath).Replace("<pilot001_name1>John", "<pilot001_name1>Zed"))
+            File.SetLastWriteTime(Other, Date.Now.AddMinutes(1))
+            Dim Imp = Frms.Frm_PilotImportDRARATIA
+            AddHandler Imp.Shown, Sub()
+                                      For Each It As ListViewItem In Imp.LstV_PltList.Items
+                                          It.Selected = It.Text.StartsWith("Zed")
+                                      Next
+                                      Imp.Btn_Import.PerformClick()
+                                  End Sub
+            Dim f = Frms.Frm_PilotRegister
+            f.Show()
+            f.Menu_ACROimport.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Assert.Equal("Zed", Reopened("pilot005_name1"))
+            Assert.Equal("Smith", Reopened("pilot005_name2"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JudgeImportedFromAnotherContestIsRegistered()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim Other = DirConx & "/Other Contest.ctx"
+            File.WriteAllText(Other, File.ReadAllText(ContestFilePath).Replace("<judge03_name1>Hans", "<judge03_name1>Zoe"))
+            File.SetLastWriteTime(Other, Date.Now.AddMinutes(1))
+            Dim Imp = Frms.Frm_JudgeAsstImport
+            AddHandler Imp.Shown, Sub()
+                                      For Each It As ListViewItem In Imp.LstV_JdgList.Items
+                                          It.Selected = It.Text.StartsWith("Zoe")
+                                      Next
+                                      ' A click on the list counts the selection and enables Import.
+                                      GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+                                          Invoke(Imp.LstV_JdgList, {EventArgs.Empty})
+                                      Imp.Btn_Import.PerformClick()
+                                  End Sub
+            Dim f = Frms.Frm_JudgeAsstRegister
+            f.Show()
+            f.Menu_Import.PerformClick()
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Assert.Equal("Zoe", Reopened("judge04_name1"))
+            Assert.Equal("GER", Reopened("judge04_nat"))
         End Using
     End Sub
 
