@@ -81,11 +81,12 @@ Partial Friend Class Frm_PilotMarkSheet
 
     Private Sub LocateMajorItems()
         ' The buttons sit under the marks and penalties, at the tops worked out in the load; the
-        ' designer's places are for a form 385 wide, which widens by ExtraWidth
+        ' designer's places are for a form 385 wide, which widens by ExtraWidth; 20 px clear the
+        ' penalties panel
         Pan_Marks.Location = New Point(7, MarksTop)
-        Btn_SaveAndClose.Location = New Point(7, SaveStayTop)
-        Btn_Output.Location = New Point(117, OutputTop)
-        Btn_NextPilot.Location = New Point(299 + ExtraWidth, NextPilotTop)
+        Btn_SaveAndClose.Location = New Point(7, SaveStayTop + 20)
+        Btn_Output.Location = New Point(117, OutputTop + 20)
+        Btn_NextPilot.Location = New Point(299 + ExtraWidth, NextPilotTop + 20)
         Panel_Scoresheet.Location = New Point((Width - Panel_Scoresheet.Width) \ 2, MarksTop + 20)
     End Sub
 
