@@ -34,6 +34,7 @@ Public Class ResultsTests
             Next
         Next
         PutX("report001_title", "Overall") : PutX("report001_seqs", "01")
+        GetxFlags() : Mid(Flags, 39, 1) = Chr(1 + 32) : PutxFlags()       ' last report used, as the designer keeps it
         SaveCtxFile()
     End Sub
 
@@ -104,6 +105,67 @@ Public Class ResultsTests
             Assert.Equal(1, UBound(FinMtx, 2))
             Assert.Contains(Project1.My.MyProject.Forms.Frm_ResultsErrorInfo.Lbox_ProbList.Items.Cast(Of Object).Select(Function(o) o.ToString),
                             Function(s) s.Contains("has at least one blank mark"))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' While it lives, answers a file dialog by typing FileName into it and pressing its Save
+    ''' (or Open) button, and other modal dialogs with OK.
+    ''' </summary>
+    Private Function AnswerFiles(FileName As String) As IDisposable
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If Not f.Modal Then Continue For
+                                   If f.GetType().FullName.Contains("CommonDialog") Then
+                                       Dim All As New List(Of Control)
+                                       Dim Walk As Action(Of Control) = Sub(c)
+                                                                            All.Add(c)
+                                                                            For Each k As Control In c.Controls : Walk(k) : Next
+                                                                        End Sub
+                                       Walk(f)
+                                       All.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                                       All.OfType(Of Button).First(Function(b) b.Text.Contains("Save") Or b.Text.Contains("Open")).PerformClick()
+                                   Else
+                                       f.DialogResult = DialogResult.OK
+                                   End If
+                                   Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Prints a document to a preview controller and returns the number of pages.</summary>
+    Private Function PagesOf(Doc As PrintDocument) As Integer
+        Dim Pc As New PreviewPrintController
+        Doc.PrintController = Pc
+        SkipDialog = True
+        Doc.Print()
+        Return Pc.GetPreviewPageInfo().Length
+    End Function
+
+    <Fact>
+    Public Sub TheResultsReportPreviewsAndWritesItsTextAndCsvFiles()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})
+            Dim r = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
+            r.Show()
+            r.Menu_Preview.PerformClick()
+            Assert.Equal(2, UBound(r.PrtMtx, 2))
+            Assert.Equal(1, PagesOf(r.Print_ResultsReport))
+            Dim Txt = Path.Combine(DirWork, "results.txt")
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.Contains("John Smith", File.ReadAllText(Txt))
+            Assert.Contains(Format(1504, Df2), File.ReadAllText(Txt))
+            r.Close()
+        End Using
+        Dim Csv = Path.Combine(Environment.CurrentDirectory, "results.csv")
+        Using AnswerFiles(Csv)
+            Project1.My.MyProject.Forms.Frm_ResultsReportPrint.Show()
+            Project1.My.MyProject.Forms.Frm_ResultsReportPrint.Menu_CSV.PerformClick()
+            Assert.Contains("John Smith" & TAB, File.ReadAllText(Csv))
         End Using
     End Sub
 
