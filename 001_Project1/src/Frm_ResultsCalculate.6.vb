@@ -436,8 +436,8 @@ Partial Public Class Frm_ResultsCalculate
             nx += ar(N) + vbCrLf
         Next
         File_DumpMtx(DirLogN + "/PreMtx.txt", nx)
-        ' The dump opens in the program Windows associates with .txt files.
-        System.Diagnostics.Process.Start(DirLogN + "/PreMtx.txt")
+        ' The dump opens in the machine's own program for .txt files.
+        OpenWithHost(DirLogN + "/PreMtx.txt")
     End Sub
 
 End Class

@@ -119,8 +119,8 @@ Partial Public Class Frm_ResultsCalculate
         End If
         File_DumpMtx(DirLogN & "/FinMtx.txt", FInMtxString)
 
-        ' Opens the dump in the program Windows associates with .txt files.
-        Process.Start(DirLogN & "/FinMtx.txt")
+        ' Opens the dump in the machine's own program for .txt files.
+        OpenWithHost(DirLogN & "/FinMtx.txt")
 
     End Sub
 

@@ -25,7 +25,7 @@ Public Class Frm_ResultsErrorInfo
         If My.Computer.FileSystem.FileExists(path) = True Then My.Computer.FileSystem.DeleteFile(path)
         Call File.WriteAllText(path, wkg)
         ' Opens the file in the program associated with .txt files.
-        System.Diagnostics.Process.Start(path)
+        OpenWithHost(path)
 
     End Sub
 

@@ -97,12 +97,7 @@ Partial Friend Class Frm_ResultsReportPrint
             Exit Sub
         End Try
         MakeTextResultsReport(TxtFiles.FileName, "R")
-        If My.Computer.FileSystem.FileExists(TxtFiles.FileName) Then
-            Try
-                Process.Start(TxtFiles.FileName)
-            Catch ex As Exception
-            End Try
-        End If
+        If My.Computer.FileSystem.FileExists(TxtFiles.FileName) Then OpenWithHost(TxtFiles.FileName)
     End Sub
 
     Private Sub Print_ResultsReport_BeginPrint(sender As Object, e As PrintEventArgs) Handles Print_ResultsReport.BeginPrint, Print_RankProgReport.BeginPrint

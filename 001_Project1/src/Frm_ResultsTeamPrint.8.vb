@@ -221,8 +221,8 @@ Partial Public Class Frm_ResultsTeamPrint
         OutDta = OutDta & FootLine(3)
         FileTx(filename, OutDta)
 
-        ' This opens the file in the program Windows has set for .txt files.
-        Process.Start(filename)
+        ' This opens the file in the machine's own program for .txt files.
+        OpenWithHost(filename)
     End Sub
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint

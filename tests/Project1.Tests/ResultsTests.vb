@@ -169,4 +169,47 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TeamResultsPreviewAndWriteTheirCsvAndTextFiles()
+        Using AnswerFiles(Path.Combine(Environment.CurrentDirectory, "team.csv"))
+            OpenExample()                                                      ' pilots 1 and 2 fly for GBR
+            EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})
+            Dim t = Project1.My.MyProject.Forms.Frm_ResultsTeamPrint
+            t.Show()
+            t.Txt_TeamMemNo.Text = "2"
+            t.Menu_Preview.PerformClick()
+            Assert.Equal("GBR", TeamDat(0, 1))
+            Assert.True(PagesOf(t.PrintDocument1) >= 1)
+            t.Menu_CSV.PerformClick()
+            t.Menu_Textfile.PerformClick()
+            Assert.Contains("GBR", File.ReadAllText("team.csv"))
+            Assert.Contains("GBR", File.ReadAllText(Directory.GetFiles(DirWork, "Team Results for - *.txt").Single()))
+            t.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PenaltiesArePrintedWrittenAsCsvAndTakenOffTheScore()
+        Using AnswerFiles(Path.Combine(Environment.CurrentDirectory, "pens.csv"))
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            ' the chief judge's sheet of pilot 1: "Out of Box" (value 5) twice, in column 25
+            PutX("marks_01p001J01", String.Concat(Enumerable.Repeat("80", 10)) & Space(20) & "80" & Space(4) & " 0 2")
+            SaveCtxFile()
+            Calculate()
+            Assert.Equal(1504 - 2 * 5, CDbl(FinMtx(UBound(FinMtx, 1) - 2, 1)), 6)
+            Dim p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
+            p.Show()
+            p.Rad_PensOnly.Checked = True
+            p.Lstv_Seq.Items(0).Checked = True
+            p.Menu_Preview.PerformClick()
+            Assert.Equal("001", Strings.Right(p.PenTab(1, 2), 3))
+            Assert.Equal("2", p.PenTab(4, 2))
+            Assert.True(PagesOf(p.PrintDocument1) >= 1)
+            p.Menu_CSV.PerformClick()
+            Assert.Contains("Out of Box", File.ReadAllText("pens.csv"))
+            p.Close()
+        End Using
+    End Sub
+
 End Class
