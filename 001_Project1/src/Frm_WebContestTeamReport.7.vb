@@ -8,16 +8,16 @@ Partial Public Class Frm_WebContestTeamReport
         ' And binds tighter than Or, so the rows are dropped when flag 81 is not "Y", or when both
         ' penalty counts are zero.
         If Mid(Flags, 81, 1) <> "Y" Or Val(RawShtInf(0, 3)) = 0 And Val(RawShtInf(0, 4)) = 0 Then ' No penalties set.
-            P3 = InStr(TxPensToEnd, "<!--P3-->", 1)
-            P4 = InStr(TxPensToEnd, "<!--P4-->", 1)
+            P3 = InStr(TxPensToEnd, "<!--P3-->", CompareMethod.Text)
+            P4 = InStr(TxPensToEnd, "<!--P4-->", CompareMethod.Text)
             ' Left keeps the "<" of "<!--P3-->" and Right keeps "!--P4-->" onward. This cuts out
             ' the penalty rows and leaves one "<!--P4-->" marker.
             TxPensToEnd = VB.Left(TxPensToEnd, P3) & VB.Right(TxPensToEnd, Len(TxPensToEnd) - P4)
         Else ' Penalties to be recorded
             Dim PnSng As Boolean
             Dim PnLine As Boolean
-            P3 = InStr(TxPensToEnd, "<!--P31-->", 0)
-            P4 = InStr(TxPensToEnd, "<!--P4-->", 0)
+            P3 = InStr(TxPensToEnd, "<!--P31-->", CompareMethod.Binary)
+            P4 = InStr(TxPensToEnd, "<!--P4-->", CompareMethod.Binary)
             ' Fd is the template row, from the "<!--P31-->" marker up to just before "<!--P4-->".
             ' Copies of it are spliced in before "<!--P4-->", so rows stay in order and the
             ' template row itself is filled first.
