@@ -56,7 +56,6 @@ Partial Public Class Frm_WebContestTeamReport
             Timer_NoFlyOrder.Interval = 6000
             Module_Variables.ResCalcHt = 202
             DoFlagSettings(sender, e)
-            AddHandler Me.KeyDown, AddressOf AnyTime_KeyDown
         End If
     End Sub
 

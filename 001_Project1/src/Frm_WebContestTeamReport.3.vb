@@ -103,7 +103,7 @@ Partial Public Class Frm_WebContestTeamReport
         End Select
     End Sub
 
-    Private Sub Chk_RunTeamResults_CheckedChanged(ByVal sender As System.Object, ByVal e As EventArgs)
+    Private Sub Chk_RunTeamResults_CheckedChanged(ByVal sender As System.Object, ByVal e As EventArgs) Handles Chk_RunTeamResults.CheckedChanged
         If Chk_RunTeamResults.Checked = True Then
             JRsetting = GetX(Rtok & "junrky")
             ' An empty setting defaults to "A". The panel is shown only for A, J or R.
@@ -131,7 +131,7 @@ Partial Public Class Frm_WebContestTeamReport
         Call HeldScoreSheetList(sender, e)
     End Sub
 
-    Private Sub Menu_ScoreSheets_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_ScoreSheets_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_ScoreSheets.Click
         Call GetxFlags()
 
         ' Flags is read by 1-based position: 49 is score sheets, 66 photos and 81 penalty details.
@@ -171,7 +171,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Menu_PilotPhotos_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_PilotPhotos_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_PilotPhotos.Click
         Call GetxFlags()
 
         ' Any value other than "Y", including blank, counts as off and toggles to "Y".
@@ -191,7 +191,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Menu_PenaltyDetails_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_PenaltyDetails_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_PenaltyDetails.Click
         Call GetxFlags()
 
         Select Case Mid(Flags, 81, 1)
@@ -210,7 +210,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Menu_RefreshPages_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_RefreshPages_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_RefreshPages.Click
         Call GetxFlags()
 
         Select Case Mid(Flags, 40, 1)
@@ -249,7 +249,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Chk_JudegAnalysys_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Chk_JudegAnalysys_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Chk_JudgeAnalysis.CheckedChanged
         Call GetxFlags()
         If Chk_JudgeAnalysis.CheckState = CheckState.Checked Then
             Mid(Flags, 18, 1) = "Y"
@@ -274,7 +274,9 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Chk_Settings(ByVal sender As Object, ByVal e As EventArgs) Handles Chk_FullTeamSize.CheckedChanged, Lab_DisqAsText.Click
+    Private Sub Chk_Settings(ByVal sender As Object, ByVal e As EventArgs) Handles Chk_FullTeamSize.CheckedChanged, Lab_DisqAsText.Click,
+        Chk_RunContestResults.Click, Chk_RunTeamResults.Click, Rad_HcWithin.Click, Rad_HcBelow.Click, Rad_HcExcluded.Click,
+        Rad_DisqAsText.Click, Rad_DisqAsBlank.Click, Rad_DisqExcluded.Click, Rad_ExcludeUnmarked.Click, Rad_IncludeUnmarked.Click
         ' Clicking the label forwards to its radio button. The match is on the label's text, which
         ' ToString includes.
         If sender.ToString.Contains("Disq.") Then
@@ -290,7 +292,7 @@ Partial Public Class Frm_WebContestTeamReport
     ''' <summary>
     ''' timer check changes
     ''' </summary>
-    Private Sub CheckChanges(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckChanges(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_CheckChanges.Tick
         Dim Srpt As String = ""
 
         ' Stopping the timer first makes each change run the update only once.
@@ -392,7 +394,7 @@ Partial Public Class Frm_WebContestTeamReport
                 'nothing more to do
         End Select
     End Sub
-    Private Sub ShowSaveList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowSaveList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Btn_CloseForm.MouseMove
 
         If IsUpdated = True Then
             Menu_SaveStay.Enabled = True
@@ -422,7 +424,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowOutputList(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Btn_WebOut.MouseMove
         If OutputList.Visible = False Then
             OutputList.Show(Btn_WebOut, 0, 0)
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
@@ -442,7 +444,7 @@ Partial Public Class Frm_WebContestTeamReport
     ''' Both lists stay open while the mouse is over a visible one. Otherwise both are hidden and
     ''' the timer stops.
     ''' </summary>
-    Private Sub Timer_DropList_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_DropList_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_DropList.Tick
         Call CheckMousePos()
 
         If SaveList.Visible = True And Slist = True Then Exit Sub
@@ -474,14 +476,14 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Menu_SaveStay_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_SaveStay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_SaveStay.Click
 
         Call Sub_SaveStay(sender, e, ReportNmbr)
 
     End Sub
 
 
-    Private Sub Menu_SaveExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Menu_SaveExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_SaveExit.Click
 
         Call Sub_SaveStay(sender, e, ReportNmbr)
         ' IsUpdated is cleared after saving so the form closes with nothing flagged as unsaved.
@@ -491,13 +493,13 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Rad_RepSort_click(sender As Object, e As EventArgs)
+    Private Sub Rad_RepSort_click(sender As Object, e As EventArgs) Handles Rad_RepSortAlph.Click, Rad_RepSortNum.Click
 
         Call ReportsComboSort(Combo_Reports, Rad_RepSortNum)
 
     End Sub
 
-    Private Sub Combo_Reports_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub Combo_Reports_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles Combo_Reports.SelectionChangeCommitted
         Dim Repno As Integer
         'report selected from combo
 
@@ -548,7 +550,7 @@ Partial Public Class Frm_WebContestTeamReport
 
 
     Private Sub Ctx_SeqLinked_Click(sender As Object, e As EventArgs) Handles Menu_ReportStatus.Click,
-        Btn_RptInfo.Click, Output_CheckLinked.Click
+        Btn_RptInfo.Click, Output_CheckLinked.Click, Ctx_SeqsLinked.Click
         Dim TempTitle As String
         ' The title is kept so it can be restored, and marked updated, if reloading the report
         ' leaves it empty.
@@ -584,7 +586,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Menu_Explore_Click(sender As Object, e As EventArgs) Handles Output_Explore.Click
+    Private Sub Menu_Explore_Click(sender As Object, e As EventArgs) Handles Output_Explore.Click, Menu_Explore.Click, Ctx_Explore.Click
 
         Call GetFtpDataFileInfo("WebReport")
         Call GetMyPosition(Me)
@@ -592,7 +594,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
 
-    Private Sub Btn_MainInsert_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_MainInsert_Click(sender As Object, e As EventArgs) Handles Btn_MainInsert.Click
 
         ' The title is the prefix plus up to 50 characters of the item text from character 8,
         ' trimmed.

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class Frm_WebContestTeamReport
     Inherits System.Windows.Forms.Form
 
-    Private Sub Btn_Browse_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Browse_Click(sender As Object, e As EventArgs) Handles Btn_BrowseContRep.Click
         Dim FBDpath As New FolderBrowserDialog
 
         ' A non-empty folder means the user is first asked whether to revise it. WSFqueryRevise
@@ -32,7 +32,7 @@ Partial Public Class Frm_WebContestTeamReport
         SetIsupdated(True)
     End Sub
 
-    Private Sub Btn_WebSysOverview_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_WebSysOverview_Click(sender As Object, e As EventArgs) Handles Menu_Info.Click
         ShowHelpPage(Me.Name.ToString)
     End Sub
 
@@ -192,7 +192,7 @@ Partial Public Class Frm_WebContestTeamReport
         Return tmp
     End Function
 
-    Private Sub Btn_TeamInsert_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_TeamInsert_Click(sender As Object, e As EventArgs) Handles Btn_TeamInsert.Click
         ' The text from the 8th character of the selected item, up to 50 characters, becomes the
         ' title.
         Txt_TeamRepTitle.Text = "Team Results: " + Trim(Mid(Combo_Reports.SelectedItem.ToString, 8, 50))
@@ -204,7 +204,7 @@ Partial Public Class Frm_WebContestTeamReport
     ''' Only digits and backspace get through. A rejected key becomes Chr(0) with Handled set so it
     ''' is dropped. Pasted text skips this filter, so LostFocus checks the value again.
     ''' </summary>
-    Private Sub TeamMemNo_KeyPress(ByVal eventSender As Object, ByVal eventArgs As KeyPressEventArgs)
+    Private Sub TeamMemNo_KeyPress(ByVal eventSender As Object, ByVal eventArgs As KeyPressEventArgs) Handles Txt_TeamMemNo.KeyPress
 
         Dim KeyAscii As Integer = Asc(eventArgs.KeyChar)
 
@@ -225,7 +225,7 @@ Partial Public Class Frm_WebContestTeamReport
         SetIsupdated(True)
     End Sub
 
-    Private Sub Txt_TeamMemNo_LostFocus(sender As Object, e As EventArgs)
+    Private Sub Txt_TeamMemNo_LostFocus(sender As Object, e As EventArgs) Handles Txt_TeamMemNo.LostFocus
         'called to check that Text_TeamMemNo.Text is OK and adjust things so that they
         'reflect how the file IS now. Until that file is SAVED they can be changed, if
         'different to these factors. This is just IN CASE the file is NOT saved.
@@ -267,7 +267,7 @@ Partial Public Class Frm_WebContestTeamReport
     ''' <summary>
     ''' Closing raises FormClosing, which runs Sub_SaveStay again only while IsUpdated is still set.
     ''' </summary>
-    Private Sub SaveClose_Click(sender As Object, e As EventArgs)
+    Private Sub SaveClose_Click(sender As Object, e As EventArgs) Handles Btn_CloseForm.Click
         KeepGoing = False
         Sub_SaveStay(sender, e, ReportNmbr)
         If KeepGoing = False Then Me.Close()
@@ -290,7 +290,7 @@ Partial Public Class Frm_WebContestTeamReport
         Frm_ResultsReportInfo.Close()
     End Sub
 
-    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs)
+    Private Sub Menu_Flags_Click(sender As Object, e As EventArgs) Handles ToolStrip_Flags.Click
         NatFlag_OnOrOff() : DoFlagSettings(sender, e)
     End Sub
 
@@ -298,7 +298,7 @@ Partial Public Class Frm_WebContestTeamReport
     ''' Reloading the form can fire the TextChanged handlers that set IsUpdated. The flag is saved
     ''' here and restored afterwards, so a reload does not count as an edit.
     ''' </summary>
-    Private Sub ReportsDesignerToolStripMenuItem(sender As Object, e As EventArgs)
+    Private Sub ReportsDesignerToolStripMenuItem(sender As Object, e As EventArgs) Handles Menu_Designer.Click, ToolStripMenuItemResultsReportDesigner.Click
         Dim tmpup As Boolean
         tmpup = IsUpdated
 
@@ -313,48 +313,48 @@ Partial Public Class Frm_WebContestTeamReport
         SetIsupdated(tmpup)
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles Menu_Photo.Click, Ctx_PhotoManager.Click, ToolStripMenuItem1.Click
         Frm_PhotoManager.ShowDialog()
     End Sub
 
-    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UserOptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UserOptionsToolStripMenuItem.Click, Menu_Defaults.Click
         Frm_UserSettings.ShowDialog() : DoFlagSettings(sender, e)
     End Sub
 
-    Private Sub ShowFPScriteriaForm(sender As Object, e As EventArgs)
+    Private Sub ShowFPScriteriaForm(sender As Object, e As EventArgs) Handles ToolStrip_ShowFPScriteria.Click
         Frm_FPS_Criteria.ShowDialog()
         Xloc = 60 : Yloc = 15
         Frm_WebReports_Load(sender, e)
     End Sub
 
-    Private Sub HelpSystem_Click(sender As Object, e As EventArgs)
+    Private Sub HelpSystem_Click(sender As Object, e As EventArgs) Handles HelpSystemToolStripMenuItem.Click
         ShowHelpPage(Me.Name.ToString & "1")
     End Sub
 
-    Private Sub Btn_WebSysOverview_Click_1(sender As Object, e As EventArgs)
+    Private Sub Btn_WebSysOverview_Click_1(sender As Object, e As EventArgs) Handles Menu_WebSys.Click, Ctx_MenuWebSystemOverview.Click
         ShowHelpPage(Me.Name.ToString & "0")
     End Sub
 
-    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStrip_ScoreAdjustment_Click(sender As Object, e As EventArgs) Handles ToolStrip_ScoreAdjustment.Click
         ScoreFactors_Show(Me)
     End Sub
 
-    Private Sub Ctx_SeqLocking_Click(sender As Object, e As EventArgs)
+    Private Sub Ctx_SeqLocking_Click(sender As Object, e As EventArgs) Handles Ctx_SeqLocking.Click, Menu_Locking.Click
         Frm_SequenceLocking.ShowDialog()
 
     End Sub
 
-    Private Sub Output_WebFilesUpload_Click(sender As Object, e As EventArgs)
+    Private Sub Output_WebFilesUpload_Click(sender As Object, e As EventArgs) Handles Output_FtpManager.Click, CtxMenu_UploadManager.Click, Menu_Upload.Click
         'calls the ftp print webfiles upload form.
         GetMyPosition(Me)
         Frm_WebUploadManager.ShowDialog()
     End Sub
 
-    Private Sub FairPlayProcessLogsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FairPlayProcessLogsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FairPlayProcessLogsToolStripMenuItem.Click
         Frm_MainForm.menu_results_processlogs_Click(sender, e)
     End Sub
 
-    Private Sub Output_Preview_Click(sender As Object, e As EventArgs)
+    Private Sub Output_Preview_Click(sender As Object, e As EventArgs) Handles Output_Preview.Click, Menu_Preview.Click, CtxMenu_OutputPreview.Click
         Dim tmpHTML As String
         Dim FailHTML As String
         Dim Upload_Fname As String
@@ -502,7 +502,7 @@ Partial Public Class Frm_WebContestTeamReport
         End Try
     End Sub
 
-    Private Sub Output_UploadToWeb(sender As Object, e As EventArgs)
+    Private Sub Output_UploadToWeb(sender As Object, e As EventArgs) Handles Output_Upload.Click, Menu_AutoUpload.Click, CtxMenu_OutputUpload.Click
         CheckWSFmessage(sender, e)
         If OK = False Then Exit Sub
 
@@ -656,7 +656,7 @@ Partial Public Class Frm_WebContestTeamReport
         Timer_NoAutoUpload.Interval = 3000 : Timer_NoAutoUpload.Start()
     End Sub
 
-    Private Sub Timer_NoAutoUpload_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_NoAutoUpload_Tick(sender As Object, e As EventArgs) Handles Timer_NoAutoUpload.Tick
         'finishes the no auto upload label display when timer is up
         Timer_NoAutoUpload.Stop() : Lab_NoAutoUpload.Visible = False
     End Sub

@@ -52,7 +52,7 @@ Partial Public Class Frm_WebContestTeamReport
 
     End Sub
 
-    Private Sub ShowLockMessage()
+    Private Sub ShowLockMessage() Handles Timer_LockMsg.Tick
         Timer_LockMsg.Stop()
         Pan_LockUnlockMessage.Visible = False
     End Sub

@@ -1808,4 +1808,24 @@ Module Module_JudgeAnalysisWeb
         Next Idx
     End Sub
 
+    ''' <summary>
+    ''' Marks a web file to be sent again ("S" before its name in the upload list of the FTPdata
+    ''' file) when NewText differs from what is stored at FileName, or FileName is not there yet.
+    ''' Called before each page or support file is written into the Web Store Folder.
+    ''' </summary>
+    Public Sub ResetUploadDriver(ByVal FileName As String, ByVal NewText As String)
+        Dim Fname As String
+        Dim Ocp As Integer
+        If File.Exists(FileName) AndAlso File.ReadAllText(FileName) = NewText Then Exit Sub
+        Fname = Mid(FileName, LastSlash(FileName) + 1)
+        GetFTPdataFile()
+        ' The last line of the list may have no line end, so the search runs on the list plus one.
+        Ocp = InStr(FtpDataFile & vbCrLf, vbLf & "N" & Fname & vbCr)
+        If Ocp = 0 Then Ocp = InStr(FtpDataFile & vbCrLf, vbLf & "U" & Fname & vbCr)
+        If Ocp > 0 Then
+            Mid(FtpDataFile, Ocp + 1, 1) = "S"
+            StoreFTPdataFile()
+        End If
+    End Sub
+
 End Module
