@@ -1,7 +1,7 @@
 Partial Public Class Frm_WebIndexPage
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToolStripMenu_Power_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenu_Power_Click(sender As System.Object, e As System.EventArgs) Handles Bullet_Power.Click, Bullet_Glider.Click, Bullet_SolidBlueRound.Click, Bullet_OutlineBlueRound.Click, Bullet_SolidTriangle.Click, Bullet_OutlineTriangle.Click
         GetxFlags()
         Select Case sender.name
             Case "Bullet_Power"
@@ -124,7 +124,7 @@ Partial Public Class Frm_WebIndexPage
         End If
     End Sub
 
-    Private Sub Btn_LogoResize_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_LogoResize_Click(sender As System.Object, e As System.EventArgs) Handles Lab_ImageResize.Click, PicBox_Logo.Click
         Dim WhichLogo As Object = sender.name
         If WhichLogo = "PicBox_Logo" Then
             If Not My.Computer.FileSystem.FileExists(Txt_LogoTarget.Text) Then Exit Sub
@@ -161,7 +161,7 @@ Partial Public Class Frm_WebIndexPage
 
     '    HDR AND EVENT TEXT SECTION 
 
-    Private Sub HdrTxtShowTxtSize(sender As Object, e As System.EventArgs)
+    Private Sub HdrTxtShowTxtSize(sender As Object, e As System.EventArgs) Handles TrackBar_tx1.ValueChanged, TrackBar_tx2.ValueChanged
 
         ' This does nothing until the form has been shown, so setting trackbar values during load
         ' draws no preview.
@@ -260,7 +260,7 @@ Partial Public Class Frm_WebIndexPage
 
     End Sub
 
-    Private Sub TrackBar_tx1_MouseUp(sender As System.Object, e As System.EventArgs)
+    Private Sub TrackBar_tx1_MouseUp(sender As System.Object, e As System.EventArgs) Handles TrackBar_tx1.MouseUp, TrackBar_tx2.MouseUp
         ' The header size is stored and the page rebuilt only on mouse-up, not on every step of
         ' the drag.
         PutX(wtok & "indexfontsize", Hsize)
@@ -268,7 +268,7 @@ Partial Public Class Frm_WebIndexPage
         MakeWebIndexPage(sender, e)
     End Sub
 
-    Private Sub HdrTextScroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub HdrTextScroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lab_MainTitleSize.MouseWheel
         ' The wheel changes the size only while the label shows the SizeNS cursor. Header sizes
         ' stay within 12 to 48.
         If Lab_MainTitleSize.Cursor.ToString = "[Cursor: SizeNS]" Then
@@ -281,7 +281,7 @@ Partial Public Class Frm_WebIndexPage
         End If
     End Sub
 
-    Private Sub EvtTextScroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub EvtTextScroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Lab_EventTitleSize.MouseWheel
         If Lab_EventTitleSize.Cursor.ToString = "[Cursor: SizeNS]" Then
             Select Case e.Delta
                 Case Is > 0
@@ -302,7 +302,7 @@ Partial Public Class Frm_WebIndexPage
     End Sub
 
 
-    Private Sub Btn_BrowseIndexFolder_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_BrowseIndexFolder_Click(sender As System.Object, e As System.EventArgs) Handles Btn_BrowseIndexFolder.Click
 
         If Trim(Lab_WebStoreFolder.Text) > "" Then
             ' An existing Web Store Folder is changed only if WSFqueryRevise confirms it.
@@ -331,7 +331,7 @@ Partial Public Class Frm_WebIndexPage
         IsUpdated = True
     End Sub
 
-    Private Sub Btn_AddKeyReports_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_AddKeyReports_Click(sender As System.Object, e As System.EventArgs) Handles Btn_AddKeyReports.Click
         Frm_WebIndexAutoAdd.ShowDialog()
         ' OK is set by Frm_WebIndexAutoAdd. The new items are added at the end, so the last row is
         ' scrolled into view.
@@ -345,7 +345,7 @@ Partial Public Class Frm_WebIndexPage
 
     End Sub
 
-    Private Sub Btn_Separator_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Separator_Click(sender As System.Object, e As System.EventArgs) Handles Btn_Separator.Click
         Dim WhichLine As Integer
         Dim i As Integer
         Dim j As Integer
@@ -428,7 +428,7 @@ Partial Public Class Frm_WebIndexPage
 
     End Sub
 
-    Private Sub Btn_InsertSep_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_InsertSep_Click(sender As System.Object, e As System.EventArgs) Handles Btn_InsertSep.Click
 
         Dim ForeColr As System.Drawing.Color
 
@@ -492,14 +492,14 @@ Partial Public Class Frm_WebIndexPage
         Btn_Separator.Enabled = True
     End Sub
 
-    Private Sub Btn_Cancel_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_Cancel_Click(sender As System.Object, e As System.EventArgs) Handles Btn_CancelSeparator.Click
         Separator_Panel.Visible = False
         Btn_Separator.Enabled = True
     End Sub
 
 
 
-    Private Sub Btn_BrowseMenuItemLink_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_BrowseMenuItemLink_Click(sender As System.Object, e As System.EventArgs) Handles Btn_BrowseLinkInternal.Click
         Dim MenuFD As OpenFileDialog = New OpenFileDialog()
         Dim LPos As Integer
 
@@ -532,7 +532,7 @@ Partial Public Class Frm_WebIndexPage
 
     End Sub
 
-    Private Sub Btn_BrowseExternalItemLink_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_BrowseExternalItemLink_Click(sender As System.Object, e As System.EventArgs) Handles Btn_BrowseLinkExternal.Click
 
         Dim StartPath As String = Txt_SetItemLink.Text
 
@@ -565,7 +565,7 @@ Partial Public Class Frm_WebIndexPage
     End Sub
 
     ' Start editing
-    Private Sub Btn_SelectForEdit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_SelectForEdit_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SelectForEdit.Click
         Dim rowX As Integer
         rowX = GetSelectedLine()
         If rowX < 0 Then

@@ -254,7 +254,7 @@ Partial Public Class Frm_WebIndexPage
 
     End Sub
 
-    Private Sub SaveAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_SaveAndClose.Click
 
         SaveStay(sender, e)
 
@@ -691,7 +691,7 @@ Partial Public Class Frm_WebIndexPage
     ''' <summary>
     ''' Marks unsaved changes, so closing the form triggers a save.
     ''' </summary>
-    Private Sub Some_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Some_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_PageHeader1.TextChanged, Txt_PageHeader2.TextChanged, Txt_IndexFilename.TextChanged
         IsUpdated = True
     End Sub
 

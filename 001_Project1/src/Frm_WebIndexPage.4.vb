@@ -2,7 +2,7 @@ Partial Public Class Frm_WebIndexPage
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Btn_TestInBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_TestInBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_PreviewIndexPage.Click, Menu_PreviewIndex.Click, Ctx_Preview.Click
         Dim q As Integer
         ' SaveStay can leave OK False, and then the browser test stops here.
         OK = True            'Don't save if check mark held down
@@ -87,25 +87,25 @@ Partial Public Class Frm_WebIndexPage
         End If
     End Sub
 
-    Private Sub Menu_seqlocking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_seqlocking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_seqlocking.Click, ToolStrip_seqlocking.Click
         Frm_SequenceLocking.ShowDialog()
     End Sub
 
-    Private Sub Btn_WebSysOverview_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Btn_WebSysOverview_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_WebSys.Click, Ctx_MenuWebSystemOverview.Click
         ShowHelpPage(Me.Name.ToString & "0")                  'System general info 
     End Sub
 
-    Private Sub HelpSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HelpSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Help.Click, HelpSystemToolStripMenuItem.Click
         ShowHelpPage(Me.Name.ToString & "1")                  'Full help 
     End Sub
 
-    Private Sub Output_WebFilesManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Output_WebFilesManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Upload.Click, ToolStrip_Upload.Click
         SaveStay(sender, e)
         GetMyPosition(Me)
         Frm_WebUploadManager.ShowDialog()
     End Sub
 
-    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_Print(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim s As String
         Dim PhysX As Integer
         Dim PhysY As Integer               'Variables used to generate page positioning on the report
@@ -288,7 +288,7 @@ Partial Public Class Frm_WebIndexPage
         End If
     End Sub
 
-    Private Sub WebFilenames_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WebFilenames_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_PrintFilenames.Click, Ctx_MenuPrintFilenames.Click
         SaveStay(sender, e)
         SetPortrait(PrintDocument1)
         OK = True        'Selects currently selected printer if check mark is pressed
@@ -298,7 +298,7 @@ Partial Public Class Frm_WebIndexPage
         PrintTheJob(SkipDialog, PrintDocument1, PrintDialog1, Mid(Flags, 4, 1), False) 'Preview, print or print to disk....
     End Sub
 
-    Public Sub WebFilenames_Preview_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub WebFilenames_Preview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_PrevFilenames.Click, Ctx_MenuPreviewFilenames.Click
         'Either invoke a preview (call from another sub) or preview and print
         If Me.Visible Then SaveStay(sender, e)
         SetPortrait(PrintDocument1)
@@ -320,7 +320,7 @@ Partial Public Class Frm_WebIndexPage
         End Try
     End Sub
 
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         'Clear the left mouse key if it was used to activate printing:  Prevents random screen selection
         ReleaseCapture()
         ' Every print or preview pass starts from the title page. Without this, a print after
@@ -340,7 +340,7 @@ Partial Public Class Frm_WebIndexPage
         End If
     End Sub
 
-    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument1_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
         ' The preview sheet's timer is restarted after every run, whether it was a preview or
         ' a real print.
         Frm_PreviewSheet.StartTimer()

@@ -166,10 +166,9 @@ Partial Public Class Frm_WebIndexPage
     ''' </summary>
     Friend wtok, PostBack, PostNew, RepSfx As String
     ''' <summary>
-    ''' No instance is created here, so this list is Nothing until it is assigned. It holds plain
-    ''' Object entries, so each read needs a cast back to its type.
+    ''' It holds plain Object entries, so each read needs a cast back to its type.
     ''' </summary>
-    Friend WebIndPage As ArrayList
+    Friend WebIndPage As New ArrayList
     Friend LV_item As ListViewItem
     ''' <summary>
     ''' Every one of these flags starts as False.

@@ -156,7 +156,6 @@ Partial Public Class Frm_WebIndexPage
         SetTheHeaderStripColours(Me)
         FrmShown = True
 
-        AddHandler KeyDown, AddressOf AnyTime_KeyDown
 
     End Sub
 
@@ -234,7 +233,7 @@ Partial Public Class Frm_WebIndexPage
         End Select
     End Sub
 
-    Private Sub ShowBulletList(sender As Object, e As MouseEventArgs)
+    Private Sub ShowBulletList(sender As Object, e As MouseEventArgs) Handles Btn_BulletShow.MouseDown
         If ContextMenuBullets.Visible = False Then
             ' The bullet menu opens 50 px above the button's top edge, and only when it is not
             ' already open.
