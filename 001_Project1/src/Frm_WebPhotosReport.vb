@@ -368,4 +368,69 @@ Public Class Frm_WebPhotosReport
 
     End Sub
 
+    'Make the pilots' photos page in the Web Store Folder and show it
+    Private Sub Btn_Proceed_Click(sender As Object, e As EventArgs)
+
+        Dim Page As New System.Text.StringBuilder
+        Dim Pname, Nat, Photo, WebPhoto, FlagFile, PageFile As String
+        Dim Pno, Idx As Integer
+        Dim Thumb As Image
+
+        'Store the settings first, the page is made from them
+        SaveTheData(sender, e)
+        If WebStoreFolder = "" Or Not My.Computer.FileSystem.DirectoryExists(WebStoreFolder) Then
+            CheckWebStoreFolderMessage()
+            Exit Sub
+        End If
+        GetxFlags()
+        GetxPilotCount()
+
+        Page.Append("<html>" & vbCrLf & "<head>" & vbCrLf & "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbCrLf)
+        Page.Append("<title>" & Txt_PageHeader.Text & "</title>" & vbCrLf & "<link rel=""stylesheet"" href=""style1.css"">" & vbCrLf & "</head>" & vbCrLf)
+        Page.Append("<body>" & vbCrLf & "<h2>" & Txt_PageHeader.Text & "</h2>" & vbCrLf & "<p>" & NameEvent & "</p>" & vbCrLf & "<table>" & vbCrLf)
+
+        'One cell per pilot with a photo: the photo as a thumbnail, the name, and the team flag when asked for
+        For Pno = 1 To PilotCount
+            Pname = Trim(CStr(GetxSomeName("pilot", Pno)))
+            If Pname = "" Then Continue For
+            Photo = CStr(GetX("pilot" & CStr(Pno).PadLeft(3, "0"c) & "_name1")) & " " & CStr(GetX("pilot" & CStr(Pno).PadLeft(3, "0"c) & "_name2"))
+            FixBadChrs(Photo, False, False, False)
+            If Not My.Computer.FileSystem.FileExists(DirPhot & "/" & Photo & ".jpg") Then Continue For
+            WebPhoto = "photo_" & NameToHex(Photo) & "_l.jpg"
+            Try
+                Using Img As Image = Image.FromFile(DirPhot & "/" & Photo & ".jpg")
+                    Thumb = Img.GetThumbnailImage(120, 168, Nothing, IntPtr.Zero)
+                    Thumb.Save(WebStoreFolder & "/" & WebPhoto, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    Thumb.Dispose()
+                End Using
+            Catch ex As Exception
+                Continue For
+            End Try
+            ResetUploadDriver(WebStoreFolder & "/" & WebPhoto, "")
+            Nat = CStr(GetX("pilot" & CStr(Pno).PadLeft(3, "0"c) & "_nat"))
+            FlagFile = ""
+            If Mid(Flags, 72, 1) = "Y" And Nat > "" Then
+                Idx = Array.IndexOf(Flag_TLA, Nat)
+                If Idx > 0 Then
+                    FlagFile = Flag_Name(Idx) & Flag_TLA(Idx) & "48.png"
+                    CopyFileToTargetFolder(DirAppc & "/flags/" & FlagFile, WebStoreFolder)
+                End If
+            End If
+            Page.Append("<tr><td><img src=""" & WebPhoto & """ width=""120"" height=""168""></td><td>" & Pname)
+            If Nat > "" Then Page.Append(" (" & Nat & ")")
+            If FlagFile > "" Then Page.Append("<br><img src=""" & FlagFile & """>")
+            Page.Append("</td></tr>" & vbCrLf)
+        Next
+        Page.Append("</table>" & vbCrLf & "<p><small>" & SoftVer & "</small></p>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf)
+
+        PageFile = WebStoreFolder & "/" & Trim(Txt_OutputFileName.Text) & ".htm"
+        ResetUploadDriver(PageFile, Page.ToString)
+        FileTx(PageFile, Page.ToString)
+        SendSupportFiles()
+
+        'Show the page
+        OpenWithHost(PageFile)
+
+    End Sub
+
 End Class
