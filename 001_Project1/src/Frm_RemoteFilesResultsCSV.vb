@@ -18,7 +18,7 @@ Public Class Frm_RemoteFilesResultsCSV
             ' is rebuilt in that order. Combo_Reports must have an item selected by now, or
             ' SelectedItem.ToString throws.
             Rad_RepSortNum_click(sender, e)
-            Txt_RtsDelimeter.Text = Mid$(RepSrc, 21, 3)
+            Txt_RtsDelimeter.Text = GetX("tablet_delimiter")
             GetFiledRTSdata(RepSrc)
             If Not OK Then
                 ShowFtpErrorMsg()

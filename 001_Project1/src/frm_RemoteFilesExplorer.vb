@@ -56,7 +56,7 @@ Public Class Frm_RemoteFilesExplorer
         Dim finf As FileInfo
         Dim whichDirectory As String
 
-        If UCase(ftp_type) = "Y" Then whichDirectory = tablet_cache Else whichDirectory = tablet_localnet
+        If UCase(ftp_type) = "F" Then whichDirectory = tablet_cache Else whichDirectory = tablet_localnet
 
         Dim CacheFolder As New IO.DirectoryInfo(whichDirectory)
         fi = CacheFolder.GetFiles
@@ -82,7 +82,6 @@ Public Class Frm_RemoteFilesExplorer
             LstV_Server.Items.Clear()
             LstV_Server.Refresh()
             Try
-                SetUpDraratiaFtpCreds("root")
                 MyFtp = New Ftp
                 ConnectFtp(sender, e, MyFtp)
                 If Not OK Then
@@ -138,7 +137,7 @@ Public Class Frm_RemoteFilesExplorer
                     ' Local files keep their full name as the item text, because the local delete
                     ' joins that text straight onto tablet_localnet.
                     Fname = finf.Name
-                    Dim item2 As ListViewItem = LstV_Server.Items.Add(Fname, Len(Fname) - 17)
+                    Dim item2 As ListViewItem = LstV_Server.Items.Add(Fname)
                     item2.SubItems.Add(finf.LastAccessTime)
                     item2.SubItems.Add(Format(finf.Length, "###,##0"))
 
@@ -214,7 +213,6 @@ Public Class Frm_RemoteFilesExplorer
 
         If LCase(ftp_type) = "f" Then 'server
 
-            SetUpDraratiaFtpCreds("root")
             MyFtp = New Ftp
             ConnectFtp(sender, e, MyFtp)
             If Not OK Then
