@@ -12,8 +12,16 @@ Imports Project1.Module_Variables
 ''' contest is read back.
 ''' </summary>
 Public Class RegistrationTests
+    Implements IDisposable
 
     Private Shared ReadOnly Frms As Project1.My.MyProject.MyForms = Project1.My.MyProject.Forms
+
+    ''' <summary>Closes every form a test opened, so the next test starts the program afresh.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Left.Dispose()
+        Next
+    End Sub
 
     ''' <summary>Starts the main window and opens the example contest.</summary>
     Private Shared Sub OpenExample()
