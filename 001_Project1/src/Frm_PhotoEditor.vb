@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Adds a photo to the photo store: a picture file is chosen, shown, and saved for a person of
-''' this event as DirPhot/[name].jpg, no larger than 600 x 792 (the size of the web score-sheet
-''' photo). Opened by Frm_PhotoManager (Btn_NewPhoto), which lists the store again afterwards.
+''' this event as DirPhot/[name].jpg in the store's photo size, 660 x 933 (the size Frm_PhotoExpImp
+''' recognises as a DRARATIA photo), filled from the middle of the picture. Opened by
+''' Frm_PhotoManager (Btn_NewPhoto), which lists the store again afterwards.
 ''' </summary>
 Public Class Frm_PhotoEditor
     Inherits System.Windows.Forms.Form
@@ -64,10 +65,16 @@ Public Class Frm_PhotoEditor
     Private Sub Btn_Save_Click(sender As Object, e As EventArgs) Handles Btn_Save.Click
         Dim Pname As String = Trim(Combo_Names.Text)
         Dim Src As Image = Pbx_Photo.Image
-        Dim Ratio As Double = Math.Min(1, Math.Min(600 / Src.Width, 792 / Src.Height))
+        ' The picture is scaled to cover 660 x 933 and the overflow is cut off equally each side.
+        Dim Ratio As Double = Math.Max(660 / Src.Width, 933 / Src.Height)
+        Dim W As Integer = CInt(Src.Width * Ratio), H As Integer = CInt(Src.Height * Ratio)
         Call FixBadChrs(Pname, False, False, False)
         Try
-            Using Bmp As New Bitmap(Src, CInt(Src.Width * Ratio), CInt(Src.Height * Ratio))
+            Using Bmp As New Bitmap(660, 933)
+                Using G As Graphics = Graphics.FromImage(Bmp)
+                    G.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                    G.DrawImage(Src, (660 - W) \ 2, (933 - H) \ 2, W, H)
+                End Using
                 Bmp.Save(DirPhot & "/" & Pname & ".jpg", Imaging.ImageFormat.Jpeg)
             End Using
         Catch ex As Exception

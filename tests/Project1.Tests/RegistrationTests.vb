@@ -163,7 +163,7 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
-    Public Sub PhotoEditorStoresThePhotoUnderThePersonsName()
+    Public Sub PhotoAddedForAPersonIsStoredAndCopiedOut()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
             Using b As New Bitmap(1200, 900)
@@ -175,8 +175,23 @@ Public Class RegistrationTests
             f.Combo_Names.Text = "John Smith"
             f.Btn_Save.PerformClick()
             Using img = Image.FromFile(DirPhot & "/John Smith.jpg")
-                Assert.Equal(New Size(600, 450), img.Size)
+                Assert.Equal(New Size(660, 933), img.Size)
             End Using
+            ' The photo copy form knows it as a DRARATIA photo and copies it out to a folder.
+            ExtPhotoFolder = Directory.CreateDirectory("usb").FullName
+            Dim x = Frms.Frm_PhotoExpImp
+            x.Show()
+            x.Rad_IntList.Checked = True
+            For Each It As ListViewItem In x.Lstv_Photos.Items
+                It.Selected = It.Text.StartsWith("John Smith")
+            Next
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(x.Lstv_Photos, {EventArgs.Empty})
+            Dim Until = Date.Now.AddSeconds(5)
+            Do Until x.Btn_Export.Enabled Or Date.Now > Until       ' the selection is counted on a timer
+                Application.DoEvents()
+            Loop
+            x.Btn_Export.PerformClick()
+            Assert.True(File.Exists(ExtPhotoFolder & "/John Smith.jpg"))
         End Using
     End Sub
 
