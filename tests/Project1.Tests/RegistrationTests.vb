@@ -213,7 +213,7 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
-    Public Sub DisqualifyingAFigureIsRecorded()
+    Public Sub DisqualifyingAndReinstatingAFigureAreRecorded()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
             Dim f = Frms.Frm_PilotDisqualify
@@ -223,8 +223,12 @@ Public Class RegistrationTests
             f.Menu_Disqualify.PerformClick()
             Dim tag = "disqual" & SequenceNumber.ToString.PadLeft(2, "0"c) & "_p" & PilotNumber.ToString.PadLeft(3, "0"c)
             SaveCtxFile()
-            f.Close()
             Assert.Equal("03Wrong figure", Reopened(tag))
+            ' Reinstating keeps the record, with the figure number raised by 50.
+            f.Menu_ReInstate.PerformClick()
+            SaveCtxFile()
+            f.Close()
+            Assert.Equal("53Wrong figure", Reopened(tag))
         End Using
     End Sub
 
