@@ -12,8 +12,16 @@ Imports Project1.Module_Variables
 ''' contest is read back.
 ''' </summary>
 Public Class RegistrationTests
+    Implements IDisposable
 
     Private Shared ReadOnly Frms As Project1.My.MyProject.MyForms = Project1.My.MyProject.Forms
+
+    ''' <summary>Closes every form a test opened, so the next test starts the program afresh.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Left.Dispose()
+        Next
+    End Sub
 
     ''' <summary>Starts the main window and opens the example contest.</summary>
     Private Shared Sub OpenExample()
@@ -155,7 +163,7 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
-    Public Sub PhotoEditorStoresThePhotoUnderThePersonsName()
+    Public Sub PhotoAddedForAPersonIsStoredAndCopiedOut()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
             Using b As New Bitmap(1200, 900)
@@ -167,8 +175,23 @@ Public Class RegistrationTests
             f.Combo_Names.Text = "John Smith"
             f.Btn_Save.PerformClick()
             Using img = Image.FromFile(DirPhot & "/John Smith.jpg")
-                Assert.Equal(New Size(600, 450), img.Size)
+                Assert.Equal(New Size(660, 933), img.Size)
             End Using
+            ' The photo copy form knows it as a DRARATIA photo and copies it out to a folder.
+            ExtPhotoFolder = Directory.CreateDirectory("usb").FullName
+            Dim x = Frms.Frm_PhotoExpImp
+            x.Show()
+            x.Rad_IntList.Checked = True
+            For Each It As ListViewItem In x.Lstv_Photos.Items
+                It.Selected = It.Text.StartsWith("John Smith")
+            Next
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(x.Lstv_Photos, {EventArgs.Empty})
+            Dim Until = Date.Now.AddSeconds(5)
+            Do Until x.Btn_Export.Enabled Or Date.Now > Until       ' the selection is counted on a timer
+                Application.DoEvents()
+            Loop
+            x.Btn_Export.PerformClick()
+            Assert.True(File.Exists(ExtPhotoFolder & "/John Smith.jpg"))
         End Using
     End Sub
 
@@ -190,7 +213,7 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
-    Public Sub DisqualifyingAFigureIsRecorded()
+    Public Sub DisqualifyingAndReinstatingAFigureAreRecorded()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
             Dim f = Frms.Frm_PilotDisqualify
@@ -200,8 +223,12 @@ Public Class RegistrationTests
             f.Menu_Disqualify.PerformClick()
             Dim tag = "disqual" & SequenceNumber.ToString.PadLeft(2, "0"c) & "_p" & PilotNumber.ToString.PadLeft(3, "0"c)
             SaveCtxFile()
-            f.Close()
             Assert.Equal("03Wrong figure", Reopened(tag))
+            ' Reinstating keeps the record, with the figure number raised by 50.
+            f.Menu_ReInstate.PerformClick()
+            SaveCtxFile()
+            f.Close()
+            Assert.Equal("53Wrong figure", Reopened(tag))
         End Using
     End Sub
 
