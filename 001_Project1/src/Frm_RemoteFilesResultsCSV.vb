@@ -8,11 +8,11 @@ Public Class Frm_RemoteFilesResultsCSV
 
         LocateForm(Me, Xloc, 70, Yloc, 35)
         LoadCtxFile()
-        ReportsComboBuild(Combo_Reports)
-        If Not OK Then
+        If ReportsComboBuild(Combo_Reports) = 0 Then
             NoResultsReportsMsg()
             Me.Close()
         Else
+            Combo_Reports.SelectedIndex = 0
             DoFlagSettings()
             ' This runs after DoFlagSettings, so the stored sort flag is written back and the list
             ' is rebuilt in that order. Combo_Reports must have an item selected by now, or
@@ -97,6 +97,11 @@ Public Class Frm_RemoteFilesResultsCSV
         PutxFlags()
 
         ReportsComboBuild(Combo_Reports)
+        ReportsComboSort(Combo_Reports, Rad_RepSortNum)
+        ' The report chosen before the rebuild stays selected.
+        For i As Integer = 0 To Combo_Reports.Items.Count - 1
+            If Mid$(Combo_Reports.Items(i).ToString, 4, 2) = rst Then Combo_Reports.SelectedIndex = i
+        Next
     End Sub
 
     Private Sub Btn_ReviewServerFiles_Click(sender As Object, e As EventArgs) Handles Btn_ReviewServerFiles.Click

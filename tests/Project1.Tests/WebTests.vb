@@ -1,0 +1,159 @@
+Imports System.Linq
+Imports System.Reflection
+Imports Limilabs.FTP.Client
+Imports Project1
+Imports Project1.Module_Variables
+
+''' <summary>
+''' The Web and Remote menus (issue 11) from the example contest with marks: the results and
+''' index pages written into the web store folder, the credentials and the upload to the local
+''' FTP server (.ci/ftp.sh, named in ftpserver.txt), the files explorer, and the tablet round trip.
+''' </summary>
+Public Class WebTests
+
+    Private Const Folder As String = "draratia-online/webtest"
+
+    Private Function OpenExample() As String
+        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Left.Dispose()
+        Next
+        TestEnv.NewWorkDir()
+        Dim f = Project1.My.MyProject.Forms.Frm_MainForm
+        f.Show()
+        f.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+        ' marks of sequence 1 as the marks sheet stores them (10 figures, positioning in column 21)
+        PutX("seq01_fps", "3") : PutX("seq01_type", "Knwn")
+        For p = 1 To 2
+            For j = 1 To 3
+                Dim m As String = If(p = 1, "80", "70")
+                PutX("marks_01p" & CStr(p).PadLeft(3, "0"c) & "J" & CStr(j).PadLeft(2, "0"c), String.Concat(Enumerable.Repeat(m, 10)) & Space(20) & m)
+            Next
+        Next
+        PutX("report001_title", "Overall") : PutX("report001_seqs", "01") : PutX("report001_weboutput", "R")
+        WebStoreFolder = Path.GetFullPath("c:/aerobatics/web")
+        Directory.CreateDirectory(WebStoreFolder)
+        StoreNewWSFpath()
+        SaveCtxFile()
+        Return WebStoreFolder
+    End Function
+
+    Private Shared Sub Run(f As Object, handler As String, Optional sender As Object = Nothing)
+        f.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(f, {If(sender, f), EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub SetServer()
+        Dim s = Project1.My.MyProject.Forms.Frm_WebServerSetUp
+        s.Show()
+        s.Txt_ServerDomain.Text = File.ReadAllLines(DirAppc & "/ftpserver.txt")(0)
+        s.Txt_ServerFolder.Text = Folder
+        s.Txt_UserName.Text = File.ReadAllLines(DirAppc & "/ftpserver.txt")(1)
+        s.Txt_Password.Text = "secret"
+        s.Btn_Save.PerformClick()
+        s.Close()
+    End Sub
+
+    Private Shared Function ServerFiles() As List(Of String)
+        Using f As New Ftp
+            f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(Folder)
+            Return f.GetList().Select(Function(i) i.Name).ToList()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ContestResultsPage_IsWrittenFromTheTemplate_WithTheRankedPilots()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            Dim Page As String = File.ReadAllText(Web & "/results_seq01.htm")
+            Assert.Contains(GetxSomeName("pilot", 1), Page)
+            Assert.True(Page.IndexOf(GetxSomeName("pilot", 1)) < Page.IndexOf(GetxSomeName("pilot", 2)))
+            Assert.Contains("1504.00", Page)
+            Assert.DoesNotContain("<!--", Page)
+            r.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IndexPage_ListsThePostedItems_AndKeepsThemInTheContestFile()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            Dim p = Project1.My.MyProject.Forms.Frm_WebIndexPage
+            p.Show()
+            p.Txt_IndexFilename.Text = "indexpage"
+            For Each It In {"Overall|results_seq01.htm", "Photos|photos.htm"}
+                p.Txt_SetItemTitle.Text = It.Split("|"c)(0) : p.Txt_SetItemLink.Text = It.Split("|"c)(1)
+                p.Btn_PostItem.PerformClick()
+            Next
+            p.LstV_IndexItems.Items(2).Selected = True
+            Run(p, "Btn_UpUp_Click")
+            Assert.Equal({"Photos", "1", "Overall", "2"}, {p.LstV_IndexItems.Items(0).Text, p.LstV_IndexItems.Items(0).SubItems(1).Text,
+                                                          p.LstV_IndexItems.Items(2).Text, p.LstV_IndexItems.Items(2).SubItems(1).Text})
+            p.Btn_SaveAndClose.PerformClick()
+            Dim Page As String = File.ReadAllText(Web & "/indexpage.htm")
+            Assert.Contains("<a href=""photos.htm"">Photos</a>", Page)
+            Assert.Contains("<a href=""results_seq01.htm"">Overall</a>", Page)
+            Assert.Equal("Overall", GetX("web_indextext02"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Upload_SendsTheWebFilesToTheServer_AndTheExplorerFetchesOneBack()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            File.WriteAllText(Web & "/results_seq01.htm", "<html>results</html>")
+            SetServer()
+            GetFtpDataFileInfo("Upload")
+            Assert.Equal({"127.0.0.1", Folder, "aero", "secret"}, {ftp_host, ftp_folder, ftp_username, ftp_password})
+
+            Dim u = Project1.My.MyProject.Forms.Frm_WebUploadManager
+            u.Show()
+            u.Btn_ProcessFiles.PerformClick()
+            Dim StopAt = Now.AddSeconds(60)
+            Do Until u.Btn_ProcessFiles.Enabled Or Now > StopAt
+                Application.DoEvents() : Threading.Thread.Sleep(20)
+            Loop
+            Assert.Contains("results_seq01.htm", ServerFiles())
+            GetFTPdataFile()
+            Assert.Contains(vbCrLf & "Nresults_seq01.htm", FtpDataFile)
+            u.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Tablets_PackageGoesOut_AndReturnedMarksGoIntoTheContestFile()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ftp_type = "F" : ftp_actpsv = "P" : tablet_interval = "60" : ftp_portnum = "0"
+            ftp_host = "127.0.0.1" : ftp_folder = Folder : ftp_username = "aero" : ftp_password = "x"
+            tablet_localnet = "" : tablet_cache = Path.GetFullPath("c:/aerobatics/workfiles/cache") : tablet_hash = "0123456789abcdef"
+            Directory.CreateDirectory(tablet_cache)
+            PutFiledRTSdata() : PutX("tablet_hashcode", tablet_hash) : PutX("seq01_flyorder", "001002") : SaveCtxFile()
+
+            Dim g = Project1.My.MyProject.Forms.Frm_RemoteFilesGenerator
+            g.Show()
+            g.LstV_Seqs.Items(0).Checked = True
+            g.Btn_Send.PerformClick()
+            Assert.Contains(tablet_hash & "_out_seq01.txt", ServerFiles())
+            g.Close()
+
+            ' the tablets send back pilot 2's marks from judge 1
+            Dim Back As String = Path.GetTempFileName()
+            File.WriteAllText(Back, "<marks_01p002J01>" & String.Concat(Enumerable.Repeat("65", 10)) & vbCrLf)
+            Using f As New Ftp
+                f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(Folder)
+                f.Upload(tablet_hash & "_in_marks_s01.txt", Back)
+            End Using
+            Dim m = Project1.My.MyProject.Forms.Frm_RemoteFilesMarksEnter
+            m.Show()
+            Run(m, "ListPackages")
+            m.LstV_Packages.Items.Cast(Of ListViewItem).First(Function(i) i.Text = tablet_hash & "_in_marks_s01.txt").Checked = True
+            m.Btn_Enter.PerformClick()
+            LoadCtxFile()
+            Assert.Equal(String.Concat(Enumerable.Repeat("65", 10)), GetX("marks_01p002J01"))
+            m.Close()
+        End Using
+    End Sub
+
+End Class
