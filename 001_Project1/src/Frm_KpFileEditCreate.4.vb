@@ -655,4 +655,13 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
+  ''' <summary>
+  ''' Hands back in s1 the known K-factors, figure codes and penalties of the data set on show,
+  ''' as RebuildDataSetCopy lays them out, without its title line.
+  ''' </summary>
+  Private Sub CopyAllKsAndPs(sender As Object, e As EventArgs, ByRef s1 As String)
+    RebuildDataSetCopy(sender, e)
+    s1 = Mid(DataSetCopy, InStr(DataSetCopy, vbCrLf) + 2)
+  End Sub
+
 End Class
