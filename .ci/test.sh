@@ -7,7 +7,7 @@ if [ -f .ci/ftp.sh ]; then bash .ci/ftp.sh; fi
 mkdir -p TestResults
 set +e
 xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
-    tests/Project1.Tests/bin/Debug/net48/Project1.Tests.dll -xml TestResults/results.xml "$@"
+    tests/Project1.Tests/bin/Debug/net48/Project1.Tests.dll -noshadow -xml TestResults/results.xml "$@"
 rc=$?
 set -e
 python3 - <<'PY'
