@@ -3,7 +3,8 @@
 set -e
 cd "$(dirname "$0")/.."
 dotnet build All.slnx -nologo -v q
-if [ -f .ci/ftp.sh ]; then bash .ci/ftp.sh; fi
+bash .ci/ftp.sh
+bash .ci/printer.sh
 mkdir -p TestResults
 set +e
 xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
