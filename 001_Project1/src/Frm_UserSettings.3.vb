@@ -63,26 +63,26 @@ Partial Public Class Frm_UserSettings
 
     End Sub
 
-    Private Sub Btn_wrong_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_wrong_Click(sender As Object, e As EventArgs) Handles Btn_WrongKey.Click
         DoSound("wrong")
     End Sub
 
-    Private Sub Btn_ten_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_ten_Click(sender As Object, e As EventArgs) Handles Btn_Ten.Click
         DoSound("ten!")
 
     End Sub
 
-    Private Sub Btn_HZ_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_HZ_Click(sender As Object, e As EventArgs) Handles Btn_HZ.Click
         DoSound("doh")
 
     End Sub
 
-    Private Sub Btn_NextJudge_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_NextJudge_Click(sender As Object, e As EventArgs) Handles Btn_NextJudge.Click
         DoSound("next_judge")
 
     End Sub
 
-    Private Sub Chk_MarkHZ_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_MarkHZ_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_MarkHZ.CheckedChanged
         If Chk_MarkHZ.Checked = True Then
             Mid$(Flags, 7, 1) = "Y"
         Else
@@ -92,7 +92,7 @@ Partial Public Class Frm_UserSettings
 
     End Sub
 
-    Private Sub Chk_MarkTen_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_MarkTen_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_MarkTen.CheckedChanged
         If Chk_MarkTen.Checked = True Then
             Mid$(Flags, 6, 1) = "Y"
         Else
@@ -101,7 +101,7 @@ Partial Public Class Frm_UserSettings
         PutxFlags()
     End Sub
 
-    Private Sub Chk_MarkWrongKey_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_MarkWrongKey_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_MarkWrongKey.CheckedChanged
         If Chk_MarkWrongKey.Checked = True Then
             Mid$(Flags, 5, 1) = "Y"
         Else
@@ -110,7 +110,7 @@ Partial Public Class Frm_UserSettings
         PutxFlags()
     End Sub
 
-    Private Sub Chk_NextJudge_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_NextJudge_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_NextJudge.CheckedChanged
         If Chk_NextJudge.Checked = True Then
             Mid$(Flags, 17, 1) = "Y"
         Else
@@ -119,7 +119,7 @@ Partial Public Class Frm_UserSettings
         PutxFlags()
     End Sub
 
-    Private Sub Chk_PrintDirect_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_PrintDirect_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_PrintDirect.CheckedChanged
         If Chk_PrintDirect.Checked = True Then
             Mid$(Flags, 4, 1) = "Y"
             Chk_PrintDirect.Text = PrintDirect
@@ -130,7 +130,7 @@ Partial Public Class Frm_UserSettings
         PutxFlags()
     End Sub
 
-    Private Sub Chk_PrintAltBG_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_PrintAltBG_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_PrintAltBG.CheckedChanged
         If Chk_PrintAltBG.Checked = True Then
             Mid$(Flags, 71, 1) = "Y"
             ' PrintBG is the inverse of the checkbox. Ticked stores "Y" and sets PrintBG to False.
@@ -142,7 +142,7 @@ Partial Public Class Frm_UserSettings
         PutxFlags()
     End Sub
 
-    Private Sub Btn_SetColour_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Btn_SetColour_Click(sender As System.Object, e As System.EventArgs) Handles Btn_SetHighlightColour.Click
         ' Show color picker, and only update if OK pressed
         ColorDialog1.Color = Lab_HexBGcol.BackColor
         ColorDialog1.AllowFullOpen = True
@@ -178,7 +178,7 @@ Partial Public Class Frm_UserSettings
         End If
     End Sub
 
-    Private Sub Btn_DefaultHighlightColour_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_DefaultHighlightColour_Click(sender As Object, e As EventArgs) Handles Btn_DefaultHighlightColour.Click
 
         Dim red As Int32 = 221
         Dim green As Int32 = 247
@@ -210,7 +210,7 @@ Partial Public Class Frm_UserSettings
 
     End Sub
 
-    Private Sub Btn_StripColourSet_Click(sender As Object, e As EventArgs) Handles Btn_HeaderStripBackground.Click
+    Private Sub Btn_StripColourSet_Click(sender As Object, e As EventArgs) Handles Btn_HeaderStripBackground.Click, Btn_HeaderStripText.Click
         'background or text colour change
 
         Select Case sender.text
@@ -278,7 +278,7 @@ Partial Public Class Frm_UserSettings
 
     End Sub
 
-    Private Sub Btn_Default2_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_Default2_Click(sender As Object, e As EventArgs) Handles Btn_DefaultFormHeaders.Click
 
         FileStripColours("Default", 0, 0, 0)
 
@@ -288,7 +288,7 @@ Partial Public Class Frm_UserSettings
 
     End Sub
 
-    Private Sub TrackBar1_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub TrackBar1_ValueChanged(sender As Object, e As EventArgs) Handles Trk_Preview.ValueChanged
         Lab_TrackBarVal.Text = Trk_Preview.Value & "%"
     End Sub
 
@@ -299,7 +299,7 @@ Partial Public Class Frm_UserSettings
         Trk_Preview.Value = tmp
     End Sub
 
-    Private Sub Btn_AutoUpdateTypes_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_AutoUpdateTypes_Click(sender As Object, e As EventArgs) Handles Btn_AutoUpdateTypes.Click
 
         Dim dummy1, test_line As String
         Dim pos, t_cnt, s_cnt, p_Count, r As Integer
@@ -447,11 +447,11 @@ TryAgain2:
 
     End Sub
 
-    Private Sub Btn_ACROlist_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_ACROlist_Click(sender As Object, e As EventArgs) Handles Btn_ACROlist.Click
         Process.Start("Notepad.exe", DirSupp & "/draratia_actypes.txt")
     End Sub
 
-    Private Sub Btn_CIVAlist_Click(sender As Object, e As EventArgs)
+    Private Sub Btn_CIVAlist_Click(sender As Object, e As EventArgs) Handles Btn_CIVAlist.Click
         Process.Start("Notepad.exe", DirAppc & "/civa_actypes.txt")
     End Sub
 
@@ -466,14 +466,14 @@ TryAgain2:
 
     End Sub
 
-    Private Sub Rad_UTF8_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Rad_UTF8_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_UTF8.CheckedChanged
         If Rad_UTF8.Checked = True Then
             Mid$(Flags, 61, 1) = "8"
             PutxFlags()
         End If
     End Sub
 
-    Private Sub Rad_Unicode_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Rad_Unicode_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_Unicode.CheckedChanged
         If Rad_Unicode.Checked = True Then
             Mid$(Flags, 61, 1) = "U"
             PutxFlags()
