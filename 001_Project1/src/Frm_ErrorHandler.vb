@@ -19,15 +19,15 @@ Public Class Frm_ErrorHandler
     End Sub
 
     Private Sub LinkLab_Email_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLab_Email.LinkClicked
-        System.Diagnostics.Process.Start("mailto:support@scoring-help.example?subject=DRARATIA%20error%20Report&body=" & ErrorText)
+        OpenWithHost("mailto:support@scoring-help.example?subject=DRARATIA%20error%20Report&body=" & ErrorText)
 
     End Sub
 
     Private Sub LinkLab_Website_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLab_Website.LinkClicked
-        System.Diagnostics.Process.Start("http://www.scoring-help.example/Get%20help.htm")
+        OpenWithHost("http://www.scoring-help.example/Get%20help.htm")
     End Sub
 
     Private Sub LinkLab_MSdotNET_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLab_MSdotNET.LinkClicked
-        System.Diagnostics.Process.Start("https://www.microsoft.com/en-us/download/details.aspx?id=42643")
+        OpenWithHost("https://www.microsoft.com/en-us/download/details.aspx?id=42643")
     End Sub
 End Class

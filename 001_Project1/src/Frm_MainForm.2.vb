@@ -107,7 +107,7 @@ Partial Friend Class Frm_MainForm
                 End If
             Case Keys.F10
                 If e.Modifiers = (Keys.Shift Or Keys.Control) Then
-                    Process.Start(DirAppc & "/Ctx File Tokens.pdf")
+                    OpenWithHost(DirAppc & "/Ctx File Tokens.pdf")
                 End If
             Case Keys.F11
                 If e.Modifiers = (Keys.Shift Or Keys.Control) Then
@@ -115,7 +115,7 @@ Partial Friend Class Frm_MainForm
                         ' The file is saved first so that Notepad shows the current data. The path
                         ' is quoted because it may contain spaces.
                         Call SaveCtxFile()
-                        Shell("notepad.exe """ & ContestFilePath & """", 1)
+                        OpenWithHost(ContestFilePath)
                     End If
                 End If
             Case Keys.F12

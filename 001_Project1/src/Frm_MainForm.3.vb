@@ -588,7 +588,7 @@ regenList:
     End Sub
 
     Private Sub menu_file_scorersguide_Click(sender As Object, e As System.EventArgs)
-        System.Diagnostics.Process.Start("https://www.scoring-guide.example/pdf/Scorers_Basic_Guide.pdf")
+        OpenWithHost("https://www.scoring-guide.example/pdf/Scorers_Basic_Guide.pdf")
     End Sub
 
     Private Sub menu_file_DotNet_Click(sender As Object, e As System.EventArgs)

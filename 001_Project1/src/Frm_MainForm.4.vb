@@ -174,7 +174,7 @@ Partial Friend Class Frm_MainForm
             Try
                 ' The chosen file opens with whatever program Windows associates with it. Any
                 ' failure to start it ends in the message below instead of an exception.
-                Process.Start(F1.FileName)
+                If Not OpenWithHost(F1.FileName) Then Throw New Exception(F1.FileName)
             Catch ex As Exception
                 Msg_Text = "Problem ..."
                 Msg_Text &= "¦Can't find NotePad - please note the file path"
@@ -214,23 +214,23 @@ Partial Friend Class Frm_MainForm
     End Sub
 
     Private Sub menu_help_acroarchive_Click(sender As Object, e As EventArgs)
-        Process.Start("https://www.scoring-help.example/contest_datafiles/DRARATIA-contestfiles.htm")
+        OpenWithHost("https://www.scoring-help.example/contest_datafiles/DRARATIA-contestfiles.htm")
     End Sub
 
     Private Sub menu_help_problems_Click(sender As Object, e As EventArgs)
-        Process.Start("https://www.scoring-help.example/Get%20help.htm")
+        OpenWithHost("https://www.scoring-help.example/Get%20help.htm")
     End Sub
 
     Private Sub Menu_help_RemoteTabletSystem_Click_1(sender As Object, e As EventArgs)
-        Process.Start("https://www.scoring-help.example/pdf/DRARATIA_RemoteTabletSystem_v2.pdf")
+        OpenWithHost("https://www.scoring-help.example/pdf/DRARATIA_RemoteTabletSystem_v2.pdf")
     End Sub
 
     Private Sub menu_help_civaresults_Click(sender As Object, e As EventArgs)
-        Process.Start("https://www.civa-results.com")
+        OpenWithHost("https://www.civa-results.com")
     End Sub
 
     Private Sub menu_help_civanews_Click(sender As Object, e As EventArgs)
-        Process.Start("https://www.civa-news.com")
+        OpenWithHost("https://www.civa-news.com")
     End Sub
 
     Private Sub menu_help_checkupdate_Click(sender As Object, e As EventArgs) Handles menu_help_checkupdate.Click
@@ -238,7 +238,7 @@ Partial Friend Class Frm_MainForm
     End Sub
 
     Private Sub menu_help_check_ACROupdates_Click(sender As Object, e As EventArgs)
-        Process.Start("https://www.scoring-help.example/index.html")
+        OpenWithHost("https://www.scoring-help.example/index.html")
     End Sub
 
     Private Sub menu_help_developmentlog_Click(sender As Object, e As EventArgs)
@@ -250,7 +250,7 @@ Partial Friend Class Frm_MainForm
     End Sub
 
     Private Sub menu_help_PrintedOutput_Click(sender As Object, e As EventArgs)
-        Process.Start("https://www.scoring-help.example/DRARATIA-Format-Explanations.htm")
+        OpenWithHost("https://www.scoring-help.example/DRARATIA-Format-Explanations.htm")
     End Sub
 
     Private Sub Ctx_IACfileGenerator_Click(sender As Object, e As EventArgs) Handles Ctx_IACfileGenerator.Click
@@ -285,22 +285,25 @@ Partial Friend Class Frm_MainForm
     End Sub
 
     Private Sub Ctx_DataMap_Click(sender As Object, e As EventArgs) Handles Ctx_DataMap.Click
-        Process.Start(DirAppc & "/Ctx File Tokens.pdf")
+        OpenWithHost(DirAppc & "/Ctx File Tokens.pdf")
     End Sub
 
     Private Sub Ctx_OpenInNotepad_Click(sender As Object, e As EventArgs) Handles Ctx_OpenInNotepad.Click
         ' The contest file is saved first so Notepad shows the current data. The path is quoted so
         ' spaces in it still work.
         SaveCtxFile()
-        Shell("notepad.exe """ & ContestFilePath & """", AppWinStyle.NormalFocus)
+        OpenWithHost(ContestFilePath)
     End Sub
 
     Private Sub Ctx_AltHelpSystem_Click(sender As Object, e As EventArgs) Handles Ctx_AltHelpSystem.Click
-        Process.Start(DirAppc & "/The DRARATIA v5.1 Help System.pdf")
+        OpenWithHost(DirAppc & "/The DRARATIA v5.1 Help System.pdf")
     End Sub
 
     Private Sub Ctx_v4editor_Click(sender As Object, e As EventArgs) Handles Ctx_v4editor.Click
-        Process.Start(DirAppc & "/DRARATIA v4 File Editor.exe")
+        Try
+            Process.Start(DirAppc & "/DRARATIA v4 File Editor.exe")
+        Catch ex As Exception
+        End Try
     End Sub
 
 

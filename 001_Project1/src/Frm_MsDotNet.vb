@@ -6,6 +6,6 @@ Public Class Frm_MsDotNet
 
     Private Sub LinkLab_MSdotNET_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLab_MSdotNET.LinkClicked
         ' Opens the download page in the default browser; the address matches the link text.
-        Process.Start("https://www.microsoft.com/en-us/download/details.aspx?id=42643")
+        OpenWithHost("https://www.microsoft.com/en-us/download/details.aspx?id=42643")
     End Sub
 End Class

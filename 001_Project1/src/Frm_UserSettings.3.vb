@@ -443,16 +443,16 @@ TryAgain2:
 
         End Try
 
-        Process.Start("Notepad.exe", DirSupp & "/draratia_actypes.txt")
+        OpenWithHost(DirSupp & "/draratia_actypes.txt")
 
     End Sub
 
     Private Sub Btn_ACROlist_Click(sender As Object, e As EventArgs) Handles Btn_ACROlist.Click
-        Process.Start("Notepad.exe", DirSupp & "/draratia_actypes.txt")
+        OpenWithHost(DirSupp & "/draratia_actypes.txt")
     End Sub
 
     Private Sub Btn_CIVAlist_Click(sender As Object, e As EventArgs) Handles Btn_CIVAlist.Click
-        Process.Start("Notepad.exe", DirAppc & "/civa_actypes.txt")
+        OpenWithHost(DirAppc & "/civa_actypes.txt")
     End Sub
 
     Private Sub FileZoomSetting()
