@@ -96,7 +96,7 @@ Partial Friend Class Frm_MainForm
                 ' Ctrl+O works only while no contest is shown, which the "-" filename label
                 ' indicates. "And" evaluates both sides.
                 If e.Modifiers = Keys.Control And Trim(TextFilename.Text) = "-" Then
-                    Frm_ContestFileExplore.ShowDialog()
+                    OpenLocalFile_Click(sender, e)
                 End If
             Case Keys.F1
                 Call ShowHelpPage(Me.Name.ToString)
