@@ -174,8 +174,9 @@ Partial Friend Class Frm_MainForm
                 'A v5 .ctx format file has been selected. 
                 'Check if the file is not in the \datax subfolder, then ask whether to use it in its existing place or
                 'move it into the \datax subfolder before using it.
-                If Not LCase(CpathBare) = LCase(DirConx) Then
-                    ' The paths are compared in lower case because Windows paths ignore case.
+                If Not LCase(IO.Path.GetFullPath(CpathBare)) = LCase(IO.Path.GetFullPath(DirConx)) Then
+                    ' The paths are compared in full and in lower case because Windows paths ignore
+                    ' case and a file dialog gives the full path of the folder.
                     Msg_Text = "File location?¦"
                     Msg_Text += "¦This contest file is not in your normal DRARATIA ... \datax folder."
                     Msg_Text += "¦Do you want to use the existing location, or move it to \datax ?"

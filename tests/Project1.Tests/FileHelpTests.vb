@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Linq
 Imports System.Reflection
@@ -105,6 +106,248 @@ Public Class FileHelpTests
         Next
         Assert.Equal("Spring Open", f.TextEventName.Text)
         Assert.StartsWith(Ctx, File.ReadAllText(DirSupp & "/recentfiles.txt"))
+    End Sub
+
+    ''' <summary>Starts the main window and opens the example contest from the File menu.</summary>
+    Private Shared Function Example() As Frm_MainForm
+        Dim f = Main()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Item("menu_file_examplecontest").PerformClick()
+        End Using
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub OpenListsTheContestFilesAndOpensTheChosenOne()
+        Dim f = Main()
+        Dim Made As String = NewContest("Autumn Cup")
+        Item("menu_file_close").PerformClick()
+        Assert.Equal("-", f.TextFilename.Text)
+        Using Drive(DialogResult.OK, "", Function(d) TypeOf d Is Frm_ContestFileExplore AndAlso
+                                                     CType(d, Frm_ContestFileExplore).LstV_Files.Items.Count = 0)
+            Item("menu_file_open").PerformClick()
+        End Using
+        Assert.Equal("Autumn Cup.ctx", f.TextFilename.Text)
+        Assert.Equal(Made, ContestFilePath)
+    End Sub
+
+    <Fact>
+    Public Sub RecentFilesRightClickMovesToTopAndDeletes()
+        Dim f = Main()
+        Dim Made As String = NewContest("Winter Open")
+        Dim Recent = Function() File.ReadAllLines(DirSupp & "/recentfiles.txt").Where(Function(l) l > "").ToArray()
+        Item("menu_file_close").PerformClick()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Item("menu_file_examplecontest").PerformClick()
+        End Using
+        Assert.EndsWith("Example Contest File.ctx", Recent()(0))
+        Item("menu_file_close").PerformClick()
+        Dim Entry = Function(n As String) f.menu_file.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text.EndsWith(n))
+        ' The press closes the menu, so the item sees no MouseUp.
+        Dim Press = Sub(i As ToolStripItem, b As MouseButtons) GetType(ToolStripItem).GetMethod("OnMouseDown",
+                        BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(i, {New MouseEventArgs(b, 1, 0, 0, 0)})
+        ' A left click on the new contest opens it and moves it to the top of the list.
+        Press(Entry("Winter Open.ctx"), MouseButtons.Left)
+        Assert.Equal("Winter Open.ctx", f.TextFilename.Text)
+        Assert.Equal(Made, Recent()(0))
+        ' A right click answered "Yes, remove it" takes it off the list.
+        Item("menu_file_close").PerformClick()
+        Using TestEnv.Answer(DialogResult.Yes)
+            Press(Entry("Winter Open.ctx"), MouseButtons.Right)
+        End Using
+        Assert.DoesNotContain(Made, Recent())
+    End Sub
+
+    <Fact>
+    Public Sub SaveCopyAsBackupCloseAndExit()
+        Dim f = Example()
+        Dim Copy As String = Path.GetFullPath("c:/aerobatics/datax/Copy.ctx").Replace("\", "/")
+        Using Drive(DialogResult.Yes, Copy)
+            Item("menu_file_savecopyas").PerformClick()
+        End Using
+        Assert.Equal(Copy, ContestFilePath)
+        Assert.Equal("DRARATIA v5 Example Contest", f.TextEventName.Text)
+        Using TestEnv.Answer(DialogResult.OK)
+            Item("menu_file_savebackup").PerformClick()
+        End Using
+        Assert.Single(Directory.GetFiles(DirBack, "Backup*Copy.ctx"))
+        Item("menu_file_close").PerformClick()
+        Assert.Equal("", ContestFilePath)
+        Assert.False(f.menu_sequence.Enabled)
+        Item("menu_file_exit").PerformClick()
+        Assert.False(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeDetailsRewritesTheTagsAndRenamesTheFile()
+        Dim f = Main()
+        Dim Made As String = NewContest("Old Name")
+        Using Drive(DialogResult.Yes, "", Function(d)
+                                              Dim c = TryCast(d, Frm_ContestFileChange)
+                                              If c Is Nothing Then Return False
+                                              d.BeginInvoke(Sub()
+                                                                c.Txt_FileName.Text = "New Name"
+                                                                c.Txt_Airfield.Text = "Moved Field"
+                                                                c.Btn_CloseExit.PerformClick()
+                                                            End Sub)
+                                              Return True
+                                          End Function)
+            Item("menu_file_changename").PerformClick()
+        End Using
+        Assert.False(File.Exists(Made))
+        Assert.Contains("<admin_place>Moved Field", File.ReadAllText(DirConx & "/New Name.ctx"))
+    End Sub
+
+    <Fact>
+    Public Sub ContestSettingsSetTheFlagsAndTheTestPrintIsNotBlank()
+        Dim f = Example()
+        Dim s = Frms.Frm_UserSettings
+        s.Show()
+        s.Chk_MarkTen.Checked = Not s.Chk_MarkTen.Checked
+        Dim Ten As String = If(s.Chk_MarkTen.Checked, "Y", "N")
+        s.Trk_Preview.Value = 7
+        Assert.Equal("7%", s.Lab_TrackBarVal.Text)
+        s.Close()
+        LoadCtxFile()
+        Assert.Equal(Ten, Mid(CStr(GetX("data")), 6, 1))
+        ' The test page through the settings' own print document, as the preview draws it.
+        Dim Pc As New PreviewPrintController
+        s = Frms.Frm_UserSettings
+        s.Show()
+        s.PrintDocument1.PrintController = Pc
+        SkipDialog = True
+        s.PrintDocument1.Print()
+        Dim Page = Pc.GetPreviewPageInfo()(0).Image
+        Dim Bmp As New Bitmap(Page.Width \ 4, Page.Height \ 4)
+        Using g = Graphics.FromImage(Bmp)
+            g.Clear(Color.White) : g.DrawImage(Page, 0, 0, Bmp.Width, Bmp.Height)
+        End Using
+        Assert.True(Enumerable.Range(0, Bmp.Height).Any(Function(y) Enumerable.Range(0, Bmp.Width).Any(Function(x) Bmp.GetPixel(x, y).R < 128)))
+        s.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EmailCopyCopiesTheContestPhotosAndSequenceImages()
+        Dim f = Example()
+        File.WriteAllText(DirPhot & "/pilot.jpg", "jpg")
+        File.WriteAllText(DirSeqs & "/DRARATIA v5 Example Contest File seq.png", "png")
+        Dim Target = Directory.CreateDirectory("mail").FullName.Replace("\", "/")
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim m = Frms.Frm_EmailCopyManager
+            m.Show()
+            m.Chk_ContestFile.Checked = True : m.Chk_Photos.Checked = True : m.Chk_SequenceImages.Checked = True
+            m.Txt_CopyPath.Text = Target
+            m.Btn_CopyFiles.PerformClick()
+        End Using
+        Assert.True(File.Exists(Target & "/DRARATIA v5 Example Contest File.ctx"))
+        Assert.True(File.Exists(Target & "/photos/pilot.jpg"))
+        Assert.True(File.Exists(Target & "/sequences/DRARATIA v5 Example Contest File seq.png"))
+    End Sub
+
+    <Fact>
+    Public Sub FileLocationsMoveTheBackupsAndRewriteFilelocs()
+        Dim f = Example()
+        Using TestEnv.Answer(DialogResult.OK)
+            Item("menu_file_savebackup").PerformClick()
+        End Using
+        Dim NewBack = Directory.CreateDirectory("bak2").FullName.Replace("\", "/")
+        Using TestEnv.Answer(DialogResult.Yes)
+            Dim l = Frms.Frm_FileLocations
+            l.Show()
+            l.Rad_BackupFiles.Checked = True
+            l.NewFolderPath = NewBack : l.Txt_NewFolder.Text = NewBack
+            l.Btn_MakeChanges.Enabled = True
+            l.Btn_MakeChanges.PerformClick()
+            l.Close()
+        End Using
+        Assert.Equal(NewBack, DirBack)
+        Assert.Single(Directory.GetFiles(NewBack, "Backup*.ctx"))
+        Assert.Contains("<backups>" & NewBack & vbCrLf, File.ReadAllText("c:/aerobatics/filelocs5.ctx"))
+    End Sub
+
+    <Fact>
+    Public Sub RestoreSupportFilesCopiesTheDefaults()
+        Dim f = Main()
+        File.WriteAllText(DirSupp & "/levels.txt", "<level_01>Mine" & vbCrLf)
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim r = Frms.Frm_SupportFilesRestore
+            r.Show()
+            r.Chk_levels.Checked = True
+            r.Btn_RestoreFiles.PerformClick()
+        End Using
+        Assert.Equal(File.ReadAllText(DirAppc & "/levels.txt"), File.ReadAllText(DirSupp & "/levels.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub PreviewZoomsAndPrintClosesIt()
+        Dim f = Example()
+        Dim p = Frms.Frm_PreviewSheet
+        p.PrintPrevCtrl.Document = Frms.Frm_UserSettings.PrintDocument1
+        p.Show()
+        p.Combo_Zoom.Text = "50"
+        Assert.Equal(0.5, p.PrintPrevCtrl.Zoom, 2)
+        SkipDialog = True
+        p.Btn_Print.PerformClick()
+        Assert.Equal("PrintDialog", PreviewToPrint)
+        Assert.False(p.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub MessagesAndTheErrorReport()
+        Dim f = Example()
+        Dim Seen As New List(Of String)
+        Using Drive(DialogResult.OK, "", Function(d)
+                                             Seen.Add(d.GetType().Name)
+                                             Return False
+                                         End Function)
+            f.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.F12 Or Keys.Control Or Keys.Shift)})
+        End Using
+        Assert.Equal({"Frm_MsgBox", "Frm_ErrorHandler"}, Seen)
+        Assert.Contains("Divide by zero", ErrorText)
+    End Sub
+
+    <Fact>
+    Public Sub HelpFormsOpenFromTheirMenus()
+        Dim f = Example()
+        Dim Seen As New List(Of Form)
+        Using Drive(DialogResult.OK, "", Function(d)
+                                             Seen.Add(d)
+                                             Return False
+                                         End Function)
+            Item("menu_help_about").PerformClick()
+            Item("menu_file_dotnet").PerformClick()
+        End Using
+        Assert.Contains(SoftVer, CType(Seen(0), Frm_ACROabout).Lab_About.Text)
+        Assert.IsType(Of Frm_MsDotNet)(Seen(1))
+        Item("menu_file_readfirst").PerformClick()
+        Assert.Contains(DirConx, Frms.Frm_ReadThisFirst.Txt_Info.Text)
+        Item("menu_help_developmentlog").PerformClick()
+        Assert.True(Frms.Frm_DevelopmentLog.Visible)
+        Assert.True(File.Exists(DirAppc & "/DevLog.htm"))
+        File.WriteAllText(DirLogN & "/FP log 1.txt", "log")
+        Using TestEnv.Answer(DialogResult.Cancel)
+            Item("menu_results_processlogs").PerformClick()
+        End Using
+        Assert.Contains("FP log 1.txt", Frms.Frm_LogFilesDisplay.Lbx_Logs.Items(0).ToString)
+    End Sub
+
+    <Fact>
+    Public Sub IacGeneratorMakesAndOpensANewContest()
+        Dim f = Main()
+        Using Drive(DialogResult.OK, "", Function(d)
+                                             Dim g = TryCast(d, Frm_CreateIACcontestfile)
+                                             If g Is Nothing Then Return False
+                                             d.BeginInvoke(Sub()
+                                                               g.TextEventName.Text = "IAC Regional"
+                                                               g.TextAirfield.Text = "Sebring"
+                                                               g.Btn_Create.PerformClick()
+                                                           End Sub)
+                                             Return True
+                                         End Function)
+            Item("Ctx_IACfileGenerator").PerformClick()
+        End Using
+        Assert.Equal("IAC Regional.ctx", f.TextFilename.Text)
+        Assert.Contains("<admin_place>Sebring", File.ReadAllText(DirConx & "/IAC Regional.ctx"))
     End Sub
 
 End Class
