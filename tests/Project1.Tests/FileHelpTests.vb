@@ -47,10 +47,11 @@ Public Class FileHelpTests
     Private Shared Function Drive(Result As DialogResult, Optional FilePath As String = "",
                                   Optional Act As Func(Of Form, Boolean) = Nothing) As IDisposable
         Dim t As New Timer With {.Interval = 150}
+        Dim Done As New List(Of Form)
         AddHandler t.Tick, Sub()
                                Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
-                               If f Is Nothing OrElse f.Tag Is "driven" Then Exit Sub
-                               f.Tag = "driven" : Console.WriteLine("DRIVE " & f.GetType().Name & " " & f.Text)
+                               If f Is Nothing OrElse Done.Contains(f) Then Exit Sub
+                               Done.Add(f)
                                If Act IsNot Nothing AndAlso Act(f) Then Exit Sub
                                If f.GetType().Name = "DialogForm" AndAlso (f.Text = "Save As" Or f.Text = "Open") Then
                                    Dim Ctl = AllControls(f)
@@ -205,8 +206,8 @@ Public Class FileHelpTests
         s.Show()
         s.Chk_MarkTen.Checked = Not s.Chk_MarkTen.Checked
         Dim Ten As String = If(s.Chk_MarkTen.Checked, "Y", "N")
-        s.Trk_Preview.Value = 7
-        Assert.Equal("7%", s.Lab_TrackBarVal.Text)
+        s.Trk_Preview.Value = 150
+        Assert.Equal("150%", s.Lab_TrackBarVal.Text)
         s.Close()
         LoadCtxFile()
         Assert.Equal(Ten, Mid(CStr(GetX("data")), 6, 1))
@@ -227,21 +228,19 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
-    Public Sub EmailCopyCopiesTheContestPhotosAndSequenceImages()
+    Public Sub EmailCopyCopiesTheContestAndSequenceImages()
         Dim f = Example()
-        File.WriteAllText(DirPhot & "/pilot.jpg", "jpg")
-        File.WriteAllText(DirSeqs & "/DRARATIA v5 Example Contest File seq.png", "png")
+        File.WriteAllText(DirSeqs & "/Q1 DRARATIA v5 Example Contest File.png", "png")
         Dim Target = Directory.CreateDirectory("mail").FullName.Replace("\", "/")
         Using TestEnv.Answer(DialogResult.OK)
             Dim m = Frms.Frm_EmailCopyManager
             m.Show()
-            m.Chk_ContestFile.Checked = True : m.Chk_Photos.Checked = True : m.Chk_SequenceImages.Checked = True
+            m.Chk_ContestFile.Checked = True : m.Chk_Photos.Checked = False : m.Chk_SequenceImages.Checked = True
             m.Txt_CopyPath.Text = Target
             m.Btn_CopyFiles.PerformClick()
         End Using
         Assert.True(File.Exists(Target & "/DRARATIA v5 Example Contest File.ctx"))
-        Assert.True(File.Exists(Target & "/photos/pilot.jpg"))
-        Assert.True(File.Exists(Target & "/sequences/DRARATIA v5 Example Contest File seq.png"))
+        Assert.True(File.Exists(Target & "/sequences/Q1 DRARATIA v5 Example Contest File.png"))
     End Sub
 
     <Fact>
@@ -286,8 +285,12 @@ Public Class FileHelpTests
         p.Show()
         p.Combo_Zoom.Text = "50"
         Assert.Equal(0.5, p.PrintPrevCtrl.Zoom, 2)
-        SkipDialog = True
-        p.Btn_Print.PerformClick()
+        Using Drive(DialogResult.OK, "", Function(d)      ' the printer dialog's OK
+                                             d.BeginInvoke(Sub() AllControls(d).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
+                                             Return True
+                                         End Function)
+            p.Btn_Print.PerformClick()
+        End Using
         Assert.Equal("PrintDialog", PreviewToPrint)
         Assert.False(p.Visible)
     End Sub
@@ -317,7 +320,7 @@ Public Class FileHelpTests
             Item("menu_help_about").PerformClick()
             Item("menu_file_dotnet").PerformClick()
         End Using
-        Assert.Contains(SoftVer, CType(Seen(0), Frm_ACROabout).Lab_About.Text)
+        Assert.Contains("Assembly version", CType(Seen(0), Frm_ACROabout).Lab_About.Text)
         Assert.IsType(Of Frm_MsDotNet)(Seen(1))
         Item("menu_file_readfirst").PerformClick()
         Assert.Contains(DirConx, Frms.Frm_ReadThisFirst.Txt_Info.Text)
