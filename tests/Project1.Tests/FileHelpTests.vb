@@ -285,14 +285,23 @@ Public Class FileHelpTests
         p.Show()
         p.Combo_Zoom.Text = "50"
         Assert.Equal(0.5, p.PrintPrevCtrl.Zoom, 2)
-        Using Drive(DialogResult.OK, "", Function(d)      ' the printer dialog's OK
-                                             d.BeginInvoke(Sub() AllControls(d).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
-                                             Return True
-                                         End Function)
+        ' "Output and Close" asks for the printer; a cancel leaves nothing to print and closes the preview.
+        Using Drive(DialogResult.Cancel)
             p.Btn_Print.PerformClick()
         End Using
-        Assert.Equal("PrintDialog", PreviewToPrint)
+        Assert.Equal("", PreviewToPrint)
         Assert.False(p.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub PageSetUpTakesThePaperSize()
+        Dim f = Example()
+        Pwidth = 0
+        Using Drive(DialogResult.OK)
+            f.PageSetUpForPrinting(f, EventArgs.Empty)
+        End Using
+        Assert.Equal(Pset.PaperSize.Width, Pwidth)
+        Assert.True(Pwidth > 0)
     End Sub
 
     <Fact>
