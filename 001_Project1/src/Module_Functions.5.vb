@@ -440,7 +440,7 @@ Partial Module Module_Functions
             ' this contest.
             If ImageFile.EndsWith(SeqImgCtxImg & ".png") Then
                 I = I + 1       'count of matching names files
-                ImageFile = ImageFile.Replace(DirSeqs & "/", "")    'drop the images path if any.
+                ImageFile = Mid(ImageFile, LastSlash(ImageFile) + 1)    'drop the images path (GetFiles gives it in full).
                 SeqImgList(I) = ImageFile
             End If
         Next

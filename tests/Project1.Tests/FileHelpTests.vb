@@ -216,7 +216,7 @@ Public Class FileHelpTests
         s = Frms.Frm_UserSettings
         s.Show()
         s.PrintDocument1.PrintController = Pc
-        SkipDialog = True
+        s.skipdialog = True                         ' as the preview's print sets it: no printer dialog
         s.PrintDocument1.Print()
         Dim Page = Pc.GetPreviewPageInfo()(0).Image
         Dim Bmp As New Bitmap(Page.Width \ 4, Page.Height \ 4)
