@@ -235,8 +235,10 @@ Public Class FileHelpTests
         Using TestEnv.Answer(DialogResult.OK)
             Dim m = Frms.Frm_EmailCopyManager
             m.Show()
-            m.Chk_ContestFile.Checked = True : m.Chk_Photos.Checked = False : m.Chk_SequenceImages.Checked = True
-            m.Txt_CopyPath.Text = Target
+            m.Txt_CopyPath.Text = Target                ' as Browse sets it; a box ticked after it enables the copy
+            m.Chk_Photos.Checked = False
+            m.Chk_ContestFile.Checked = False : m.Chk_ContestFile.Checked = True
+            m.Chk_SequenceImages.Checked = False : m.Chk_SequenceImages.Checked = True
             m.Btn_CopyFiles.PerformClick()
         End Using
         Assert.True(File.Exists(Target & "/DRARATIA v5 Example Contest File.ctx"))
