@@ -7,7 +7,7 @@ Partial Friend Class Frm_MainForm
 
     ''' <summary>
     ''' Polls TransMsg.txt in DirTemp on each call. It stops Ctx_Timer and opens the file once the
-    ''' DirConx .ctx exists, or stops it after 30 calls.
+    ''' DirConx .ctx exists, reports a translation that wrote Failed!, or stops it after 30 calls.
     ''' </summary>
     Private Sub MonitorCtxTranslation(sender As Object, e As System.EventArgs)
         Dim TxTranStatus As String = ""
@@ -39,19 +39,21 @@ Partial Friend Class Frm_MainForm
                 Catch ex As Exception
                     'do nothing
                 End Try
+            ElseIf TxTranStatus = "Failed!" Then
+                Ctx_Timer.Stop()
+                ' As after a success, the status is deleted so the next translation starts clean.
+                File.Delete(DirTemp & "/TransMsg.txt")
+                Msg_Text = "File problem ..."
+                Msg_Text = Msg_Text & "¦For some reason DRARATIA has failed to create and read"
+                Msg_Text = Msg_Text & "¦the version-" & versn & " .ctx data file for this event."
+                Msg_Text = Msg_Text & "¦¦Close the file if necessary and try again."
+                Msg_BtnTxt = "O"
+                Msg_BtnDlg = "Y"
+                Msg_Type = "I"
+                ShowMessage(Me)
+                ContestFilePath = ""
+                Exit Sub
             End If
-        ElseIf TxTranStatus = "Failed!" Then
-            Msg_Text = "File problem ..."
-            Msg_Text = Msg_Text & "¦For some reason DRARATIA has failed to create and read"
-            Msg_Text = Msg_Text & "¦the version-" & versn & " .ctx data file for this event."
-            Msg_Text = Msg_Text & "¦¦Close the file if necessary and try again."
-            Msg_BtnTxt = "O"
-            Msg_BtnDlg = "Y"
-            Msg_Type = "I"
-            ShowMessage(Me)
-            Ctx_Timer.Stop()
-            ContestFilePath = ""
-            Exit Sub
         End If
         CtxTime += 1
         ' The wait ends after 30 calls without the .ctx file appearing. CtxTime is not reset here,

@@ -23,7 +23,7 @@ Public Class Frm_TranslateCtfToCtx
         Btn_Target.Enabled = False
         Btn_Translate.Enabled = False
         Btn_SaveClose.Enabled = False
-        ' TransGood starts True, and only MakeNewFileLocs5 clears it.
+        ' TransGood starts True; MakeNewFileLocs5 and a .ctf that PrepareCtf can't read clear it.
         TransGood = True
         Lbx.Items.Clear()
 
@@ -41,6 +41,7 @@ Public Class Frm_TranslateCtfToCtx
                             "File locations issue ...", _
                              MessageBoxButtons.OK, MessageBoxIcon.Error)
             Close()
+            Exit Sub
         End If
         Select Case PathToTranslate
             Case "Problem"
@@ -66,6 +67,8 @@ Public Class Frm_TranslateCtfToCtx
                 Me.Refresh()
                 Me.BringToFront()
                 PrepareCtf(sender, e)
+                ' A .ctf that can't be read has already been reported as Failed! and the form closed.
+                If TransGood = False Then Exit Sub
                 TranslateToCtx(sender, e)
                 Btn_SaveClose_Click(sender, e)
         End Select
@@ -206,6 +209,7 @@ Public Class Frm_TranslateCtfToCtx
                                      MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     FileClose({Main_Fno})
                     My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!", True)
+                    TransGood = False
                     Me.Close()
                     Exit Sub
                 Else
@@ -223,6 +227,7 @@ Public Class Frm_TranslateCtfToCtx
                              MessageBoxButtons.OK, MessageBoxIcon.Warning)
             FileClose({Main_Fno})
             My.Computer.FileSystem.WriteAllText(TempFolder & "/TransMsg.txt", "Failed!", True)
+            TransGood = False
             Me.Close()
             Exit Sub
         End Try

@@ -53,12 +53,11 @@ Public Class Frm_HelpSysMain
 
         CFile = "c:/aerobatics/filelocs5.ctx"
         Line1 = File.ReadAllText(CFile)
-        ' If the locations file has no application line, the Program Files default is appended so
-        ' that later runs find it.
+        ' If the locations file has no application line, this program's own folder (the application
+        ' folder it is installed in) is appended so that later runs find it.
         If InStr(Line1, "<application>") = 0 Then
             Try
-                CFile = My.Computer.FileSystem.SpecialDirectories.ProgramFiles
-                CFile &= "/PriraLio/Aerobatic Contest Results Organiser"
+                CFile = My.Application.Info.DirectoryPath
                 Line1 &= "<application>" & CFile & vbCrLf
                 File.WriteAllText("c:/aerobatics/filelocs5.ctx", Line1)
             Catch ex As Exception
@@ -93,6 +92,8 @@ Public Class Frm_HelpSysMain
                     "You don't have a Help folder installed at" & vbCrLf & vbCrLf &
                     CFile & vbCrLf & vbCrLf &
                     "so DRARATIA's default English language Help resource will be used."
+                Frm_HelpMsgBox.MyHt = 240
+                Frm_HelpMsgBox.MyWd = 520
                 Frm_HelpMsgBox.ShowDialog()
             End If
         End If
@@ -247,9 +248,9 @@ Public Class Frm_HelpSysMain
         PageTitle = ""
         ' The search walks back to the nearest name that does not start with "Frm_". With
         ' {"a.htm","b.htm","Frm_X","Frm_Y"}, "Frm_Y" gives "b.htm". Reaching index 0 gives
-        ' "index.htm", not Mpages(0).
+        ' "index.htm", not Mpages(0). A name not in the menu (IndexOf gives -1) gives "index.htm" too.
         Dim Pindex As Integer = System.Array.IndexOf(Mpages, FormTitle)
-        If Pindex = 0 Then
+        If Pindex <= 0 Then
             PageTitle = "index.htm"
         Else
             Do
