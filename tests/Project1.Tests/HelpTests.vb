@@ -67,7 +67,7 @@ Public Class HelpTests
     <Fact>
     Public Sub Start_BuildsTheMenuFromTheMenuFileAndGoesToTheCallingFormsPage()
         Dim h = StartHelp("Frm_PilotRegister")
-        Assert.Equal({"Help", "Contest", "People", "Sequences", "Marks", "Results", "Web and photos"},
+        Assert.Equal({"Help", "Contest", "People", "Sequences", "Marks", "Results", "Web"},
                      h.HelpMenu.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray())
         ' filelocs5.ctx had no application line: the help program's own folder is recorded.
         Assert.Contains("<application>" & DirAppc & vbCrLf, File.ReadAllText("c:/aerobatics/filelocs5.ctx"))
