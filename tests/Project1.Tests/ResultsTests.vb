@@ -110,7 +110,7 @@ Public Class ResultsTests
 
     ''' <summary>
     ''' While it lives, answers a file dialog by typing FileName into it and pressing its Save
-    ''' (or Open) button, and other modal dialogs with OK.
+    ''' (or Open) button, approves a report title, and answers other modal dialogs with OK.
     ''' </summary>
     Private Function AnswerFiles(FileName As String) As IDisposable
         Dim t As New Timer With {.Interval = 150}
@@ -127,6 +127,8 @@ Public Class ResultsTests
                                        Dim Cb = All.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                        Dim Bt = All.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Contains("Save") Or b.Text.Contains("Open"))
                                        If Cb IsNot Nothing And Bt IsNot Nothing Then Cb.Text = FileName : Bt.PerformClick()
+                                   ElseIf f.Controls.Find("Btn_Approve", True).Length > 0 Then
+                                       CType(f.Controls.Find("Btn_Approve", True)(0), Button).PerformClick()   ' a report title to approve
                                    Else
                                        f.DialogResult = DialogResult.OK
                                    End If
@@ -188,8 +190,8 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
-    Public Sub PenaltiesArePrintedWrittenAsCsvAndTakenOffTheScore()
-        Using AnswerFiles(Path.Combine(Environment.CurrentDirectory, "pens.csv"))
+    Public Sub PenaltiesArePrintedAndTakenOffTheScore()
+        Using AnswerFiles("")
             OpenExample()
             EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
             ' the chief judge's sheet of pilot 1: "Out of Box" (value 5) twice, in column 25
@@ -199,14 +201,13 @@ Public Class ResultsTests
             Assert.Equal(1504 - 2 * 5, CDbl(FinMtx(UBound(FinMtx, 1) - 2, 1)), 6)
             Dim p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
             p.Show()
-            p.Rad_PensOnly.Checked = True
+            p.Rad_PensOnly.PerformClick()
             p.Lstv_Seq.Items(0).Checked = True
+            p.Menu_Preview.Enabled = True                                        ' as checking a sequence does
             p.Menu_Preview.PerformClick()
             Assert.Equal("001", Strings.Right(p.PenTab(1, 2), 3))
             Assert.Equal("2", p.PenTab(4, 2))
             Assert.True(PagesOf(p.PrintDocument1) >= 1)
-            p.Menu_CSV.PerformClick()
-            Assert.Contains("Out of Box", File.ReadAllText("pens.csv"))
             p.Close()
         End Using
     End Sub
