@@ -212,4 +212,70 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TheReportsDesignerLinksASequenceAndSavesTheReport()
+        Using AnswerFiles("")
+            Dim Ctx = OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            Dim d = Project1.My.MyProject.Forms.Frm_ResultsReportsCreate
+            d.Show()
+            Dim Seq2 = d.LstV_Seq.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(6).Text = "Seq02")
+            Seq2.Selected = True
+            d.Btn_LinkSeq.PerformClick()
+            Assert.Equal("2", Seq2.SubItems(4).Text)
+            Assert.Equal("results_seq01seq02.htm", d.Lab_WebRef.Text)
+            d.Menu_SaveStay.PerformClick()
+            Assert.Contains("<report001_seqs>0102", File.ReadAllText(Ctx))
+            d.Menu_DiscardExit.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JudgeAnalysisIndividualAndOverallPreview()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("1", {"80", "90", "85"}, {"70", "80", "75"}, {"90", "Tn", "95"})
+            PutX("fps2_on", "N") : PutX("pilot003_active", "A") : PutX("seq01_flyorder", "001002003") : SaveCtxFile()
+            Dim j = Project1.My.MyProject.Forms.Frm_JudgeAnalysisIndividual
+            j.Show()
+            j.Menu_Preview.PerformClick()
+            Assert.True(PagesOf(j.PrintDocument1) >= 1)
+            j.Close()
+            Dim o = Project1.My.MyProject.Forms.Frm_JudgeAnalysisOverall
+            o.Show()
+            o.Lstv_Seq.Items.Cast(Of ListViewItem).First(Function(i) i.Text.Contains("01")).Checked = True
+            o.Menu_Preview.PerformClick()
+            Assert.Equal("Judge", Strings.Left(o.JdgDat2(1, 0 + 3), 5) & "")
+            Assert.True(PagesOf(o.PrintDocument1) >= 1)
+            o.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheReportLogoSettingsAreSavedInPagelogoTxt()
+        Using AnswerFiles("")
+            OpenExample()
+            Dim l = Project1.My.MyProject.Forms.Frm_LogoControl
+            l.Show()
+            l.TrackBar1.Value = 100
+            l.Menu_SaveStay.PerformClick()
+            Assert.Contains("@100px", File.ReadAllText(DirSupp & "/pagelogo.txt"))
+            l.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMissingSequenceTypeIsAskedForAndFiled()
+        Using AnswerFiles("")
+            Dim Ctx = OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            PutX("seq01_type", "") : SaveCtxFile()
+            Dim s = Project1.My.MyProject.Forms.Frm_ResultsSeqIdent
+            AddHandler s.Shown, Sub() s.Btn_Continue.PerformClick()           ' "Known sequence" is offered for a known title
+            Calculate()
+            Assert.Contains("<seq01_type>Knwn", File.ReadAllText(Ctx))
+            Assert.Equal(2, UBound(FinMtx, 2))
+        End Using
+    End Sub
+
 End Class
