@@ -228,12 +228,11 @@ Partial Friend Class Frm_ResultsReportsCreate
     Friend HorsDisqUnmk As String
     Friend GSB As String
     ''' <summary>
-    ''' These arrays stay Nothing until they are ReDim'd or assigned, so indexing them or asking for
-    ''' their bounds before then throws an exception.
+    ''' The junior/rookie and gender setting texts, filled in Load.
     ''' </summary>
-    Friend JRtxt() As String
+    Friend JRtxt(6) As String
     Friend Msg As String
-    Friend MFtxt() As String
+    Friend MFtxt(4) As String
     Friend Rseqs As String
     Friend ComboUpdate1stTime As Boolean
     Friend ExitNow As Boolean

@@ -19,7 +19,6 @@ Partial Public Class Frm_ResultsTeamPrint
 
         ' - Make sure there are some reports defined
         If (Combo_Reports.Items.Count > 0) Then
-            Combo_Reports.SelectedIndex = 0
         Else
             Call NoResultsReportsMsg()
             ' Exit straight after closing so the code below never reads SelectedItem from an empty

@@ -2,7 +2,8 @@ Partial Module Module_Functions
 
     ''' <summary>
     ''' Fills a combo with the results reports of the contest file, one line per reportNNN_title,
-    ''' as "RepNN  title" in report-number order.
+    ''' as "RepNN  title" in report-number order, with the report used last (Flags position 39)
+    ''' selected, else the first.
     ''' </summary>
     Public Function ReportsComboBuild(ByVal ThisCombo As ComboBox) As Integer
         Dim n As Integer = 0
@@ -11,6 +12,9 @@ Partial Module Module_Functions
             n += 1
             ThisCombo.Items.Add("Rep" & CStr(n).PadLeft(2, "0"c) & "  " & CStr(GetX("report" & CStr(n).PadLeft(3, "0"c) & "_title")))
         Loop
+        GetxFlags()
+        Dim Last As Integer = Asc(Mid(Flags & Space(39), 39, 1)) - 32
+        If n > 0 Then ThisCombo.SelectedIndex = If(Last >= 1 And Last <= n, Last - 1, 0)
         Return n
     End Function
 
