@@ -161,10 +161,6 @@ Partial Public Class Frm_ResultsCalculate
             If JdgAnalysis AndAlso (UBound(AVsAndSDs, 1) < 98 Or UBound(AVsAndSDs, 2) < CJAseq) Then ReDim AVsAndSDs(98, Math.Max(CJAseq, 2))
 
             If FP <> 3 Then
-                ' the judges' register numbers place their analysis sums in AVsAndSDs (RawShtInf row 6)
-                For Jx = 1 To 15
-                    If RawShtInf(1, Jx) > "" Then RawShtInf(6, Jx) = CStr(Val(Mid(RawShtInf(1, Jx), 5, 2)))
-                Next
                 ' FairPlay part-1: normalised and fitted figure marks into Tab4Dat
                 Call FairPlay_Figures()
                 If Calc_Abort Then OK = False : Exit Sub
