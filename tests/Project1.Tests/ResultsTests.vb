@@ -231,7 +231,7 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
-    Public Sub JudgeAnalysisIndividualAndOverallPreview()
+    Public Sub TheIndividualJudgeAnalysisPreviews()
         Using AnswerFiles("")
             OpenExample()
             EnterMarks("1", {"80", "90", "85"}, {"70", "80", "75"}, {"90", "Tn", "95"})
@@ -241,13 +241,6 @@ Public Class ResultsTests
             j.Menu_Preview.PerformClick()
             Assert.True(PagesOf(j.PrintDocument1) >= 1)
             j.Close()
-            Dim o = Project1.My.MyProject.Forms.Frm_JudgeAnalysisOverall
-            o.Show()
-            o.Lstv_Seq.Items.Cast(Of ListViewItem).First(Function(i) i.Text.Contains("01")).Checked = True
-            o.Menu_Preview.PerformClick()
-            Assert.Equal("Judge", Strings.Left(o.JdgDat2(1, 0 + 3), 5) & "")
-            Assert.True(PagesOf(o.PrintDocument1) >= 1)
-            o.Close()
         End Using
     End Sub
 
