@@ -227,21 +227,27 @@ Public Class SequenceTests
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
         End Using
-        File.Copy(ContestFilePath, DirConx & "/Other Contest.ctx")
+        File.WriteAllText(DirConx & "/Other Contest.ctx", File.ReadAllText(ContestFilePath).Replace("<seq01_type>" & vbCrLf, "<seq01_type>Knwn" & vbCrLf))
         Dim f = Frms.Frm_SequenceManager
         f.Show()
         Dim Before As Integer = f.LstV_Seq.Items.Count
         ' The contest chooser takes the newest file; the import list hands its first sequence back.
         Dim Pick As New Timer With {.Interval = 50}
         AddHandler Pick.Tick, Sub()
-                                  If Frms.Frm_ContestFileExplore.Visible Then Frms.Frm_ContestFileExplore.DialogResult = DialogResult.OK
                                   Dim i = Frms.Frm_SequenceImport
-                                  If i.Visible AndAlso i.LstV_Seq.Items.Count > 0 Then
-                                      Pick.Stop() : i.LstV_Seq.Items(0).Selected = True : i.Btn_Import.PerformClick()
+                                  If Frms.Frm_ContestFileExplore.Visible Then
+                                      Frms.Frm_ContestFileExplore.DialogResult = DialogResult.OK
+                                  ElseIf i.Visible AndAlso i.LstV_Seq.Items.Count > 0 Then
+                                      i.LstV_Seq.Items(0).Selected = True : i.Btn_Import.PerformClick()
+                                  Else
+                                      For Each m As Form In Application.OpenForms
+                                          If m.Modal Then m.DialogResult = DialogResult.Yes : Exit For
+                                      Next
                                   End If
                               End Sub
         Pick.Start()
         f.Menu_Import.PerformClick()
+        Pick.Stop()
         Assert.Equal(Before + 1, f.LstV_Seq.Items.Count)
         Using TestEnv.Answer(DialogResult.Yes)
             f.Menu_SaveStay.PerformClick()
