@@ -228,9 +228,6 @@ Public Class SequenceTests
             OpenExample()
         End Using
         File.WriteAllText(DirConx & "/Other Contest.ctx", File.ReadAllText(ContestFilePath).Replace("<seq01_type>" & vbCrLf, "<seq01_type>Knwn" & vbCrLf))
-        Dim f = Frms.Frm_SequenceManager
-        f.Show()
-        Dim Before As Integer = f.LstV_Seq.Items.Count
         ' The contest chooser takes the newest file; the import list hands its first sequence back.
         Dim Pick As New Timer With {.Interval = 50}
         AddHandler Pick.Tick, Sub()
@@ -246,6 +243,9 @@ Public Class SequenceTests
                                   End If
                               End Sub
         Pick.Start()
+        Dim f = Frms.Frm_SequenceManager
+        f.Show()
+        Dim Before As Integer = f.LstV_Seq.Items.Count
         f.Menu_Import.PerformClick()
         Pick.Stop()
         Assert.Equal(Before + 1, f.LstV_Seq.Items.Count)
