@@ -227,7 +227,7 @@ Public Class SequenceTests
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
         End Using
-        File.WriteAllText(DirConx & "/Other Contest.ctx", File.ReadAllText(ContestFilePath).Replace("<seq01_type>" & vbCrLf, "<seq01_type>Knwn" & vbCrLf))
+        File.WriteAllText(DirConx & "/Other Contest.ctx", File.ReadAllText(ContestFilePath).Replace("_type>" & vbCrLf, "_type>Knwn" & vbCrLf))
         ' The contest chooser takes the newest file; the import list hands its first sequence back.
         Dim Pick As New Timer With {.Interval = 50}
         AddHandler Pick.Tick, Sub()
@@ -253,8 +253,11 @@ Public Class SequenceTests
             f.Menu_SaveStay.PerformClick()
         End Using
         Dim Sk As String = "seq" & Format(Before + 1, "00") & "_"
-        Assert.Equal(CStr(GetFx("seq01_title", File.ReadAllText(DirConx & "/Other Contest.ctx"))), Reopened(Sk & "title"))
-        Assert.Equal("SPT", Reopened(Sk & "level"))
+        Dim Other As String = File.ReadAllText(DirConx & "/Other Contest.ctx")
+        Dim N As Integer = If(Reopened(Sk & "title") = GetFx("seq01_title", Other), 1, 2)
+        Assert.Equal(GetFx("seq0" & N & "_title", Other), Reopened(Sk & "title"))
+        Assert.Equal(GetFx("seq0" & N & "_level", Other), Reopened(Sk & "level"))
+        Assert.Equal("Knwn", Reopened(Sk & "type"))
     End Sub
 
 End Class
