@@ -260,4 +260,29 @@ Public Class SequenceTests
         Assert.Equal("Knwn", Reopened(Sk & "type"))
     End Sub
 
+    <Fact>
+    Public Sub TheSequenceListTitleIsEditedAndKept()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        GetxFlags() : Mid(Flags, 38, 1) = "Y" : PutxFlags()
+        Dim Pick As New Timer With {.Interval = 50}
+        AddHandler Pick.Tick, Sub()
+                                  Dim t = Frms.Frm_TitleEditOutput
+                                  If t.Visible Then
+                                      t.Txt_ReportTitle.Text = "Our Sequences" : t.Btn_Approve.PerformClick()
+                                  Else
+                                      For Each m As Form In Application.OpenForms
+                                          If m.Modal Then m.DialogResult = DialogResult.Cancel : Exit For
+                                      Next
+                                  End If
+                              End Sub
+        Pick.Start()
+        Dim f = Frms.Frm_SequenceManager
+        f.Show()
+        f.Menu_Preview.PerformClick()
+        Pick.Stop()
+        Assert.Equal("Our Sequences", Reopened("admin_txtseqs"))
+    End Sub
+
 End Class
