@@ -9,7 +9,9 @@ CONF=/etc/vsftpd-aero.conf
 CERT=/etc/ssl/certs/aeroftp-local.pem
 KEY=/etc/ssl/private/aeroftp-local.key
 
-command -v vsftpd >/dev/null || { apt-get update -qq; DEBIAN_FRONTEND=noninteractive apt-get install -y -qq vsftpd openssl ca-certificates; }
+if ! command -v vsftpd >/dev/null || ! command -v openssl >/dev/null || ! command -v update-ca-certificates >/dev/null; then
+  apt-get update -qq; DEBIAN_FRONTEND=noninteractive apt-get install -y -qq vsftpd openssl ca-certificates >/dev/null
+fi
 
 id aeroftp >/dev/null 2>&1 || useradd -r -d "$ROOT" -s /usr/sbin/nologin aeroftp
 for d in webtest photo_archive draratia-v5 contest_datafiles; do mkdir -p "$ROOT/draratia-online/$d"; done
