@@ -74,7 +74,9 @@ xferlog_enable=NO
 CFG
 
 # Already serving? Then nothing to do.
-if (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then exit 0; fi
+if pgrep -f "vsftpd $CONF" >/dev/null; then exit 0; fi
+# The package's own server (which its install starts on some machines) would hold port 21.
+if (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then service vsftpd stop >/dev/null 2>&1 || true; fi
 vsftpd "$CONF"
 for i in 1 2 3 4 5 6 7 8 9 10; do (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null && exit 0; sleep 0.5; done
 echo "ftp.sh: vsftpd did not start" >&2; exit 1
