@@ -228,7 +228,7 @@ Partial Module Module_Subs
         Dim People As List(Of String()) = ContestPeople()
         GetxFlags()
         If Mid(Flags, 33, 1) <> "Y" Then People = People.OrderBy(Function(x) If(x(1) = "", 0, 1)).ToList
-        ReDim TxStore3(3, People.Count + 1)
+        ReDim TxStore3(3, People.Count - 1)
         For i = 0 To People.Count - 1
             Dim P As String() = People(i)
             TxStore3(0, i) = If(File.Exists(DirPhot & "/" & P(0) & ".jpg"), "●  ", "□  ") & P(0)

@@ -38,6 +38,13 @@ Public Class FtpTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Closes what a test opened, so the next test starts the program afresh.</summary>
+    Private Shared Sub CloseAll()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList() : f.Dispose() : Next
+        Project1.My.MyProject.Forms.Frm_MainForm = Nothing
+        Project1.My.MyProject.Forms.Frm_GetNewDraratiaBuild = Nothing
+    End Sub
+
     Private Shared Sub WaitFor(done As Func(Of Boolean), seconds As Integer)
         Dim stopAt As Date = Now.AddSeconds(seconds)
         Do Until done() OrElse Now > stopAt
@@ -83,6 +90,7 @@ Public Class FtpTests
         Assert.Equal(New Date(2029, 12, 31), Module_ftp.NewVerDate)
         Assert.Equal("Success", File.ReadAllText("c:/aerobatics/workfiles/UpdateInfo.txt"))
         Assert.Equal(installer, File.ReadAllBytes(fetched))
+        CloseAll()
     End Sub
 
     <Fact>
@@ -101,6 +109,7 @@ Public Class FtpTests
         End Using
         Assert.Equal(ctx, File.ReadAllBytes(DirConx & "/Archive Open.ctx"))
         Assert.Equal(DirConx & "/Archive Open.ctx", ContestFilePath)       ' and it is the open contest
+        CloseAll()
     End Sub
 
     <Fact>
@@ -163,7 +172,7 @@ Public Class FtpTests
 
     <Fact>
     Public Sub PhotoArchive_UploadsAStoredPhoto()
-        For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList() : Left.Dispose() : Next
+        CloseAll()
         NewWorkDir()
         Dim name As String, sent As New List(Of String)
         Using Answer(DialogResult.Yes)
@@ -177,8 +186,8 @@ Public Class FtpTests
             Dim chk As Control = f.Flp_Export.Controls.Cast(Of Control).SelectMany(Function(p) p.Controls.Cast(Of Control)).First(Function(c) c.Name.EndsWith(name))
             Click(chk)                                  ' tick the photo
             f.Btn_UploadPhotos.PerformClick()
-            f.Close()
         End Using
+        CloseAll()
         Dim hexName As String = NameToHex(LCase(name))
         OnServer("draratia-online/photo_archive", Sub(f)
                                                       sent.AddRange(f.GetList().Select(Function(i) i.Name).Where(Function(n) n.StartsWith(hexName)))
