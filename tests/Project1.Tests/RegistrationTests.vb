@@ -192,7 +192,7 @@ Public Class RegistrationTests
             Loop
             x.Btn_Export.PerformClick()
             Assert.True(File.Exists(ExtPhotoFolder & "/John Smith.jpg"))
-            ExtPhotoFolder = 
+            ExtPhotoFolder = ""
         End Using
     End Sub
 
