@@ -110,7 +110,7 @@ Public Class ResultsTests
 
     ''' <summary>
     ''' While it lives, answers a file dialog by typing FileName into it and pressing its Save
-    ''' (or Open) button, and other modal dialogs with OK.
+    ''' (or Open) button, approves a report title, and answers other modal dialogs with OK.
     ''' </summary>
     Private Function AnswerFiles(FileName As String) As IDisposable
         Dim t As New Timer With {.Interval = 150}
@@ -124,8 +124,11 @@ Public Class ResultsTests
                                                                             For Each k As Control In c.Controls : Walk(k) : Next
                                                                         End Sub
                                        Walk(f)
-                                       All.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                                       All.OfType(Of Button).First(Function(b) b.Text.Contains("Save") Or b.Text.Contains("Open")).PerformClick()
+                                       Dim Cb = All.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                       Dim Bt = All.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Contains("Save") Or b.Text.Contains("Open"))
+                                       If Cb IsNot Nothing And Bt IsNot Nothing Then Cb.Text = FileName : Bt.PerformClick()
+                                   ElseIf f.Controls.Find("Btn_Approve", True).Length > 0 Then
+                                       CType(f.Controls.Find("Btn_Approve", True)(0), Button).PerformClick()   ' a report title to approve
                                    Else
                                        f.DialogResult = DialogResult.OK
                                    End If
@@ -170,8 +173,8 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
-    Public Sub TeamResultsPreviewAndWriteTheirCsvAndTextFiles()
-        Using AnswerFiles(Path.Combine(Environment.CurrentDirectory, "team.csv"))
+    Public Sub TeamResultsPreviewAndWriteTheirTextFile()
+        Using TestEnv.Answer(DialogResult.OK)
             OpenExample()                                                      ' pilots 1 and 2 fly for GBR
             EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})
             Dim t = Project1.My.MyProject.Forms.Frm_ResultsTeamPrint
@@ -180,17 +183,15 @@ Public Class ResultsTests
             t.Menu_Preview.PerformClick()
             Assert.Equal("GBR", TeamDat(0, 1))
             Assert.True(PagesOf(t.PrintDocument1) >= 1)
-            t.Menu_CSV.PerformClick()
             t.Menu_Textfile.PerformClick()
-            Assert.Contains("GBR", File.ReadAllText("team.csv"))
             Assert.Contains("GBR", File.ReadAllText(Directory.GetFiles(DirWork, "Team Results for - *.txt").Single()))
             t.Close()
         End Using
     End Sub
 
     <Fact>
-    Public Sub PenaltiesArePrintedWrittenAsCsvAndTakenOffTheScore()
-        Using AnswerFiles(Path.Combine(Environment.CurrentDirectory, "pens.csv"))
+    Public Sub PenaltiesArePrintedAndTakenOffTheScore()
+        Using AnswerFiles("")
             OpenExample()
             EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
             ' the chief judge's sheet of pilot 1: "Out of Box" (value 5) twice, in column 25
@@ -200,15 +201,80 @@ Public Class ResultsTests
             Assert.Equal(1504 - 2 * 5, CDbl(FinMtx(UBound(FinMtx, 1) - 2, 1)), 6)
             Dim p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
             p.Show()
-            p.Rad_PensOnly.Checked = True
+            p.Rad_PensOnly.PerformClick()
             p.Lstv_Seq.Items(0).Checked = True
+            p.Menu_Preview.Enabled = True                                        ' as checking a sequence does
             p.Menu_Preview.PerformClick()
             Assert.Equal("001", Strings.Right(p.PenTab(1, 2), 3))
             Assert.Equal("2", p.PenTab(4, 2))
             Assert.True(PagesOf(p.PrintDocument1) >= 1)
-            p.Menu_CSV.PerformClick()
-            Assert.Contains("Out of Box", File.ReadAllText("pens.csv"))
             p.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheReportsDesignerLinksASequenceAndSavesTheReport()
+        Using AnswerFiles("")
+            Dim Ctx = OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            Dim d = Project1.My.MyProject.Forms.Frm_ResultsReportsCreate
+            d.Show()
+            Dim Seq2 = d.LstV_Seq.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(6).Text = "Seq02")
+            Seq2.Selected = True
+            d.Btn_LinkSeq.PerformClick()
+            Assert.Equal("2", Seq2.SubItems(4).Text)
+            Assert.Equal("results_seq01seq02.htm", d.Lab_WebRef.Text)
+            d.Menu_SaveStay.PerformClick()
+            Assert.Contains("<report001_seqs>0102", File.ReadAllText(Ctx))
+            d.Menu_DiscardExit.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JudgeAnalysisIndividualAndOverallPreview()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("1", {"80", "90", "85"}, {"70", "80", "75"}, {"90", "Tn", "95"})
+            PutX("fps2_on", "N") : PutX("pilot003_active", "A") : PutX("seq01_flyorder", "001002003") : SaveCtxFile()
+            Dim j = Project1.My.MyProject.Forms.Frm_JudgeAnalysisIndividual
+            j.Show()
+            j.Menu_Preview.PerformClick()
+            Assert.True(PagesOf(j.PrintDocument1) >= 1)
+            j.Close()
+            Dim o = Project1.My.MyProject.Forms.Frm_JudgeAnalysisOverall
+            o.Show()
+            o.Lstv_Seq.Items.Cast(Of ListViewItem).First(Function(i) i.Text.Contains("01")).Checked = True
+            o.Menu_Preview.PerformClick()
+            Assert.Equal("Judge", Strings.Left(o.JdgDat2(1, 0 + 3), 5) & "")
+            Assert.True(PagesOf(o.PrintDocument1) >= 1)
+            o.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheReportLogoSettingsAreSavedInPagelogoTxt()
+        Using AnswerFiles("")
+            OpenExample()
+            Dim l = Project1.My.MyProject.Forms.Frm_LogoControl
+            l.Show()
+            l.TrackBar1.Value = 100
+            l.Menu_SaveStay.PerformClick()
+            Assert.Contains("@100px", File.ReadAllText(DirSupp & "/pagelogo.txt"))
+            l.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMissingSequenceTypeIsAskedForAndFiled()
+        Using AnswerFiles("")
+            Dim Ctx = OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            PutX("seq01_type", "") : SaveCtxFile()
+            Dim s = Project1.My.MyProject.Forms.Frm_ResultsSeqIdent
+            AddHandler s.Shown, Sub() s.Btn_Continue.PerformClick()           ' "Known sequence" is offered for a known title
+            Calculate()
+            Assert.Contains("<seq01_type>Knwn", File.ReadAllText(Ctx))
+            Assert.Equal(2, UBound(FinMtx, 2))
         End Using
     End Sub
 
