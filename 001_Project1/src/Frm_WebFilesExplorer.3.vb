@@ -445,7 +445,7 @@ Partial Public Class Frm_WebFilesExplorer
         Save_Data(sender, e)
     End Sub
 
-    Private Sub Menu_UploadSelected_Click(sender As Object, e As EventArgs) Handles Mnu_UploadCheckedLocal.Click, Ctx_UploadCheckedLocal.Click
+    Private Sub Menu_UploadSelected_Click(sender As Object, e As EventArgs)
         Dim TempUpload As Boolean = True
 
         ExplorerUploadRequest = True
@@ -617,7 +617,7 @@ Partial Public Class Frm_WebFilesExplorer
 
         TempString = "FTPdatX_" & ContFileURN & "_" & TempICName & "_" & TempString2 & ".txt"
         'FTPdataX is coded to hold 'files which need to be uploaded' so only files ticked will appear in this file
-        File.WriteAllText(DirWork & "/" & "ty", FtpDataFile)
+        File.WriteAllText(DirWork & "/" & TempString, FtpDataFile)
     End Sub
 
 End Class
