@@ -118,6 +118,40 @@ Public Class WebTests
             GetFTPdataFile()
             Assert.Contains(vbCrLf & "Nresults_seq01.htm", FtpDataFile)
             u.Close()
+
+            ' the explorer lists the server folder and fetches the page back into the store folder
+            File.Delete(Web & "/results_seq01.htm")
+            GetFtpDataFileInfo("Explore")
+            Dim x = Project1.My.MyProject.Forms.Frm_WebFilesExplorer
+            x.Show()
+            StopAt = Now.AddSeconds(30)
+            Do Until x.LstV_RemoteFiles.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = "results_seq01.htm") Or Now > StopAt
+                Application.DoEvents() : Threading.Thread.Sleep(20)
+            Loop
+            x.LstV_RemoteFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "results_seq01.htm").Selected = True
+            x.Mnu_DownloadSelectedRemote.PerformClick()
+            Assert.Equal("<html>results</html>", File.ReadAllText(Web & "/results_seq01.htm"))
+            x.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PhotosPage_ShowsEachPilotWithAPhoto()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            Dim Name As String = GetX("pilot001_name1") & " " & GetX("pilot001_name2")
+            Directory.CreateDirectory(DirPhot)
+            Using Bm As New Drawing.Bitmap(60, 84) : Bm.Save(DirPhot & "/" & Name & ".jpg", Drawing.Imaging.ImageFormat.Jpeg) : End Using
+            Dim w = Project1.My.MyProject.Forms.Frm_WebPhotosReport
+            w.Show()
+            w.Txt_OutputFileName.Text = "photos" : w.Txt_PageHeader.Text = "The pilots"
+            w.Btn_Proceed.PerformClick()
+            Dim Page As String = File.ReadAllText(Web & "/photos.htm")
+            Assert.Contains("The pilots", Page)
+            Assert.Contains("photo_" & NameToHex(Name) & "_l.jpg", Page)
+            Assert.True(File.Exists(Web & "/photo_" & NameToHex(Name) & "_l.jpg"))
+            Assert.DoesNotContain(GetxSomeName("pilot", 2), Page)
+            w.Close()
         End Using
     End Sub
 
