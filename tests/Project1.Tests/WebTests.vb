@@ -129,7 +129,7 @@ Public Class WebTests
                 Application.DoEvents() : Threading.Thread.Sleep(20)
             Loop
             x.LstV_RemoteFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "results_seq01.htm").Selected = True
-            x.Mnu_DownloadSelectedRemote.PerformClick()
+            Run(x, "Ctx_DownloadSelectedRemote_Click")
             Assert.Equal("<html>results</html>", File.ReadAllText(Web & "/results_seq01.htm"))
             x.Close()
         End Using
@@ -145,7 +145,7 @@ Public Class WebTests
             Dim w = Project1.My.MyProject.Forms.Frm_WebPhotosReport
             w.Show()
             w.Txt_OutputFileName.Text = "photos" : w.Txt_PageHeader.Text = "The pilots"
-            w.Btn_Proceed.PerformClick()
+            Run(w, "Btn_Proceed_Click")
             Dim Page As String = File.ReadAllText(Web & "/photos.htm")
             Assert.Contains("The pilots", Page)
             Assert.Contains("photo_" & NameToHex(Name) & "_l.jpg", Page)
