@@ -136,6 +136,29 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub ServerSetups_RoundTripTestsPassOnTheLocalServer()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim w = Project1.My.MyProject.Forms.Frm_WebServerSetUp
+            w.Show()
+            w.Txt_ServerDomain.Text = "127.0.0.1" : w.Txt_ServerFolder.Text = Folder : w.Txt_UserName.Text = "aero" : w.Txt_Password.Text = "x"
+            w.Btn_RoundTripTest.PerformClick()
+            Assert.Equal(Drawing.Color.DarkGreen, w.Lab_Test.ForeColor)
+            w.Close()
+
+            PutX("tablet_hashcode", "0123456789abcdef")
+            Dim t = Project1.My.MyProject.Forms.Frm_RemoteFilesServerSetup
+            t.Show()
+            t.Rad_Server.Checked = True
+            t.Txt_ServerDomain.Text = "127.0.0.1" : t.Txt_ServerFolder.Text = Folder : t.Txt_UserName.Text = "aero" : t.Txt_Password.Text = "x"
+            Directory.CreateDirectory(t.Lab_PackageCache.Text)
+            t.Btn_RoundTripTest.PerformClick()
+            Assert.Equal(Drawing.Color.DarkGreen, t.Lab_Test6.ForeColor)
+            t.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PhotosPage_ShowsEachPilotWithAPhoto()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
@@ -170,7 +193,14 @@ Public Class WebTests
             g.LstV_Seqs.Items(0).Checked = True
             g.Btn_Send.PerformClick()
             Assert.Contains(tablet_hash & "_out_seq01.txt", ServerFiles())
+            Assert.Contains("<pilot002_", g.MakePackage("01"))
             g.Close()
+
+            ' the server review lists the package without its hash prefix
+            Dim v = Project1.My.MyProject.Forms.Frm_RemoteFilesExplorer
+            v.Show()
+            Assert.Contains("out_seq01.txt", v.LstV_Server.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            v.Close()
 
             ' the tablets send back pilot 2's marks from judge 1
             Dim Back As String = Path.GetTempFileName()
