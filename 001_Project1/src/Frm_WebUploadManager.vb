@@ -629,7 +629,8 @@ Public Class Frm_WebUploadManager
         MyftpClose(Myftp1) : MyftpClose(Myftp2)
         Dim azo As New Object
         Dim aze As New System.EventArgs
-        If Lst_TxLog.Text > "" Then
+        ' The log list holds lines once an upload has run.
+        If Lst_TxLog.Items.Count > 0 Then
             Try
                 Dim ctfCtxFileName As String = GetContestFilename(ContestFilePath) & ".ctx"
                 Dim ftpDataFileName As String = MakeFtpDataFileName()

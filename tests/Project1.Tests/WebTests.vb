@@ -95,6 +95,7 @@ Public Class WebTests
             Assert.Contains("<a href=""photos.htm"">Photos</a>", Page)
             Assert.Contains("<a href=""results_seq01.htm"">Overall</a>", Page)
             Assert.Equal("Overall", GetX("web_indextext02"))
+
         End Using
     End Sub
 
@@ -118,6 +119,7 @@ Public Class WebTests
             GetFTPdataFile()
             Assert.Contains(vbCrLf & "Nresults_seq01.htm", FtpDataFile)
             u.Close()
+            Assert.Contains(MakeFtpDataFileName(), ServerFiles())               ' sent on close with the contest file
 
             ' the explorer lists the server folder and fetches the page back into the store folder
             File.Delete(Web & "/results_seq01.htm")
