@@ -95,6 +95,7 @@ Public Class WebTests
             Assert.Contains("<a href=""photos.htm"">Photos</a>", Page)
             Assert.Contains("<a href=""results_seq01.htm"">Overall</a>", Page)
             Assert.Equal("Overall", GetX("web_indextext02"))
+
         End Using
     End Sub
 
@@ -118,6 +119,64 @@ Public Class WebTests
             GetFTPdataFile()
             Assert.Contains(vbCrLf & "Nresults_seq01.htm", FtpDataFile)
             u.Close()
+            Assert.Contains(MakeFtpDataFileName(), ServerFiles())               ' sent on close with the contest file
+
+            ' the explorer lists the server folder and fetches the page back into the store folder
+            File.Delete(Web & "/results_seq01.htm")
+            GetFtpDataFileInfo("Explore")
+            Dim x = Project1.My.MyProject.Forms.Frm_WebFilesExplorer
+            x.Show()
+            StopAt = Now.AddSeconds(30)
+            Do Until x.LstV_RemoteFiles.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = "results_seq01.htm") Or Now > StopAt
+                Application.DoEvents() : Threading.Thread.Sleep(20)
+            Loop
+            x.LstV_RemoteFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "results_seq01.htm").Selected = True
+            Run(x, "Ctx_DownloadSelectedRemote_Click")
+            Assert.Equal("<html>results</html>", File.ReadAllText(Web & "/results_seq01.htm"))
+            x.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ServerSetups_RoundTripTestsPassOnTheLocalServer()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim w = Project1.My.MyProject.Forms.Frm_WebServerSetUp
+            w.Show()
+            w.Txt_ServerDomain.Text = "127.0.0.1" : w.Txt_ServerFolder.Text = Folder : w.Txt_UserName.Text = "aero" : w.Txt_Password.Text = "x"
+            w.Btn_RoundTripTest.PerformClick()
+            Assert.Equal(Drawing.Color.DarkGreen, w.Lab_Test.ForeColor)
+            w.Close()
+
+            PutX("tablet_hashcode", "0123456789abcdef")
+            Dim t = Project1.My.MyProject.Forms.Frm_RemoteFilesServerSetup
+            t.Show()
+            t.Rad_Server.Checked = True
+            t.Txt_ServerDomain.Text = "127.0.0.1" : t.Txt_ServerFolder.Text = Folder : t.Txt_UserName.Text = "aero" : t.Txt_Password.Text = "x"
+            Directory.CreateDirectory(t.Lab_PackageCache.Text)
+            t.Btn_RoundTripTest.PerformClick()
+            Assert.Equal(Drawing.Color.DarkGreen, t.Lab_Test6.ForeColor)
+            t.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PhotosPage_ShowsEachPilotWithAPhoto()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            Dim Name As String = GetX("pilot001_name1") & " " & GetX("pilot001_name2")
+            Directory.CreateDirectory(DirPhot)
+            Using Bm As New Drawing.Bitmap(60, 84) : Bm.Save(DirPhot & "/" & Name & ".jpg", Drawing.Imaging.ImageFormat.Jpeg) : End Using
+            Dim w = Project1.My.MyProject.Forms.Frm_WebPhotosReport
+            w.Show()
+            w.Txt_OutputFileName.Text = "photos" : w.Txt_PageHeader.Text = "The pilots"
+            Run(w, "Btn_Proceed_Click")
+            Dim Page As String = File.ReadAllText(Web & "/photos.htm")
+            Assert.Contains("The pilots", Page)
+            Assert.Contains("photo_" & NameToHex(Name) & "_l.jpg", Page)
+            Assert.True(File.Exists(Web & "/photo_" & NameToHex(Name) & "_l.jpg"))
+            Assert.DoesNotContain(GetxSomeName("pilot", 2), Page)
+            w.Close()
         End Using
     End Sub
 
@@ -136,7 +195,14 @@ Public Class WebTests
             g.LstV_Seqs.Items(0).Checked = True
             g.Btn_Send.PerformClick()
             Assert.Contains(tablet_hash & "_out_seq01.txt", ServerFiles())
+            Assert.Contains("<pilot002_", g.MakePackage("01"))
             g.Close()
+
+            ' the server review lists the package without its hash prefix
+            Dim v = Project1.My.MyProject.Forms.Frm_RemoteFilesExplorer
+            v.Show()
+            Assert.Contains("out_seq01.txt", v.LstV_Server.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            v.Close()
 
             ' the tablets send back pilot 2's marks from judge 1
             Dim Back As String = Path.GetTempFileName()
