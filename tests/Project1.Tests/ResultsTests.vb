@@ -231,7 +231,7 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
-    Public Sub TheIndividualJudgeAnalysisPreviews()
+    Public Sub JudgeAnalysisIndividualAndOverallPreview()
         Using AnswerFiles("")
             OpenExample()
             EnterMarks("1", {"80", "90", "85"}, {"70", "80", "75"}, {"90", "Tn", "95"})
@@ -241,6 +241,15 @@ Public Class ResultsTests
             j.Menu_Preview.PerformClick()
             Assert.True(PagesOf(j.PrintDocument1) >= 1)
             j.Close()
+            PutX("seq01_lock", "Y") : SaveCtxFile()                             ' the overall analysis takes locked sequences
+            Dim o = Project1.My.MyProject.Forms.Frm_JudgeAnalysisOverall
+            o.Show()
+            o.Lstv_Seq.Items(0).Checked = True
+            o.Menu_Preview.Enabled = True                                       ' as checking a sequence does
+            o.Menu_Preview.PerformClick()
+            Assert.Equal("GBR", o.JdgDat2(0, 1 + 2))                           ' judge 1's team over his column
+            Assert.True(PagesOf(o.PrintDocument1) >= 1)
+            o.Close()
         End Using
     End Sub
 
