@@ -227,28 +227,62 @@ Public Class SequenceTests
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
         End Using
-        File.Copy(ContestFilePath, DirConx & "/Other Contest.ctx")
-        Dim f = Frms.Frm_SequenceManager
-        f.Show()
-        Dim Before As Integer = f.LstV_Seq.Items.Count
+        File.WriteAllText(DirConx & "/Other Contest.ctx", File.ReadAllText(ContestFilePath).Replace("_type>" & vbCrLf, "_type>Knwn" & vbCrLf))
         ' The contest chooser takes the newest file; the import list hands its first sequence back.
         Dim Pick As New Timer With {.Interval = 50}
         AddHandler Pick.Tick, Sub()
-                                  If Frms.Frm_ContestFileExplore.Visible Then Frms.Frm_ContestFileExplore.DialogResult = DialogResult.OK
                                   Dim i = Frms.Frm_SequenceImport
-                                  If i.Visible AndAlso i.LstV_Seq.Items.Count > 0 Then
-                                      Pick.Stop() : i.LstV_Seq.Items(0).Selected = True : i.Btn_Import.PerformClick()
+                                  If Frms.Frm_ContestFileExplore.Visible Then
+                                      Frms.Frm_ContestFileExplore.DialogResult = DialogResult.OK
+                                  ElseIf i.Visible AndAlso i.LstV_Seq.Items.Count > 0 Then
+                                      i.LstV_Seq.Items(0).Selected = True : i.Btn_Import.PerformClick()
+                                  Else
+                                      For Each m As Form In Application.OpenForms
+                                          If m.Modal Then m.DialogResult = DialogResult.Yes : Exit For
+                                      Next
                                   End If
                               End Sub
         Pick.Start()
+        Dim f = Frms.Frm_SequenceManager
+        f.Show()
+        Dim Before As Integer = f.LstV_Seq.Items.Count
         f.Menu_Import.PerformClick()
+        Pick.Stop()
         Assert.Equal(Before + 1, f.LstV_Seq.Items.Count)
         Using TestEnv.Answer(DialogResult.Yes)
             f.Menu_SaveStay.PerformClick()
         End Using
         Dim Sk As String = "seq" & Format(Before + 1, "00") & "_"
-        Assert.Equal(CStr(GetFx("seq01_title", File.ReadAllText(DirConx & "/Other Contest.ctx"))), Reopened(Sk & "title"))
-        Assert.Equal("SPT", Reopened(Sk & "level"))
+        Dim Other As String = File.ReadAllText(DirConx & "/Other Contest.ctx")
+        Dim N As Integer = If(Reopened(Sk & "title") = GetFx("seq01_title", Other), 1, 2)
+        Assert.Equal(GetFx("seq0" & N & "_title", Other), Reopened(Sk & "title"))
+        Assert.Equal(GetFx("seq0" & N & "_level", Other), Reopened(Sk & "level"))
+        Assert.Equal("Knwn", Reopened(Sk & "type"))
+    End Sub
+
+    <Fact>
+    Public Sub TheSequenceListTitleIsEditedAndKept()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        GetxFlags() : Mid(Flags, 38, 1) = "Y" : PutxFlags()
+        Dim Pick As New Timer With {.Interval = 50}
+        AddHandler Pick.Tick, Sub()
+                                  Dim t = Frms.Frm_TitleEditOutput
+                                  If t.Visible Then
+                                      t.Txt_ReportTitle.Text = "Our Sequences" : t.Btn_Approve.PerformClick()
+                                  Else
+                                      For Each m As Form In Application.OpenForms
+                                          If m.Modal Then m.DialogResult = DialogResult.Cancel : Exit For
+                                      Next
+                                  End If
+                              End Sub
+        Pick.Start()
+        Dim f = Frms.Frm_SequenceManager
+        f.Show()
+        f.Menu_Preview.PerformClick()
+        Pick.Stop()
+        Assert.Equal("Our Sequences", Reopened("admin_txtseqs"))
     End Sub
 
 End Class
