@@ -334,7 +334,8 @@ Public Class Frm_TranslateCtfToCtx
         FBD1.SelectedPath = S1
         If FBD1.ShowDialog() = DialogResult.OK Then
             PathToSaveCtx = FBD1.SelectedPath
-            Tbx_SaveFolder.Text = PathToSaveCtx + "/" + Cname.Replace(".ctf", ".ctx")
+            ' The target keeps its file name; Cname holds the contest title once TranslateToCtx has run.
+            Tbx_SaveFolder.Text = PathToSaveCtx + "/" + Mid(Tbx_SaveFolder.Text, Pos + 1)
         End If
     End Sub
 
