@@ -63,6 +63,7 @@ Partial Class Frm_TranslateCtfToCtx
         'Lbx
         '
         Me.Lbx.BackColor = System.Drawing.Color.Ivory
+        Me.Lbx.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Lbx.Font = New System.Drawing.Font("Consolas", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Lbx.ForeColor = System.Drawing.Color.DarkBlue
         Me.Lbx.FormattingEnabled = True

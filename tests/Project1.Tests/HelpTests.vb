@@ -78,7 +78,7 @@ Public Class HelpTests
     <Fact>
     Public Sub Start_APageNameNotInTheMenuGoesToTheIndexOfTheHelpFolderInUse()
         Dim Other As String = Directory.CreateDirectory("other-help").FullName
-        Dim h = StartHelp("Frm_NotInTheMenu", Other)
+        StartHelp("Frm_NotInTheMenu", Other)
         Assert.Equal(Other & "/index.htm", Engine.Visited.Last())
     End Sub
 
