@@ -12,7 +12,6 @@ Public Class Frm_RemoteFilesResultsCSV
             NoResultsReportsMsg()
             Me.Close()
         Else
-            Combo_Reports.SelectedIndex = 0
             DoFlagSettings()
             ' This runs after DoFlagSettings, so the stored sort flag is written back and the list
             ' is rebuilt in that order. Combo_Reports must have an item selected by now, or

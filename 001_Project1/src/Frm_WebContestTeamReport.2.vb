@@ -32,13 +32,6 @@ Partial Public Class Frm_WebContestTeamReport
             Module_Messages.NoResultsReportsMsg()
             Me.Close()
         Else
-            ' Flag 39 holds the report last worked on as Chr(number + 32); without one the first
-            ' report is taken.
-            Module_CtfToCtx.GetxFlags()
-            Combo_Reports.SelectedIndex = 0
-            For i As Integer = 0 To Combo_Reports.Items.Count - 1
-                If Val(Mid(Combo_Reports.Items(i).ToString, 4, 2)) = Asc(Mid(Module_Variables.Flags & Space(39), 39, 1)) - 32 Then Combo_Reports.SelectedIndex = i
-            Next
             SetIsupdated(False)
             Pan_LockUnlockMessage.Visible = False
             Pan_JnrRky.Visible = False
