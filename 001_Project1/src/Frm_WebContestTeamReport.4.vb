@@ -485,11 +485,11 @@ Partial Public Class Frm_WebContestTeamReport
         'shows both if both are run
         Try
             If Chk_RunTeamResults.Checked = True Then
-                Process.Start(Lab_WebStoreFolder.Text + "/" + TeamFname)
+                OpenWithHost(Lab_WebStoreFolder.Text + "/" + TeamFname)
             End If
 
             If Chk_RunContestResults.Checked = True Then
-                Process.Start(Lab_WebStoreFolder.Text + "/" + ResFname)
+                OpenWithHost(Lab_WebStoreFolder.Text + "/" + ResFname)
             End If
 
         Catch ex As Exception

@@ -321,7 +321,7 @@ Partial Public Class Frm_WebFilesExplorer
             ' Only the first checked file opens; with none checked the exception is swallowed and
             ' nothing happens.
             Dim TempFile As String = Lstv_LocalFiles.CheckedItems(0).Text
-            Process.Start(WebStoreFolder & "/" & TempFile)
+            OpenWithHost(WebStoreFolder & "/" & TempFile)
         Catch ex As Exception
             'No action
         End Try
@@ -395,7 +395,7 @@ Partial Public Class Frm_WebFilesExplorer
         End If
         MyFtp.Download(TempFile, DirTemp & "/" & TempFile)
         MyftpClose(MyFtp)
-        Process.Start(DirTemp & "/" & TempFile)
+        OpenWithHost(DirTemp & "/" & TempFile)
         Btn_ClearSelections_Click(sender, e)
     End Sub
 

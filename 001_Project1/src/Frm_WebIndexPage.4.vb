@@ -71,7 +71,7 @@ Partial Public Class Frm_WebIndexPage
                 Msg_BtnTxt = "O" : Msg_BtnDlg = "Y" : Msg_Type = "I"
                 ShowMessage(Me)
             End If
-            Process.Start(BrowsePage)
+            OpenWithHost(BrowsePage)
         Else
             Msg_Text = "Index page filename ...?" & "¦"
             Msg_Text = Msg_Text & "Either this Web Store Folder has Not been established Or a web"
