@@ -10,7 +10,7 @@ Partial Module Module_Functions
         ThisCombo.Items.Clear()
         Do While InStr(DraratiaCtx, "<report" & CStr(n + 1).PadLeft(3, "0"c) & "_") > 0
             n += 1
-            ThisCombo.Items.Add("Rep" & CStr(n).PadLeft(2, "0"c) & "  " & CStr(GetX("report" & CStr(n).PadLeft(3, "0"c) & "_title")))
+            ThisCombo.Items.Add("Rep" & CStr(n).PadLeft(2, "0"c) & "   " & CStr(GetX("report" & CStr(n).PadLeft(3, "0"c) & "_title")))
         Loop
         GetxFlags()
         Dim Last As Integer = Asc(Mid(Flags & Space(39), 39, 1)) - 32
