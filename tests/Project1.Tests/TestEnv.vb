@@ -7,8 +7,18 @@
 Public Module TestEnv
     Private ReadOnly BinDir As String = Path.GetDirectoryName(GetType(TestEnv).Assembly.Location)
 
-    ''' <summary>Makes a new empty working folder, current for the rest of the test; returns it.</summary>
+    ''' <summary>
+    ''' Makes a new empty working folder, current for the rest of the test, and drops the forms an
+    ''' earlier test left, so the program starts afresh (its main window builds the folders again).
+    ''' </summary>
     Public Function NewWorkDir() As String
+        Dim MyForms As Object = Project1.My.MyProject.Forms
+        For Each Fi In MyForms.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            Dim F As Form = TryCast(Fi.GetValue(MyForms), Form)
+            If F Is Nothing Then Continue For
+            Try : F.Dispose() : Catch : End Try
+            Fi.SetValue(MyForms, Nothing)
+        Next
         Dim d As String = Path.Combine(Path.GetTempPath(), "aero-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(d)
         Environment.CurrentDirectory = d
