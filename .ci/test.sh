@@ -10,6 +10,9 @@ set +e
 xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
     tests/Project1.Tests/bin/Debug/net48/Project1.Tests.dll -noshadow -xml TestResults/results.xml "$@"
 rc=$?
+# the help window and the translator that the tests' jobs start end with the run
+pkill -f "DRARATIA Help5.exe" || true
+pkill -f "DRARATIA_Translate.exe" || true
 set -e
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
