@@ -516,6 +516,7 @@ SnextSeq:
     ''' </summary>
     Private Sub Btn_MakeReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_MakeReport.Click
         Dim Rname As String
+        ReDim TxStore2(1, 1)    ' a job run earlier (jury or assistants import) may have left it one row
         TxStore2(1, 0) = "1" 'this was "2" for all seqs, with "1" for this Admin option
         TxStore3(1, 1) = "0" : TxStore3(1, 2) = "0" : TxStore3(1, 3) = "0"
         If Chk_Knwn.Checked = True Then TxStore3(1, 1) = "1"

@@ -210,7 +210,7 @@ Public Class SequenceTests
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
             Frms.Frm_KfactorsAndPenalties.Show()
-            ReDim TxStore3(1, 5) : TxStore3(1, 4) = "Preview"
+            ReDim TxStore2(0, 0) : ReDim TxStore3(1, 5) : TxStore3(1, 4) = "Preview"   ' TxStore2 as an import job leaves it
             Dim r = Frms.Frm_KpOutputSelector
             r.Show()
             r.Chk_Knwn.Checked = True
