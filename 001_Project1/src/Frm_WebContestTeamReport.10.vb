@@ -21,15 +21,8 @@ Partial Public Class Frm_WebContestTeamReport
         If Calc_Abort Then Exit Sub
         ' The calculation leaves the factored table in FctMtx when score factors apply.
         Mtx = CType(If(SF_ThisRpt, FctMtx, FinMtx).Clone, String(,))
-        ' Score sheets are written per sequence when flag 49 asks for them; each score then links
-        ' to its pilot's page. They use Rmaster too, so they come before the results page.
-        GetxFlags()
-        If Mid(Flags, 49, 1) = "Y" Then
-            For Sq = 1 To Len(ReportSeqs) \ 2
-                SequenceNumber = CInt(Val(Mid(ReportSeqs, 2 * Sq - 1, 2)))
-                PrMarksSheets(sender, e, SequenceNumber)
-            Next
-        End If
+        ' The score sheets (flag 49) were written by the calculation, sequence by sequence; each
+        ' score then links to its pilot's page.
 
         Last = UBound(Mtx, 1)
         Rmaster = My.Computer.FileSystem.ReadAllText(DirAppc & "/ConSys_ResultsPage.htm")
