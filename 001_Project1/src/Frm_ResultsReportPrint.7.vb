@@ -205,6 +205,8 @@ Partial Friend Class Frm_ResultsReportPrint
     ''' each pilot's level, with "M" in column 0 when the pilots fly more than one level.
     ''' </summary>
     Private Sub GetReportData()
+        ' Called for another form (the tablets' results CSV) this form's list is not built: the caller's ReportNmbr chooses
+        If Combo_Reports.Items.Count = 0 Then ReportsComboBuild(Combo_Reports) : Combo_Reports.SelectedIndex = ReportNmbr - 1
         ReportNmbr = Val(Mid(Combo_Reports.SelectedItem.ToString, 4, 2))
         trpt = "report" & ReportNmbr.ToString.PadLeft(3, "0"c) & "_"
         ReportSeqs = GetX(trpt & "seqs")
