@@ -249,11 +249,10 @@ Partial Public Class Frm_ResultsCalculate
             ' SeqFsc: the judges' processed sequence scores, one column per pilot ("Pnnn" in row 0), as the score sheets read them
             SeqFsc = CType(Tab7Dat.Clone, String(,))
             Call FileSeqLogs()
-            ' The web score sheets (flag 49) and judge-analysis pages (flag 18) read this sequence's tables
-            If WebSheets Then
+            ' The web score sheets (flag 49) read this sequence's tables, so they are made here
+            If WebSheets And Mid(Flags, 49, 1) = "Y" Then
                 SequenceNumber = SeqNum
-                If Mid(Flags, 49, 1) = "Y" Then Frm_WebContestTeamReport.PrMarksSheets(sender, e, SeqNum)
-                If Mid(Flags, 18, 1) = "Y" Then InitialiseWebAnalysis(SeqNum)
+                Frm_WebContestTeamReport.PrMarksSheets(sender, e, SeqNum)
             End If
         Next Sq
         OK = True
