@@ -181,6 +181,42 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub FairPlayScoreSheetPage_IsWrittenForALockedSequence()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            ' FairPlay (FPS1) with three pilots, the sequence locked: the score sheets take the FairPlay pages
+            PutX("seq01_fps", "1") : PutX("seq01_lock", "Y") : PutX("fps2_on", "N")
+            PutX("pilot003_active", "A") : PutX("seq01_flyorder", "001002003") : PutX("report001_chkmforboth", "B")
+            For j = 1 To 3
+                PutX("marks_01p003J" & CStr(j).PadLeft(2, "0"c), String.Concat(Enumerable.Repeat("90", 10)) & Space(20) & "90")
+            Next
+            SaveCtxFile()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            Assert.Contains(GetxSomeName("pilot", 1), File.ReadAllText(Web & "/pilot_p001s01.htm"))
+            r.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ResultsCsv_IsSentToTheTabletServerFolder()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ftp_type = "F" : ftp_actpsv = "P" : tablet_interval = "60" : ftp_portnum = "0"
+            ftp_host = "127.0.0.1" : ftp_folder = Folder : ftp_username = "aero" : ftp_password = "x"
+            tablet_localnet = "" : tablet_cache = Path.GetFullPath("c:/aerobatics/workfiles/cache") : tablet_hash = "0123456789abcdef"
+            Directory.CreateDirectory(tablet_cache)
+            PutFiledRTSdata() : PutX("tablet_hashcode", tablet_hash) : SaveCtxFile()
+            Dim c = Project1.My.MyProject.Forms.Frm_RemoteFilesResultsCSV
+            c.Show()
+            c.Btn_Output.PerformClick()
+            Assert.Contains(tablet_hash & "_out_results_Overall.csv", ServerFiles())
+            c.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Tablets_PackageGoesOut_AndReturnedMarksGoIntoTheContestFile()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
