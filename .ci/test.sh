@@ -7,7 +7,7 @@ bash .ci/ftp.sh
 bash .ci/printer.sh
 mkdir -p TestResults
 set +e
-xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
+timeout 1500 xvfb-run -a mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
     tests/Project1.Tests/bin/Debug/net48/Project1.Tests.dll -noshadow -xml TestResults/results.xml "$@"
 rc=$?
 # the help window and the translator that the tests' jobs start end with the run
