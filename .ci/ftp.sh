@@ -9,7 +9,9 @@ CONF=/etc/vsftpd-aero.conf
 CERT=/etc/ssl/certs/aeroftp-local.pem
 KEY=/etc/ssl/private/aeroftp-local.key
 
-command -v vsftpd >/dev/null || { apt-get update -qq; DEBIAN_FRONTEND=noninteractive apt-get install -y -qq vsftpd openssl ca-certificates; }
+if ! command -v vsftpd >/dev/null || ! command -v openssl >/dev/null || ! command -v update-ca-certificates >/dev/null; then
+  apt-get update -qq; DEBIAN_FRONTEND=noninteractive apt-get install -y -qq vsftpd openssl ca-certificates >/dev/null
+fi
 
 id aeroftp >/dev/null 2>&1 || useradd -r -d "$ROOT" -s /usr/sbin/nologin aeroftp
 for d in webtest photo_archive draratia-v5 contest_datafiles; do mkdir -p "$ROOT/draratia-online/$d"; done
@@ -72,7 +74,9 @@ xferlog_enable=NO
 CFG
 
 # Already serving? Then nothing to do.
-if (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then exit 0; fi
+if pgrep -f "vsftpd $CONF" >/dev/null; then exit 0; fi
+# The package's own server (which its install starts on some machines) would hold port 21.
+if (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then service vsftpd stop >/dev/null 2>&1 || true; fi
 vsftpd "$CONF"
 for i in 1 2 3 4 5 6 7 8 9 10; do (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null && exit 0; sleep 0.5; done
 echo "ftp.sh: vsftpd did not start" >&2; exit 1
