@@ -314,9 +314,11 @@ Public Class FileHelpTests
                                              Seen.Add(d.GetType().Name)
                                              Return False
                                          End Function)
-            f.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.F12 Or Keys.Control Or Keys.Shift)})
+            For Each k In {Keys.F12, Keys.F9}
+                f.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(k Or Keys.Control Or Keys.Shift)})
+            Next
         End Using
-        Assert.Equal({"Frm_MsgBox", "Frm_ErrorHandler"}, Seen)
+        Assert.Equal({"Frm_MsgBox", "Frm_ErrorHandler", "Frm_FtpCredentialsManager"}, Seen)
         Assert.Contains("Divide by zero", ErrorText)
     End Sub
 
