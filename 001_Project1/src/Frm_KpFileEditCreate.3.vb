@@ -4,7 +4,7 @@ Partial Public Class Frm_KpFileEditCreate
     Friend DataSetCopy As String
     '___________________________________
 
-    Private Sub RebuildDataSetCopy(sender As Object, e As EventArgs)
+    Private Sub RebuildDataSetCopy(sender As Object, e As EventArgs) Handles Menu_CopyKsAndPs.Click
         ' OK only becomes True once every check has passed and the whole block is built. Any early
         ' exit leaves it False and DataSetCopy incomplete.
         OK = False

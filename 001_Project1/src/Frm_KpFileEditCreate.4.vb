@@ -474,6 +474,62 @@ Partial Public Class Frm_KpFileEditCreate
 
   End Sub
 
+  Private Sub Menu_SetToNewYear_Click(sender As Object, e As EventArgs) Handles Menu_SetToNewYear.Click
+
+    ' The new year is the one after this year.
+    Txt_TargetYear.Text = CStr(Year(Today) + 1)
+
+  End Sub
+
+  Private Sub Menu_SortDataSets_Click(sender As Object, e As EventArgs) Handles Menu_SortDataSets.Click
+
+    ' Any change on show goes back into AllFile first. The sets then follow the header line
+    ' in title order, and set 01 is shown.
+    If IsUpdated Then
+      AllFileUpdate(sender, e)
+      If Not OK Then Exit Sub
+    End If
+    Dim x As Integer = InStr(AllFile, "<title>")
+    If x < 1 Then Exit Sub
+    Dim Sets As New List(Of String)
+    For Each DataSet As String In Mid(AllFile, x).Split({"<title>"}, StringSplitOptions.RemoveEmptyEntries)
+      Sets.Add("<title>" & DataSet.TrimEnd(vbCr, vbLf) & vbCrLf)
+    Next
+    AllFile = Strings.Left(AllFile, x - 1) & String.Concat(Sets.OrderBy(Function(S) S, StringComparer.OrdinalIgnoreCase))
+    Lab_SetNumber.Text = "KP Set № 01"
+    FillCombo_DataTitles(sender, e)
+    Populate_Form(sender, e)
+    SetIsupdated(True)
+
+  End Sub
+
+  Private Sub Btn_BrowseImport_Click(sender As Object, e As EventArgs) Handles Btn_BrowseImport.Click
+
+    ' Opens another KP file and shows its first data set, as the form does on loading.
+    Dim Ofd As New OpenFileDialog With {.Filter = "KP files (*.ctx)|*.ctx", .FileName = Txt_ImportFrom.Text}
+    If Ofd.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+    Txt_ImportFrom.Text = Ofd.FileName
+    OpenFrom = Ofd.FileName
+    AllFile = File.ReadAllText(OpenFrom)
+    Txt_SourceYear.Text = Mid(AllFile, 7, 4)
+    Lab_SetNumber.Text = "KP Set № 01"
+    FillCombo_DataTitles(sender, e)
+    Populate_Form(sender, e)
+    DataSetCopy = ""
+    SetIsupdated(False)
+
+  End Sub
+
+  Private Sub Btn_BrowseSave_Click(sender As Object, e As EventArgs) Handles Btn_BrowseSave.Click
+
+    Dim FolderBox As New FolderBrowserDialog With {.SelectedPath = Txt_SaveTarget.Text}
+    If FolderBox.ShowDialog() = Windows.Forms.DialogResult.OK Then
+      Txt_SaveTarget.Text = FolderBox.SelectedPath
+      SaveTo = FolderBox.SelectedPath
+    End If
+
+  End Sub
+
   Private Sub Restore_LastDataSet(sender As Object, e As EventArgs) Handles Menu_RestoreLastDataSet.Click
 
     Msg_Text = "Note -"

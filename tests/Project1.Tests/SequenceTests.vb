@@ -163,6 +163,21 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub KandPDataSetsAreSortedByTitle_AndTheNewYearIsNextYear()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            f.Menu_SortDataSets.PerformClick()
+            Assert.Equal("Intermediate Known 2026", f.Combo_DataSets.Items(0).ToString)
+            Assert.True(f.AllFile.IndexOf("<title>Intermediate") < f.AllFile.IndexOf("<title>Sports"))
+            Assert.StartsWith("<DRARATIA_", f.AllFile)
+            f.Menu_SetToNewYear.PerformClick()
+            Assert.Equal(CStr(Year(Today) + 1), f.Txt_TargetYear.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ASequenceDiagramFromTheLibraryIsSavedAsPng()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
