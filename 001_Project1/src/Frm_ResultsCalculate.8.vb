@@ -246,6 +246,8 @@ Partial Public Class Frm_ResultsCalculate
                 Tab7Dat(NumJdgs + 2, m) = CStr(Sm)
                 PilSeqSc(p, Sq) = CStr(Sm)
             Next
+            ' the judges' ranking index for the judge analysis
+            If JdgAnalysis And RI_ReportReqd Then Call MakeRI_ReportData()
             Call FileSeqLogs()
         Next Sq
         OK = True
