@@ -253,6 +253,27 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' Raw scores: pilot 1 7.667, pilot 2 7.333, pilot 3 6 (x 188). Judge 3 swaps pilots 1 and 2,
+    ' each 2/3 x 188 from the panel: 1 place x 100 x (2/3) / (23/3) / 3 pilots = 2.899 each.
+    <Fact>
+    Public Sub TheRankingIndexWeighsEachMisrankedPilotByItsScoreDifference()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            EnterMarks("3", {"80", "80", "70"}, {"70", "70", "80"}, {"60", "60", "60"})
+            PutX("pilot003_active", "A") : SaveCtxFile()
+            JdgAnalysis = True : RI_ReportReqd = True
+            Calculate()
+            JdgAnalysis = False
+            Assert.Equal("3", RI_ReportData(0, 0))
+            Assert.Equal("0.00", RI_ReportData(0, 6))                          ' judge 1 ranks as the panel
+            Assert.Equal("5.80", RI_ReportData(8, 6))                          ' judge 3's block: rows 8 to 11
+            Assert.Equal("0", RI_ReportData(11, 8))                            ' pilot 3, ranked correctly, last
+            Assert.Contains("+1", {RI_ReportData(9, 8), RI_ReportData(10, 8)})  ' pilot 2, put higher by judge 3
+            Assert.Contains("-1", {RI_ReportData(9, 8), RI_ReportData(10, 8)})
+            Assert.Equal(0.5, CDbl(RI_ReportData(9, 10)), 6)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheReportLogoSettingsAreSavedInPagelogoTxt()
         Using AnswerFiles("")
