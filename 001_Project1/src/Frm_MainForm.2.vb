@@ -96,7 +96,7 @@ Partial Friend Class Frm_MainForm
                 ' Ctrl+O works only while no contest is shown, which the "-" filename label
                 ' indicates. "And" evaluates both sides.
                 If e.Modifiers = Keys.Control And Trim(TextFilename.Text) = "-" Then
-                    Frm_ContestFileExplore.ShowDialog()
+                    OpenLocalFile_Click(sender, e)
                 End If
             Case Keys.F1
                 Call ShowHelpPage(Me.Name.ToString)
@@ -107,7 +107,7 @@ Partial Friend Class Frm_MainForm
                 End If
             Case Keys.F10
                 If e.Modifiers = (Keys.Shift Or Keys.Control) Then
-                    Process.Start(DirAppc & "/Ctx File Tokens.pdf")
+                    OpenWithHost(DirAppc & "/Ctx File Tokens.pdf")
                 End If
             Case Keys.F11
                 If e.Modifiers = (Keys.Shift Or Keys.Control) Then
@@ -115,7 +115,7 @@ Partial Friend Class Frm_MainForm
                         ' The file is saved first so that Notepad shows the current data. The path
                         ' is quoted because it may contain spaces.
                         Call SaveCtxFile()
-                        Shell("notepad.exe """ & ContestFilePath & """", 1)
+                        OpenWithHost(ContestFilePath)
                     End If
                 End If
             Case Keys.F12
@@ -174,8 +174,9 @@ Partial Friend Class Frm_MainForm
                 'A v5 .ctx format file has been selected. 
                 'Check if the file is not in the \datax subfolder, then ask whether to use it in its existing place or
                 'move it into the \datax subfolder before using it.
-                If Not LCase(CpathBare) = LCase(DirConx) Then
-                    ' The paths are compared in lower case because Windows paths ignore case.
+                If Not LCase(IO.Path.GetFullPath(CpathBare)) = LCase(IO.Path.GetFullPath(DirConx)) Then
+                    ' The paths are compared in full and in lower case because Windows paths ignore
+                    ' case and a file dialog gives the full path of the folder.
                     Msg_Text = "File location?¦"
                     Msg_Text += "¦This contest file is not in your normal DRARATIA ... \datax folder."
                     Msg_Text += "¦Do you want to use the existing location, or move it to \datax ?"

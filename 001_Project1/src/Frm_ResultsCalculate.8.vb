@@ -246,9 +246,16 @@ Partial Public Class Frm_ResultsCalculate
                 Tab7Dat(NumJdgs + 2, m) = CStr(Sm)
                 PilSeqSc(p, Sq) = CStr(Sm)
             Next
+            ' SeqFsc: the judges' processed sequence scores, one column per pilot ("Pnnn" in row 0), as the score sheets read them
+            SeqFsc = CType(Tab7Dat.Clone, String(,))
             ' the judges' ranking index for the judge analysis
             If JdgAnalysis And RI_ReportReqd Then Call MakeRI_ReportData()
             Call FileSeqLogs()
+            ' The web score sheets (flag 49) read this sequence's tables, so they are made here
+            If WebSheets And Mid(Flags, 49, 1) = "Y" Then
+                SequenceNumber = SeqNum
+                Frm_WebContestTeamReport.PrMarksSheets(sender, e, SeqNum)
+            End If
         Next Sq
         OK = True
 
