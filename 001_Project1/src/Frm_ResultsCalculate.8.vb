@@ -248,6 +248,8 @@ Partial Public Class Frm_ResultsCalculate
             Next
             ' SeqFsc: the judges' processed sequence scores, one column per pilot ("Pnnn" in row 0), as the score sheets read them
             SeqFsc = CType(Tab7Dat.Clone, String(,))
+            ' the judges' ranking index for the judge analysis
+            If JdgAnalysis And RI_ReportReqd Then Call MakeRI_ReportData()
             Call FileSeqLogs()
             ' The web score sheets (flag 49) read this sequence's tables, so they are made here
             If WebSheets And Mid(Flags, 49, 1) = "Y" Then
