@@ -494,7 +494,7 @@ Partial Friend Class Frm_PilotToMark
         AutoWebUpload = False
     End Sub
 
-    Private Sub Menu_OutputPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_OutputPrint.Click
+    Private Sub Menu_OutputPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_OutputPrint.Click, ToolStrip_ResultsToPrinter.Click
 
         ' PRINTING DIRECT FROM PSM3D?
 
@@ -525,7 +525,7 @@ Partial Friend Class Frm_PilotToMark
         PorW = "Print"
     End Sub
 
-    Private Sub Menu_OutputWeb_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_OutputWeb.Click
+    Private Sub Menu_OutputWeb_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_OutputWeb.Click, ToolStrip_ResultsToWeb.Click
         ' UPLOADING DIRECT FROM PSM3D?
         NoReportsMsg(sender, e)
 
@@ -606,6 +606,12 @@ Partial Friend Class Frm_PilotToMark
     Private Sub LinlLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lab_LoginCheck.Click
         ' GO and SET UP WEB REPORT LOGIN DETAILS
         Frm_WebServerSetUp.ShowDialog()
+        DoFlagSettings(sender, e)
+    End Sub
+
+    Private Sub ToolStrip_WebServer_Click(sender As Object, e As EventArgs) Handles ToolStrip_WebServer.Click
+        ' CHECK THE SERVER LOGIN AND WEB RESULTS SETTINGS FOR UPLOAD.
+        Frm_WebAutoOutputSetting.ShowDialog()
         DoFlagSettings(sender, e)
     End Sub
 

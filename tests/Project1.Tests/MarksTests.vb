@@ -77,6 +77,11 @@ Public Class MarksTests
                                Seen.Add(Trim(f.Text))
                                If TypeOf f Is Frm_PilotMarksSwap Then
                                    f.Tag = "clicked" : f.BeginInvoke(Sub() CType(f, Frm_PilotMarksSwap).Btn_Swap.PerformClick())
+                               ElseIf TypeOf f Is Frm_WebAutoOutputSetting Then   ' opens the login form, then closes
+                                   f.Tag = "clicked" : f.BeginInvoke(Sub()
+                                                                         CType(f, Frm_WebAutoOutputSetting).Btn_ServerLoginForm.PerformClick()
+                                                                         f.Close()
+                                                                     End Sub)
                                Else
                                    f.DialogResult = DialogResult.Yes
                                End If
@@ -179,6 +184,22 @@ Public Class MarksTests
             Assert.Contains("<marks_01p001J02>" & vbCrLf, File.ReadAllText(Ctx))
             Assert.Equal("8" & Dc & "5", s.TB_Ctrls("F01J02").Text)      ' the sheet now shows pilot 2
             Assert.Equal(2, PilotNumber)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheMarkingWindowsMenuChecksTheServerLoginAndOpensTheUpload()
+        Dim Seen As New List(Of String)
+        Using AnswerNoting(Seen)
+            OpenExample()
+            PutX("report001_title", "Overall") : PutX("report001_seqs", "01") : SaveCtxFile()   ' a results report to upload
+            Dim p = Project1.My.MyProject.Forms.Frm_PilotToMark
+            p.Show()
+            p.ToolStrip_WebServer.PerformClick()
+            Assert.Equal({"Results Recalculation and Upload settings", Trim(Project1.My.MyProject.Forms.Frm_WebServerSetUp.Text)}, Seen.Skip(1))   ' after the example's box
+            p.Combo_SelectReport.SelectedIndex = 0
+            p.ToolStrip_ResultsToWeb.PerformClick()
+            Assert.Equal("Select a Report to refresh and Upload", p.Lab_OutputType.Text)
         End Using
     End Sub
 
