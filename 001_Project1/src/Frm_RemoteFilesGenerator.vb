@@ -15,16 +15,8 @@ Public Class Frm_RemoteFilesGenerator
         Dim LvItem As ListViewItem
 
         LocateForm(Me, Xloc, 70, Yloc, 35)
-        LoadCtxFile()
-        OK = True
-        GetFiledRTSdata("")
-        If Not OK Then
-            ShowFtpErrorMsg()
-            Me.Close()
-            Exit Sub
-        End If
-        If tablet_cache = "" Then tablet_cache = DirWork & "/cache"
-        If Not My.Computer.FileSystem.DirectoryExists(tablet_cache) Then My.Computer.FileSystem.CreateDirectory(tablet_cache)
+        GetTabletRTSdata()
+        If Not OK Then Me.Close() : Exit Sub
 
         LstV_Seqs.Items.Clear()
         For n As Integer = 1 To 99

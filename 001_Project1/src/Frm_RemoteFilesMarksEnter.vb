@@ -12,16 +12,8 @@ Public Class Frm_RemoteFilesMarksEnter
 
     Private Sub Frm_RemoteFilesMarksEnter_Load(sender As Object, e As EventArgs) Handles Me.Load
         LocateForm(Me, Xloc, 70, Yloc, 35)
-        LoadCtxFile()
-        OK = True
-        GetFiledRTSdata("")
-        If Not OK Then
-            ShowFtpErrorMsg()
-            Me.Close()
-            Exit Sub
-        End If
-        If tablet_cache = "" Then tablet_cache = DirWork & "/cache"
-        If Not My.Computer.FileSystem.DirectoryExists(tablet_cache) Then My.Computer.FileSystem.CreateDirectory(tablet_cache)
+        GetTabletRTSdata()
+        If Not OK Then Me.Close() : Exit Sub
         Lab_Entered.Text = ""
         SetTheHeaderStripColours(Me)
     End Sub

@@ -334,6 +334,24 @@ Module Module_ftp
         tablet_hash = Mid(tx, f0, MyPos - f0)
 
     End Sub
+    Public Sub GetTabletRTSdata()
+
+        ' For the tablet program ......
+
+        ' Loads the contest file and the RTS data and makes sure the package cache folder is there.
+        ' OK = False when the ftp or network data is missing (the message is shown).
+
+        LoadCtxFile()
+        OK = True
+        GetFiledRTSdata("")
+        If Not OK Then
+            ShowFtpErrorMsg()
+            Exit Sub
+        End If
+        If tablet_cache = "" Then tablet_cache = DirWork & "/cache"
+        If Not My.Computer.FileSystem.DirectoryExists(tablet_cache) Then My.Computer.FileSystem.CreateDirectory(tablet_cache)
+
+    End Sub
     Public Sub PutFiledRTSdata()
 
         ' For the tablet program ......
