@@ -128,6 +128,7 @@ Partial Public Class Frm_WebIndexPage
             Case Else
                 PageContinued_From(e)
                 Yadd = Yadd + 35
+                If S_Cnt >= F_Cnt Then GoTo 2150        'The break came after the last linked row
                 GoTo 1258
         End Select
         e.Graphics.DrawString("Reference List of DRARATIA Web Filenames", FntArial_14B, Brushes.Black, PmrgL, PmrgT)
@@ -206,7 +207,7 @@ Partial Public Class Frm_WebIndexPage
         RepSfx = "results_" & RepSfx & ".htm"
         If F_Cnt <= 2 Then
             RepSfx &= "   (single sequence)"
-            Rptnum = SeqDesc(8, Val(Mid(RepSfx, 13, 2)))
+            Rptnum = SeqDesc(8, Val(Mid(RepSfx, 12, 2)))
             ' SeqDesc(8, ...) returning "N" is shown as unlocked, and any other value as
             ' locked.
             If Rptnum = "N" Then
@@ -230,7 +231,9 @@ Partial Public Class Frm_WebIndexPage
             Yadd = Yadd + 25
             If Ptf Then PageContinued_On(e)
             PageCount = PageCount + 1
-            ' RestartHere is 1 here, so the next page restarts at the current RptNo.
+            ' RestartHere is 1 here: a single-sequence report is done, so the next page starts at the
+            ' next report; a multi-sequence one starts again with its heading above its linked rows.
+            If F_Cnt <= 2 Then RptNo += 1
             moredata = True : GoTo 8193         '....... to get a new page
         End If
         If F_Cnt > 2 Then
@@ -238,9 +241,8 @@ Partial Public Class Frm_WebIndexPage
             ' 1258 with the saved S_Cnt.
             S_Cnt = 1 : RestartHere = 2
 1258:           e.Graphics.DrawString("and", FntArial_07I, Brushes.Black, PmrgL + PhysY + 10, PmrgT + Yadd + 1.8)
-            ' Linked rows are numbered from S_Cnt, starting at 1, not from the values in the
-            ' seqs string.
-            Rptnum = "results_seq" & S_Cnt.ToString.PadLeft(2, "0"c) & ".htm"
+            ' Linked row S_Cnt takes the S_Cnt'th sequence of the seqs string.
+            Rptnum = "results_seq" & Mid(GetX(Rbrowse & "seqs"), 2 * S_Cnt - 1, 2) & ".htm"
             s = SeqDesc(8, Val(Mid(Rptnum, 12, 2)))
             If s = "N" Then
                 s = "Unlocked"

@@ -100,6 +100,29 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub WebFilenamesReport_PreviewsAndPrintsEveryReportOverThePages()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            PutX("seq02_lock", "Y")
+            For r = 2 To 50                                 ' every second report links sequences 02 and 01
+                Dim Rk As String = "report" & CStr(r).PadLeft(3, "0"c)
+                PutX(Rk & "_title", "R" & r) : PutX(Rk & "_seqs", If(r Mod 2 = 0, "0201", "02"))
+            Next
+            Dim p = Project1.My.MyProject.Forms.Frm_WebIndexPage
+            Project1.My.MyProject.Forms.Frm_MainForm.menu_results_webfilenamesreport.PerformClick()
+            Assert.Same(p.PrintDocument1, Project1.My.MyProject.Forms.Frm_PreviewSheet.PrintPrevCtrl.Document)
+            p.Show()
+            p.Menu_PrevFilenames.PerformClick()
+            Dim Starts As New List(Of Integer)              ' the report each printed page starts from
+            AddHandler p.PrintDocument1.QueryPageSettings, Sub() Starts.Add(p.RptNo)
+            p.Menu_PrintFilenames.PerformClick()            ' to the PDF printer
+            ' page 2 takes up after report 20's linked rows, page 3 at report 48, and report 50 is the last
+            Assert.Equal({20, 48}, Starts.Skip(1))
+            Assert.Equal(51, p.RptNo)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Upload_SendsTheWebFilesToTheServer_AndTheExplorerFetchesOneBack()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
