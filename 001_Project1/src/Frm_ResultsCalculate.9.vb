@@ -19,10 +19,14 @@ Partial Public Class Frm_ResultsCalculate
     '               part-2 (last 3 chars), 1 pilot, 2 a/c type, 3 judge score, 4 panel score,
     '               5 score difference, 6 judge rank, 7 panel rank, 8 rank difference, 9 RI element,
     '               10 its share of the judge RI.
+    '               When a judge analysis has set up RI_Compare (CreateRiComparisonTable), each element,
+    '               signed as the rank difference, is also added to the judge's row (register number)
+    '               in the column of the pilot's team (41 = H/C, no team), to row 49 (all judges) and
+    '               to column 42 (all teams), over all the sequences calculated.
     '===================================================================================================
     Private Sub MakeRI_ReportData()
 
-        Dim Np, Nb, c, m, i, B, Pn, Reg As Integer
+        Dim Np, Nb, c, m, i, B, Pn, Reg, t As Integer
         Dim Best, Tot As Double
         Dim Hdr, HiLo As String
 
@@ -96,6 +100,15 @@ Partial Public Class Frm_ResultsCalculate
                 RI_ReportData(B * (Np + 1) + i, 8) = If(PanRk(m) > JdgRk(m), "+", "") & CStr(PanRk(m) - JdgRk(m))
                 RI_ReportData(B * (Np + 1) + i, 9) = CStr(El(m))
                 RI_ReportData(B * (Np + 1) + i, 10) = CStr(If(Tot > 0, El(m) / Tot, 0))
+                t = Array.IndexOf(TeamShort, Trim(Strings.Left(RI_ReportData(B * (Np + 1) + i, 0), 3)))
+                If t < 1 Then t = 41
+                If UBound(RI_Compare, 1) = 49 And Reg > 0 And Reg < 49 Then
+                    For Each Row As Integer In {Reg, 49}
+                        For Each Col As Integer In {t, 42}
+                            RI_Compare(Row, Col) = CStr(Val(RI_Compare(Row, Col)) + Math.Sign(PanRk(m) - JdgRk(m)) * El(m))
+                        Next
+                    Next
+                End If
             Next
         Next
 

@@ -465,6 +465,8 @@ Partial Module Module_Functions
     End Function
     Public Function CreateRiComparisonTable() As Boolean
         'Set up RI_Compare(49, 42): row 0 = team short names, column 0 = judge name (nat)
+        'rows 1-48 the judges by register number, columns 1-40 the teams, 41 H/C, 42 all teams, row 49 all judges;
+        'the calculation (MakeRI_ReportData) adds the judges' signed RI elements into it
         ReDim RI_Compare(49, 42)
         For I As Integer = 1 To 40
             RI_Compare(0, I) = TeamShort(I)

@@ -274,6 +274,30 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' The marks above under FairPlay (the scores stay as raw here), pilot 2 in FRA (team 6), pilots 1 and 3
+    ' in GBR (team 7): judge 3 (register 3) put the FRA pilot one place higher (+2.899), a GBR one lower.
+    <Fact>
+    Public Sub TheIndividualAnalysisSumsEachJudgesSignedRankingIndexPerTeam()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("1", {"80", "80", "70"}, {"70", "70", "80"}, {"60", "60", "60"})
+            PutX("fps2_on", "N") : PutX("seq01_flyorder", "001002003")
+            PutX("pilot003_active", "A") : PutX("pilot002_nat", "FRA") : PutX("pilot003_nat", "GBR") : SaveCtxFile()
+            Dim j = Project1.My.MyProject.Forms.Frm_JudgeAnalysisIndividual
+            j.Show()
+            j.Menu_Preview.PerformClick()
+            j.Close()
+            Dim El As Double = 100 * (2 / 3) / (23 / 3) / 3
+            Assert.Equal({"FRA", "GBR"}, {RI_Compare(0, 6), RI_Compare(0, 7)})
+            Assert.Equal(El, CDbl(RI_Compare(3, 6)), 6)
+            Assert.Equal(-El, CDbl(RI_Compare(3, 7)), 6)
+            Assert.Equal(El, CDbl(RI_Compare(49, 6)), 6)                        ' all judges
+            Assert.Equal(0, CDbl(RI_Compare(3, 42)), 6)                         ' all teams
+            Assert.Equal("0", RI_Compare(1, 6))                                 ' judge 1 ranks as the panel
+            Assert.Equal("", RI_Compare(49, 8) & "")                           ' GER: no pilot flew
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheReportLogoSettingsAreSavedInPagelogoTxt()
         Using AnswerFiles("")
