@@ -524,7 +524,6 @@ ThishereThree:
 
 
             ' Need to establish the highest of the values between the Judge total and the Panel total and thereby set the height scale
-            Call MakeHistDat(Jcol)
 
             If Val(HistDat(1, 0)) > Val(HistDat(2, 0)) Then     ' Find which is greater
                 ' JImax is the larger of the two values in column 0 of HistDat rows 1 and 2.

@@ -44,7 +44,7 @@ Public Class Frm_LogoControl
             LogoNotReadable = True
         End If
         'Translate the filepath in the contest file into an image for display and print
-        If LogoPath > "" And LogoNotReadable = False Then GetImage()
+        If LogoPath > "" And LogoNotReadable = False Then GetImage() Else OK = False
         'Now initialize the dynamic display images
         If OK Then
             FormatImage() 'Update the Logo Image and layout graphics

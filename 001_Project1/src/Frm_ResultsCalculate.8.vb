@@ -256,6 +256,8 @@ Partial Public Class Frm_ResultsCalculate
                 SequenceNumber = SeqNum
                 Frm_WebContestTeamReport.PrMarksSheets(sender, e, SeqNum)
             End If
+            ' The web judge analysis pages (flag 18) likewise read this sequence's tables
+            If WebSheets And Mid(Flags, 18, 1) = "Y" Then InitialiseWebAnalysis(SeqNum)
         Next Sq
         OK = True
 

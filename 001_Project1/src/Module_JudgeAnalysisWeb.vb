@@ -784,8 +784,7 @@ Module Module_JudgeAnalysisWeb
 
             ' Judge names fill the "Judge x1" tokens in Tab6Dat order. Under setting 2 the chief
             ' judge is shown without a number and goes to "Judge x2" with the CHZ column. Under
-            ' setting 4 the chief judge keeps the number and only CHZ uses "Judge x2". Other
-            ' settings leave the tokens as they are.
+            ' the other settings the chief judge keeps the number and only CHZ uses "Judge x2".
             Select Case FPsetting
                 Case 2
                     For Idy = 1 To (UBound(Tab6Dat, 1) - 1)
@@ -803,7 +802,7 @@ Module Module_JudgeAnalysisWeb
                             MarkAnomEnd = TxReplace(MarkAnomEnd, "Judge x2", Spx, 1)
                         End If
                     Next Idy
-                Case Is = 4
+                Case Else
                     For Idy = 1 To (UBound(Tab6Dat, 1) - 1)
                         Spx = Tab6Dat(Idy, 0)
                         If Spx.StartsWith("ChJudge") Then

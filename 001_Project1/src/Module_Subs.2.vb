@@ -10,7 +10,7 @@ Partial Module Module_Subs
     ''' 1-8, (0,4) active penalties 9-10, (0,5) level code (7 wide) + title, (0,6) pilot number
     ''' (5 wide) + name, (0,7) chief judge's panel place, (0,8) fps, (0,9) level code + level name,
     ''' (0,10) total K, (0,11) K style, (0,14) pilot's nation, (0,16) sequence, (0,17) fly-order
-    ''' place, (0,18) summary column (FPS 4), (0,19) HZ style, (0,21) "S"/"N" warm-up flag,
+    ''' place, (0,18) summary column (FPS 4), (0,19) HZ style, (0,21) "S" the chief judge scores, "N" not (FPS 2),
     ''' (0,24) pilot number; (1,j) panel place j as "NN Name (NAT)" (NN the clipboard number),
     ''' (6,j) its judge register number, (1,16) the chief judge's register number;
     ''' (2,1..3) overall K titles, (2,4..13) penalty titles, each "Pnn " + title; (3,a) their values;
@@ -55,7 +55,7 @@ Partial Module Module_Subs
         RawShtInf(0, 9) = Tx.PadRight(4) & If(Lv = "???", "", Lv)
         RawShtInf(0, 16) = CStr(SeqNo)
         RawShtInf(0, 19) = CStr(GetX(Sk & "hzstyle"))
-        RawShtInf(0, 21) = If(GetX(Sk & "inclwu") = "Y", "S", "N")
+        RawShtInf(0, 21) = If(RawShtInf(0, 8) = "2", "N", "S")
         '--- figures: the known K's (3 wide), then the pilot's own K's (3 wide plus a code)
         Kn = CStr(GetX(Sk & "knownkfacts"))
         Kp = CStr(GetX("k" & Sk.Replace("_", "") & "p" & CStr(PilNo).PadLeft(3, "0"c)))

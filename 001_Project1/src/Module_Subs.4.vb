@@ -41,10 +41,15 @@ Partial Module Module_Subs
         Return 0
     End Function
 
+    ''' <summary>A judge's sequence score without the "Hi"/"Lo" flag FairPlay part-2 puts before it.</summary>
+    Private Function Unflag(ByVal Score As String) As String
+        Return Replace(Replace(Score & "", "Hi", ""), "Lo", "")
+    End Function
+
     Private Function PanelMean(ByVal Tab(,) As String, ByVal Row As Integer, ByRef SD As Double) As Double
         Dim Vals As New List(Of Double)
         For c = 1 To UBound(Tab, 1)
-            If (Tab(c, 0) & "").Contains("Judge") AndAlso IsNumeric(Tab(c, Row)) Then Vals.Add(CDbl(Tab(c, Row)))
+            If (Tab(c, 0) & "").Contains("Judge") AndAlso IsNumeric(Unflag(Tab(c, Row))) Then Vals.Add(CDbl(Unflag(Tab(c, Row))))
         Next
         SD = 0
         If Vals.Count = 0 Then Return 0
@@ -56,10 +61,10 @@ Partial Module Module_Subs
     ''' <summary>
     ''' Builds JdgMain for the judge on clipboard JdgCpb in sequence SeqNo: row 0 the titles, then
     ''' two rows a pilot (the judge's marks per figure, then the panel's average), then a totals
-    ''' row. The last four columns hold the judge's score, its difference from the panel, the
-    ''' judge's ranking of the pilot and its difference from the panel's ranking; a difference
-    ''' over one panel SD reads "Hi"/"Lo". Also gives the level, pilot count, the judge's header
-    ''' (clipboard number, name and "(NAT)"), name, column and index.
+    ''' row. The last four columns hold the judge's score, his processed score (Tab7Dat) after
+    ''' "Hi "/"Lo " when FairPlay flagged it or it is over one panel SD from the panel, the judge's
+    ''' ranking of the pilot and its difference from the panel's ranking. Also gives the level, pilot count, the judge's header
+    ''' (clipboard number, name and "(NAT)"), name, column and index (the register number: the row of AVsAndSDs and RI_Compare).
     ''' </summary>
     Public Function CreateJudgeMainAnalysisTable(ByVal JdgCpb As Integer, ByVal SeqNo As Integer, ByRef Level As String,
                                                  ByRef PilotsOK As Boolean, ByRef Pilots As Integer, ByRef JdgHeader As String,
@@ -74,21 +79,25 @@ Partial Module Module_Subs
         JudgeName = Trim(CStr(GetxSomeName("jg", Reg)))
         Dim Nat As String = Strings.Left(CStr(GetX("judge" & CStr(Reg).PadLeft(2, "0"c) & "_nat")), 3)
         JdgHeader = CStr(JdgCpb).PadLeft(2, "0"c) & JudgeName & If(Nat > "", " (" & Nat & ")", "")
-        Jcol = JudgeColumn(JdgCpb) : Jindx = Jcol
+        Jcol = JudgeColumn(JdgCpb) : Jindx = Reg
         Pilots = UBound(Tab6Dat, 2)
         PilotsOK = Jcol > 0 And Pilots > 0
         If Not PilotsOK Then ReDim JdgMain(5, 1) : Return False
+        ' one column for each figure number that has marks
+        Dim Figs As New List(Of Integer)
         For r = 1 To UBound(Tab1Dat, 2)
-            NF = Math.Max(NF, CInt(Val(Mid(Tab1Dat(0, r) & "", Len(Tab1Dat(0, r) & "") - 5, 2))))
+            f = CInt(Val(Mid(Tab1Dat(0, r) & "", Len(Tab1Dat(0, r) & "") - 5, 2)))
+            If f > 0 And Not Figs.Contains(f) Then Figs.Add(f)
         Next
+        Figs.Sort() : NF = Figs.Count
         Dim Lx As Integer = NF + 4
         ReDim JdgMain(Lx, 2 * Pilots + 1)
         JdgMain(0, 0) = SeqHeader & "   ●   Judge " & JdgHeader.Substring(2)
-        For f = 1 To NF : JdgMain(f, 0) = "Fig " & f : Next
+        For f = 1 To NF : JdgMain(f, 0) = "Fig " & Figs(f - 1) : Next
         JdgMain(Lx - 3, 0) = "Score" : JdgMain(Lx - 2, 0) = "Asmnt" : JdgMain(Lx - 1, 0) = "J-rank" : JdgMain(Lx, 0) = "Diff"
         Dim JdgSc(Pilots), PanSc(Pilots) As Double
         For p = 1 To Pilots
-            JdgSc(p) = Val(Tab6Dat(Jcol, p)) : PanSc(p) = PanelMean(Tab6Dat, p, SD)
+            JdgSc(p) = Val(Unflag(Tab6Dat(Jcol, p))) : PanSc(p) = PanelMean(Tab6Dat, p, SD)
         Next
         Dim SumDiff As Double = 0
         For p = 1 To Pilots
@@ -99,8 +108,8 @@ Partial Module Module_Subs
             For r = 1 To UBound(Tab1Dat, 2)
                 Dim Key As String = Tab1Dat(0, r) & ""
                 If Strings.Right(Key, 3) = CStr(Pn).PadLeft(3, "0"c) Then
-                    f = CInt(Val(Mid(Key, Len(Key) - 5, 2)))
-                    If f >= 1 And f <= NF Then
+                    f = Figs.IndexOf(CInt(Val(Mid(Key, Len(Key) - 5, 2)))) + 1
+                    If f >= 1 Then
                         JdgMain(f, 2 * p - 1) = Trim(Tab1Dat(Jcol, r) & "")
                         JdgMain(f, 2 * p) = Format(PanelMean(Tab1Dat, r, SD), "0.0")
                     End If
@@ -110,7 +119,9 @@ Partial Module Module_Subs
             Dim Diff As Double = JdgSc(p) - PanSc(p)
             SumDiff += Diff
             JdgMain(Lx - 3, 2 * p - 1) = Format(JdgSc(p), "0.0")
-            JdgMain(Lx - 2, 2 * p - 1) = If(SD > 0 And Diff > SD, "Hi", If(SD > 0 And -Diff > SD, "Lo", Format(Diff, "0.0")))
+            Dim Fl As String = Strings.Left(Tab6Dat(Jcol, p) & "", 2)
+            If Fl <> "Hi" And Fl <> "Lo" Then Fl = If(SD > 0 And Diff > SD, "Hi", If(SD > 0 And -Diff > SD, "Lo", ""))
+            JdgMain(Lx - 2, 2 * p - 1) = If(Fl > "", Fl & " ", "") & Format(Val(Unflag(Tab7Dat(Jcol, p))), "0.0")
             JdgMain(Lx - 2, 2 * p) = Format(PanSc(p), "0.0")
             Dim JR As Integer = 1 + JdgSc.Skip(1).Count(Function(v) v > JdgSc(p))
             Dim PR As Integer = 1 + PanSc.Skip(1).Count(Function(v) v > PanSc(p))
@@ -126,8 +137,9 @@ Partial Module Module_Subs
     ''' Builds JdgSubM (marks more than 2 points from the panel average) and JdgSubS (scores more
     ''' than one panel SD from the panel average) for the judge in column Jcol, two rows an entry:
     ''' 1 pilot, 2 team, 3-4 the judge's and the panel's value, 5 the figure, 6 on each judge of
-    ''' the panel (second row: the panel average). MarkAnoms and ScoreAnoms say whether any was
-    ''' found.
+    ''' the panel (second row: each judge's processed mark or score, Tab4Dat or Tab7Dat); JdgSubS
+    ''' has two empty columns more, as the web page reads its judges up to the third last column.
+    ''' MarkAnoms and ScoreAnoms say whether any was found; also fills SmryDat and HistDat.
     ''' </summary>
     Public Function CreateJudgeSubAnalysisTable(ByVal JdgCpb As Integer, ByRef PilotsOK As Boolean, ByRef ScoreAnoms As Boolean,
                                                 ByRef MarkAnoms As Boolean, ByVal Jcol As Integer, ByVal Jindx As Integer) As Boolean
@@ -140,37 +152,52 @@ Partial Module Module_Subs
                 Av = PanelMean(Tab1Dat, r, SD)
                 If IsNumeric(Tab1Dat(Jcol, r)) AndAlso Math.Abs(CDbl(Tab1Dat(Jcol, r)) - Av) >= 2 Then
                     Dim Key As String = Tab1Dat(0, r) & ""
-                    Mrows.Add(SubRow(Tab1Dat, r, CInt(Val(Strings.Right(Key, 3))), Jcol, Av, CStr(CInt(Val(Mid(Key, Len(Key) - 5, 2))))))
+                    Mrows.Add(SubRow(Tab1Dat, Tab4Dat, r, CInt(Val(Strings.Right(Key, 3))), Jcol, Av, CStr(CInt(Val(Mid(Key, Len(Key) - 5, 2))))))
                 End If
             Next
             For p = 1 To UBound(Tab6Dat, 2)
                 Av = PanelMean(Tab6Dat, p, SD)
-                If SD > 0 AndAlso Math.Abs(Val(Tab6Dat(Jcol, p)) - Av) > SD Then
-                    Srows.Add(SubRow(Tab6Dat, p, CInt(Val(Strings.Right(Tab6Dat(0, p), 3))), Jcol, Av, ""))
+                If SD > 0 AndAlso Math.Abs(Val(Unflag(Tab6Dat(Jcol, p))) - Av) > SD Then
+                    Srows.Add(SubRow(Tab6Dat, Tab7Dat, p, CInt(Val(Strings.Right(Tab6Dat(0, p), 3))), Jcol, Av, ""))
                 End If
             Next
         End If
         MarkAnoms = Mrows.Count > 0 : ScoreAnoms = Srows.Count > 0
-        JdgSubM = SubTable(Mrows, NJ) : JdgSubS = SubTable(Srows, NJ)
+        JdgSubM = SubTable(Mrows, 6 + NJ) : JdgSubS = SubTable(Srows, 8 + NJ)
+        ' SmryDat: row 0 the anomaly rows 1-9 of BuildCumulativeMrkAnoms as "from" and "to" in the
+        ' first and last four characters (row 9 one label); row 1 column 11 the judge's RI
+        Dim Labs() As String = {"", "Mark  HZ", "PZ  Mark", "AV    HZ", "HZ  AVGE", "Mark  PZ", "HZ    FV", "Mark Low", "MarkHigh", "60% rule"}
+        ReDim SmryDat(1, 16)
+        For r = 1 To 9 : SmryDat(0, r) = Labs(r) : Next
+        SmryDat(1, 11) = "0"
+        For r = 0 To UBound(RI_ReportData, 1)
+            If (RI_ReportData(r, 1) & "").StartsWith(CStr(Jcol) & ". ") Then SmryDat(1, 11) = RI_ReportData(r, 6) : Exit For
+        Next
+        MakeHistDat(Jcol)
         Return MarkAnoms Or ScoreAnoms
     End Function
 
-    Private Function SubRow(ByVal Tab(,) As String, ByVal Row As Integer, ByVal Pn As Integer, ByVal Jcol As Integer, ByVal Av As Double, ByVal Fig As String) As String()
-        Dim Cells(6 + UBound(Tab, 1)) As String
+    ''' <summary>An entry's two rows in one array: 0 to W the first, W + 1 on the second.</summary>
+    Private Function SubRow(ByVal Tab(,) As String, ByVal Proc(,) As String, ByVal Row As Integer, ByVal Pn As Integer, ByVal Jcol As Integer, ByVal Av As Double, ByVal Fig As String) As String()
+        Dim W As Integer = 6 + UBound(Tab, 1)
+        Dim Cells(2 * W + 1) As String
         Cells(1) = Trim(CStr(GetxSomeName("pilot", Pn)))
         Cells(2) = Strings.Left(CStr(GetX("pilot" & CStr(Pn).PadLeft(3, "0"c) & "_nat")), 3)
-        Cells(3) = "Judge " & Format(Val(Tab(Jcol, Row)), "0.0")
+        Cells(3) = "Judge " & Format(Val(Unflag(Tab(Jcol, Row))), "0.0")
         Cells(4) = "Panel " & Format(Av, "0.0")
         Cells(5) = Fig
-        For c = 1 To UBound(Tab, 1) : Cells(5 + c) = Trim(Tab(c, Row) & "") : Next
+        For c = 1 To UBound(Tab, 1)
+            Cells(5 + c) = Trim(Tab(c, Row) & "")
+            If c <= UBound(Proc, 1) AndAlso IsNumeric(Unflag(Proc(c, Row))) Then Cells(W + 6 + c) = Format(CDbl(Unflag(Proc(c, Row))), "0.0#")
+        Next
         Return Cells
     End Function
 
-    Private Function SubTable(ByVal Rows As List(Of String()), ByVal NJ As Integer) As String(,)
-        Dim T(6 + NJ, 2 * Rows.Count) As String
+    Private Function SubTable(ByVal Rows As List(Of String()), ByVal Cols As Integer) As String(,)
+        Dim T(Cols, 2 * Rows.Count) As String
         For i = 0 To Rows.Count - 1
-            For c = 0 To Math.Min(6 + NJ, UBound(Rows(i))) : T(c, 2 * i + 1) = Rows(i)(c) : Next
-            T(6, 2 * i + 2) = Rows(i)(4)
+            Dim W As Integer = UBound(Rows(i)) \ 2
+            For c = 0 To Math.Min(Cols, W) : T(c, 2 * i + 1) = Rows(i)(c) : T(c, 2 * i + 2) = Rows(i)(W + 1 + c) : Next
         Next
         Return T
     End Function
@@ -210,6 +237,52 @@ Partial Module Module_Subs
         e.Graphics.FillRectangle(Brushes.SteelBlue, CInt(PmrgL + LeftSide), CInt(PmrgT + Yadd), CInt(Math.Min(Math.Abs(Ri1) * 40, PrintMaxWidth)), 8)
         Yadd += 14
         Return True
+    End Function
+
+    ''' <summary>
+    ''' Fills HistDat for the judge in Tab1Dat column Jc: row 0 the bin labels (1-21 the marks 0.0
+    ''' to 10.0 in halves, 22 HZ, 23 PZ/SZ, 24 AV), row 1 this judge's raw marks, row 2 the panel's
+    ''' marks after FPS (Tab4Dat) per judge; column 0 holds each row's highest count.
+    ''' </summary>
+    Public Sub MakeHistDat(ByVal Jc As Integer)
+        Dim r, c, b As Integer
+        Dim Cnt(2, 24) As Double
+        Dim Nj As Integer = 0
+        ReDim HistDat(2, 24)
+        For b = 1 To 21 : HistDat(0, b) = Format((b - 1) / 2, "0.0") : Next
+        HistDat(0, 22) = "HZ" : HistDat(0, 23) = If(PZ, "PZ", "SZ") : HistDat(0, 24) = "AV"
+        For c = 1 To UBound(Tab4Dat, 1)
+            If Tab4Dat(c, 0) > "" Then Nj += 1
+        Next
+        For r = 1 To UBound(Tab1Dat, 2)
+            If Jc >= 1 And Jc <= UBound(Tab1Dat, 1) Then Cnt(1, HistBin(Tab1Dat(Jc, r))) += 1
+            For c = 1 To Math.Min(UBound(Tab4Dat, 1), UBound(Tab1Dat, 1))
+                If Tab1Dat(c, r) = "HZ" Or Tab1Dat(c, r) = "AVGE" Or Tab1Dat(c, r) = "PZ" Or Tab1Dat(c, r) = "SZ" Then
+                    Cnt(2, HistBin(Tab1Dat(c, r))) += 1
+                ElseIf IsNumeric(Tab4Dat(c, r)) Then
+                    Cnt(2, HistBin(CStr(Math.Round(2 * CDbl(Tab4Dat(c, r))) / 2))) += 1
+                End If
+            Next
+        Next
+        For b = 1 To 24
+            If Nj > 0 Then Cnt(2, b) /= Nj
+            HistDat(1, b) = CStr(Cnt(1, b)) : HistDat(2, b) = CStr(Cnt(2, b))
+            If Cnt(1, b) > Cnt(1, 0) Then Cnt(1, 0) = Cnt(1, b)
+            If Cnt(2, b) > Cnt(2, 0) Then Cnt(2, 0) = Cnt(2, b)
+        Next
+        HistDat(1, 0) = CStr(Cnt(1, 0)) : HistDat(2, 0) = CStr(Cnt(2, 0))
+        ' an empty histogram still scales to 1
+        If Cnt(1, 0) = 0 And Cnt(2, 0) = 0 Then HistDat(1, 0) = "1"
+    End Sub
+
+    Private Function HistBin(ByVal Mk As String) As Integer
+        Select Case Trim(Mk)
+            Case "HZ" : Return 22
+            Case "PZ", "SZ", "" : Return 23
+            Case "AVGE", "CAVG" : Return 24
+        End Select
+        If Not IsNumeric(Mk) Then Return 23
+        Return CInt(Math.Max(0, Math.Min(20, Math.Round(2 * CDbl(Mk))))) + 1
     End Function
 
 End Module

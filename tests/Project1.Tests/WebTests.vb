@@ -181,6 +181,27 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub JudgeAnalysisPages_AreWrittenForEachAnalysedJudge_WithHisRankingIndex()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            ' judge 2 puts pilot 2 above pilot 1: his ranking index is the only one above zero
+            PutX("marks_01p002J02", String.Concat(Enumerable.Repeat("90", 10)) & Space(20) & "90")
+            GetxFlags() : Mid(Flags, 18, 1) = "Y" : PutxFlags() : SaveCtxFile()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            r.Close()
+            For j = 1 To 3
+                Dim Page As String = File.ReadAllText(Web & "/JdgAn_s01j0" & j & ".htm")
+                Assert.Contains(Trim(GetxSomeName("jg", j)), Page)
+                Assert.Contains(GetxSomeName("pilot", 2), Page)
+                Assert.Contains("Ranking Index = " & If(j = 2, "", "0.00"), Page)
+                Assert.DoesNotContain("Ranking Index = 0.00", If(j = 2, Page, ""))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FairPlayScoreSheetPage_IsWrittenForALockedSequence()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
