@@ -63,8 +63,9 @@ Partial Module Module_Subs
     ''' two rows a pilot (the judge's marks per figure, then the panel's average), then a totals
     ''' row. The last four columns hold the judge's score, his processed score (Tab7Dat) after
     ''' "Hi "/"Lo " when FairPlay flagged it or it is over one panel SD from the panel, the judge's
-    ''' ranking of the pilot and its difference from the panel's ranking. Also gives the level, pilot count, the judge's header
-    ''' (clipboard number, name and "(NAT)"), name, column and index (the register number: the row of AVsAndSDs and RI_Compare).
+    ''' ranking of the pilot and its difference from the panel's ranking. Also gives the level,
+    ''' pilot count, the judge's header (clipboard number, name and "(NAT)"), name, column and
+    ''' index (the register number: the row of AVsAndSDs and RI_Compare).
     ''' </summary>
     Public Function CreateJudgeMainAnalysisTable(ByVal JdgCpb As Integer, ByVal SeqNo As Integer, ByRef Level As String,
                                                  ByRef PilotsOK As Boolean, ByRef Pilots As Integer, ByRef JdgHeader As String,
