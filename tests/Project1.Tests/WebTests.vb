@@ -204,6 +204,22 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub TeamResultsPage_IsWrittenWithTheTeams()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            PutX("report001_weboutput", "B") : PutX("web_teamrpt01", "Teams") : SaveCtxFile()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            r.Txt_TeamMemNo.Text = "2"                                         ' pilots 1 and 2 fly for GBR
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            r.Close()
+            Dim Page As String = File.ReadAllText(Web & "/team_seq01.htm")
+            Assert.Contains(GetX("pilot001_nat"), Page)
+            Assert.DoesNotContain("<!--", Page)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub JudgeAnalysisPages_AreWrittenForEachAnalysedJudge_WithHisRankingIndex()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
