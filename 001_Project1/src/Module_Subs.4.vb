@@ -138,8 +138,9 @@ Partial Module Module_Subs
     ''' Builds JdgSubM (marks more than 2 points from the panel average) and JdgSubS (scores more
     ''' than one panel SD from the panel average) for the judge in column Jcol, two rows an entry:
     ''' 1 pilot, 2 team, 3-4 the judge's and the panel's value, 5 the figure, 6 on each judge of
-    ''' the panel (second row: each judge's processed mark or score, Tab4Dat or Tab7Dat); JdgSubS
-    ''' has two empty columns more, as the web page reads its judges up to the third last column.
+    ''' the panel (second row: each judge's processed mark or score, Tab4Dat or Tab7Dat), then an
+    ''' empty column, with no header (JdgSubS two, as the web page reads its judges up to the third
+    ''' last column).
     ''' MarkAnoms and ScoreAnoms say whether any was found; also fills SmryDat and HistDat.
     ''' </summary>
     Public Function CreateJudgeSubAnalysisTable(ByVal JdgCpb As Integer, ByRef PilotsOK As Boolean, ByRef ScoreAnoms As Boolean,
@@ -164,7 +165,7 @@ Partial Module Module_Subs
             Next
         End If
         MarkAnoms = Mrows.Count > 0 : ScoreAnoms = Srows.Count > 0
-        JdgSubM = SubTable(Mrows, 6 + NJ) : JdgSubS = SubTable(Srows, 8 + NJ)
+        JdgSubM = SubTable(Mrows, 7 + NJ) : JdgSubS = SubTable(Srows, 8 + NJ)
         ' SmryDat: row 0 the anomaly rows 1-9 of BuildCumulativeMrkAnoms as "from" and "to" in the
         ' first and last four characters (row 9 one label); row 1 column 11 the judge's RI
         Dim Labs() As String = {"", "Mark  HZ", "PZ  Mark", "AV    HZ", "HZ  AVGE", "Mark  PZ", "HZ    FV", "Mark Low", "MarkHigh", "60% rule"}
@@ -189,6 +190,7 @@ Partial Module Module_Subs
         Cells(5) = Fig
         For c = 1 To UBound(Tab, 1)
             Cells(5 + c) = Trim(Tab(c, Row) & "")
+            If IsNumeric(Unflag(Cells(5 + c))) Then Cells(5 + c) = Strings.Left(Cells(5 + c), Len(Cells(5 + c)) - Len(Unflag(Cells(5 + c)))) & Format(CDbl(Unflag(Cells(5 + c))), "0.0#")
             If c <= UBound(Proc, 1) AndAlso IsNumeric(Unflag(Proc(c, Row))) Then Cells(W + 6 + c) = Format(CDbl(Unflag(Proc(c, Row))), "0.0#")
         Next
         Return Cells
