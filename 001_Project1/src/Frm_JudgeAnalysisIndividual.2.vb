@@ -168,6 +168,8 @@ Partial Public Class Frm_JudgeAnalysisIndividual
                 Item.SubItems.Add("Scoring")
                 Item.SubItems.Add(JdgAlloc(5, Jnmbr))
                 Item.ForeColor = System.Drawing.Color.DarkBlue
+                ' Under FPS 2 and 4 the chief judge does not score: he is listed N/Scoring (DarkRed) and left unchecked
+                If SeqText = "AC" And (GetX("seq" & CStr(SeqSel).PadLeft(2, "0") & "_fps") = "2" Or GetX("seq" & CStr(SeqSel).PadLeft(2, "0") & "_fps") = "4") Then Item.SubItems(2).Text = "N/Scoring" : Item.ForeColor = Color.DarkRed
                 Acnt += 1
             Next
 

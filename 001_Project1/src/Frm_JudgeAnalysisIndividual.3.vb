@@ -262,7 +262,7 @@ ThishereOneGoHere:
                 If (P / 2 = Int(P / 2)) = False Then
                     Wdstr2 = JdgMain(UBound(JdgMain, 1) - 3, P)        ' This is the 0.6 column for this pilot
                     WideStr = GetStringWide(FntArial_07I, Wdstr2)
-                    e.Graphics.DrawString(Wdstr2, FntArial_07I, Brushes.Black, PmrgL + XnInit + ((UBound(JdgMain, 1) - 2) * BoxWid) - WideStr - 15, PmrgT + Yadd)
+                    e.Graphics.DrawString(Wdstr2, FntArial_07I, Brushes.Black, PmrgL + XnInit + ((UBound(JdgMain, 1) - 2) * BoxWid) - WideStr - 5, PmrgT + Yadd)
 
                     Wdstr2 = JdgMain(UBound(JdgMain, 1) - 2, P)        ' This is the Asmnt column for this pilot
                     WideStr = GetStringWide(FntArial_07I, Wdstr2)
@@ -361,7 +361,7 @@ ThishereOneGoHere:
                     Next
 
                     ' A non-numeric Asmnt value is an assessment flag. A value starting "Hi"
-                    ' gets style 4 and anything else gets 2. The box is 55 wide and starts 17
+                    ' gets style 4 and anything else gets 2. The box is 55 wide and starts 11
                     ' left of the column so that it covers the wider text.
                     If IsNumeric(JdgMain(UBound(JdgMain, 1) - 2, P)) = False Then
 
@@ -371,7 +371,7 @@ ThishereOneGoHere:
                         Else
                             BoxHgt = 2
                         End If
-                        DrawRoundedRectangle(e, PmrgL + XnInit + ((UBound(JdgMain, 1) - 2) * BoxWid) - 17, PmrgT + YfirstLine + (M * 29) - 2, 55, 27, BoxHgt, 2)
+                        DrawRoundedRectangle(e, PmrgL + XnInit + ((UBound(JdgMain, 1) - 2) * BoxWid) - 11, PmrgT + YfirstLine + (M * 29) - 2, 55, 27, BoxHgt, 2)
 
                     End If
 
@@ -860,7 +860,7 @@ ThishereFive:
                     WideStr = GetStringWide(FntArial_08R, WdStr2)
                     e.Graphics.DrawString(WdStr2, FntArial_07R, Brushes.Black, PmrgL, PmrgT + Yadd)
 
-                    For I = 6 To UBound(JdgSubS, 1) - 1
+                    For I = 6 To UBound(JdgSubS, 1) - 2
 
                         WdStr2 = JdgSubS(I, Pt)                     ' Pick a score entry
                         WideStr = GetStringWide(FntArial_07B, WdStr2)
@@ -966,6 +966,11 @@ ThishereSix:
         M = (Jcol - 1) * N
 
         If RI_ReportReqd = False Then GoTo ThishereNine
+        ' The judge's block is the one headed with his column ("3. Name"), as the non-scoring
+        ' chief judge of FPS 2 has no block and the blocks after his move up.
+        For I = 0 To UBound(RI_ReportData, 1) Step N
+            If (RI_ReportData(I, 1) & "").StartsWith(Jcol & ". ") Then M = I
+        Next
 
         Call CumulateAVsAndSDs()                              ' Build AV's & SD's for judge & pan for each K
 
@@ -1035,9 +1040,9 @@ ThishereSix:
             RestartHere = 7
             ' Ps walks the pilot rows of this judge's block, from M + 1 to Pt = M + N - 1. Pr
             ' keeps the first row for the bar scale.
-            Ps = ((Jcol - 1) * N) + 1
+            Ps = M + 1
             Pr = Ps
-            Pt = ((Jcol - 1) * N) + (N - 1)
+            Pt = M + (N - 1)
             SequenceNumber = SequenceNumber
 
         Catch ex As Exception

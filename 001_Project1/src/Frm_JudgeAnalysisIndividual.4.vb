@@ -76,6 +76,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         ReportNmbr = 0      'Needed to make Fpp_KerFlown work right as this is our first report
 
         CJAseq = 0          'seq currently being worked on
+        ReDim AVsAndSDs(98, 2)      ' the calculation adds this sequence's style sums into a fresh column
 
         'set seq
         Dim x1 As String
@@ -289,6 +290,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
         JdgCpbToAnal = JdgAnalysisList(0, Jpoint)
         CreateJudgeMainAnalysisTable(JdgCpbToAnal, SeqSel, Level, MarksOK, _
          Pilots, JdgHeader, Jindx, Jcol, JudgeName, Jpoint, SeqHeader)
+        CreateJudgeSubAnalysisTable(JdgCpbToAnal, MarksOK, JdgSa, JdgMa, Jcol, Jindx)   ' its summary and histogram too
         '****************************************************************************
         'Else we are exiting the preview screen and need to do what it says
         '****************************************************************************
@@ -308,6 +310,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
                             JdgCpbToAnal = JdgAnalysisList(0, Jpoint)
                             CreateJudgeMainAnalysisTable(JdgCpbToAnal, SeqSel, Level, MarksOK, _
                              Pilots, JdgHeader, Jindx, Jcol, JudgeName, Jpoint, SeqHeader)
+                            CreateJudgeSubAnalysisTable(JdgCpbToAnal, MarksOK, JdgSa, JdgMa, Jcol, Jindx)
 
                             ' BeginPrint clears SkipDialog, so it is set again for each copy to
                             ' stop the dialog reappearing.

@@ -13,6 +13,7 @@ Partial Friend Class Frm_JudgeAnalysisOverall
         Dim i, j As Integer
         ReDim JdgDat1(61, 50)
         ReDim TeamSums(40, 50)
+        ReDim AVsAndSDs(98, 2)
         For j = 0 To 50
             For i = 0 To 61 : JdgDat1(i, j) = "" : Next
         Next
@@ -44,15 +45,18 @@ Partial Friend Class Frm_JudgeAnalysisOverall
         Dim c, r, Jn, Col, Row, t As Integer
         Dim s As String
         Dim Sm, Pm As Double
+        Dim Counted As Boolean = False          ' the team's pilots are counted once a sequence, with the first judge
         If UBound(Tab3Dat, 1) < 1 Then Exit Sub
         For c = 1 To Math.Min(UBound(Tab3Dat, 1), 15)
             Jn = CInt(Val(Strings.Right(Tab3Dat(c, 0), 2)))
             If c <= UBound(JudgeNoSwap, 2) AndAlso JudgeNoSwap(1, c) > 0 Then Jn = JudgeNoSwap(1, c)
             If Jn < 1 Or Jn > 48 Or Jn = 50 Then Continue For
+            ' the chief judge of FPS 2 (RawShtInf(0, 21) "N") and 4 does not score
+            If (RawShtInf(0, 21) = "N" Or RawShtInf(0, 8) = "4") And Tab3Dat(c, 0).StartsWith("ChJudge") Then Continue For
             Col = Jn + 2
             JdgDat1(0, Col) = GetX("judge" & CStr(Jn).PadLeft(2, "0"c) & "_nat")
             If JdgDat1(0, Col) = "" Or JdgDat1(0, Col) = "###" Then JdgDat1(0, Col) = "---"
-            JdgDat1(1, Col) = GetxSomeName("judge", Jn)
+            JdgDat1(1, Col) = GetxSomeName("jg", Jn)
             For r = 1 To UBound(Tab3Dat, 2)
                 s = Trim(Tab3Dat(c, r))
                 Select Case s
@@ -84,12 +88,10 @@ Partial Friend Class Frm_JudgeAnalysisOverall
             PilotsPerJudge0(Jn) += UBound(Tab6Dat, 2)
             JdgDat1(15, Col) = CStr(PilotsPerJudge0(Jn))
             ' the judge's difference from the panel mean, by the pilots' team
-            Dim Ri As Double = 0
             For r = 1 To UBound(Tab7Dat, 2)
                 If UBound(Tab7Dat, 1) < UBound(Tab3Dat, 1) + 2 Then Exit For
                 Pm = Val(Tab7Dat(UBound(Tab7Dat, 1), r)) + Val(Tab7Dat(UBound(Tab7Dat, 1) - 1, r))
                 Sm = Val(Tab6Dat(c, r).Replace("Hi", "").Replace("Lo", "")) - Pm
-                Ri += Math.Abs(Sm)
                 s = GetX("pilot" & Strings.Right(Tab7Dat(0, r), 3) & "_nat")
                 If s = "" Then s = "---"
                 For t = 19 To 58
@@ -99,11 +101,15 @@ Partial Friend Class Frm_JudgeAnalysisOverall
                 If JdgDat1(t, 0) = "###" Then JdgDat1(t, 0) = s.PadRight(3).Substring(0, 3) & " " & s & "  000"
                 TeamSums(t - 19, Col) += Sm
                 TeamSums(40, Col) += Sm
-                JdgDat1(t, 1) = CStr(Val(JdgDat1(t, 1)) + 1)
+                If Not Counted Then JdgDat1(t, 1) = CStr(Val(JdgDat1(t, 1)) + 1)
             Next
+            Counted = True
             Dim RiTot As Double = Val(Strings.Left(JdgDat1(61, Col), InStr(JdgDat1(61, Col), "_") - 1))
             Dim RiCnt As Integer = CInt(Val(Strings.Right(JdgDat1(61, Col), 2)))
-            If UBound(Tab7Dat, 2) > 0 Then RiTot += Ri / UBound(Tab7Dat, 2)
+            ' the judge's ranking index, from his block of RI_ReportData (headed "c. Name")
+            For r = 0 To UBound(RI_ReportData, 1)
+                If (RI_ReportData(r, 1) & "").StartsWith(CStr(c) & ". ") Then RiTot += Val(RI_ReportData(r, 6)) : Exit For
+            Next
             JdgDat1(61, Col) = CStr(RiTot) & "_" & CStr(RiCnt + 1).PadLeft(2, "0"c)
         Next
     End Sub
@@ -120,7 +126,7 @@ Partial Friend Class Frm_JudgeAnalysisOverall
         For i = 19 To 58
             If JdgDat2(i, 0) = "###" Then Continue For
             n = CInt(Val(JdgDat2(i, 1)))
-            JdgDat2(i, 0) = Strings.Left(JdgDat2(i, 0), Len(JdgDat2(i, 0)) - 3) & CStr(n).PadLeft(3, "0"c)
+            JdgDat2(i, 0) = Strings.Left(JdgDat2(i, 0), Len(JdgDat2(i, 0)) - 3) & CStr(n).PadLeft(3)   ' space-padded: the print reads the name up to the count
             JdgDat2(i, 1) = ""
             For j = 3 To 50
                 If JdgDat2(0, j) = "###" Then Continue For

@@ -1380,7 +1380,7 @@ Restart3:
                         ' number so the averages can be divided by the number of sequences each
                         ' judge sat in. Judge 50 is left out.
                         Jnme = Mid(Juds, 1 + jx * 4, 4)
-                        If Mid(Jnme, 3, 1) = "A" Then
+                        If Mid(Jnme, 3, 1) = "A" And Not (Mid(Jnme, 4, 1) = "C" And (RawShtInf(0, 21) = "N" Or RawShtInf(0, 8) = "4")) Then       ' nor the chief judge when he does not score
                             If Not Jnme.StartsWith("50") Then       ' skip the Zero judge who does no marking
                                 JudgeCounts(CInt(Val(Mid(Jnme, 1, 2)))) += 1
                             End If

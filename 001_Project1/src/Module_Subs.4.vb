@@ -22,7 +22,16 @@ Partial Module Module_Subs
         TxStore1(2, 1) = CStr(GetX(Sk & "k123"))
         TxStore1(3, 1) = CStr(GetX(Sk & "title"))
         Calc_FpKer = False : Calc_Abort = False : Calc_Prblm = False
+        ' the calculation averages this sequence's sums in a fresh column 0; column 1 adds up the
+        ' sequences (Frm_JudgeAnalysisOverall divides it by the sequences each judge sat in)
+        If ForJudges Then
+            If UBound(AVsAndSDs, 1) < 98 Or UBound(AVsAndSDs, 2) < 2 Then ReDim AVsAndSDs(98, 2)
+            For r = 0 To 98 : AVsAndSDs(r, 0) = 0 : Next
+        End If
         Frm_ResultsCalculate.ShowDialog()
+        If ForJudges Then
+            For r = 0 To 98 : AVsAndSDs(r, 1) += AVsAndSDs(r, 0) : AVsAndSDs(r, 0) = 0 : Next
+        End If
         Return OK And Not Calc_Abort
     End Function
 
@@ -46,10 +55,15 @@ Partial Module Module_Subs
         Return Replace(Replace(Score & "", "Hi", ""), "Lo", "")
     End Function
 
+    ''' <summary>Whether column c of a judge table is a scoring judge's: under FPS 2 (RawShtInf(0, 21) "N") and 4 the chief judge does not score.</summary>
+    Private Function Scoring(ByVal Tab(,) As String, ByVal c As Integer) As Boolean
+        Return (Tab(c, 0) & "").Contains("Judge") And Not ((RawShtInf(0, 21) = "N" Or RawShtInf(0, 8) = "4") And (Tab(c, 0) & "").StartsWith("ChJudge"))
+    End Function
+
     Private Function PanelMean(ByVal Tab(,) As String, ByVal Row As Integer, ByRef SD As Double) As Double
         Dim Vals As New List(Of Double)
         For c = 1 To UBound(Tab, 1)
-            If (Tab(c, 0) & "").Contains("Judge") AndAlso IsNumeric(Unflag(Tab(c, Row))) Then Vals.Add(CDbl(Unflag(Tab(c, Row))))
+            If Scoring(Tab, c) AndAlso IsNumeric(Unflag(Tab(c, Row))) Then Vals.Add(CDbl(Unflag(Tab(c, Row))))
         Next
         SD = 0
         If Vals.Count = 0 Then Return 0
@@ -60,8 +74,9 @@ Partial Module Module_Subs
 
     ''' <summary>
     ''' Builds JdgMain for the judge on clipboard JdgCpb in sequence SeqNo: row 0 the titles, then
-    ''' two rows a pilot (the judge's marks per figure, then the panel's average), then a totals
-    ''' row. The last four columns hold the judge's score, his processed score (Tab7Dat) after
+    ''' two rows a pilot (the judge's marks per figure, "Lo "/"Hi " before FairPlay's fails, then
+    ''' the scoring judges' average, HZ where the figure is HZ for all), then a totals row. The
+    ''' last four columns hold the judge's score, his processed score (Tab7Dat) after
     ''' "Hi "/"Lo " when FairPlay flagged it or it is over one panel SD from the panel, the judge's
     ''' ranking of the pilot and its difference from the panel's ranking. Also gives the level,
     ''' pilot count, the judge's header (clipboard number, name and "(NAT)"), name, column and
@@ -93,7 +108,7 @@ Partial Module Module_Subs
         Figs.Sort() : NF = Figs.Count
         Dim Lx As Integer = NF + 4
         ReDim JdgMain(Lx, 2 * Pilots + 1)
-        JdgMain(0, 0) = SeqHeader & "   ●   Judge " & JdgHeader.Substring(2)
+        JdgMain(0, 0) = SeqHeader
         For f = 1 To NF : JdgMain(f, 0) = "Fig " & Figs(f - 1) : Next
         JdgMain(Lx - 3, 0) = "Score" : JdgMain(Lx - 2, 0) = "Asmnt" : JdgMain(Lx - 1, 0) = "J-rank" : JdgMain(Lx, 0) = "Diff"
         Dim JdgSc(Pilots), PanSc(Pilots) As Double
@@ -111,8 +126,11 @@ Partial Module Module_Subs
                 If Strings.Right(Key, 3) = CStr(Pn).PadLeft(3, "0"c) Then
                     f = Figs.IndexOf(CInt(Val(Mid(Key, Len(Key) - 5, 2)))) + 1
                     If f >= 1 Then
-                        JdgMain(f, 2 * p - 1) = Trim(Tab1Dat(Jcol, r) & "")
+                        ' FairPlay's low/high fails (Tab3Dat) are shown "Lo "/"Hi " before the mark
+                        JdgMain(f, 2 * p - 1) = If(Tab3Dat(Jcol, r) = "MS:HI", "Hi ", If(Tab3Dat(Jcol, r) = "MS:LO" Or Tab3Dat(Jcol, r) = "MS:PZ", "Lo ", "")) & Trim(Tab1Dat(Jcol, r) & "")
                         JdgMain(f, 2 * p) = Format(PanelMean(Tab1Dat, r, SD), "0.0")
+                        ' a figure that is HZ for every scoring judge (Tab2Dat) is HZ for the panel
+                        If Enumerable.Range(1, UBound(Tab2Dat, 1)).All(Function(c) Not Scoring(Tab2Dat, c) OrElse Tab2Dat(c, r) = "HZ") Then JdgMain(f, 2 * p) = "HZ"
                     End If
                 End If
             Next
@@ -140,7 +158,8 @@ Partial Module Module_Subs
     ''' 1 pilot, 2 team, 3-4 the judge's and the panel's value, 5 the figure, 6 on each judge of
     ''' the panel (second row: each judge's processed mark or score, Tab4Dat or Tab7Dat), then an
     ''' empty column, with no header (JdgSubS two, as the web page reads its judges up to the third
-    ''' last column).
+    ''' last column). The judge's own value reads "Lo "/"Hi " before it, the chief judge's HZ
+    ''' "CHZ" under FairPlay; a judge who does not score (FPS 2) shows no values.
     ''' MarkAnoms and ScoreAnoms say whether any was found; also fills SmryDat and HistDat.
     ''' </summary>
     Public Function CreateJudgeSubAnalysisTable(ByVal JdgCpb As Integer, ByRef PilotsOK As Boolean, ByRef ScoreAnoms As Boolean,
@@ -190,9 +209,15 @@ Partial Module Module_Subs
         Cells(5) = Fig
         For c = 1 To UBound(Tab, 1)
             Cells(5 + c) = Trim(Tab(c, Row) & "")
+            ' a judge who does not score (the chief judge of FPS 2) shows only his HZ
+            If Not Scoring(Tab, c) And IsNumeric(Cells(5 + c)) Then Cells(5 + c) = ""
             If IsNumeric(Unflag(Cells(5 + c))) Then Cells(5 + c) = Strings.Left(Cells(5 + c), Len(Cells(5 + c)) - Len(Unflag(Cells(5 + c)))) & Format(CDbl(Unflag(Cells(5 + c))), "0.0#")
-            If c <= UBound(Proc, 1) AndAlso IsNumeric(Unflag(Proc(c, Row))) Then Cells(W + 6 + c) = Format(CDbl(Unflag(Proc(c, Row))), "0.0#")
+            If Scoring(Tab, c) AndAlso IsNumeric(Unflag(Proc(c, Row))) Then Cells(W + 6 + c) = Format(CDbl(Unflag(Proc(c, Row))), "0.0#")
+            ' the chief judge's HZ, which zeroes the figure for all under FairPlay, reads "CHZ"
+            If Cells(5 + c) = "HZ" And RawShtInf(0, 8) <> "3" And (Tab(c, 0) & "").StartsWith("ChJudge") Then Cells(5 + c) = "CHZ"
         Next
+        ' the judge's own value says whether it is low or high, as the page and the print read it
+        If Unflag(Cells(5 + Jcol)) = Cells(5 + Jcol) Then Cells(5 + Jcol) = If(Val(Cells(5 + Jcol)) < Av, "Lo ", "Hi ") & Cells(5 + Jcol)
         Return Cells
     End Function
 
@@ -225,20 +250,38 @@ Partial Module Module_Subs
     End Function
 
     ''' <summary>
-    ''' Draws the ranking-index line of a judge ("J") or of the contest ("C"): the title and team,
-    ''' the mean RI over Count and a bar, 40 points for an RI of 1, at LeftSide on the page. Yadd
-    ''' moves below it.
+    ''' Draws the ranking-index chart of a judge, for one sequence ("J") or over the chosen sequences
+    ''' ("C"): the title and team, his RI (Count sequences in it), then for each team whose pilots
+    ''' flew (RI_Compare row 49) his signed RI contributions for that team's pilots (his row of
+    ''' RI_Compare, found by his name): a bar right of the axis where he ranked them higher than
+    ''' the panel, left where lower, scaled to the largest contribution of all. Drawn at LeftSide
+    ''' on the page, Tnum wide; Yadd moves below it.
     ''' </summary>
     Public Function RiJudgeNationChart(ByVal Kind As String, ByVal Title As String, ByVal Team As String, ByVal TLAs As Integer,
                                        ByVal LeftSide As Integer, ByVal RI As Object, ByVal Count As Integer,
                                        ByVal e As Printing.PrintPageEventArgs, ByRef Yadd As Integer) As Boolean
-        Dim Ri1 As Double = Val(CStr(RI)) / Math.Max(Count, 1)
-        Dim Lab As String = If(Kind = "J", "Judge ", "Contest ") & Trim(Title) & If(Trim(Team) > "", " (" & Trim(Team) & ")", "") &
-                            "   RI = " & Format(Ri1, "0.000") & If(TLAs > 0, "   Nations: " & TLAs, "")
+        Dim Nm As String = Trim(Split(Trim(Title), " (")(0))
+        Dim Lab As String = "Judge " & Nm & If(Trim(Team) > "", " (" & Trim(Team) & ")", "") &
+                            "   RI = " & Format(Val(CStr(RI)), "0.00") & If(Count > 1, " [" & Count & "]", "")
         e.Graphics.DrawString(Lab, FntArial_08R, Brushes.Black, PmrgL + LeftSide, PmrgT + Yadd)
-        Yadd += 14
-        e.Graphics.FillRectangle(Brushes.SteelBlue, CInt(PmrgL + LeftSide), CInt(PmrgT + Yadd), CInt(Math.Min(Math.Abs(Ri1) * 40, PrintMaxWidth)), 8)
-        Yadd += 14
+        Yadd += 16
+        Dim Row As Integer = 0, Mx As Double = 0, V As Double, W As Integer, Y0 As Integer = Yadd
+        For r = 1 To 49
+            If r < 49 AndAlso Nm > "" AndAlso Trim(Split(RI_Compare(r, 0) & "", " (")(0)) = Nm Then Row = r
+            For t = 1 To 41 : Mx = Math.Max(Mx, Math.Abs(Val(RI_Compare(r, t)))) : Next
+        Next
+        Tnum = 220
+        For t = 1 To 41
+            If RI_Compare(49, t) & "" = "" Then Continue For
+            V = If(Row > 0, Val(RI_Compare(Row, t)), 0)
+            W = If(Mx > 0, CInt(60 * Math.Abs(V) / Mx), 0)
+            e.Graphics.DrawString(RI_Compare(0, t), FntArial_07R, Brushes.Black, PmrgL + LeftSide, PmrgT + Yadd)
+            e.Graphics.DrawString(Format(V, "+0.00;-0.00;0"), FntArial_07R, Brushes.Black, PmrgL + LeftSide + 30, PmrgT + Yadd)
+            e.Graphics.FillRectangle(If(V < 0, Brushes.IndianRed, Brushes.SteelBlue), CInt(PmrgL + LeftSide + 150 - If(V < 0, W, 0)), CInt(PmrgT + Yadd + 3), W, 7)
+            Yadd += 12
+        Next
+        e.Graphics.DrawLine(Pens.DarkGray, CInt(PmrgL + LeftSide + 150), CInt(PmrgT + Y0), CInt(PmrgL + LeftSide + 150), CInt(PmrgT + Yadd))
+        Yadd += 8
         Return True
     End Function
 
@@ -255,11 +298,12 @@ Partial Module Module_Subs
         For b = 1 To 21 : HistDat(0, b) = Format((b - 1) / 2, "0.0") : Next
         HistDat(0, 22) = "HZ" : HistDat(0, 23) = If(PZ, "PZ", "SZ") : HistDat(0, 24) = "AV"
         For c = 1 To UBound(Tab4Dat, 1)
-            If Tab4Dat(c, 0) > "" Then Nj += 1
+            If Scoring(Tab4Dat, c) Then Nj += 1
         Next
         For r = 1 To UBound(Tab1Dat, 2)
             If Jc >= 1 And Jc <= UBound(Tab1Dat, 1) Then Cnt(1, HistBin(Tab1Dat(Jc, r))) += 1
             For c = 1 To Math.Min(UBound(Tab4Dat, 1), UBound(Tab1Dat, 1))
+                If Not Scoring(Tab1Dat, c) Then Continue For
                 If Tab1Dat(c, r) = "HZ" Or Tab1Dat(c, r) = "AVGE" Or Tab1Dat(c, r) = "PZ" Or Tab1Dat(c, r) = "SZ" Then
                     Cnt(2, HistBin(Tab1Dat(c, r))) += 1
                 ElseIf IsNumeric(Tab4Dat(c, r)) Then

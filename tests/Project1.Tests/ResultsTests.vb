@@ -248,8 +248,37 @@ Public Class ResultsTests
             o.Menu_Preview.Enabled = True                                       ' as checking a sequence does
             o.Menu_Preview.PerformClick()
             Assert.Equal("GBR", o.JdgDat2(0, 1 + 2))                           ' judge 1's team over his column
+            Assert.Equal(Trim(GetxSomeName("jg", 1)), o.JdgDat2(1, 1 + 2))     ' and his name
+            Assert.Equal("0_01", o.JdgDat2(61, 2 + 2))                          ' judge 2 ranks as the panel: RI 0 in one sequence
             Assert.True(PagesOf(o.PrintDocument1) >= 1)
             o.Close()
+        End Using
+    End Sub
+
+    ' FPS 2: the chief judge (judge 1, first on the panel) does not score; judge 3 puts pilot 2 above
+    ' pilot 1, judge 2 ranks as the panel.
+    <Fact>
+    Public Sub TheIndividualAnalysisUnderFps2LeavesOutTheChiefJudgeAndFindsEachJudgesRankingIndex()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("2", {"", "80", "70"}, {"", "70", "75"}, {"", "60", "60"})
+            PutX("seq01_flyorder", "001002003") : PutX("pilot003_active", "A") : PutX("fps2_on", "N")
+            PutX("marks_01p001J01", "HZ" & Space(38) & "  ") : SaveCtxFile()      ' the chief judge's HZ on figure 1
+            Dim j = Project1.My.MyProject.Forms.Frm_JudgeAnalysisIndividual
+            j.Show()
+            Assert.False(j.LstV_JdgSeq.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "1").Checked)
+            Msg_Text = ""
+            j.Menu_Preview.PerformClick()
+            PagesOf(j.PrintDocument1)
+            Dim Av As Double = AVsAndSDs(97, 2)
+            Assert.DoesNotContain("Issue in Sequence", Msg_Text)                  ' judge 3's block was found
+            ' judge 2's table: the panel's sequence scores and marks without the chief judge's
+            Assert.Equal(Format((Val(Tab6Dat(2, 1)) + Val(Tab6Dat(3, 1))) / 2, "0.0"), JdgMain(UBound(JdgMain, 1) - 2, 2))
+            Assert.Equal("HZ", JdgMain(1, 2))                                   ' figure 1 of pilot 1 is HZ for all
+            j.Menu_Preview.PerformClick()
+            PagesOf(j.PrintDocument1)
+            Assert.Equal(Av, AVsAndSDs(97, 2), 6)                                ' a second preview, the same style sums
+            j.Close()
         End Using
     End Sub
 
@@ -286,6 +315,10 @@ Public Class ResultsTests
             Dim j = Project1.My.MyProject.Forms.Frm_JudgeAnalysisIndividual
             j.Show()
             j.Menu_Preview.PerformClick()
+            PagesOf(j.PrintDocument1)                                           ' ends on judge 3's score anomalies
+            Assert.StartsWith("Lo ", JdgSubS(5 + 3, 1))                         ' his own score, low for pilot 1
+            Assert.StartsWith("Hi ", JdgSubS(5 + 3, 3))
+            Assert.Equal("", JdgSubS(5 + 4, 2) & "")                            ' the unheaded column stays empty
             j.Close()
             Dim El As Double = 100 * (2 / 3) / (23 / 3) / 3
             Assert.Equal({"FRA", "GBR"}, {RI_Compare(0, 6), RI_Compare(0, 7)})
