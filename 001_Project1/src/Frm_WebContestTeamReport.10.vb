@@ -37,11 +37,15 @@ Partial Public Class Frm_WebContestTeamReport
 
         For n = 1 To UBound(Mtx, 2)
             If Trim(Mtx(0, n)) = "" Then Continue For
+            ' As the printed results: higher class pilots excluded, pilots with a blank (unmarked) or
+            ' disqualified sequence left out when the report excludes them
+            If GetX(Rtok & "hcranking") = "E" And GetX("pilot" & Strings.Right(Mtx(0, n), 3) & "_hc1") = "H" Then Continue For
+            If Enumerable.Range(7, Last - 9).Any(Function(k) (Trim(Mtx(k, n)) = "" And GetX(Rtok & "unmarked") = "E") Or (Trim(Mtx(k, n)).StartsWith("D") And GetX(Rtok & "disq") = "E")) Then Continue For
             RowTx = "<!--L1-->" & vbCrLf & "<tr>"
             For Each c In ResultCols(Last)
                 CellTx = Trim(Mtx(c, n))
                 If c >= 7 And c <= Last - 2 And IsNumeric(CellTx) Then CellTx = Format(CDbl(CellTx), Df2)
-                If c = Last - 1 And IsNumeric(CellTx) Then CellTx = Format(CDbl(CellTx), Df2) & "%"
+                If c = Last - 1 And IsNumeric(CellTx) Then CellTx = Format(CDbl(CellTx), Df3) & "%"
                 If c >= 7 And c < Last - 2 And CellTx > "" Then
                     Tx = "pilot_p" & Strings.Right(Mtx(0, n), 3) & "s" & Mid(ReportSeqs, 2 * (c - 6) - 1, 2) & ".htm"
                     If My.Computer.FileSystem.FileExists(WebStoreFolder & "/" & Tx) Then
@@ -81,7 +85,11 @@ Partial Public Class Frm_WebContestTeamReport
         Page = TxReplace(Page, "contest_date", NameEvent & " at " & NameAirfield & ", " & NameDateRange, 1)
         Page = TxReplace(Page, "DRARATIA_ver", SoftVer, 1)
         Page = TxReplace(Page, "made_date", MakeConVerTimeDate(), 1)
-        If Chk_ProvFinal.Checked Then Page = TxReplace(Page, "prov_final", "Provisional results", 1) Else Page = TxReplace(Page, "prov_final", "", 1)
+        ' Flag 10: "Final" once every sequence of the report is locked, as the printed results say
+        Dim ProvFinal As String = ""
+        OptAdd_ProvOrFinal(ProvFinal, ReportSeqs)
+        If ProvFinal > "" Then ProvFinal = Mid(ProvFinal, 4) & " results"
+        Page = TxReplace(Page, "prov_final", ProvFinal, 1)
         ' Flag 40: pages reload themselves every 5 minutes.
         If Mid(Flags, 40, 1) = "Y" Then
             Page = TxReplace(Page, "<!--Refresh-->", "<meta http-equiv=" & Chr(34) & "refresh" & Chr(34) & " content=" & Chr(34) & "300" & Chr(34) & ">", 1)
@@ -107,7 +115,7 @@ Partial Public Class Frm_WebContestTeamReport
         Tc = Frm_ResultsTeamPrint.Tcols
         RowTx = "<tr><th>Team</th><th>Pilot</th>"
         For c = 5 To Tc - 6
-            RowTx &= "<th>" & TeamDat(c, 0) & "</th>"
+            RowTx &= "<th>" & Trim(Frm_ResultsTeamPrint.PrtMtx(c + 2, 0)) & "</th>"
         Next
         RowTx &= "<th>Total</th><th>Team total</th><th>Average</th><th>Rank</th></tr>"
         Rmaster = TxReplace(Rmaster, "<!--TableHead-->", RowTx, 1)
@@ -120,7 +128,7 @@ Partial Public Class Frm_WebContestTeamReport
                 RowTx &= TeamCell(TeamDat(c, n))
             Next
             RowTx &= TeamCell(FmtScore(TeamDat(Tc - 5, n))) & TeamCell(FmtScore(TeamDat(Tc - 2, n))) &
-                     TeamCell(FmtScore(TeamDat(Tc - 1, n))) & TeamCell(TeamDat(Tc, n)) & "</tr>" & vbCrLf
+                     TeamCell(FmtScore(TeamDat(Tc - 1, n))) & TeamCell(Strings.Right(TeamDat(Tc, n), 2)) & "</tr>" & vbCrLf
             AltLineColour(BgOnOff, Tc - 4, RowTx)
             Rows.Append(RowTx)
         Next
@@ -165,6 +173,9 @@ Partial Public Class Frm_WebContestTeamReport
         For c = 1 To Nf
             TxRawMarks.Append("<th>" & c & "</th>")
         Next
+        For c = 1 To 3                                  ' the overall K's (positioning ...), marks columns 21-23
+            If RawShtInf(2, c) > "" Then TxRawMarks.Append("<th>" & Trim(Mid(RawShtInf(2, c), 5)) & "</th>")
+        Next
         TxRawMarks.Append("</tr>" & vbCrLf)
         For r = 1 To Math.Min(Nj, 15)
             If Trim(PilotMarks(r, 1)) = "" Then Continue For
@@ -172,8 +183,11 @@ Partial Public Class Frm_WebContestTeamReport
             For c = 1 To Nf
                 Tx &= TeamCell(RawMark(PilotMarks(r, c)))
             Next
+            For c = 1 To 3
+                If RawShtInf(2, c) > "" Then Tx &= TeamCell(RawMark(PilotMarks(r, 20 + c)))
+            Next
             Tx &= "</tr>" & vbCrLf
-            AltLineColour(BgOnOff, Nf + 1, Tx)
+            AltLineColour(BgOnOff, Nf + 1 + CInt(Val(RawShtInf(0, 2))), Tx)
             TxRawMarks.Append(Tx)
         Next
         Rmaster = TxReplace(Rmaster, "<!--TableRows-->", TxRawMarks.ToString, 1)
