@@ -125,7 +125,7 @@ Partial Public Class Frm_WebContestTeamReport
                 Loop Until d1 > 2
             End If
         End If
-        TtlK = Val(RawShtInf(3, 1)) + Val(RawShtInf(3, 2)) + Val(RawShtInf(3, 3))
+        TtlK = Val(RawShtInf(0, 10))                                ' the sequence's total K (figures and overall K's)
         TtlK += Val(GetX("seq" & Format(SequenceNumber, "00_kmaxdiff"))) + Val(GetX("seq" & Format(SequenceNumber, "00_kmaxsame")))
         ' The maximum possible score is ten per K, so a TtlK of 350 shows 3500.
         Nm = TtlK * 10.0

@@ -38,9 +38,10 @@ Partial Public Class Frm_WebContestTeamReport
         ReDim TxStore1(UBound(TxStore4, 1), UBound(TxStore4, 2))
         Array.Copy(TxStore4, RptSeqInf, (Nrows + 1) * (Ncols + 1)) 'FP
 
-        For I = 1 To UBound(TxStore4, 2)
-            If TxStore4(0, I) = CStr(RepSeq) Then
-                Level = TxStore4(1, I)
+        ' RptSeqInf(sequence of the report, 0 number .. 2 level)
+        For I = 1 To UBound(TxStore4, 1)
+            If Val(TxStore4(I, 0)) = RepSeq Then
+                Level = TxStore4(I, 2)
                 Exit For
             End If
         Next

@@ -832,9 +832,9 @@ Partial Public Class Frm_WebContestTeamReport
         PilotNumber = PilotNo
         GetPilotMarks()
         ScoreSheetPenalties()       'Sets up pens part of the FpTotals sheet
-        ' This replaces the K-value sum built in the figure loop with totals from sheet info plus
-        ' the kmax settings.
-        TtlSqFSC = Val(RawShtInf(3, 1)) + Val(RawShtInf(3, 2)) + Val(RawShtInf(3, 3))
+        ' This replaces the K-value sum built in the figure loop with the sequence's total K from
+        ' the sheet info plus the kmax settings.
+        TtlSqFSC = Val(RawShtInf(0, 10))
         TtlSqFSC += Val(GetX("seq" + Format(SequenceNumber, "00_kmaxdiff"))) + Val(GetX("seq" + Format(SequenceNumber, "00_kmaxsame")))
         CellTxt = TtlPltScore.ToString("F2")
         TxPensToEnd = TxReplace(TxPensToEnd, "Ptotal", CellTxt, 1)
