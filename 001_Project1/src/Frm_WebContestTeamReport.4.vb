@@ -398,6 +398,8 @@ Partial Public Class Frm_WebContestTeamReport
 
         Frm_ResultsCalculate.Height = ResCalcHt
         GetWebStuffReady(sender, e, ResFname, TeamFname)
+        ' The score sheets were made by that calculation; later (printed) calculations make none
+        WebSheets = False
 
         If Calc_Abort = True Or Calc_Prblm = True Then
             If Calc_NoMrk = True Then
