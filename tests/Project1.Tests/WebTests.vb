@@ -71,7 +71,55 @@ Public Class WebTests
             Assert.True(Page.IndexOf(GetxSomeName("pilot", 1)) < Page.IndexOf(GetxSomeName("pilot", 2)))
             Assert.Contains("1504.00", Page)
             Assert.DoesNotContain("<!--", Page)
+            Assert.Contains("<th>Positioning</th>", File.ReadAllText(Web & "/pilot_p001s01.htm"))   ' the overall K's marks too
             r.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ResultsPage_LeavesOutThePilotsTheReportExcludes_AndSaysFinalWhenLocked()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            ' sequences 1 and 2, both locked: pilot 1 higher class (excluded), pilot 2 without marks in 2 (excluded)
+            PutX("report001_seqs", "0102") : PutX("report001_hcranking", "E") : PutX("report001_disq", "D") : PutX("report001_unmarked", "E")
+            PutX("pilot001_hc1", "H") : PutX("seq01_lock", "Y") : PutX("seq02_lock", "Y")
+            For j = 1 To 3
+                PutX("marks_01p003J0" & j, String.Concat(Enumerable.Repeat("90", 10)) & Space(20) & "90")
+                For Each p In {"001", "003"}
+                    PutX("marks_02p" & p & "J0" & j, String.Concat(Enumerable.Repeat("90", 10)) & Space(20) & "90")
+                Next
+            Next
+            SaveCtxFile()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            r.Close()
+            Dim Page As String = File.ReadAllText(Web & "/results_seq01seq02.htm")
+            Assert.Contains(GetxSomeName("pilot", 3), Page)
+            Assert.DoesNotContain(GetxSomeName("pilot", 1), Page)
+            Assert.DoesNotContain(GetxSomeName("pilot", 2), Page)
+            Assert.Contains("90.000%", Page)                                   ' to three decimals, as printed
+            Assert.Contains("Final results", Page)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintedResults_AfterTheWebPages_MakeNoWebScoreSheets()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            r.Close()
+            File.Delete(Web & "/pilot_p001s01.htm")
+            OK = True                                                            ' the print form's Load reads OK as it stands
+            Dim p = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
+            p.Show()
+            Dim Txt = Path.Combine(DirWork, "results.txt")
+            p.MakeTextResultsReport(Txt, "R")
+            Assert.Contains(GetxSomeName("pilot", 1), File.ReadAllText(Txt))
+            Assert.False(File.Exists(Web & "/pilot_p001s01.htm"))
+            p.Close()
         End Using
     End Sub
 
@@ -215,6 +263,8 @@ Public Class WebTests
             r.Close()
             Dim Page As String = File.ReadAllText(Web & "/team_seq01.htm")
             Assert.Contains(GetX("pilot001_nat"), Page)
+            Assert.Contains("<th>" & GetX("seq01_title") & "</th>", Page)
+            Assert.Contains(">1</td></tr>", Page)                              ' the team's rank, as printed
             Assert.DoesNotContain("<!--", Page)
         End Using
     End Sub
@@ -253,8 +303,15 @@ Public Class WebTests
             SaveCtxFile()
             Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
             r.Show()
-            Run(r, "Output_Preview_Click", r.Output_Preview)
-            Assert.Contains(GetxSomeName("pilot", 1), File.ReadAllText(Web & "/pilot_p001s01.htm"))
+            For Each Size In {"Nrm", "Min"}
+                PutX("report001_scoreshtsize", Size) : SaveCtxFile()
+                Run(r, "Output_Preview_Click", r.Output_Preview)
+                Dim Sheet As String = File.ReadAllText(Web & "/pilot_p001s01.htm")
+                Assert.Contains(GetxSomeName("pilot", 1), Sheet)
+                Assert.Contains("Sports : " & GetX("seq01_title"), Sheet)
+                Assert.Contains("(80.000)", Sheet)                             ' 1504 of 10 x 188, as printed
+                Assert.DoesNotContain("MxP", Sheet)
+            Next
             r.Close()
         End Using
     End Sub
