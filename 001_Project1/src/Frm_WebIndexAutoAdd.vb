@@ -27,6 +27,8 @@ Public Class Frm_WebIndexAutoAdd
 
             'form a listbox entry from the js_retreive details
             Dim RepSeqL As String = ""
+            ' The seqs part of the page name this form gives the report, e.g. "seq01seq02"
+            Dim RepSeqF As String = ""
 
             ' set a checking variable to filter the reports which already exist
             ' in the Web Index page
@@ -64,6 +66,7 @@ Public Class Frm_WebIndexAutoAdd
                 For LnPntr = 1 To Ln Step 2
                     SeqTxt = Mid(RetrTest, LnPntr, 2)
                     RepSeqL = RepSeqL & " " & SeqTxt & ","
+                    RepSeqF &= "seq" & SeqTxt
                 Next
                 ' trim off the comma at the end of RepSeqL
                 RepSeqL = Microsoft.VisualBasic.Left(RepSeqL, Len(RepSeqL) - 1)
@@ -89,6 +92,8 @@ Public Class Frm_WebIndexAutoAdd
                         RetrRef = Frm_WebIndexPage.LstV_IndexItems.Items(Item).Text
                         If Not RetrRef.StartsWith("http") Then
                             'this is a report link 
+                            ' A link to the page added for this report (results_seq01.htm) is a match
+                            If Mid(RetrRef, LastSlash(RetrRef) + 1) = "results_" & RepSeqF & ".htm" Then RefExists = True : Exit For
                             LnPntr = InStrRev(RetrRef, "R")
                             RetrRef = Mid(RetrRef, LnPntr + 1, 3)
                             If RetrRef = CStr(Num).PadLeft(3, "0"c) Then
@@ -134,7 +139,7 @@ Public Class Frm_WebIndexAutoAdd
                 ' remove the check.
                 Lstv_RsltReps.Items(sel(0)).Checked = False
             Else
-                If Lstv_RsltReps.Items(sel(0)).ForeColor <> Color.Gray Then
+                If Lstv_RsltReps.Items(sel(0)).ForeColor <> Color.DimGray Then
                     Lstv_RsltReps.Items(sel(0)).Checked = True
                 End If
             End If

@@ -31,7 +31,7 @@ Partial Public Class Frm_WebIndexPage
         Btn_BulletShow.Refresh()
     End Sub
 
-    Private Sub Btn_BrowseLogo_Click(sender As System.Object, e As System.EventArgs) Handles ToolStrip_BrowseForLogoPath.Click
+    Private Sub Btn_BrowseLogo_Click(sender As System.Object, e As System.EventArgs) Handles Btn_BrowseLogo.Click, ToolStrip_BrowseForLogoPath.Click
         If Trim(Lab_WebStoreFolder.Text) = "" Then
             Msg_Text = "First ..."
             Msg_Text &= "¦You must establish the 'Web Store Folder'"

@@ -496,6 +496,8 @@ Partial Public Class Frm_WebIndexPage
             ' then appends its own CrLf. Example: i = 100 and k = 150 copy positions 100 to 147,
             ' which is 48 characters.
             BulletLineMidX = Mid(Rmaster, i, k - i - 2) & vbCrLf
+            ' The template's own line is taken out, and each item adds its copy in list order.
+            Rmaster = Strings.Left(Rmaster, i - 1) & Strings.Mid(Rmaster, k)
 
         Else
 
@@ -518,20 +520,15 @@ Partial Public Class Frm_WebIndexPage
 
             If A <> Trim(Bar) Then
 
-                ' The first item fills the template's own bullet line. Each later item first
-                ' inserts a fresh copy before the last M2 marker, so the LinkItem and MiTeM
-                ' replacements below land in that copy.
-                If w > 0 Then
+                ' Each item first inserts a fresh copy of the bullet line before the last M2
+                ' marker, so the LinkItem and MiTeM replacements below land in that copy.
+                i = InStrRev(Rmaster, "<!--M2-->", -1, CompareMethod.Binary)
 
-                    i = InStrRev(Rmaster, "<!--M2-->", -1, CompareMethod.Binary)
+                Rmaster = Strings.Left(Rmaster, i - 1) & BulletLineMidX & Strings.Right(Rmaster, Len(Rmaster) - i + 1)
 
-                    Rmaster = Strings.Left(Rmaster, i - 1) & BulletLineMidX & Strings.Right(Rmaster, Len(Rmaster) - i + 1)
+                i = InStrRev(Rbrowse, "<!--M2-->", -1, CompareMethod.Binary)
 
-                    i = InStrRev(Rbrowse, "<!--M2-->", -1, CompareMethod.Binary)
-
-                    Rbrowse = Strings.Left(Rbrowse, i - 1) & BulletLineMidX & Strings.Right(Rbrowse, Len(Rbrowse) - i + 1)
-
-                End If
+                Rbrowse = Strings.Left(Rbrowse, i - 1) & BulletLineMidX & Strings.Right(Rbrowse, Len(Rbrowse) - i + 1)
 
                 B = LstV_IndexItems.Items(w + 1).Text
 

@@ -789,6 +789,8 @@ Partial Public Class Frm_WebIndexPage
         Me.Separator_Panel.Visible = False
         Me.Separator_Panel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel4.Controls.Add(Me.Separator_Panel)
+        ' In front of the item list it opens over.
+        Me.Separator_Panel.BringToFront()
         '
         'Lab_Tx
         '

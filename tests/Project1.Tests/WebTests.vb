@@ -90,11 +90,20 @@ Public Class WebTests
             Run(p, "Btn_UpUp_Click")
             Assert.Equal({"Photos", "1", "Overall", "2"}, {p.LstV_IndexItems.Items(0).Text, p.LstV_IndexItems.Items(0).SubItems(1).Text,
                                                           p.LstV_IndexItems.Items(2).Text, p.LstV_IndexItems.Items(2).SubItems(1).Text})
+            ' a separator put below item 1 and moved to the top; auto-add shows the listed report grey
+            p.LstV_IndexItems.Items(0).Selected = True
+            Run(p, "Btn_Separator_Click") : Run(p, "Btn_InsertSep_Click")
+            p.LstV_IndexItems.Items(2).Selected = True
+            Run(p, "Btn_UpUp_Click")
+            Run(p, "Btn_AddKeyReports_Click")
+            Assert.Equal(System.Drawing.Color.DimGray, Project1.My.MyProject.Forms.Frm_WebIndexAutoAdd.Lstv_RsltReps.Items(0).ForeColor)
             p.Btn_SaveAndClose.PerformClick()
             Dim Page As String = File.ReadAllText(Web & "/indexpage.htm")
             Assert.Contains("<a href=""photos.htm"">Photos</a>", Page)
             Assert.Contains("<a href=""results_seq01.htm"">Overall</a>", Page)
-            Assert.Equal("Overall", GetX("web_indextext02"))
+            Assert.True(Page.IndexOf("125x1Grey.gif") < Page.IndexOf("photos.htm"))
+            Assert.DoesNotContain("MiTeM", Page)
+            Assert.Equal("Overall", GetX("web_indextext03"))
 
         End Using
     End Sub
