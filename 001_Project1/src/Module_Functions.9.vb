@@ -3,7 +3,7 @@ Partial Module Module_Functions
     ''' <summary>
     ''' Fills a combo with the results reports of the contest file, one line per reportNNN_title,
     ''' as "RepNN  title" in report-number order, with the report used last (Flags position 39)
-    ''' selected, else the first.
+    ''' selected, else the first. OK says whether there is any.
     ''' </summary>
     Public Function ReportsComboBuild(ByVal ThisCombo As ComboBox) As Integer
         Dim n As Integer = 0
@@ -15,6 +15,7 @@ Partial Module Module_Functions
         GetxFlags()
         Dim Last As Integer = Asc(Mid(Flags & Space(39), 39, 1)) - 32
         If n > 0 Then ThisCombo.SelectedIndex = If(Last >= 1 And Last <= n, Last - 1, 0)
+        OK = n > 0
         Return n
     End Function
 

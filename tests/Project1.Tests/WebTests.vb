@@ -112,9 +112,9 @@ Public Class WebTests
             Run(r, "Output_Preview_Click", r.Output_Preview)
             r.Close()
             File.Delete(Web & "/pilot_p001s01.htm")
-            OK = True                                                            ' the print form's Load reads OK as it stands
             Dim p = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
             p.Show()
+            Assert.True(p.Visible)                                               ' the print form opens after the web output
             Dim Txt = Path.Combine(DirWork, "results.txt")
             p.MakeTextResultsReport(Txt, "R")
             Assert.Contains(GetxSomeName("pilot", 1), File.ReadAllText(Txt))
