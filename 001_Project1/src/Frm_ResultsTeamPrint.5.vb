@@ -176,7 +176,8 @@ Partial Public Class Frm_ResultsTeamPrint
                     Next
                 End If
             Next
-            fullTeamsOnly = Mid(Module_Variables.Flags, 20, 1)
+            ' Tfull is the "Full size teams only" box (flag 20 holds it inverted)
+            fullTeamsOnly = If(Tfull, "Y", "N")
             If fullTeamsOnly = "Y" Then
                 For n = 1 To UBound(Module_Variables.TeamDat, 2)
                     teamName = Module_Variables.TeamDat(0, n)

@@ -107,16 +107,12 @@ Partial Public Class Frm_ResultsTeamPrint
             Rtok = "report" & CStr(ReportNmbr).PadLeft(3, "0") & "_"
 
             '.^
-            'Get Report preamble from Flags(19) which stores a Y if only complete team scores otherwise the N highlights where scores were inserted
+            'Get Report preamble from the Full size teams only box: only complete team scores, otherwise the N highlights where scores were inserted
             '      Flags(24) holds the reportnumber to which these should be copied. If not parent or child then zero
             '              ^^Note. This test is spurious if that can be badly initialised as it almost always is
             '.^
 
-            If Mid(Flags, 20, 1) = "Y" Then
-                FullTeamReqd = True
-            Else
-                FullTeamReqd = False
-            End If
+            FullTeamReqd = Chk_FullTeamSize.Checked
             FSteams = "F"
 
             ' The last column of TeamDat holds rank text on a team's first row and is empty on its

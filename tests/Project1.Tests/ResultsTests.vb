@@ -185,6 +185,13 @@ Public Class ResultsTests
             Assert.True(PagesOf(t.PrintDocument1) >= 1)
             t.Menu_Textfile.PerformClick()
             Assert.Contains("GBR", File.ReadAllText(Directory.GetFiles(DirWork, "Team Results for - *.txt").Single()))
+            ' a team of two is short of three: listed unless "Full size teams only" is ticked
+            t.Txt_TeamMemNo.Text = "3"
+            For Each Full In {False, True}
+                t.Chk_FullTeamSize.Checked = Full
+                t.Menu_Preview.PerformClick()
+                Assert.Equal(Not Full, Enumerable.Range(1, UBound(TeamDat, 2)).Any(Function(n) TeamDat(0, n) = "GBR"))
+            Next
             t.Close()
         End Using
     End Sub
