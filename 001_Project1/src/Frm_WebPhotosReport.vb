@@ -393,6 +393,8 @@ Public Class Frm_WebPhotosReport
         For Pno = 1 To PilotCount
             Pname = Trim(CStr(GetxSomeName("pilot", Pno)))
             If Pname = "" Then Continue For
+            ' withdrawn pilots only when the photo print formats show them (flag 21)
+            If GetX("pilot" & CStr(Pno).PadLeft(3, "0"c) & "_active") <> "A" And Mid(Flags, 21, 1) <> "Y" Then Continue For
             Photo = CStr(GetX("pilot" & CStr(Pno).PadLeft(3, "0"c) & "_name1")) & " " & CStr(GetX("pilot" & CStr(Pno).PadLeft(3, "0"c) & "_name2"))
             FixBadChrs(Photo, False, False, False)
             If Not My.Computer.FileSystem.FileExists(DirPhot & "/" & Photo & ".jpg") Then Continue For

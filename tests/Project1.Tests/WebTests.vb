@@ -256,6 +256,10 @@ Public Class WebTests
             Assert.Contains("photo_" & NameToHex(Name) & "_l.jpg", Page)
             Assert.True(File.Exists(Web & "/photo_" & NameToHex(Name) & "_l.jpg"))
             Assert.DoesNotContain(GetxSomeName("pilot", 2), Page)
+            ' a withdrawn pilot is left out unless the photo print formats show the withdrawn (flag 21)
+            PutX("pilot001_active", "W") : GetxFlags() : Mid(Flags, 21, 1) = "N" : PutxFlags()
+            Run(w, "Btn_Proceed_Click")
+            Assert.DoesNotContain("photo_" & NameToHex(Name) & "_l.jpg", File.ReadAllText(Web & "/photos.htm"))
             w.Close()
         End Using
     End Sub
