@@ -179,6 +179,8 @@ Partial Friend Class Frm_ResultsReportPrint
             End If
             ' Filtered pilots produce no row at all.
             If Not SexOK Or Not PilotsOK Then Continue For
+            ' Excluded higher-class pilots likewise, before any of their row is written
+            If HcRnk = "E" And GetX("pilot" & pln & "_hc1") = "H" Then Continue For
             s = Trim(PrtMtx(1, Jcount))
 
             If IsNumeric(s) Then

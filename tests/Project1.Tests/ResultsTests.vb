@@ -162,6 +162,11 @@ Public Class ResultsTests
             r.MakeTextResultsReport(Txt, "R")
             Assert.Contains("John Smith", File.ReadAllText(Txt))
             Assert.Contains(Format(1504, Df2), File.ReadAllText(Txt))
+            ' a higher-class pilot the report excludes leaves no part of his line
+            PutX("report001_hcranking", "E") : PutX("pilot001_hc1", "H") : SaveCtxFile()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.DoesNotContain("John Smith", File.ReadAllText(Txt))
+            Assert.Contains("Jane Brown", File.ReadAllText(Txt))
             r.Close()
         End Using
         Dim Csv = Path.Combine(Environment.CurrentDirectory, "results.csv")
