@@ -89,8 +89,8 @@ Partial Public Class Frm_ProcMarkSheets
                 If GetX(FoStt + "lev1") = Seq Or GetX(FoStt + "lev2") = Seq Then
                     OK = True
                     FoTxt = ""
-                    ' For example, sequence 3 and pilot 7 give "disqual03p007".
-                    DplStt = CStr(GetX("disqual" + CStr(SequenceNumber).PadLeft(2, "0"c) + "p" + CStr(p).PadLeft(3, "0"c)))
+                    ' For example, sequence 3 and pilot 7 give "disqual03_p007".
+                    DplStt = CStr(GetX("disqual" + CStr(SequenceNumber).PadLeft(2, "0"c) + "_p" + CStr(p).PadLeft(3, "0"c)))
                     If DplStt > "" Then
                         ' A stored disqualification whose first two characters are below 50 drops
                         ' the pilot. Values of 50 or more keep the pilot, but the fly-order scan

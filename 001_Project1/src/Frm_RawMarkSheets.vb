@@ -254,9 +254,9 @@ Public Class Frm_RawMarkSheets
                     OK = True
                     r = ""
                     Dim sp As String = CStr(w)
-                    ' The key is built like "disqual03p007". A value whose first two characters
+                    ' The key is built like "disqual03_p007". A value whose first two characters
                     ' read below 50 adds " - Disq." to the name.
-                    Xspo = GetX("disqual" & CStr(SequenceNumber).PadLeft(2, Chr(48)) & "p" & CStr(w).PadLeft(3, Chr(48)))
+                    Xspo = GetX("disqual" & CStr(SequenceNumber).PadLeft(2, Chr(48)) & "_p" & CStr(w).PadLeft(3, Chr(48)))
                     If Xspo > "" Then
                         If Val(Strings.Left(Xspo, 2)) < 50 Then
                             r = " - Disq."

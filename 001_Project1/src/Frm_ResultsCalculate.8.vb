@@ -245,6 +245,11 @@ Partial Public Class Frm_ResultsCalculate
                 Tab7Dat(NumJdgs + 1, m) = CStr(PilPens(p))
                 Tab7Dat(NumJdgs + 2, m) = CStr(Sm)
                 PilSeqSc(p, Sq) = CStr(Sm)
+                ' Disqualified in this sequence (Frm_PilotDisqualify's record, code 20 or below): the sequence
+                ' scores nothing; "#" keeps the cell out of the totals as the reports read it, and the report's
+                ' disq setting says whether it shows "Disq." or blank ("B")
+                tl = GetX("disqual" & SS & "_p" & CStr(p).PadLeft(3, "0"c))
+                If tl > "" AndAlso Val(Strings.Left(tl, 2)) <= 20 Then PilSeqSc(p, Sq) = If(GetX("report" & CStr(ReportNmbr).PadLeft(3, "0"c) & "_disq") = "B", "#Blank", "#Disq.")
             Next
             ' SeqFsc: the judges' processed sequence scores, one column per pilot ("Pnnn" in row 0), as the score sheets read them
             SeqFsc = CType(Tab7Dat.Clone, String(,))
@@ -314,9 +319,9 @@ Partial Public Class Frm_ResultsCalculate
             Tot = 0 : Poss = 0
             For Sq = 1 To NumSeqs
                 If PilSeqSc(p, Sq) > "" Then
-                    Sc = CDbl(PilSeqSc(p, Sq))
+                    Sc = If(IsNumeric(PilSeqSc(p, Sq)), CDbl(PilSeqSc(p, Sq)), 0)
                     If Factored Then Sc *= GetPilotScoreFactor(p, CInt(Val(Mid(ReportSeqs, 1 + (Sq - 1) * 2, 2))))
-                    FinMtx(6 + Sq, n) = CStr(Sc)
+                    FinMtx(6 + Sq, n) = If(IsNumeric(PilSeqSc(p, Sq)), CStr(Sc), PilSeqSc(p, Sq))
                     Tot += Sc : Poss += SeqMax(Sq)
                 End If
             Next

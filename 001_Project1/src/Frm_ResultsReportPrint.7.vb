@@ -169,7 +169,8 @@ Partial Friend Class Frm_ResultsReportPrint
                 Cells.Add(Trim(PrtMtx(2, Jc))) : Cells.Add(If(AcType > 0, PrtMtx(5, Jc), "")) : Cells.Add(If(AcRegn > 0, PrtMtx(6, Jc), ""))
                 For jz = 7 To UBound(PrtMtx) - 1
                     s = Trim(PrtMtx(jz, Jc))
-                    If s.StartsWith("#") Then s = "[" & Format(Val(s.Replace("#", "")), Df2) & "]"
+                    ' "#" marks a score out of the total: a number in brackets, or "Disq." / "Blank" (shown blank)
+                    If s.StartsWith("#") Then s = s.Replace("#", "").Replace("Blank", "") : If IsNumeric(s) Then s = "[" & Format(CDbl(s), Df2) & "]"
                     If IsNumeric(s) Then s = Format(CDbl(s), If(jz = UBound(PrtMtx) - 1, Df3, Df2))
                     Cells.Add(s)
                 Next
@@ -229,7 +230,7 @@ Partial Friend Class Frm_ResultsReportPrint
             Dim Drop As Boolean = False
             For c = 7 To Lst - 3
                 If Trim(PrtMtx(c, n)) = "" And GetX(trpt & "unmarked") = "E" Then Drop = True
-                If Trim(PrtMtx(c, n)).StartsWith("D") And GetX(trpt & "disq") = "E" Then Drop = True
+                If Trim(PrtMtx(c, n)) = "#Disq." And GetX(trpt & "disq") = "E" Then Drop = True
             Next
             If Not Drop Then Keep.Add(n)
         Next
@@ -296,7 +297,7 @@ Partial Friend Class Frm_ResultsReportPrint
             OutBlk(3, r) = PrtMtx(5, Jc) : OutBlk(4, r) = PrtMtx(6, Jc)
             c = 5
             For jz = 7 To UBound(PrtMtx) - 1
-                OutBlk(c, r) = If(IsNumeric(PrtMtx(jz, Jc)), Format(CDbl(PrtMtx(jz, Jc)), If(jz = UBound(PrtMtx) - 1, Df3, Df2)), PrtMtx(jz, Jc))
+                OutBlk(c, r) = If(IsNumeric(PrtMtx(jz, Jc)), Format(CDbl(PrtMtx(jz, Jc)), If(jz = UBound(PrtMtx) - 1, Df3, Df2)), CStr(CleanScore(PrtMtx(jz, Jc))).Replace("Blank", ""))
                 c += 1
             Next
         Next

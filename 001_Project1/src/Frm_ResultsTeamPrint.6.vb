@@ -389,7 +389,7 @@ RestartPoint2:
                         Dim TmpStr As String
                         Dim Sgl As String = TeamDat(K, TeamP1 + Tnxt)
                         Dim CSgl As String = CleanScore(Sgl)
-                        If Sgl > vbNullString Then
+                        If Trim(Sgl) > vbNullString Then
                             If Not CSgl.Contains("Disq.") And Not CSgl.Contains("Blank") And Not Sgl.Contains("[") Then
                                 ' Scores are scaled by the pilot's factor and shown with 2
                                 ' decimals. For example, 80 × 1.25 shows as "100.00". A bracketed
@@ -401,7 +401,7 @@ RestartPoint2:
                                     TmpStr = TempS & (CDbl(CSgl) * CDbl(ScFact)).ToString("F2") & "]"
                                     Hre = TmpStr
                                 Else
-                                    Hre = (CDbl(Sgl) * CDbl(ScFact)).ToString("F2")
+                                    Hre = CSgl
                                 End If
                             End If
                         End If

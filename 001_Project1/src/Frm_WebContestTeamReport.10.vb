@@ -40,11 +40,13 @@ Partial Public Class Frm_WebContestTeamReport
             ' As the printed results: higher class pilots excluded, pilots with a blank (unmarked) or
             ' disqualified sequence left out when the report excludes them
             If GetX(Rtok & "hcranking") = "E" And GetX("pilot" & Strings.Right(Mtx(0, n), 3) & "_hc1") = "H" Then Continue For
-            If Enumerable.Range(7, Last - 9).Any(Function(k) (Trim(Mtx(k, n)) = "" And GetX(Rtok & "unmarked") = "E") Or (Trim(Mtx(k, n)).StartsWith("D") And GetX(Rtok & "disq") = "E")) Then Continue For
+            If Enumerable.Range(7, Last - 9).Any(Function(k) (Trim(Mtx(k, n)) = "" And GetX(Rtok & "unmarked") = "E") Or (Trim(Mtx(k, n)) = "#Disq." And GetX(Rtok & "disq") = "E")) Then Continue For
             RowTx = "<!--L1-->" & vbCrLf & "<tr>"
             For Each c In ResultCols(Last)
                 CellTx = Trim(Mtx(c, n))
                 If c >= 7 And c <= Last - 2 And IsNumeric(CellTx) Then CellTx = Format(CDbl(CellTx), Df2)
+                ' a disqualified sequence: "#Disq." in italics, "#Blank" empty
+                CellTx = CellTx.Replace("#Disq.", DisqItalics).Replace("#Blank", "")
                 If c = Last - 1 And IsNumeric(CellTx) Then CellTx = Format(CDbl(CellTx), Df3) & "%"
                 If c >= 7 And c < Last - 2 And CellTx > "" Then
                     Tx = "pilot_p" & Strings.Right(Mtx(0, n), 3) & "s" & Mid(ReportSeqs, 2 * (c - 6) - 1, 2) & ".htm"

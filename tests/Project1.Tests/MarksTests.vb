@@ -225,6 +225,23 @@ Public Class MarksTests
     End Sub
 
     <Fact>
+    Public Sub TheRawSheetsMarkAndTheProcessedSheetsLeaveOutADisqualifiedPilot()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
+            PutX("disqual01_p002", "04Low flying") : PutX("seq01_fps", "1") : SaveCtxFile()   ' processed sheets are FairPlay's
+            Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
+            r.Show()
+            r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            Assert.EndsWith(" - Disq.", r.LstV_Pmark.Items(1).SubItems(1).Text)
+            Dim p = Project1.My.MyProject.Forms.Frm_ProcMarkSheets
+            p.Show()
+            p.ComboSeq.SelectedIndex = 0
+            Assert.Equal({"001"}, p.LstV_Pmark.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ADisqualifiedPilotsSheetShowsAndSavesTheDisqualification()
         Using TestEnv.Answer(DialogResult.Yes)
             Dim Ctx = OpenExample()

@@ -177,6 +177,34 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' A pilot disqualified in a sequence scores nothing there: "#Disq." (or "#Blank"), out of the total,
+    ' shown as Disq. unless the report excludes disqualified pilots
+    <Fact>
+    Public Sub ADisqualifiedSequenceShowsAsDisqOrThePilotIsExcluded()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            EnterMarks("3", {"70", "70", "70"}, {"80", "80", "80"})
+            Dim d = Project1.My.MyProject.Forms.Frm_PilotDisqualify
+            d.Show()
+            d.ComboPilotName.SelectedIndex = 1                                 ' pilot 2 in sequence 1
+            d.Txt_DisQualFigNo.Text = "4" : d.Txt_DisqualReason.Text = "Low flying"
+            d.Menu_Disqualify.PerformClick()
+            d.Close()
+        End Using
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim r = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
+            Dim Txt = Path.Combine(DirWork, "results.txt")
+            r.Show()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.Equal({"P002", "#Disq.", "0", "2"}, {FinMtx(0, 2), FinMtx(7, 2), FinMtx(8, 2), FinMtx(10, 2)})
+            Assert.Matches("Jane Brown\S*\s+Disq\.", File.ReadAllText(Txt))
+            PutX("report001_disq", "E") : SaveCtxFile()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.DoesNotContain("Jane Brown", File.ReadAllText(Txt))
+            r.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TeamResultsPreviewAndWriteTheirTextFile()
         Using TestEnv.Answer(DialogResult.OK)
