@@ -45,9 +45,10 @@ Partial Public Class Frm_WebFilesExplorer
                 If InStr(FtpDataFile, TempString2) = 0 Then
                     ' Keeps one entry per line whether or not the data text already ends with a
                     ' line break.
+                    ' A new file is listed for upload (S), as the upload manager lists it.
                     If FtpDataFile.EndsWith(vbNewLine) Then
-                        FtpDataFile = (FtpDataFile) & "N" & TempString2 & vbCrLf
-                    Else : FtpDataFile = (FtpDataFile) & vbCrLf & "N" & TempString2
+                        FtpDataFile = (FtpDataFile) & "S" & TempString2 & vbCrLf
+                    Else : FtpDataFile = (FtpDataFile) & vbCrLf & "S" & TempString2
                     End If
                     TempBoolean = True
                 End If
@@ -123,7 +124,7 @@ Partial Public Class Frm_WebFilesExplorer
                         TempString3 = Microsoft.VisualBasic.Right(FtpDataFile, Len(FtpDataFile) - m - 1)
                         FtpDataFile = TempString2 & TempString3
                         TempBoolean = True 'signal that the datafile was amended
-                        o = m + 2 'prepare for next find marker
+                        m = o - 2 'the next entry now starts at o
                     End If
                 End If
                 o = m + 2

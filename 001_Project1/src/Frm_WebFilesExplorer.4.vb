@@ -6,14 +6,15 @@ Partial Public Class Frm_WebFilesExplorer
 
 
     ''' <summary>
-    ''' Runs on MouseEnter so the menu texts match the lists as they open; local actions count
-    ''' checked items, remote actions count selected ones.
+    ''' Runs on MouseEnter, and as a context menu opens, so the menu texts match the lists; local
+    ''' actions count checked items, remote actions count selected ones.
     ''' </summary>
-    Private Sub FileHandlingTexts(sender As Object, e As EventArgs) Handles Mnu_DirectFileTransfers.MouseEnter, Ctx_LocalFiles.MouseEnter, Ctx_RemoteFiles.MouseEnter
+    Private Sub FileHandlingTexts(sender As Object, e As EventArgs) Handles Mnu_DirectFileTransfers.MouseEnter, Ctx_LocalFiles.MouseEnter, Ctx_RemoteFiles.MouseEnter, Ctx_LocalFiles.Opening, Ctx_RemoteFiles.Opening
         Dim SelLFiles As ListView.CheckedListViewItemCollection = Lstv_LocalFiles.CheckedItems
         Dim SelRFiles As ListView.SelectedListViewItemCollection = LstV_RemoteFiles.SelectedItems
         Mnu_DisplayCheckedLocal.Enabled = False
         Mnu_DeleteCheckedLocal.Enabled = False
+        Mnu_UploadCheckedLocal.Enabled = False
         Ctx_DisplayCheckedLocal.Enabled = False
         Ctx_DeleteCheckedLocal.Enabled = False
         Ctx_UploadCheckedLocal.Enabled = False
@@ -374,7 +375,7 @@ Partial Public Class Frm_WebFilesExplorer
         MyftpClose(MyFtp)
         Lab_EmptyServerFolder.Visible = False
         Lab_EmptyServerFolder.Refresh()
-        Rebuild_LocalList(sender, e)
+        Refresh_LocalList(sender, e) 'Reads the folder again, so the fetched files are listed
     End Sub
 
     Private Sub Mnu_DisplaySelectedRemoteFile_Click(sender As Object, e As EventArgs) Handles Mnu_DisplaySelectedRemote.Click, Ctx_DisplaySelectedRemote.Click
@@ -445,8 +446,9 @@ Partial Public Class Frm_WebFilesExplorer
         Catch
             'Otherwise just ignore any errors
         End Try
-        ' Runs whether or not deletion was confirmed, and after any error.
-        Rebuild_LocalList(sender, e)
+        ' Runs whether or not deletion was confirmed, and after any error. The folder is read
+        ' again, so deleted files leave the list and the ftp data file.
+        Refresh_LocalList(sender, e)
     End Sub
 
     Private Sub Del_Remote_Click(sender As Object, e As EventArgs) Handles Mnu_DeleteSelectedRemote.Click, Ctx_DeleteSelectedRemote.Click

@@ -123,11 +123,10 @@ Partial Public Class Frm_WebFilesExplorer
         Implements System.Collections.IComparer
 
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
-            ' Text is parsed with CDbl using the current culture and rounded into an Integer.
-            ' Non-numeric text throws InvalidCastException, values beyond the Integer range throw
-            ' OverflowException, and fractional sizes compare as whole numbers.
-            Dim item1 As Integer = CDbl((CType(x, ListViewItem)).SubItems(3).Text)
-            Dim item2 As Integer = CDbl((CType(y, ListViewItem)).SubItems(3).Text)
+            ' Text is parsed with CDbl using the current culture and rounded into an Integer. The
+            ' leading "0" makes the empty cell of a zero-length file (format "#,###") count as 0.
+            Dim item1 As Integer = CDbl("0" & (CType(x, ListViewItem)).SubItems(3).Text)
+            Dim item2 As Integer = CDbl("0" & (CType(y, ListViewItem)).SubItems(3).Text)
             Dim comp As Integer
             comp = (item1 - item2)
             If comp < 0 Then
@@ -144,8 +143,8 @@ Partial Public Class Frm_WebFilesExplorer
         Implements System.Collections.IComparer
 
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
-            Dim item1 As Integer = CDbl((CType(x, ListViewItem)).SubItems(3).Text)
-            Dim item2 As Integer = CDbl((CType(y, ListViewItem)).SubItems(3).Text)
+            Dim item1 As Integer = CDbl("0" & (CType(x, ListViewItem)).SubItems(3).Text)
+            Dim item2 As Integer = CDbl("0" & (CType(y, ListViewItem)).SubItems(3).Text)
             Dim comp As Integer
             comp = (item1 - item2)
             If comp < 0 Then

@@ -27,10 +27,10 @@ Public Class Frm_RemoteFilesExplorer
             Exit Sub
         End If
 
-        ' RTSdata is read by fixed position. The address comes from position 4 (60 characters),
-        ' and the extra part from position 61 (30 characters), which is shown only when not blank.
-        Lab_RemoteAddress.Text = Trim(Mid(RTSdata, 4, 60))
-        Dim U2 As String = Trim(Mid(RTSdata, 61, 30))
+        ' The address is the server (or the network folder) that GetFiledRTSdata read from the RTS
+        ' lines, and the extra part the server sub-folder, which is shown only when not blank.
+        If UCase(ftp_type) = "F" Then Lab_RemoteAddress.Text = ftp_host Else Lab_RemoteAddress.Text = tablet_localnet
+        Dim U2 As String = If(UCase(ftp_type) = "F", ftp_folder, "")
         If U2 > "" Then
             Lab_RemoteAddress.Text &= "  /  " & U2
         End If
@@ -59,7 +59,6 @@ Public Class Frm_RemoteFilesExplorer
         If UCase(ftp_type) = "F" Then whichDirectory = tablet_cache Else whichDirectory = tablet_localnet
 
         Dim CacheFolder As New IO.DirectoryInfo(whichDirectory)
-        fi = CacheFolder.GetFiles
 
         Btn_SelectAll.Visible = False
         Btn_ClearSelections.Visible = False
@@ -131,6 +130,8 @@ Public Class Frm_RemoteFilesExplorer
         Else
 
             Try
+                ' Read here, so a folder that can't be reached gets the message below.
+                fi = CacheFolder.GetFiles
 
                 For Each finf In fi
 
