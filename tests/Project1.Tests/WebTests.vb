@@ -161,6 +161,27 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub Explorer_KeepsTheDataFileWhole_AsGoneFilesLeave_AndListsNewFilesForUpload()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            SetServer()
+            File.WriteAllText(Web & "/a.htm", "a") : File.WriteAllText(Web & "/b.htm", "b") : File.WriteAllText(Web & "/new.txt", "")
+            GetFTPdataFile()
+            FtpDataFile = Left(FtpDataFile, InStr(FtpDataFile, "#UploadInfoStarts#") + 17) & vbCrLf & "Na.htm" & vbCrLf & "Sgone1.htm" & vbCrLf & "Ngone2.htm" & vbCrLf & "Sb.htm" & vbCrLf
+            StoreFTPdataFile()
+            GetFtpDataFileInfo("Explore")
+            Dim x = Project1.My.MyProject.Forms.Frm_WebFilesExplorer
+            x.Show()
+            Run(x, "Menu_SortIntFileSize_Click")                            ' the zero-length file has an empty size cell
+            Assert.Equal("new.txt", x.Lstv_LocalFiles.Items(0).Text)
+            GetFTPdataFile()                                                ' as the upload manager reads it while the explorer is open
+            Dim Entries = Mid(FtpDataFile, InStr(FtpDataFile, "#UploadInfoStarts#") + 20).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Equal({"Na.htm", "Sb.htm", "Snew.txt"}, Entries.OrderBy(Function(s) s.Substring(1)))
+            x.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ServerSetups_RoundTripTestsPassOnTheLocalServer()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
@@ -272,6 +293,13 @@ Public Class WebTests
             c.Show()
             c.Btn_Output.PerformClick()
             Assert.Contains(tablet_hash & "_out_results_Overall.csv", ServerFiles())
+
+            ' the server review lists it (the package cache, not used for a server, may be gone)
+            Directory.Delete(tablet_cache, True)
+            c.Btn_ReviewServerFiles.PerformClick()
+            Dim v = Project1.My.MyProject.Forms.Frm_RemoteFilesExplorer
+            Assert.Contains("out_results_Overall.csv", v.LstV_Server.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal("127.0.0.1  /  " & Folder, v.Lab_RemoteAddress.Text)
             c.Close()
         End Using
     End Sub
