@@ -162,6 +162,11 @@ Public Class ResultsTests
             r.MakeTextResultsReport(Txt, "R")
             Assert.Contains("John Smith", File.ReadAllText(Txt))
             Assert.Contains(Format(1504, Df2), File.ReadAllText(Txt))
+            ' a higher-class pilot the report excludes leaves no part of his line
+            PutX("report001_hcranking", "E") : PutX("pilot001_hc1", "H") : SaveCtxFile()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.DoesNotContain("John Smith", File.ReadAllText(Txt))
+            Assert.Contains("Jane Brown", File.ReadAllText(Txt))
             r.Close()
         End Using
         Dim Csv = Path.Combine(Environment.CurrentDirectory, "results.csv")
@@ -185,6 +190,13 @@ Public Class ResultsTests
             Assert.True(PagesOf(t.PrintDocument1) >= 1)
             t.Menu_Textfile.PerformClick()
             Assert.Contains("GBR", File.ReadAllText(Directory.GetFiles(DirWork, "Team Results for - *.txt").Single()))
+            ' a team of two is short of three: listed unless "Full size teams only" is ticked
+            t.Txt_TeamMemNo.Text = "3"
+            For Each Full In {False, True}
+                t.Chk_FullTeamSize.Checked = Full
+                t.Menu_Preview.PerformClick()
+                Assert.Equal(Not Full, Enumerable.Range(1, UBound(TeamDat, 2)).Any(Function(n) TeamDat(0, n) = "GBR"))
+            Next
             t.Close()
         End Using
     End Sub
