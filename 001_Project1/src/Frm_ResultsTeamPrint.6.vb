@@ -107,16 +107,12 @@ Partial Public Class Frm_ResultsTeamPrint
             Rtok = "report" & CStr(ReportNmbr).PadLeft(3, "0") & "_"
 
             '.^
-            'Get Report preamble from Flags(19) which stores a Y if only complete team scores otherwise the N highlights where scores were inserted
+            'Get Report preamble from the Full size teams only box: only complete team scores, otherwise the N highlights where scores were inserted
             '      Flags(24) holds the reportnumber to which these should be copied. If not parent or child then zero
             '              ^^Note. This test is spurious if that can be badly initialised as it almost always is
             '.^
 
-            If Mid(Flags, 20, 1) = "Y" Then
-                FullTeamReqd = True
-            Else
-                FullTeamReqd = False
-            End If
+            FullTeamReqd = Chk_FullTeamSize.Checked
             FSteams = "F"
 
             ' The last column of TeamDat holds rank text on a team's first row and is empty on its
@@ -393,7 +389,7 @@ RestartPoint2:
                         Dim TmpStr As String
                         Dim Sgl As String = TeamDat(K, TeamP1 + Tnxt)
                         Dim CSgl As String = CleanScore(Sgl)
-                        If Sgl > vbNullString Then
+                        If Trim(Sgl) > vbNullString Then
                             If Not CSgl.Contains("Disq.") And Not CSgl.Contains("Blank") And Not Sgl.Contains("[") Then
                                 ' Scores are scaled by the pilot's factor and shown with 2
                                 ' decimals. For example, 80 × 1.25 shows as "100.00". A bracketed
@@ -405,7 +401,7 @@ RestartPoint2:
                                     TmpStr = TempS & (CDbl(CSgl) * CDbl(ScFact)).ToString("F2") & "]"
                                     Hre = TmpStr
                                 Else
-                                    Hre = (CDbl(Sgl) * CDbl(ScFact)).ToString("F2")
+                                    Hre = CSgl
                                 End If
                             End If
                         End If

@@ -162,6 +162,11 @@ Public Class ResultsTests
             r.MakeTextResultsReport(Txt, "R")
             Assert.Contains("John Smith", File.ReadAllText(Txt))
             Assert.Contains(Format(1504, Df2), File.ReadAllText(Txt))
+            ' a higher-class pilot the report excludes leaves no part of his line
+            PutX("report001_hcranking", "E") : PutX("pilot001_hc1", "H") : SaveCtxFile()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.DoesNotContain("John Smith", File.ReadAllText(Txt))
+            Assert.Contains("Jane Brown", File.ReadAllText(Txt))
             r.Close()
         End Using
         Dim Csv = Path.Combine(Environment.CurrentDirectory, "results.csv")
@@ -169,6 +174,34 @@ Public Class ResultsTests
             Project1.My.MyProject.Forms.Frm_ResultsReportPrint.Show()
             Project1.My.MyProject.Forms.Frm_ResultsReportPrint.Menu_CSV.PerformClick()
             Assert.Contains("John Smith" & TAB, File.ReadAllText(Csv))
+        End Using
+    End Sub
+
+    ' A pilot disqualified in a sequence scores nothing there: "#Disq." (or "#Blank"), out of the total,
+    ' shown as Disq. unless the report excludes disqualified pilots
+    <Fact>
+    Public Sub ADisqualifiedSequenceShowsAsDisqOrThePilotIsExcluded()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            EnterMarks("3", {"70", "70", "70"}, {"80", "80", "80"})
+            Dim d = Project1.My.MyProject.Forms.Frm_PilotDisqualify
+            d.Show()
+            d.ComboPilotName.SelectedIndex = 1                                 ' pilot 2 in sequence 1
+            d.Txt_DisQualFigNo.Text = "4" : d.Txt_DisqualReason.Text = "Low flying"
+            d.Menu_Disqualify.PerformClick()
+            d.Close()
+        End Using
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim r = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
+            Dim Txt = Path.Combine(DirWork, "results.txt")
+            r.Show()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.Equal({"P002", "#Disq.", "0", "2"}, {FinMtx(0, 2), FinMtx(7, 2), FinMtx(8, 2), FinMtx(10, 2)})
+            Assert.Matches("Jane Brown\S*\s+Disq\.", File.ReadAllText(Txt))
+            PutX("report001_disq", "E") : SaveCtxFile()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.DoesNotContain("Jane Brown", File.ReadAllText(Txt))
+            r.Close()
         End Using
     End Sub
 
@@ -185,6 +218,13 @@ Public Class ResultsTests
             Assert.True(PagesOf(t.PrintDocument1) >= 1)
             t.Menu_Textfile.PerformClick()
             Assert.Contains("GBR", File.ReadAllText(Directory.GetFiles(DirWork, "Team Results for - *.txt").Single()))
+            ' a team of two is short of three: listed unless "Full size teams only" is ticked
+            t.Txt_TeamMemNo.Text = "3"
+            For Each Full In {False, True}
+                t.Chk_FullTeamSize.Checked = Full
+                t.Menu_Preview.PerformClick()
+                Assert.Equal(Not Full, Enumerable.Range(1, UBound(TeamDat, 2)).Any(Function(n) TeamDat(0, n) = "GBR"))
+            Next
             t.Close()
         End Using
     End Sub

@@ -71,7 +71,55 @@ Public Class WebTests
             Assert.True(Page.IndexOf(GetxSomeName("pilot", 1)) < Page.IndexOf(GetxSomeName("pilot", 2)))
             Assert.Contains("1504.00", Page)
             Assert.DoesNotContain("<!--", Page)
+            Assert.Contains("<th>Positioning</th>", File.ReadAllText(Web & "/pilot_p001s01.htm"))   ' the overall K's marks too
             r.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ResultsPage_LeavesOutThePilotsTheReportExcludes_AndSaysFinalWhenLocked()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            ' sequences 1 and 2, both locked: pilot 1 higher class (excluded), pilot 2 without marks in 2 (excluded)
+            PutX("report001_seqs", "0102") : PutX("report001_hcranking", "E") : PutX("report001_disq", "D") : PutX("report001_unmarked", "E")
+            PutX("pilot001_hc1", "H") : PutX("seq01_lock", "Y") : PutX("seq02_lock", "Y")
+            For j = 1 To 3
+                PutX("marks_01p003J0" & j, String.Concat(Enumerable.Repeat("90", 10)) & Space(20) & "90")
+                For Each p In {"001", "003"}
+                    PutX("marks_02p" & p & "J0" & j, String.Concat(Enumerable.Repeat("90", 10)) & Space(20) & "90")
+                Next
+            Next
+            SaveCtxFile()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            r.Close()
+            Dim Page As String = File.ReadAllText(Web & "/results_seq01seq02.htm")
+            Assert.Contains(GetxSomeName("pilot", 3), Page)
+            Assert.DoesNotContain(GetxSomeName("pilot", 1), Page)
+            Assert.DoesNotContain(GetxSomeName("pilot", 2), Page)
+            Assert.Contains("90.000%", Page)                                   ' to three decimals, as printed
+            Assert.Contains("Final results", Page)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintedResults_AfterTheWebPages_MakeNoWebScoreSheets()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            Run(r, "Output_Preview_Click", r.Output_Preview)
+            r.Close()
+            File.Delete(Web & "/pilot_p001s01.htm")
+            Dim p = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
+            p.Show()
+            Assert.True(p.Visible)                                               ' the print form opens after the web output
+            Dim Txt = Path.Combine(DirWork, "results.txt")
+            p.MakeTextResultsReport(Txt, "R")
+            Assert.Contains(GetxSomeName("pilot", 1), File.ReadAllText(Txt))
+            Assert.False(File.Exists(Web & "/pilot_p001s01.htm"))
+            p.Close()
         End Using
     End Sub
 
@@ -90,11 +138,20 @@ Public Class WebTests
             Run(p, "Btn_UpUp_Click")
             Assert.Equal({"Photos", "1", "Overall", "2"}, {p.LstV_IndexItems.Items(0).Text, p.LstV_IndexItems.Items(0).SubItems(1).Text,
                                                           p.LstV_IndexItems.Items(2).Text, p.LstV_IndexItems.Items(2).SubItems(1).Text})
+            ' a separator put below item 1 and moved to the top; auto-add shows the listed report grey
+            p.LstV_IndexItems.Items(0).Selected = True
+            Run(p, "Btn_Separator_Click") : Run(p, "Btn_InsertSep_Click")
+            p.LstV_IndexItems.Items(2).Selected = True
+            Run(p, "Btn_UpUp_Click")
+            Run(p, "Btn_AddKeyReports_Click")
+            Assert.Equal(System.Drawing.Color.DimGray, Project1.My.MyProject.Forms.Frm_WebIndexAutoAdd.Lstv_RsltReps.Items(0).ForeColor)
             p.Btn_SaveAndClose.PerformClick()
             Dim Page As String = File.ReadAllText(Web & "/indexpage.htm")
             Assert.Contains("<a href=""photos.htm"">Photos</a>", Page)
             Assert.Contains("<a href=""results_seq01.htm"">Overall</a>", Page)
-            Assert.Equal("Overall", GetX("web_indextext02"))
+            Assert.True(Page.IndexOf("125x1Grey.gif") < Page.IndexOf("photos.htm"))
+            Assert.DoesNotContain("MiTeM", Page)
+            Assert.Equal("Overall", GetX("web_indextext03"))
 
         End Using
     End Sub
@@ -161,6 +218,27 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub Explorer_KeepsTheDataFileWhole_AsGoneFilesLeave_AndListsNewFilesForUpload()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            SetServer()
+            File.WriteAllText(Web & "/a.htm", "a") : File.WriteAllText(Web & "/b.htm", "b") : File.WriteAllText(Web & "/new.txt", "")
+            GetFTPdataFile()
+            FtpDataFile = Left(FtpDataFile, InStr(FtpDataFile, "#UploadInfoStarts#") + 17) & vbCrLf & "Na.htm" & vbCrLf & "Sgone1.htm" & vbCrLf & "Ngone2.htm" & vbCrLf & "Sb.htm" & vbCrLf
+            StoreFTPdataFile()
+            GetFtpDataFileInfo("Explore")
+            Dim x = Project1.My.MyProject.Forms.Frm_WebFilesExplorer
+            x.Show()
+            Run(x, "Menu_SortIntFileSize_Click")                            ' the zero-length file has an empty size cell
+            Assert.Equal("new.txt", x.Lstv_LocalFiles.Items(0).Text)
+            GetFTPdataFile()                                                ' as the upload manager reads it while the explorer is open
+            Dim Entries = Mid(FtpDataFile, InStr(FtpDataFile, "#UploadInfoStarts#") + 20).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Equal({"Na.htm", "Sb.htm", "Snew.txt"}, Entries.OrderBy(Function(s) s.Substring(1)))
+            x.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ServerSetups_RoundTripTestsPassOnTheLocalServer()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
@@ -199,6 +277,10 @@ Public Class WebTests
             Assert.Contains("photo_" & NameToHex(Name) & "_l.jpg", Page)
             Assert.True(File.Exists(Web & "/photo_" & NameToHex(Name) & "_l.jpg"))
             Assert.DoesNotContain(GetxSomeName("pilot", 2), Page)
+            ' a withdrawn pilot is left out unless the photo print formats show the withdrawn (flag 21)
+            PutX("pilot001_active", "W") : GetxFlags() : Mid(Flags, 21, 1) = "N" : PutxFlags()
+            Run(w, "Btn_Proceed_Click")
+            Assert.DoesNotContain("photo_" & NameToHex(Name) & "_l.jpg", File.ReadAllText(Web & "/photos.htm"))
             w.Close()
         End Using
     End Sub
@@ -215,6 +297,8 @@ Public Class WebTests
             r.Close()
             Dim Page As String = File.ReadAllText(Web & "/team_seq01.htm")
             Assert.Contains(GetX("pilot001_nat"), Page)
+            Assert.Contains("<th>" & GetX("seq01_title") & "</th>", Page)
+            Assert.Contains(">1</td></tr>", Page)                              ' the team's rank, as printed
             Assert.DoesNotContain("<!--", Page)
         End Using
     End Sub
@@ -253,8 +337,15 @@ Public Class WebTests
             SaveCtxFile()
             Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
             r.Show()
-            Run(r, "Output_Preview_Click", r.Output_Preview)
-            Assert.Contains(GetxSomeName("pilot", 1), File.ReadAllText(Web & "/pilot_p001s01.htm"))
+            For Each Size In {"Nrm", "Min"}
+                PutX("report001_scoreshtsize", Size) : SaveCtxFile()
+                Run(r, "Output_Preview_Click", r.Output_Preview)
+                Dim Sheet As String = File.ReadAllText(Web & "/pilot_p001s01.htm")
+                Assert.Contains(GetxSomeName("pilot", 1), Sheet)
+                Assert.Contains("Sports : " & GetX("seq01_title"), Sheet)
+                Assert.Contains("(80.000)", Sheet)                             ' 1504 of 10 x 188, as printed
+                Assert.DoesNotContain("MxP", Sheet)
+            Next
             r.Close()
         End Using
     End Sub
@@ -272,6 +363,13 @@ Public Class WebTests
             c.Show()
             c.Btn_Output.PerformClick()
             Assert.Contains(tablet_hash & "_out_results_Overall.csv", ServerFiles())
+
+            ' the server review lists it (the package cache, not used for a server, may be gone)
+            Directory.Delete(tablet_cache, True)
+            c.Btn_ReviewServerFiles.PerformClick()
+            Dim v = Project1.My.MyProject.Forms.Frm_RemoteFilesExplorer
+            Assert.Contains("out_results_Overall.csv", v.LstV_Server.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal("127.0.0.1  /  " & Folder, v.Lab_RemoteAddress.Text)
             c.Close()
         End Using
     End Sub
