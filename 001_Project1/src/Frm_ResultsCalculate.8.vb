@@ -161,7 +161,8 @@ Partial Public Class Frm_ResultsCalculate
             If JdgAnalysis AndAlso (UBound(AVsAndSDs, 1) < 98 Or UBound(AVsAndSDs, 2) < CJAseq) Then ReDim AVsAndSDs(98, Math.Max(CJAseq, 2))
 
             If FP <> 3 Then
-                ' FairPlay part-1: normalised and fitted figure marks into Tab4Dat
+                ' FairPlay part-1: normalised and fitted figure marks into Tab4Dat (JdgPerf counts each judge's low/high fails in columns 3, 4)
+                ReDim JdgPerf(NumJdgs, 4)
                 Call FairPlay_Figures()
                 If Calc_Abort Then OK = False : Exit Sub
             Else

@@ -97,6 +97,20 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
+    Public Sub FairPlayRejectsAMarkFarOffThePanel_AndTheCalculationCompletes()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ' judge 3 gives pilot 1 a 1.5 in figure 4 where the others give 8.0: FairPlay fails it as low
+            EnterMarks("1", {"80", "80", "80"}, {"70", "70", "70"}, {"60", "60", "60"})
+            PutX("marks_01p001J03", "80808015808080808080" & Space(20) & "80")
+            PutX("fps2_on", "N") : PutX("pilot003_active", "A") : PutX("seq01_flyorder", "001002003") : SaveCtxFile()
+            Calculate()
+            Assert.False(Calc_Abort)
+            Assert.Equal({"P001", "P002", "P003"}, {FinMtx(0, 1), FinMtx(0, 2), FinMtx(0, 3)})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AMissingMarksSheetGetsTheProblemListAndThePilotIsLeftOut()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
