@@ -159,6 +159,10 @@ Partial Public Class Frm_ResultsCalculate
             For c = 0 To NumJdgs : Tab4Dat(c, 0) = Tab3Dat(c, 0) : Next
             For r = 1 To Tline - 1 : Tab4Dat(0, r) = Tab3Dat(0, r) : Next
             If JdgAnalysis AndAlso (UBound(AVsAndSDs, 1) < 98 Or UBound(AVsAndSDs, 2) < CJAseq) Then ReDim AVsAndSDs(98, Math.Max(CJAseq, 2))
+            ' the web judge analysis pages show each sequence's own style sums
+            If JdgAnalysis And WebSheets Then
+                For r = 0 To 98 : AVsAndSDs(r, CJAseq) = 0 : Next
+            End If
 
             If FP <> 3 Then
                 ' FairPlay part-1: normalised and fitted figure marks into Tab4Dat (JdgPerf counts each judge's low/high fails in columns 3, 4)

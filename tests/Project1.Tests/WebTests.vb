@@ -321,6 +321,16 @@ Public Class WebTests
                 Assert.Contains("Ranking Index = " & If(j = 2, "", "0.00"), Page)
                 Assert.DoesNotContain("Ranking Index = 0.00", If(j = 2, Page, ""))
             Next
+            ' under FairPlay each page shows the sequence's own style averages, run after run
+            PutX("seq01_fps", "1") : PutX("fps2_on", "N") : SaveCtxFile()
+            Dim Styles As New List(Of String)
+            For i = 1 To 2
+                r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+                r.Show() : Run(r, "Output_Preview_Click", r.Output_Preview) : r.Close()
+                Styles.Add(Text.RegularExpressions.Regex.Match(File.ReadAllText(Web & "/JdgAn_s01j01.htm"), "Judge average [^<]*").Value)
+            Next
+            Assert.DoesNotContain("average .00", Styles(0))
+            Assert.Equal(Styles(0), Styles(1))
         End Using
     End Sub
 
