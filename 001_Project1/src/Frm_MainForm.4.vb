@@ -363,7 +363,8 @@ Partial Friend Class Frm_MainForm
         ' The admin data is read again here so the name fields below reflect the file just opened.
         GetAdminData()
         ContFileURN = GetX("admin_fileurn")
-        RTsep = GetX("tablet_delimiter")
+        ' stored as its character code ("059" for ";"), as the tablets' results form writes it
+        If GetX("tablet_delimiter") > "" Then RTsep = Chr(Val(GetX("tablet_delimiter")))
         TextEventName.Text = NameEvent
         TextAirfield.Text = NameAirfield
         TextMainTrophy.Text = NameMainTrophy

@@ -175,6 +175,7 @@ Public Class ResultsTests
             Dim Txt = Path.Combine(DirWork, "results.txt")
             r.MakeTextResultsReport(Txt, "R")
             Assert.Contains("John Smith", File.ReadAllText(Txt))
+            Assert.Contains("Rank;Pilot;", File.ReadAllText(Txt))                ' the contest's delimiter, 059
             Assert.Contains(Format(1504, Df2), File.ReadAllText(Txt))
             ' a higher-class pilot the report excludes leaves no part of his line
             PutX("report001_hcranking", "E") : PutX("pilot001_hc1", "H") : SaveCtxFile()
