@@ -61,7 +61,7 @@ Partial Public Class Frm_ResultsCalculate
         For B = 0 To Nb - 1
             c = Cols(B)
             For m = 1 To Np
-                JdgSc(m) = Val(Replace(Replace(Tab6Dat(c, m) & "", "Hi", ""), "Lo", ""))
+                JdgSc(m) = Val(Unflag(Tab6Dat(c, m)))
             Next
             Tot = 0
             For m = 1 To Np

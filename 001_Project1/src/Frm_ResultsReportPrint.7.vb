@@ -221,18 +221,13 @@ Partial Friend Class Frm_ResultsReportPrint
 
         Dim Lst As Integer = UBound(PrtMtx, 1)
         Dim Levs As String = ""
-        Dim n, c, r As Integer
+        Dim n, r As Integer
         ' Pilots with a blank sequence are left out when the report excludes unmarked pilots,
         ' disqualified pilots when it excludes them
         Dim Keep As New List(Of Integer)
         Keep.Add(0)
         For n = 1 To UBound(PrtMtx, 2)
-            Dim Drop As Boolean = False
-            For c = 7 To Lst - 3
-                If Trim(PrtMtx(c, n)) = "" And GetX(trpt & "unmarked") = "E" Then Drop = True
-                If Trim(PrtMtx(c, n)) = "#Disq." And GetX(trpt & "disq") = "E" Then Drop = True
-            Next
-            If Not Drop Then Keep.Add(n)
+            If Not ReportLeavesOut(PrtMtx, n, trpt) Then Keep.Add(n)
         Next
         Dim Tmp(Lst, Keep.Count - 1) As String
         For n = 0 To Keep.Count - 1

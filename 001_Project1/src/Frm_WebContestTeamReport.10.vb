@@ -40,7 +40,7 @@ Partial Public Class Frm_WebContestTeamReport
             ' As the printed results: higher class pilots excluded, pilots with a blank (unmarked) or
             ' disqualified sequence left out when the report excludes them
             If GetX(Rtok & "hcranking") = "E" And GetX("pilot" & Strings.Right(Mtx(0, n), 3) & "_hc1") = "H" Then Continue For
-            If Enumerable.Range(7, Last - 9).Any(Function(k) (Trim(Mtx(k, n)) = "" And GetX(Rtok & "unmarked") = "E") Or (Trim(Mtx(k, n)) = "#Disq." And GetX(Rtok & "disq") = "E")) Then Continue For
+            If ReportLeavesOut(Mtx, n, Rtok) Then Continue For
             RowTx = "<!--L1-->" & vbCrLf & "<tr>"
             For Each c In ResultCols(Last)
                 CellTx = Trim(Mtx(c, n))

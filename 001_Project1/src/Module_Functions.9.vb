@@ -20,6 +20,15 @@ Partial Module Module_Functions
     End Function
 
     ''' <summary>
+    ''' Whether report Rtok ("reportNNN_") leaves out the pilot in column n of a final table
+    ''' (columns 7 to the fourth last the sequences): a blank sequence when it excludes unmarked
+    ''' pilots, a disqualified one ("#Disq.") when it excludes the disqualified.
+    ''' </summary>
+    Public Function ReportLeavesOut(ByVal Mtx(,) As String, ByVal n As Integer, ByVal Rtok As String) As Boolean
+        Return Enumerable.Range(7, UBound(Mtx, 1) - 9).Any(Function(k) (Trim(Mtx(k, n)) = "" And GetX(Rtok & "unmarked") = "E") Or (Trim(Mtx(k, n)) = "#Disq." And GetX(Rtok & "disq") = "E"))
+    End Function
+
+    ''' <summary>
     ''' Orders the report lines by number when RadNumber is checked, else by title, keeping the
     ''' selected report.
     ''' </summary>

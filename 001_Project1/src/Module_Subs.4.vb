@@ -51,7 +51,7 @@ Partial Module Module_Subs
     End Function
 
     ''' <summary>A judge's sequence score without the "Hi"/"Lo" flag FairPlay part-2 puts before it.</summary>
-    Private Function Unflag(ByVal Score As String) As String
+    Friend Function Unflag(ByVal Score As String) As String
         Return Replace(Replace(Score & "", "Hi", ""), "Lo", "")
     End Function
 
@@ -211,7 +211,8 @@ Partial Module Module_Subs
             Cells(5 + c) = Trim(Tab(c, Row) & "")
             ' a judge who does not score (the chief judge of FPS 2) shows only his HZ
             If Not Scoring(Tab, c) And IsNumeric(Cells(5 + c)) Then Cells(5 + c) = ""
-            If IsNumeric(Unflag(Cells(5 + c))) Then Cells(5 + c) = Strings.Left(Cells(5 + c), Len(Cells(5 + c)) - Len(Unflag(Cells(5 + c)))) & Format(CDbl(Unflag(Cells(5 + c))), "0.0#")
+            Dim V As String = Unflag(Cells(5 + c))
+            If IsNumeric(V) Then Cells(5 + c) = Strings.Left(Cells(5 + c), Len(Cells(5 + c)) - Len(V)) & Format(CDbl(V), "0.0#")
             If Scoring(Tab, c) AndAlso IsNumeric(Unflag(Proc(c, Row))) Then Cells(W + 6 + c) = Format(CDbl(Unflag(Proc(c, Row))), "0.0#")
             ' the chief judge's HZ, which zeroes the figure for all under FairPlay, reads "CHZ"
             If Cells(5 + c) = "HZ" And RawShtInf(0, 8) <> "3" And (Tab(c, 0) & "").StartsWith("ChJudge") Then Cells(5 + c) = "CHZ"
