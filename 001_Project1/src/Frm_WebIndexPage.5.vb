@@ -172,18 +172,11 @@ Partial Public Class Frm_WebIndexPage
         Btn_Delete.Enabled = True : Btn_ClearSelections.Enabled = True
     End Sub
 
-    Private Sub Chk_IncCIVAbuttons_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_IncCIVAbuttons.CheckedChanged
+    ''' <summary>The CIVA buttons box keeps flag 50, the auto-refresh box flag 40.</summary>
+    Private Sub Chk_PageOptions_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_IncCIVAbuttons.CheckedChanged, Chk_AutoRefresh.CheckedChanged
         If FrmShown = False Then Exit Sub
         GetxFlags()
-        Mid(Flags, 50, 1) = If(Chk_IncCIVAbuttons.Checked, "Y", "N")
-        PutxFlags()
-        IsUpdated = True
-    End Sub
-
-    Private Sub Chk_AutoRefresh_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_AutoRefresh.CheckedChanged
-        If FrmShown = False Then Exit Sub
-        GetxFlags()
-        Mid(Flags, 40, 1) = If(Chk_AutoRefresh.Checked, "Y", "N")
+        Mid(Flags, If(sender Is Chk_IncCIVAbuttons, 50, 40), 1) = If(CType(sender, CheckBox).Checked, "Y", "N")
         PutxFlags()
         IsUpdated = True
     End Sub
