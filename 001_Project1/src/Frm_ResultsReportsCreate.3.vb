@@ -12,7 +12,7 @@ Partial Friend Class Frm_ResultsReportsCreate
         ' pending edits, but only once the form is shown.
         If LastRepNo <> ReportNmbr Or IsUpdated Then 'If this is not the 1st/only report and you're going to a different one from the last one ...
             If MeShown Then
-                Mid(Flags, 39, 1) = Asc(ReportNmbr) + 32
+                Mid(Flags, 39, 1) = Chr(ReportNmbr + 32)
                 PutxFlags()
                 'The following gets called when exiting any form without saving but with some unsaved changes present
                 'Not the case here, since there no checking for whether a report has been changed and the sorting is "passive"

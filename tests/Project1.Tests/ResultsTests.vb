@@ -267,6 +267,44 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' Three reports: the one chosen last in the designer is the one Print results opens on. The
+    ' designer holds the chosen one as the last report while it files the one it leaves (and asks
+    ' about the national flags, as the example's pilots have them).
+    <Fact>
+    Public Sub PrintResultsOpensOnTheReportLastChosenInTheDesigner()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            PutX("report002_title", "Second") : PutX("report002_seqs", "01")
+            PutX("report003_title", "Third") : PutX("report003_seqs", "01") : SaveCtxFile()
+            Dim m = Project1.My.MyProject.Forms.Frm_MainForm
+            Dim Opened As New List(Of String), Held As New HashSet(Of String)
+            Dim Peek As New Timer With {.Interval = 50}
+            AddHandler Peek.Tick, Sub() If Application.OpenForms.OfType(Of Frm_MsgBox).Any(Function(f) f.Modal) Then Held.Add(Mid(GetX("data"), 39, 1))
+            Peek.Start()
+            For Each n In {2, 1}
+                Dim d = Project1.My.MyProject.Forms.Frm_ResultsReportsCreate
+                AddHandler d.Shown, Sub()
+                                        d.Combo_Reports.SelectedIndex = n - 1
+                                        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.Combo_Reports, {EventArgs.Empty})
+                                        d.Menu_SaveExit.PerformClick()
+                                    End Sub
+                m.menu_results_makenew.PerformClick()
+                d.Dispose()
+                Dim r = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
+                AddHandler r.Shown, Sub()
+                                        Opened.Add(r.Combo_Reports.Text)
+                                        r.Close()
+                                    End Sub
+                m.menu_results_printresults.PerformClick()
+                r.Dispose()
+            Next
+            Peek.Dispose()
+            Assert.Equal({"Rep02   Second", "Rep01   Overall"}, Opened)
+            Assert.Equal({"""", "!"}, Held)                                    ' reports 2 and 1, as Chr(n + 32)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheReportsDesignerLinksASequenceAndSavesTheReport()
         Using AnswerFiles("")
