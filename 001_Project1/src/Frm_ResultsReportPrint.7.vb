@@ -185,9 +185,10 @@ Partial Friend Class Frm_ResultsReportPrint
         If Chk_Footer.Checked Or Mid(Flags, 74, 1) = "Y" Then
             CalcType = "" : FooterType = 2 : FooterOfst = 0
             FooterBuild("R" & CStr(ReportNmbr).PadLeft(3, "0"c))
-            If Ptf Then FooterPrint(sender, e)
+            If Ptf Then FooterPrint(sender, e)          ' its last line is the time and date of print
+        ElseIf Ptf Then
+            PagePrintedAtOn(e)
         End If
-        If Ptf Then PagePrintedAtOn(e)
         ReStartHere = 0
         e.HasMorePages = False
     End Sub

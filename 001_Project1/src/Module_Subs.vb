@@ -78,7 +78,7 @@ Partial Module Module_Subs
     ''' </summary>
     Public Function MakeConVerTimeDate() As String
         Dim Cname As String = GetContestFilename(ContestFilePath)
-        FootLine(3) = "Contest file: " & Cname & "  ●  DRARATIA " & Trim(SoftVer) &
+        FootLine(3) = "Contest file: " & Cname & "  ●  " & Trim(SoftVer) &
                       "  ●  " & Format(Now, "HH:mm  d MMM yyyy")
         Return FootLine(3)
     End Function

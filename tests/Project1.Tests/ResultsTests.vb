@@ -192,6 +192,58 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ''' <summary>The text (pdftotext -layout) of the PDF printed since Since that holds Word.</summary>
+    Private Function PrintedPdfText(Word As String, Since As Date) As String
+        Dim Dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For i = 1 To 60
+            Threading.Thread.Sleep(500)
+            If Not Directory.Exists(Dir) Then Continue For
+            For Each f In Directory.GetFiles(Dir, "*.pdf").Where(Function(x) File.GetLastWriteTime(x) >= Since)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim Txt = p.StandardOutput.ReadToEnd() : p.WaitForExit()
+                If Txt.Contains(Word) Then Return Txt.Replace(ChrW(&HFB01), "fi")        ' the "fi" ligature
+            Next
+        Next
+        Return ""
+    End Function
+
+    ' Two sequences printed through the report's page routine to the PDF printer: each heading once,
+    ' each pilot's rank, name and scores on one line as the text output has them, the footer once
+    <Fact>
+    Public Sub ThePrintedResultsReportHasThePilotsLinesAndItsFooterOnce()
+        Dim Word = "Zulu" & Guid.NewGuid().ToString("N").Substring(0, 8), Since = Now.AddSeconds(-2)
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})
+            For j = 1 To 3                                                     ' sequence 2, flown by both
+                PutX("marks_02p001J0" & j, String.Concat(Enumerable.Repeat("75", 10)) & Space(20) & "75")
+                PutX("marks_02p002J0" & j, String.Concat(Enumerable.Repeat("85", 10)) & Space(20) & "85")
+            Next
+            PutX("seq02_level", "SPT") : PutX("seq02_flyorder", "001002") : PutX("report001_seqs", "0102")
+            PutX("report001_title", Word) : SaveCtxFile()
+            Project1.My.MyProject.Forms.Frm_ACROsplash.Show()                  ' the start-up splash names the version
+            Dim r = Project1.My.MyProject.Forms.Frm_ResultsReportPrint
+            r.Show()
+            r.Menu_Preview.PerformClick()                                      ' sets the page up as printing does
+            Dim Txt = Path.Combine(DirWork, "results.txt")
+            r.MakeTextResultsReport(Txt, "R")
+            r.Print_ResultsReport.PrinterSettings.PrinterName = "PDF"
+            r.Print_ResultsReport.PrintController = New StandardPrintController
+            SkipDialog = True
+            r.Print_ResultsReport.Print()
+            r.Close()
+            Dim Pdf = PrintedPdfText(Word, Since)
+            Assert.Contains(Word, Pdf)                                          ' the printout came
+            For Each h In {"Rank", "Pilot", "Sports Known", "Intermediate Known", "Totals", "O/all %", "Contest file:", "Scoring:"}
+                Assert.Equal(1, Text.RegularExpressions.Regex.Matches(Pdf, Text.RegularExpressions.Regex.Escape(h)).Count)
+            Next
+            Assert.Contains("File ● DRARATIA Version", Pdf)                     ' the program's name once in it
+            For Each Ln In File.ReadAllLines(Txt).Where(Function(l) l.Length > 0 AndAlso Char.IsDigit(l(0)))
+                Assert.Matches(String.Join("\s+", Ln.Split(";"c).Select(Function(c) Text.RegularExpressions.Regex.Escape(c.Trim()))), Pdf)
+            Next
+        End Using
+    End Sub
+
     ' A pilot disqualified in a sequence scores nothing there: "#Disq." (or "#Blank"), out of the total,
     ' shown as Disq. unless the report excludes disqualified pilots
     <Fact>
