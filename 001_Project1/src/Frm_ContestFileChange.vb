@@ -189,12 +189,12 @@ Friend Class Frm_ContestFileChange
         Dim FileName1 As String
         Dim CfnString As String
         Dim FileName2 As String
-        ' RecentFileList(1) holds the full path of the open contest file. For example,
+        ' ContestFilePath holds the full path of the open contest file. For example,
         ' "C:\Draratia\Spring.ctx" gives a DirPath of "C:\Draratia\" (with the trailing backslash) and a
         ' FileName1 of "Spring.ctx".
-        Dim n As Integer = LastSlash(RecentFileList(1))
-        DirPath = Strings.Left(RecentFileList(1), n)
-        FileName1 = Strings.Right(RecentFileList(1), Len(RecentFileList(1)) - n)
+        Dim n As Integer = LastSlash(ContestFilePath)
+        DirPath = Strings.Left(ContestFilePath, n)
+        FileName1 = Strings.Right(ContestFilePath, Len(ContestFilePath) - n)
         CfnString = DirPath      '  ... set this up to create the new filename + path ... that can then be used for the file rename
         FileName2 = Trim(Txt_FileName.Text)
         If FileName2 = "" Then
@@ -277,20 +277,18 @@ Friend Class Frm_ContestFileChange
             End If
             Try
                 My.Computer.FileSystem.RenameFile(CfnString & FileName1, FileName2)
-                If GetContestFilename(RecentFileList(1)) = GetContestFilename(CfnString & FileName1) Then
-                    ContestFilePath = CfnString & FileName2
-                    RecentFileList(1) = ContestFilePath
-                    FileRecentFileList()
-                    GetRecentFileNames(n)
-                    Frm_MainForm.BuildRecentFilesMenu(sender, e)
-                    Frm_MainForm.menu_file_close_Click(sender, e)
-                    ' ContestFilePath is set again after the main form's close call, so
-                    ' LoadCtxFile reads the renamed file.
-                    ContestFilePath = CfnString & FileName2
-                    LoadCtxFile()
-                    Frm_MainForm.ContestAdmin(sender, e)
-                    Frm_MainForm.ClearRecentFilenames(sender, e)
-                End If
+                ContestFilePath = CfnString & FileName2
+                RecentFileList(1) = ContestFilePath
+                FileRecentFileList()
+                GetRecentFileNames(n)
+                Frm_MainForm.BuildRecentFilesMenu(sender, e)
+                Frm_MainForm.menu_file_close_Click(sender, e)
+                ' ContestFilePath is set again after the main form's close call, so
+                ' LoadCtxFile reads the renamed file.
+                ContestFilePath = CfnString & FileName2
+                LoadCtxFile()
+                Frm_MainForm.ContestAdmin(sender, e)
+                Frm_MainForm.ClearRecentFilenames(sender, e)
 
             Catch ex As Exception
                 Msg_Text = "File name-change problem!¦"

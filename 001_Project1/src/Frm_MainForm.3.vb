@@ -105,6 +105,8 @@ Partial Friend Class Frm_MainForm
         ' already exist.
         My.Computer.FileSystem.DeleteFile(DirSupp & "/recentfiles.txt")
         IO.File.WriteAllText(DirSupp & "/recentfiles.txt", recentline)
+        ' The list in memory is read back as written, so RecentFileList(1) is the open file.
+        GetRecentFileNames(NumRcntFiles)
     End Sub
 
     Sub ClearRecentFilenames(sender As Object, e As System.EventArgs)

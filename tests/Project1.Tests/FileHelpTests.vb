@@ -200,6 +200,56 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
+    Public Sub ChangeDetailsWorksOnTheFileThatFileOpenOpened()
+        Dim f = Main()
+        Dim Beta As String = NewContest("Beta Cup")
+        Item("menu_file_close").PerformClick()
+        Dim Other As String = NewContest("Other Open")             ' the newest, first in File > Open's list
+        Item("menu_file_close").PerformClick()
+        Using Drive(DialogResult.OK, "", Function(d)
+                                             If TypeOf d Is Frm_ContestFileExplore Then CType(d, Frm_ContestFileExplore).LstV_Files.Items.
+                                                 Cast(Of ListViewItem).First(Function(i) i.Text = "Beta Cup.ctx").Selected = True
+                                             Return False
+                                         End Function)
+            Item("menu_file_open").PerformClick()
+        End Using
+        Assert.Equal(Beta, ContestFilePath)
+        Dim Kept As Byte() = File.ReadAllBytes(Other)
+        File.WriteAllText(DirSeqs & "/SeqImg_s01_Beta Cup.png", "png")
+        Dim Change = Sub(Name As String, Field As String)
+                         Using Drive(DialogResult.Yes, "", Function(d)
+                                                               Dim c = TryCast(d, Frm_ContestFileChange)
+                                                               If c Is Nothing Then Return False
+                                                               d.BeginInvoke(Sub()
+                                                                                 c.Txt_FileName.Text = Name
+                                                                                 c.Txt_EventName.Text = Name & " 2026"
+                                                                                 c.Txt_Airfield.Text = Field
+                                                                                 c.Btn_CloseExit.PerformClick()
+                                                                                 If c.Visible Then c.Close()     ' a refused save leaves it open
+                                                                             End Sub)
+                                                               Return True
+                                                           End Function)
+                             Item("menu_file_changename").PerformClick()
+                         End Using
+                     End Sub
+        Change("Beta Cup", "North Field")                           ' the same file name
+        Assert.Equal(Beta, ContestFilePath)
+        Assert.Contains("<admin_place>North Field", File.ReadAllText(Beta))
+        Assert.Contains("<admin_title>Beta Cup 2026", File.ReadAllText(Beta))
+        Change("Gamma Trophy", "South Field")                       ' a new file name; "Yes" renames the images too
+        Dim Gamma As String = Beta.Replace("Beta Cup.ctx", "Gamma Trophy.ctx")
+        Assert.Equal(Gamma, ContestFilePath)
+        Assert.False(File.Exists(Beta))
+        Assert.Contains("<admin_place>South Field", File.ReadAllText(Gamma))
+        Assert.Equal(Kept, File.ReadAllBytes(Other))
+        Assert.True(File.Exists(DirSeqs & "/SeqImg_s01_Gamma Trophy.png"))
+        Assert.False(File.Exists(DirSeqs & "/SeqImg_s01_Beta Cup.png"))
+        Dim Recent = File.ReadAllLines(DirSupp & "/recentfiles.txt")
+        Assert.Equal(Gamma, Recent(0))
+        Assert.Contains(Other, Recent)
+    End Sub
+
+    <Fact>
     Public Sub ContestSettingsSetTheFlagsAndTheTestPrintIsNotBlank()
         Dim f = Example()
         Dim s = Frms.Frm_UserSettings
