@@ -429,7 +429,7 @@ Public Class Frm_PhotoArchive
                 End If
             End If
         Next
-        ReDim Preserve ArchNames(n - 1)
+        ReDim Preserve ArchNames(n)
     End Sub
 
     Private Sub MaintainLocalThumbnailCopies()

@@ -197,9 +197,10 @@ Partial Module Module_Subs
     End Function
 
     ''' <summary>
-    ''' Fills ImagesArchLocal(0..3, 1..n) from the archive thumbnails in DirWork\photoarchive_thumbs:
-    ''' 0 name, 1 nation (from this contest, if the person is in it), 2 file name, 3 "Y" when the
-    ''' photo is also in DirPhot; ordered by nation, then name.
+    ''' Fills ImagesArchLocal(0..3, 1..n) from the archive thumbnails in DirWork\photoarchive_thumbs,
+    ''' each named hex name, 3-character team, "s.jpg": 0 name (HexToName of the hex part, spelled as
+    ''' in this contest if the person is in it), 1 team, 2 file name, 3 "Y" when the photo is also in
+    ''' DirPhot; ordered by team, then name.
     ''' </summary>
     Public Function MakeArchSmallsList() As Integer
         Dim Rows As New List(Of String())
@@ -207,9 +208,11 @@ Partial Module Module_Subs
         Dim Fold As String = DirWork & "/photoarchive_thumbs"
         If Directory.Exists(Fold) Then
             For Each F In Directory.GetFiles(Fold, "*.jpg")
-                Dim Nm As String = Path.GetFileNameWithoutExtension(F)
+                Dim Fn As String = Path.GetFileNameWithoutExtension(F)
+                Dim Nm As String = HexToName(Strings.Left(Fn, Len(Fn) - 4))
                 Dim P As String() = People.Find(Function(x) LCase(x(0)) = LCase(Nm))
-                Rows.Add({Nm, If(P Is Nothing, "", P(2)), Path.GetFileName(F), If(File.Exists(DirPhot & "/" & Nm & ".jpg"), "Y", "")})
+                If P IsNot Nothing Then Nm = P(0)
+                Rows.Add({Nm, Mid(Fn, Len(Fn) - 3, 3), Path.GetFileName(F), If(File.Exists(DirPhot & "/" & Nm & ".jpg"), "Y", "")})
             Next
         End If
         Rows.Sort(Function(a, b) If(a(1) = b(1), String.Compare(a(0), b(0)), String.Compare(a(1), b(1))))

@@ -11,7 +11,7 @@ Imports Project1.Module_Variables
 Public Class FtpTests
 
     ''' <summary>Works in a folder of the server, as another user of the archive would.</summary>
-    Private Shared Sub OnServer(folder As String, work As Action(Of Ftp))
+    Friend Shared Sub OnServer(folder As String, work As Action(Of Ftp))
         Dim server() As String = File.ReadAllLines(DirAppc & "/ftpserver.txt")    ' host, user
         Using f As New Ftp
             f.Connect(server(0)) : f.Login(server(1), "any") : f.ChangeFolder(folder)
@@ -34,7 +34,7 @@ Public Class FtpTests
         For Each d In {DirTemp, DirConx, DirCont, DirSupp, DirWork, DirPhot, DirBack} : Directory.CreateDirectory(d) : Next
     End Sub
 
-    Private Shared Sub Click(c As Control)
+    Friend Shared Sub Click(c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
@@ -45,7 +45,7 @@ Public Class FtpTests
         Project1.My.MyProject.Forms.Frm_GetNewDraratiaBuild = Nothing
     End Sub
 
-    Private Shared Sub WaitFor(done As Func(Of Boolean), seconds As Integer)
+    Friend Shared Sub WaitFor(done As Func(Of Boolean), seconds As Integer)
         Dim stopAt As Date = Now.AddSeconds(seconds)
         Do Until done() OrElse Now > stopAt
             Application.DoEvents() : Threading.Thread.Sleep(20)

@@ -303,4 +303,51 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ArchivePhotosShowByNameAndTeam_OneIsImported_TheLastListedIsDeleted()
+        Dim Ours = Function(n As String) n.StartsWith(NameToHex("zza nineteen")) Or n.StartsWith(NameToHex("zzb nineteen"))
+        Dim Archive As New List(Of String)
+        Try
+            Using TestEnv.Answer(DialogResult.Yes)
+                OpenExample()
+                ' Two people named for this test alone; "zzb" is the last of the server's listing.
+                PutX("pilot002_name1", "Zza") : PutX("pilot002_name2", "Nineteen")          ' GBR
+                PutX("pilot003_name1", "Zzb") : PutX("pilot003_name2", "Nineteen")          ' FRA
+                For Each n In {"Zza", "Zzb"}
+                    Using b As New Bitmap(120, 160) : b.Save(DirPhot & "/" & n & " Nineteen.jpg", Imaging.ImageFormat.Jpeg) : End Using
+                Next
+                Dim x As New Frm_PhotoArchive With {.ImpExp_Show = 1}
+                x.Show()
+                For Each c In x.Flp_Export.Controls.Cast(Of Control).SelectMany(Function(p) p.Controls.Cast(Of Control)).
+                    Where(Function(k) k.Name.StartsWith("Chk_") And k.Name.EndsWith(" Nineteen")).ToList()
+                    FtpTests.Click(c)                                                       ' tick both photos
+                Next
+                x.Btn_UploadPhotos.PerformClick()
+                x.Close()
+                Dim f As New Frm_PhotoArchive With {.ImpExp_Show = 0}
+                f.Show()
+                Dim Strip = Function(n As String) f.Flp_Import.Controls.Cast(Of Control).FirstOrDefault(Function(p) p.Controls.ContainsKey("Chk_" & n))
+                FtpTests.WaitFor(Function() Strip("Zzb Nineteen") IsNot Nothing, 30)
+                Assert.Equal("GBR", Strip("Zza Nineteen").Controls("Lab_Nat").Text)
+                Assert.Equal("FRA", Strip("Zzb Nineteen").Controls("Lab_Nat").Text)
+                ' Zza's photo onto Klaus Muller, who has none.
+                f.LstV_ArchNames.Items.Cast(Of ListViewItem).First(Function(i) i.Text.EndsWith("Klaus Muller")).Selected = True
+                FtpTests.Click(f.LstV_ArchNames)
+                FtpTests.Click(Strip("Zza Nineteen").Controls("Chk_Zza Nineteen"))
+                f.Btn_GetNewPhoto.PerformClick()
+                Assert.Equal(File.ReadAllBytes(DirPhot & "/Zza Nineteen.jpg"), File.ReadAllBytes(DirPhot & "/Klaus Muller.jpg"))
+                ' Zzb's deleted from its photo's right-click menu.
+                FtpTests.Click(Strip("Zzb Nineteen").Controls.OfType(Of PictureBox).First(Function(p) p.ContextMenuStrip IsNot Nothing).ContextMenuStrip)
+                f.Close()
+            End Using
+        Finally
+            FtpTests.OnServer("draratia-online/photo_archive", Sub(c)
+                                                                   Archive.AddRange(c.GetList().Select(Function(i) i.Name).Where(Ours))
+                                                                   For Each n In Archive : c.DeleteFile(n) : Next
+                                                               End Sub)
+        End Try
+        Assert.Equal(2, Archive.Count)                                                      ' Zza's thumbnail and photo
+        Assert.True(Archive.All(Function(n) n.StartsWith(NameToHex("zza nineteen"))))
+    End Sub
+
 End Class
