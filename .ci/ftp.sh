@@ -15,6 +15,8 @@ fi
 
 id aeroftp >/dev/null 2>&1 || useradd -r -d "$ROOT" -s /usr/sbin/nologin aeroftp
 for d in webtest photo_archive draratia-v5 contest_datafiles; do mkdir -p "$ROOT/draratia-online/$d"; done
+# The K+P library that "Check for update" fetches: the shipped one, its year at characters 7 to 10.
+cp "$(dirname "$0")/../001_Project1/src/AppFiles/impexpkp.ctx" "$ROOT/draratia-online/draratia-v5/impexpkp.ctx"
 chown -R aeroftp: "$ROOT"
 mkdir -p /var/run/vsftpd/empty
 

@@ -344,16 +344,17 @@ Pens1:
         '--- write out the whole file (to replace itself ...)
         '--- first, save original that comes from the directory for emergencies -----
         If Rad_DraratiaKP.Checked Then
-            ' An DRARATIA library keeps its "<DRARATIA_" header line. If the delete removed it, the
-            ' 11-character header is copied from the stored reference file and put back on top.
-            If InStr(MidString, "<DRARATIA_20") = 0 Then
+            ' An DRARATIA library keeps its "<DRARA" header line (the year at characters 7 to 10). If the
+            ' delete removed it, the 11-character header is copied from the stored reference file and
+            ' put back on top.
+            If InStr(MidString, "<DRARA20") = 0 Then
                 If My.Computer.FileSystem.FileExists((DirSupp + "/impexpkp.ctd")) Then
                     KPimpexpFile = File.ReadAllText(DirSupp + "/impexpkp.ctx")
                 Else
                     KPimpexpFile = File.ReadAllText(DirAppc + "/impexpkp.ctx")
                 End If
 
-                iPosh = InStr(KPimpexpFile, "<DRARATIA_20")
+                iPosh = InStr(KPimpexpFile, "<DRARA20")
                 ThatItem = Mid(KPimpexpFile, iPosh, 11) + ControlChars.CrLf
                 MidString = ThatItem + MidString
             End If
@@ -409,10 +410,10 @@ Pens1:
 
                 Dim WhereString As String
 
-                ' DateString is "MM-dd-yyyy", so characters 7 to 10 are the current year. "<DRARATIA_"
+                ' DateString is "MM-dd-yyyy", so characters 7 to 10 are the current year. "<DRARA"
                 ' plus the year plus ">" makes 11 characters, matching what the single-set delete
                 ' restores.
-                WhereString = "<DRARATIA_" + Mid(DateString, 7, 4) + ">" + ControlChars.CrLf
+                WhereString = "<DRARA" + Mid(DateString, 7, 4) + ">" + ControlChars.CrLf
 
                 My.Computer.FileSystem.DeleteFile(DirSupp + "/impexpkp.ctx")
                 ' The DRARATIA file is kept, holding only the header, while the personal file is

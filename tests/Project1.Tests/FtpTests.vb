@@ -20,7 +20,7 @@ Public Class FtpTests
         End Using
     End Sub
 
-    Private Shared Sub PutOnServer(folder As String, name As String, content As Byte())
+    Friend Shared Sub PutOnServer(folder As String, name As String, content As Byte())
         Dim local As String = Path.GetTempFileName()
         File.WriteAllBytes(local, content)
         OnServer(folder, Sub(f) f.Upload(name, local))
@@ -115,7 +115,7 @@ Public Class FtpTests
     <Fact>
     Public Sub KpUpdate_ListsTheTitles_AndPutsTheFileInSupport()
         NewFolders()
-        Dim kp As String = "<DRARATIA_2026>" & vbCrLf & "<title>Known figures" & vbCrLf & "<fig>1" & vbCrLf & "<title>Spins" & vbCrLf
+        Dim kp As String = "<DRARA2026>" & vbCrLf & "<title>Known figures" & vbCrLf & "<fig>1" & vbCrLf & "<title>Spins" & vbCrLf
         PutOnServer("draratia-online/draratia-v5", "impexpkp.ctx", System.Text.Encoding.ASCII.GetBytes(kp))
         Dim f As New Frm_KpImportFileUpdate
         f.Show()

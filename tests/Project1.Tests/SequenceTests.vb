@@ -171,10 +171,74 @@ Public Class SequenceTests
             f.Menu_SortDataSets.PerformClick()
             Assert.Equal("Intermediate Known 2026", f.Combo_DataSets.Items(0).ToString)
             Assert.True(f.AllFile.IndexOf("<title>Intermediate") < f.AllFile.IndexOf("<title>Sports"))
-            Assert.StartsWith("<DRARATIA_", f.AllFile)
+            Assert.StartsWith("<DRARA2026>", f.AllFile)
             f.Menu_SetToNewYear.PerformClick()
             Assert.Equal(CStr(Year(Today) + 1), f.Txt_TargetYear.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheShippedKandPLibraryIsCurrent_AndSoIsTheUpdateFetched()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        SoftVer = "DRARATIA Version 5.2 Build: 14/12/26"            ' as the splash names a build of 2026
+        Dim Update As String = File.ReadAllText(DirAppc & "/impexpkp.ctx").Replace("<title>Sports Known", "<title>Nineteen Known")
+        FtpTests.PutOnServer("draratia-online/draratia-v5", "impexpkp.ctx", Text.Encoding.UTF8.GetBytes(Update))
+        Dim Said As New List(Of String), Current As New List(Of Boolean)
+        Dim k = Frms.Frm_KPExportImport
+        AddHandler k.Shown, Sub() k.BeginInvoke(Sub()
+                                                    Current.Add(k.YrDataOK)               ' the import screen's year check, as it opened
+                                                    k.Menu_CheckForUpdate.PerformClick()
+                                                    Current.Add(k.YrDataOK)               ' and after the update
+                                                    k.Close()
+                                                End Sub)
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim m As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               Dim u = TryCast(m, Frm_KpImportFileUpdate)
+                               If TypeOf m Is Frm_MsgBox Then
+                                   Said.Add(String.Join(" ", m.Controls.Cast(Of Control).Select(Function(c) c.Text))) : m.DialogResult = DialogResult.Yes
+                               ElseIf u IsNot Nothing AndAlso u.Btn_ImportFile.Enabled Then
+                                   u.Btn_ImportFile.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Try
+            Dim f = Frms.Frm_KfactorsAndPenalties
+            f.Show()
+            f.MainMenu_ImportKP.PerformClick()
+            f.Close()
+        Finally
+            t.Stop()
+        End Try
+        Assert.DoesNotContain(Said, Function(s) s.Contains("no K-Factor data"))      ' the out-of-date warning
+        Assert.Equal({True, True}, Current)
+        Assert.Equal(Update, File.ReadAllText(DirSupp & "/impexpkp.ctx"))
+    End Sub
+
+    <Fact>
+    Public Sub DeletingLibrarySetsKeepsItsYearLine()
+        Dim Kept As String = ""
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim k = Frms.Frm_KPExportImport
+            AddHandler k.Shown, Sub() k.BeginInvoke(Sub()
+                                                        Try
+                                                            k.Combo_StoredData.SelectedIndex = 0     ' Sports Known 2026, the first set
+                                                            k.Menu_DeleteKP.PerformClick()
+                                                            Kept = File.ReadAllText(DirSupp & "/impexpkp.ctx")
+                                                            k.menu_DeleteAllKP.PerformClick()
+                                                        Finally
+                                                            k.Close()
+                                                        End Try
+                                                    End Sub)
+            Frms.Frm_KfactorsAndPenalties.Show()
+            Frms.Frm_KfactorsAndPenalties.MainMenu_ImportKP.PerformClick()
+        End Using
+        Assert.StartsWith("<DRARA2026>" & vbCrLf, Kept)
+        Assert.DoesNotContain("<title>Sports Known 2026", Kept)
+        Assert.Equal("<DRARA" & Year(Today) & ">" & vbCrLf, File.ReadAllText(DirSupp & "/impexpkp.ctx"))
     End Sub
 
     <Fact>
