@@ -11,7 +11,7 @@ Imports Project1.Module_Variables
 Public Class FtpTests
 
     ''' <summary>Works in a folder of the server, as another user of the archive would.</summary>
-    Private Shared Sub OnServer(folder As String, work As Action(Of Ftp))
+    Friend Shared Sub OnServer(folder As String, work As Action(Of Ftp))
         Dim server() As String = File.ReadAllLines(DirAppc & "/ftpserver.txt")    ' host, user
         Using f As New Ftp
             f.Connect(server(0)) : f.Login(server(1), "any") : f.ChangeFolder(folder)
@@ -20,7 +20,7 @@ Public Class FtpTests
         End Using
     End Sub
 
-    Private Shared Sub PutOnServer(folder As String, name As String, content As Byte())
+    Friend Shared Sub PutOnServer(folder As String, name As String, content As Byte())
         Dim local As String = Path.GetTempFileName()
         File.WriteAllBytes(local, content)
         OnServer(folder, Sub(f) f.Upload(name, local))
@@ -34,7 +34,7 @@ Public Class FtpTests
         For Each d In {DirTemp, DirConx, DirCont, DirSupp, DirWork, DirPhot, DirBack} : Directory.CreateDirectory(d) : Next
     End Sub
 
-    Private Shared Sub Click(c As Control)
+    Friend Shared Sub Click(c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
@@ -45,7 +45,7 @@ Public Class FtpTests
         Project1.My.MyProject.Forms.Frm_GetNewDraratiaBuild = Nothing
     End Sub
 
-    Private Shared Sub WaitFor(done As Func(Of Boolean), seconds As Integer)
+    Friend Shared Sub WaitFor(done As Func(Of Boolean), seconds As Integer)
         Dim stopAt As Date = Now.AddSeconds(seconds)
         Do Until done() OrElse Now > stopAt
             Application.DoEvents() : Threading.Thread.Sleep(20)
@@ -115,7 +115,7 @@ Public Class FtpTests
     <Fact>
     Public Sub KpUpdate_ListsTheTitles_AndPutsTheFileInSupport()
         NewFolders()
-        Dim kp As String = "<DRARATIA_2026>" & vbCrLf & "<title>Known figures" & vbCrLf & "<fig>1" & vbCrLf & "<title>Spins" & vbCrLf
+        Dim kp As String = "<DRARA2026>" & vbCrLf & "<title>Known figures" & vbCrLf & "<fig>1" & vbCrLf & "<title>Spins" & vbCrLf
         PutOnServer("draratia-online/draratia-v5", "impexpkp.ctx", System.Text.Encoding.ASCII.GetBytes(kp))
         Dim f As New Frm_KpImportFileUpdate
         f.Show()
