@@ -76,6 +76,16 @@ Public Class HelpTests
     End Sub
 
     <Fact>
+    Public Sub Start_ComesUpAtEveryStart()
+        NewWorkDir()
+        Directory.CreateDirectory("c:/aerobatics/support")
+        ' Each start records its own folder in a filelocs5.ctx that has no application line.
+        Assert.Equal(10, StartsThatComeUp("DRARATIA Help5.exe", "Frm_PilotRegister", 10,
+                                          Sub() File.Copy(DirAppc & "/filelocs5.ctx", "c:/aerobatics/filelocs5.ctx", True),
+                                          Function() File.ReadAllText("c:/aerobatics/filelocs5.ctx").Contains("<application>")))
+    End Sub
+
+    <Fact>
     Public Sub Start_APageNameNotInTheMenuGoesToTheIndexOfTheHelpFolderInUse()
         Dim Other As String = Directory.CreateDirectory("other-help").FullName
         StartHelp("Frm_NotInTheMenu", Other)

@@ -27,6 +27,34 @@ Public Module TestEnv
     End Function
 
     ''' <summary>
+    ''' Starts a part's program Count times, one after another, on an X server of its own with no other
+    ''' client (as xvfb-run gives a program started alone; it resets as its last client leaves). Before
+    ''' runs ahead of each start; a start has come up once CameUp holds, and is then ended. Returns the
+    ''' starts that came up.
+    ''' </summary>
+    Public Function StartsThatComeUp(Program As String, Args As String, Count As Integer, Before As Action, CameUp As Func(Of Boolean)) As Integer
+        Dim Up As Integer = 0
+        Dim X As Process = Process.Start(New ProcessStartInfo("Xvfb", "-displayfd 1 -nolisten tcp") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Try
+            Dim Si As New ProcessStartInfo(BinDir & "/" & Program, Args) With {.UseShellExecute = False}
+            Si.EnvironmentVariables("DISPLAY") = ":" & X.StandardOutput.ReadLine()
+            For i = 1 To Count
+                Before()
+                Using P As Process = Process.Start(Si)
+                    Dim StopAt As Date = Now.AddSeconds(20)
+                    Do Until CameUp() OrElse P.HasExited OrElse Now > StopAt : Threading.Thread.Sleep(50) : Loop
+                    If CameUp() Then Up += 1
+                    If Not P.HasExited Then P.Kill()
+                    P.WaitForExit()
+                End Using
+            Next
+        Finally
+            X.Kill()
+        End Try
+        Return Up
+    End Function
+
+    ''' <summary>
     ''' While it lives, closes every modal dialog that opens with the given result (Frm_MsgBox's
     ''' OK, Yes ...). Dispose it to stop answering.
     ''' </summary>

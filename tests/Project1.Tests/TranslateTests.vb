@@ -54,6 +54,14 @@ Public Class TranslateTests
     End Sub
 
     <Fact>
+    Public Sub Translator_ComesUpAtEveryStartAsTheMainProgramStartsIt()
+        Dim Ctf As String = NewCtf()
+        Dim Msg As String = "c:/aerobatics/temp/TransMsg.txt"
+        Assert.Equal(10, StartsThatComeUp("DRARATIA_Translate.exe", Ctf & " c:/aerobatics/datax c:/aerobatics/temp", 10,
+                                          Sub() File.Delete(Msg), Function() File.Exists(Msg) AndAlso File.ReadAllText(Msg) = "Success!"))
+    End Sub
+
+    <Fact>
     Public Sub MainProgram_OpeningACtfLaunchesTheTranslatorAndOpensTheNewContest()
         NewWorkDir()
         Using Answer(DialogResult.OK)
