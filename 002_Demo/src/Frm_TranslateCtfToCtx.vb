@@ -173,11 +173,11 @@ Public Class Frm_TranslateCtfToCtx
         Dim FL As Integer
         Dim S1 As String = ""
         Dim Mykey As String
-        Dim Info As New System.IO.FileInfo(PathToTranslate)
-        ' Record count at 100 bytes per record. The Double result is rounded half to even into the
-        ' Integer, so 1000 bytes gives 10 and a length that is not a multiple of 100 is rounded.
-        FL = Info.Length / 100
         Try
+            Dim Info As New System.IO.FileInfo(PathToTranslate)
+            ' Record count at 100 bytes per record. The Double result is rounded half to even into the
+            ' Integer, so 1000 bytes gives 10 and a length that is not a multiple of 100 is rounded.
+            FL = Info.Length / 100
             ' Arrays are sized FL+1 and filled from index 1, matching FileGet's 1-based record
             ' numbers; slot 0 is left Nothing.
             ReDim Mfile(FL)

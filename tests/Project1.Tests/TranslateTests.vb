@@ -47,10 +47,13 @@ Public Class TranslateTests
     End Sub
 
     <Fact>
-    Public Sub Translator_ADamagedCtfIsReportedAsFailedAndNoCtxIsSaved()
+    Public Sub Translator_ADamagedOrMissingCtfIsReportedAsFailedAndNoCtxIsSaved()
         RunTranslator(NewCtf("P002"))
         Assert.Equal("Failed!", File.ReadAllText("c:/aerobatics/temp/TransMsg.txt"))
         Assert.False(File.Exists("c:/aerobatics/datax/TestContest.ctx"))
+        ' A .ctf that is no longer there (a recent files entry, a mistyped name) takes the same read-failure path.
+        RunTranslator(Path.GetFullPath("c:/aerobatics/data/Gone.ctf"))
+        Assert.Equal("Failed!", File.ReadAllText("c:/aerobatics/temp/TransMsg.txt"))
     End Sub
 
     <Fact>
