@@ -47,10 +47,21 @@ Public Class TranslateTests
     End Sub
 
     <Fact>
-    Public Sub Translator_ADamagedCtfIsReportedAsFailedAndNoCtxIsSaved()
+    Public Sub Translator_ADamagedOrMissingCtfIsReportedAsFailedAndNoCtxIsSaved()
         RunTranslator(NewCtf("P002"))
         Assert.Equal("Failed!", File.ReadAllText("c:/aerobatics/temp/TransMsg.txt"))
         Assert.False(File.Exists("c:/aerobatics/datax/TestContest.ctx"))
+        ' A .ctf that is no longer there (a recent files entry, a mistyped name) takes the same read-failure path.
+        RunTranslator(Path.GetFullPath("c:/aerobatics/data/Gone.ctf"))
+        Assert.Equal("Failed!", File.ReadAllText("c:/aerobatics/temp/TransMsg.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub Translator_ComesUpAtEveryStartAsTheMainProgramStartsIt()
+        Dim Ctf As String = NewCtf()
+        Dim Msg As String = "c:/aerobatics/temp/TransMsg.txt"
+        Assert.Equal(10, StartsThatComeUp("DRARATIA_Translate.exe", Ctf & " c:/aerobatics/datax c:/aerobatics/temp", 10,
+                                          Sub() File.Delete(Msg), Function() File.Exists(Msg) AndAlso File.ReadAllText(Msg) = "Success!"))
     End Sub
 
     <Fact>
