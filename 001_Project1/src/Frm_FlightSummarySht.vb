@@ -342,9 +342,9 @@ Public Class Frm_FlightSummarySht
                                     ToolStrip_Print.Click, OutputList_PrintDialog.Click
         '
         ' ***************************************************************
-        ' Formats and controls printing
+        ' Formats and controls printing: two sheets side by side on a landscape page, as previewed
         '
-        SetPortrait(PrintDocument1)
+        SetLandscape(PrintDocument1)
         ' Set True first so that the print dialog path can clear it on cancel and stop the job.
         OK = True
         ' For menu items, ToString returns the item Text, so renaming "Print dialog" items changes

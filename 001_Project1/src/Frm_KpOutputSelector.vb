@@ -614,6 +614,7 @@ SnextSeq:
     Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         Dim MsgAns As Integer
         ReleaseCapture() : SetLandscape(PrintDocument1)
+        RestartHere = 0 : PageCount = 1 ' every job starts at the first page, so a print after a preview is whole
         ' SkipDialog is cleared on first use, so the next job asks again.
         If SkipDialog = True Then SkipDialog = False : Exit Sub
         With PrintDialog1

@@ -447,11 +447,13 @@ Partial Friend Class Frm_MainForm
             End If
             ' Each margin is scaled by 2.5 and snapped to a multiple of 50. For example, 100 gives
             ' 100/20 + 0.5 = 5.5, Int gives 5, and 50 * 5 = 250. Int floors, so adding 0.5 first
-            ' rounds to the nearest step of 20.
-            newR = 50 * Int(PageSetupDialog1.PageSettings.Margins.Right / 20 + 0.5)
-            newL = 50 * Int(PageSetupDialog1.PageSettings.Margins.Left / 20 + 0.5)
-            newT = 50 * Int(PageSetupDialog1.PageSettings.Margins.Top / 20 + 0.5)
-            newB = 50 * Int(PageSetupDialog1.PageSettings.Margins.Bottom / 20 + 0.5)
+            ' rounds to the nearest step of 20. This undoes Windows' metric dialog, which hands an
+            ' unchanged margin back as about 1/2.54 of it; a margin handed back as it was given,
+            ' give or take the dialog's rounding (Mono's dialog, Windows' in inches), is kept.
+            newR = If(Math.Abs(PageSetupDialog1.PageSettings.Margins.Right - Right1) <= 2, Right1, 50 * Int(PageSetupDialog1.PageSettings.Margins.Right / 20 + 0.5))
+            newL = If(Math.Abs(PageSetupDialog1.PageSettings.Margins.Left - Left1) <= 2, Left1, 50 * Int(PageSetupDialog1.PageSettings.Margins.Left / 20 + 0.5))
+            newT = If(Math.Abs(PageSetupDialog1.PageSettings.Margins.Top - Top1) <= 2, Top1, 50 * Int(PageSetupDialog1.PageSettings.Margins.Top / 20 + 0.5))
+            newB = If(Math.Abs(PageSetupDialog1.PageSettings.Margins.Bottom - Bottom1) <= 2, Bottom1, 50 * Int(PageSetupDialog1.PageSettings.Margins.Bottom / 20 + 0.5))
             Pheight = PageSetupDialog1.PageSettings.PaperSize.Height
             Pwidth = PageSetupDialog1.PageSettings.PaperSize.Width
 

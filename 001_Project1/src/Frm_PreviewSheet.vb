@@ -63,6 +63,7 @@ Public Class Frm_PreviewSheet
         Me.PrintPrevCtrl.StartPage = CurrentPage
         Me.PrintPrevCtrl.Columns = 1
         Me.PrintPrevCtrl.Rows = 1
+        Me.PrintPrevCtrl.InvalidatePreview() ' each showing draws its document afresh, not the pages kept from the last
         Me.DblClickFSscrn = False
         PrintDocument1.DefaultPageSettings = Pset
         ZoomBefFSscrn = 0
@@ -382,6 +383,9 @@ Public Class Frm_PreviewSheet
         Dim z1 As String = Chr(Val(Combo_Zoom.Text) Mod 26 + 64)
         Dim z2 As String = Chr(Int(Val(Combo_Zoom.Text) / 26) + 64)
         GetxFlags() : Mid(Flags, 56, 2) = z1 + z2 : PutxFlags() : SaveCtxFile()
+        ' Mono's preview leaves its own controller on the document, so a print after it would draw
+        ' into the preview: the document gets back the controller a new document prints with.
+        PrintPrevCtrl.Document.PrintController = New Printing.PrintDocument().PrintController
 
     End Sub
 

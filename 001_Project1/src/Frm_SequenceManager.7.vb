@@ -246,6 +246,7 @@ Partial Public Class Frm_SequenceManager
         If Not OK Then
             Exit Sub
         End If
+        SetLandscape(PrintDocument1)    ' the margins and page size, as the preview sets them
 
         Try
             ' The sender's text selects the path. Contains is case-sensitive, so only a lowercase

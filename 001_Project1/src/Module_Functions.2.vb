@@ -317,13 +317,13 @@ Partial Module Module_Functions
 
     ''' <summary>
     ''' A new PrinterSettings holds the system default printer's name. That name is left in
-    ''' DefaultPrinter, and the function itself returns Nothing.
+    ''' DefaultPrinter and returned, so a caller that sets it names the default printer.
     ''' </summary>
     Public Function GetDefaultPrinter() As String
         Dim PrintDoc As New PrinterSettings
         DefaultPrinter = PrintDoc.PrinterName
         PrintDoc.Copies = 1
-        Return (Nothing)
+        Return DefaultPrinter
     End Function
 
     Public Function SetDefaultPrinter(ByRef PrintDoc As PrintDocument)

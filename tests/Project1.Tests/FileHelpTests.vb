@@ -296,14 +296,26 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
-    Public Sub PageSetUpTakesThePaperSize()
+    Public Sub PageSetUpTakesThePaperSizeAndOkWithNoChangeKeepsTheMargins()
         Dim f = Example()
         Pwidth = 0
-        Using Drive(DialogResult.OK)
-            f.PageSetUpForPrinting(f, EventArgs.Empty)
-        End Using
+        Pset.Margins = New Margins(150, 150, 150, 200)
+        Dim Seen As New List(Of String)
+        ' The dialog's own OK, as a user presses it without changing anything; twice, as the
+        ' second OK once found the printable area too small.
+        For i = 1 To 2
+            Using Drive(DialogResult.OK, "", Function(d)
+                                                 Seen.Add(d.Text)
+                                                 If d.Text = "Page Setup" Then d.AcceptButton.PerformClick()
+                                                 Return d.Text = "Page Setup"
+                                             End Function)
+                f.PageSetUpForPrinting(f, EventArgs.Empty)
+            End Using
+        Next
         Assert.Equal(Pset.PaperSize.Width, Pwidth)
         Assert.True(Pwidth > 0)
+        Assert.Equal({"Page Setup", "Page Setup"}, Seen)                 ' no message came up
+        Assert.Equal(New Margins(150, 150, 150, 200), Pset.Margins)
     End Sub
 
     <Fact>

@@ -1,12 +1,13 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
+Imports System.Linq
 Imports Project1
 Imports Project1.Module_Variables
 Imports Project1.Module_Subs
 
 ''' <summary>
 ''' The shared code most jobs rest on: file-name cleaning, the sequence combo order, the printed
-''' logo and footer, and choosing a contest file.
+''' logo and footer, choosing a contest file, and the preview and print of every report.
 ''' </summary>
 Public Class SharedTests
 
@@ -95,6 +96,49 @@ Public Class SharedTests
             Assert.False(SelectContestFile(chosen))
         End Using
         Assert.Equal("", chosen)
+    End Sub
+
+    <Fact>
+    Public Sub APrintAfterAPreviewReachesTheDefaultPrinter_AndTheNextPreviewDrawsAfresh()
+        Dim Out As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/PDF"  ' cups-pdf's (.ci/printer.sh)
+        Dim Before As String() = If(Directory.Exists(Out), Directory.GetFiles(Out), {})
+        NewWorkDir()
+        Dim Drawn As Integer
+        ' Answers every dialog with OK; closes the preview once it has drawn the register, or
+        ' after 5 s.
+        Dim Shown As Date
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If d Is Nothing Then Exit Sub
+                               If TypeOf d IsNot Frm_PreviewSheet Then d.DialogResult = DialogResult.OK : Exit Sub
+                               If Shown = Nothing Then Shown = Now
+                               If Drawn > 0 Or Now > Shown.AddSeconds(5) Then d.Close() : Shown = Nothing
+                           End Sub
+        t.Start()
+        Dim Main = Project1.My.MyProject.Forms.Frm_MainForm
+        Main.Show()
+        Main.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+        Dim f = Project1.My.MyProject.Forms.Frm_PilotRegister
+        f.Show()
+        f.Menu_TitleEdit.PerformClick()                                     ' title editing off: no title dialog
+        AddHandler f.PrintDocument1.PrintPage, Sub() Drawn += 1
+        f.Output_Preview.PerformClick()
+        Assert.True(Drawn > 0)
+        Drawn = 0
+        f.Output_Print.PerformClick()                                       ' Output > Print: the default printer
+        Assert.True(Drawn > 0)
+        Drawn = 0
+        f.Output_Preview.PerformClick()
+        Assert.True(Drawn > 0)                                              ' not the pages kept from the first
+        t.Dispose()
+        Main.Close()
+        Dim Made = Function() Directory.Exists(Out) AndAlso Directory.GetFiles(Out).Except(Before).Any()
+        Dim Until As Date = Now.AddSeconds(30)
+        While Not Made() And Now < Until
+            Threading.Thread.Sleep(500)
+        End While
+        Assert.True(Made(), "no new PDF in " & Out)
     End Sub
 
     <Fact>
