@@ -466,7 +466,7 @@ Public Class Frm_RawMarkSheets
             If LstV_Pmark.Items(k).ForeColor <> Color.DarkRed Then LstV_Pmark.Items(k).Checked = True Else _
                 LstV_Pmark.Items(k).Checked = False
         Next
-        OutputOn_SaveOff(Nothing, Btn_Output)
+        DoTheCheck()    ' OK and the output button follow the ticks, as after a click in the list
     End Sub
 
     Private Sub Btn_ClearAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _

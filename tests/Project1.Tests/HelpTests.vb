@@ -86,7 +86,7 @@ Public Class HelpTests
     End Sub
 
     <Fact>
-    Public Sub MainWindow_TheHelpPdfItemsHandAnExistingFileToTheOpener()
+    Public Sub TheHelpPdfItemsHandAnExistingFileToTheOpener()
         Dim Work As String = NewWorkDir()
         ' The opener first on the PATH notes each file it is handed that exists.
         File.WriteAllText(Work & "/xdg-open", "#!/bin/sh" & vbLf & "[ -f ""$1"" ] && echo ""$1"" >> '" & Work & "/opened'" & vbLf)
@@ -101,15 +101,16 @@ Public Class HelpTests
                 f.Ctx_DataMap.PerformClick()
                 f.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.F10 Or Keys.Control Or Keys.Shift)})
                 f.Close()
+                Project1.My.MyProject.Forms.Frm_FlightSummarySht.Output_PDF.PerformClick()     ' the CIVA sheet beside the flight summaries
             End Using
             Dim StopAt As Date = Now.AddSeconds(10)
-            Do Until (File.Exists(Work & "/opened") AndAlso File.ReadAllLines(Work & "/opened").Length = 3) OrElse Now > StopAt
+            Do Until (File.Exists(Work & "/opened") AndAlso File.ReadAllLines(Work & "/opened").Length = 4) OrElse Now > StopAt
                 Threading.Thread.Sleep(50)
             Loop
         Finally
             Environment.SetEnvironmentVariable("PATH", OldPath)
         End Try
-        Assert.Equal({DirAppc & "/Ctx File Tokens.pdf", DirAppc & "/Ctx File Tokens.pdf", DirAppc & "/The DRARATIA v5.1 Help System.pdf"},
+        Assert.Equal({DirAppc & "/CIVA Chief Judges Flight Summary Sheet.pdf", DirAppc & "/Ctx File Tokens.pdf", DirAppc & "/Ctx File Tokens.pdf", DirAppc & "/The DRARATIA v5.1 Help System.pdf"},
                      If(File.Exists(Work & "/opened"), File.ReadAllLines(Work & "/opened").OrderBy(Function(l) l).ToArray(), {}))
     End Sub
 

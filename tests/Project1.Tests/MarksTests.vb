@@ -225,6 +225,25 @@ Public Class MarksTests
     End Sub
 
     <Fact>
+    Public Sub RawSheetsCheckAllThenPrintPrintsTheTickedPilots()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
+            Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
+            r.Show()
+            r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            Dim Doc = Project1.My.MyProject.Forms.Frm_PilotMarkSheet.PrintDocument1
+            Dim Pages As Integer = 0
+            AddHandler Doc.PrintPage, Sub() Pages += 1
+            Doc.PrintController = New PreviewPrintController
+            OK = False                                               ' as an earlier form may leave it
+            r.Btn_SelectAll.PerformClick()
+            r.Menu_Print.PerformClick()
+            Assert.Equal(2, Pages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheRawSheetsMarkAndTheProcessedSheetsLeaveOutADisqualifiedPilot()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
