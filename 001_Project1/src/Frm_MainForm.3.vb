@@ -267,6 +267,8 @@ regenList:
     Private Sub OpenRecentFile(Sender As Object, e As System.EventArgs) ' MouseDown, MouseUp (handlers added in the 'BuildRecentFilesMenu' sub)
         Dim PicEventHndlr As New ToolStripMenuItem
         PicEventHndlr = Sender
+        ' Mono also raises MouseUp on the item once the press has closed the menu: only the shown item opens.
+        If Not PicEventHndlr.Visible Then Exit Sub
         ' Val stops at the dot, so "  3.  " gives 3. m indexes RecentFileList directly, and the
         ' menu entries start at 1.
         Dim m As Integer = Val(Trim(Microsoft.VisualBasic.Left(PicEventHndlr.Text, 6)))

@@ -144,10 +144,14 @@ Public Class FileHelpTests
         Assert.EndsWith("Example Contest File.ctx", Recent()(0))
         Item("menu_file_close").PerformClick()
         Dim Entry = Function(n As String) f.menu_file.DropDownItems.Cast(Of ToolStripItem).First(Function(i) i.Text.EndsWith(n))
-        ' The press closes the menu, so the item sees no MouseUp.
-        Dim Press = Sub(i As ToolStripItem, b As MouseButtons) GetType(ToolStripItem).GetMethod("OnMouseDown",
-                        BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(i, {New MouseEventArgs(b, 1, 0, 0, 0)})
-        ' A left click on the new contest opens it and moves it to the top of the list.
+        ' A click on the shown menu: the press closes it, and Mono still gives the item the release.
+        Dim Press = Sub(i As ToolStripItem, b As MouseButtons)
+                        f.menu_file.ShowDropDown()
+                        For Each Ev In {"OnMouseDown", "OnMouseUp"}
+                            GetType(ToolStripItem).GetMethod(Ev, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(i, {New MouseEventArgs(b, 1, 0, 0, 0)})
+                        Next
+                    End Sub
+        ' A left click on the new contest, second in the list, opens it and moves it to the top of the list.
         Press(Entry("Winter Open.ctx"), MouseButtons.Left)
         Assert.Equal("Winter Open.ctx", f.TextFilename.Text)
         Assert.Equal(Made, Recent()(0))
