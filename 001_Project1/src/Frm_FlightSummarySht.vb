@@ -230,13 +230,15 @@ Public Class Frm_FlightSummarySht
         e.Graphics.DrawString("Flight Summary Sheet", FntArial_20B, Brushes.Black, 70 + Intvl, 56)        ' The 'dummy' drop page
 
         ' Rotates 315 degrees about the page origin, so the "Staple here" coordinates below are in
-        ' rotated space. ResetTransform must follow, or every box after it would be drawn rotated.
+        ' rotated space. Restore must follow (the page's own transform back), or every box after it
+        ' would be drawn rotated.
+        Dim Unrotated = e.Graphics.Save()
         e.Graphics.RotateTransform(315)
         e.Graphics.DrawString("Staple", FntArial_08I, Brushes.Red, -20, 45)
         e.Graphics.DrawString("here", FntArial_08I, Brushes.Red, -18, 58)
         e.Graphics.DrawString("Staple", FntArial_08I, Brushes.Red, 375, 440)
         e.Graphics.DrawString("here", FntArial_08I, Brushes.Red, 375, 455)
-        e.Graphics.ResetTransform()
+        e.Graphics.Restore(Unrotated)
 
         '    '   These rectangles frame the Flight number and Pilot name and number boxes
         '*********************************************************************************************************

@@ -574,9 +574,9 @@ ThishereThree:
                 End If
 
                 Wdstr2 = HistDat(0, D)
-                ' The transform is reset before and after each label so that the translation
-                ' and rotation never carry over to later drawing.
-                e.Graphics.ResetTransform()
+                ' The page's transform is kept before each label and restored after it so that
+                ' the translation and rotation never carry over to later drawing.
+                Dim Upright = e.Graphics.Save()
 
                 If D < 24 Then
                     e.Graphics.TranslateTransform(XLoc - 7, Ytitle + 84)
@@ -588,7 +588,7 @@ ThishereThree:
                 ' each pair of bars. The label for bin 24 sits 5 lower.
                 e.Graphics.RotateTransform(270)
                 e.Graphics.DrawString(Wdstr2, FntArial_07I, Brushes.Black, 0, 0)
-                e.Graphics.ResetTransform()
+                e.Graphics.Restore(Upright)
 
             Next
 

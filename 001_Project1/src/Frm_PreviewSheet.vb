@@ -384,8 +384,8 @@ Public Class Frm_PreviewSheet
         Dim z2 As String = Chr(Int(Val(Combo_Zoom.Text) / 26) + 64)
         GetxFlags() : Mid(Flags, 56, 2) = z1 + z2 : PutxFlags() : SaveCtxFile()
         ' Mono's preview leaves its own controller on the document, so a print after it would draw
-        ' into the preview: the document gets back the controller a new document prints with.
-        PrintPrevCtrl.Document.PrintController = New Printing.PrintDocument().PrintController
+        ' into the preview: the document gets back the controller a job prints with.
+        PrintPrevCtrl.Document.PrintController = PagePrintController()
 
     End Sub
 

@@ -215,8 +215,27 @@ Partial Module Module_Functions
         Return (Nothing)
     End Function
 
+    ''' <summary>
+    ''' The controller a job prints with. Under Mono, a printer page's text is placed in points
+    ''' whatever the page unit, where lines and boxes follow it (1/100 inch): each page is drawn in
+    ''' points under a world scale of 0.72, which text follows too, so it prints as previewed.
+    ''' </summary>
+    Public Function PagePrintController() As PrintController
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return New PrintDocument().PrintController
+        Return New PointsPrintController
+    End Function
+
+    Private Class PointsPrintController
+        Inherits StandardPrintController
+        Public Overrides Function OnStartPage(document As PrintDocument, e As PrintPageEventArgs) As Graphics
+            OnStartPage = MyBase.OnStartPage(document, e)
+            OnStartPage.PageUnit = GraphicsUnit.Point : OnStartPage.Transform = New Drawing2D.Matrix(0.72, 0, 0, 0.72, 0, 0)
+        End Function
+    End Class
+
     Public Function PrintTheJob(ByRef SkipDialog As Boolean, ByRef PrintDocument1 As PrintDocument, ByRef PrintDialog1 As PrintDialog, ByRef Pstyle As String, ByVal PrintCurrentPage As Boolean) As Boolean
         SkipDialog = True
+        PrintDocument1.PrintController = PagePrintController()
         If Pset.Landscape = True Then ' set the orientation
             Pset.PrinterSettings.DefaultPageSettings.Landscape = True
             PrintDocument1.PrinterSettings.DefaultPageSettings.Landscape = True

@@ -141,6 +141,40 @@ Public Class SharedTests
         Assert.True(Made(), "no new PDF in " & Out)
     End Sub
 
+    ' Mono places a printer page's text in points whatever the page unit, where lines follow it
+    ' (1/100 inch = 0.72 pt): printed by Output > Print, the register's club name lands where drawn
+    <Fact>
+    Public Sub APrintedTextLandsWhereThePageRoutineDrawsIt()
+        Dim Word = "Wombat" & Guid.NewGuid().ToString("N").Substring(0, 8), Since = Now.AddSeconds(-2)
+        NewWorkDir()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Main = Project1.My.MyProject.Forms.Frm_MainForm
+            Main.Show()
+            Main.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+            PutX("admin_club", Word)                                         ' the club name
+            Dim f = Project1.My.MyProject.Forms.Frm_PilotRegister
+            f.Show()
+            f.Menu_TitleEdit.PerformClick()                                 ' title editing off: no title dialog
+            f.Output_Print.PerformClick()                                   ' the club at (PmrgL + 120, PmrgT + 49)
+            Main.Close()
+        End Using
+        Dim Out = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim Box = System.Text.RegularExpressions.Match.Empty
+        For i = 1 To 60
+            Threading.Thread.Sleep(500)
+            For Each Pdf In If(Directory.Exists(Out), Directory.GetFiles(Out, "*.pdf"), {}).Where(Function(x) File.GetLastWriteTime(x) >= Since)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & Pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Box = System.Text.RegularExpressions.Regex.Match(p.StandardOutput.ReadToEnd(), "xMin=""([\d.]+)"" yMin=""([\d.]+)""[^>]*>" & Word)
+                p.WaitForExit()
+                If Box.Success Then Exit For
+            Next
+            If Box.Success Then Exit For
+        Next
+        Assert.True(Box.Success, "no printout of " & Word)
+        Assert.InRange(Val(Box.Groups(1).Value), 0.72 * (PmrgL + 120) - 2, 0.72 * (PmrgL + 120) + 2)   ' points
+        Assert.InRange(Val(Box.Groups(2).Value), 0.72 * (PmrgT + 49) - 2, 0.72 * (PmrgT + 49) + 4)
+    End Sub
+
     <Fact>
     Public Sub FileOpen_OpensTheContestChosenInTheExplorer()
         NewWorkDir()
