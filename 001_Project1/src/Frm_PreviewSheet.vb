@@ -66,6 +66,7 @@ Public Class Frm_PreviewSheet
         Me.PrintPrevCtrl.InvalidatePreview() ' each showing draws its document afresh, not the pages kept from the last
         Me.DblClickFSscrn = False
         PrintDocument1.DefaultPageSettings = Pset
+        AddHandler PrintPrevCtrl.Document.QueryPageSettings, AddressOf PreviewPageTurned
         ZoomBefFSscrn = 0
 
         ' Zoom is stored in Flags characters 56 and 57 as (low - 64) + (high - 64) * 26. For
@@ -168,6 +169,16 @@ Public Class Frm_PreviewSheet
         HelpPanel.Visible = False : NorNow = True
 
     End Sub
+    ''' <summary>
+    ''' Mono's preview draws each page on an image of its paper's portrait size whatever the
+    ''' orientation: while previewed, a landscape page is given its paper turned.
+    ''' </summary>
+    Private Sub PreviewPageTurned(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs)
+        If Type.GetType("Mono.Runtime") Is Nothing Or Not e.PageSettings.Landscape Then Exit Sub
+        With e.PageSettings.PaperSize : e.PageSettings.PaperSize = New Printing.PaperSize(.PaperName, .Height, .Width) : End With
+        e.PageSettings.Landscape = False
+    End Sub
+
     Private Sub TS_LogoControl_Click(ByVal sender As Object, ByVal e As EventArgs) _
     Handles TS_LogoControl.Click
 
@@ -386,6 +397,7 @@ Public Class Frm_PreviewSheet
         ' Mono's preview leaves its own controller on the document, so a print after it would draw
         ' into the preview: the document gets back the controller a job prints with.
         PrintPrevCtrl.Document.PrintController = PagePrintController()
+        RemoveHandler PrintPrevCtrl.Document.QueryPageSettings, AddressOf PreviewPageTurned
 
     End Sub
 

@@ -175,6 +175,40 @@ Public Class SharedTests
         Assert.InRange(Val(Box.Groups(2).Value), 0.72 * (PmrgT + 49) - 2, 0.72 * (PmrgT + 49) + 4)
     End Sub
 
+    ' Mono's preview draws a page on an image of the paper's portrait size whatever the orientation:
+    ' the sequence list (landscape) is previewed on a landscape page, the register on a portrait one
+    <Fact>
+    Public Sub ALandscapeJobIsPreviewedOnALandscapePage_APortraitOneOnAPortraitPage()
+        NewWorkDir()
+        Dim Page As Size, Ticks As Integer
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If d Is Nothing Then Exit Sub
+                               If TypeOf d IsNot Frm_PreviewSheet Then d.DialogResult = DialogResult.OK : Exit Sub
+                               Dim Pages As PreviewPageInfo() = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(CType(d, Frm_PreviewSheet).PrintPrevCtrl)
+                               If Pages IsNot Nothing AndAlso Pages.Length > 0 Then Page = Pages(0).Image.Size
+                               Ticks += 1
+                               If Not Page.IsEmpty Or Ticks > 40 Then d.Close() : Ticks = 0  ' or after 6 s
+                           End Sub
+        t.Start()
+        Dim Main = Project1.My.MyProject.Forms.Frm_MainForm
+        Main.Show()
+        Main.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+        Dim s = Project1.My.MyProject.Forms.Frm_SequenceManager
+        s.Show()
+        s.Menu_TitleEdit.PerformClick()                                     ' title editing off: no title dialog
+        s.Menu_Preview.PerformClick()
+        Assert.True(Page.Width > Page.Height, "the sequence list previewed on " & Page.ToString)
+        Page = Size.Empty
+        Dim f = Project1.My.MyProject.Forms.Frm_PilotRegister
+        f.Show()
+        f.Output_Preview.PerformClick()
+        Assert.True(Page.Height > Page.Width, "the register previewed on " & Page.ToString)
+        t.Dispose()
+        Main.Close()
+    End Sub
+
     <Fact>
     Public Sub FileOpen_OpensTheContestChosenInTheExplorer()
         NewWorkDir()
