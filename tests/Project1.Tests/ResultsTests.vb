@@ -296,6 +296,28 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' The team results printed after their preview are titled "Provisional" once, as the preview is
+    <Fact>
+    Public Sub TeamResultsPrintedAfterThePreviewSayProvisionalOnce()
+        Dim Word = "Zulu" & Guid.NewGuid().ToString("N").Substring(0, 8), Since = Now.AddSeconds(-2)
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})
+            PutX("report001_title", Word) : SaveCtxFile()
+            Dim t = Project1.My.MyProject.Forms.Frm_ResultsTeamPrint
+            t.Show()
+            t.Menu_Preview.PerformClick()
+            t.PrintDocument1.PrinterSettings.PrinterName = "PDF"
+            t.PrintDocument1.PrintController = New StandardPrintController
+            SkipDialog = True
+            t.PrintDocument1.Print()
+            t.Close()
+        End Using
+        Dim Pdf = PrintedPdfText(Word, Since)
+        Assert.Contains(Word & " - Provisional", Pdf)
+        Assert.DoesNotContain("Provisional - Provisional", Pdf)
+    End Sub
+
     <Fact>
     Public Sub PenaltiesArePrintedAndTakenOffTheScore()
         Using AnswerFiles("")
