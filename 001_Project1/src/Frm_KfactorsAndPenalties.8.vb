@@ -16,8 +16,8 @@ Partial Public Class Frm_KfactorsAndPenalties
         ' those names must not change.
         Tbox = CType(Kf_Panel.Controls("Txt_Kf" & Format(KfInFocus, "00")), TextBox)
         Lab_FP_xx = CType(Kf_Panel.Controls("Lab_FP" & Format(KfInFocus, "00")), Label)
-        KeAsc = e.KeyValue
-        ' KeyValue is the key code, so letters arrive upper case whether or not Shift is held. The
+        KeAsc = e.KeyCode
+        ' KeyCode is the key alone, so letters arrive upper case whether or not Shift is held. The
         ' tests below compare against "F", "L" and " ".
         FstLtr = Chr(KeAsc)
         AddOne = False

@@ -116,6 +116,23 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    ' Ctrl and Ctrl+A in a K-factor box are read by their key alone: no throw, the K-factor stays
+    <Fact>
+    Public Sub CtrlAInAKfactorBoxLeavesIt()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KfactorsAndPenalties
+            f.Show()
+            f.Txt_Kf01.Focus()
+            For Each k In {Keys.ControlKey Or Keys.Control, Keys.A Or Keys.Control}
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                    Invoke(f.Txt_Kf01, {New KeyEventArgs(k)})
+            Next
+            Assert.Equal("18", f.Txt_Kf01.Text)
+            f.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FairPlayCriteriaSetAsDefaultAreWhatANewContestReads()
         Using TestEnv.Answer(DialogResult.Yes)
