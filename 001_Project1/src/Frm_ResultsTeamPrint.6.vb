@@ -121,10 +121,11 @@ Partial Public Class Frm_ResultsTeamPrint
             Dim Hre2 As String = ""
             NatMsgUsed = False : TeamsOK = False
 
-            Dim SeqsVar As String = GetX(Rtok & "seqs"), Title As String = RepNameDef
-            OptAdd_ProvOrFinal(Title, SeqsVar)
+            Dim SeqsVar As String = GetX(Rtok & "seqs")
+            RepNameDef = Trim(Mid(Combo_Reports.Text, 6, Len(Combo_Reports.Text) - 5))   ' each job adds the suffix once, its later pages too
+            OptAdd_ProvOrFinal(RepNameDef, SeqsVar)
 
-            If Ptf = True Then e.Graphics.DrawString("Team Results:  " & Title, FntArial_14B, Brushes.Black, PmrgL, PmrgT + 5)
+            If Ptf = True Then e.Graphics.DrawString("Team Results:  " & RepNameDef, FntArial_14B, Brushes.Black, PmrgL, PmrgT + 5)
 
             Yadd += 30
 
