@@ -108,6 +108,9 @@ Namespace Limilabs.FTP.Client
             Return Client.FileExists(remotePath)
         End Function
         Public Sub Close()
+            ' A thread being aborted (its domain unloading) only leaves the connection: its cut-off
+            ' last write still holds the stream, and the QUIT of a disconnect would wait on it for ever.
+            If (Threading.Thread.CurrentThread.ThreadState And Threading.ThreadState.AbortRequested) <> 0 Then Exit Sub
             If Client.IsConnected Then Client.Disconnect()
         End Sub
         Public Sub Dispose() Implements IDisposable.Dispose
