@@ -88,6 +88,7 @@ Partial Class Frm_PilotToMark
     End Sub
 
     Public Sub TheFormIsNowShowing(sender As Object, e As EventArgs) Handles Me.Shown
+        If Not FormIsLoaded Then Exit Sub ' Load closed the form (Mono still raises Shown)
         SetLock()
 
         ShowComboGroups = True

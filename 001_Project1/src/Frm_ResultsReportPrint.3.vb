@@ -46,6 +46,7 @@ Partial Friend Class Frm_ResultsReportPrint
 	End Sub
 
 	Private Sub Form_Showing(sender As Object, e As EventArgs) Handles Me.Shown
+		If Combo_Reports.Items.Count <= 0 OrElse Not OK Then Exit Sub ' Load closed the form (Mono still raises Shown)
 		Dim inorder As Boolean = True
 		FormIsShowing = True
 		Combo_Reports_SelectedIndexChanged(sender, e)

@@ -175,6 +175,7 @@ Partial Public Class Frm_SequenceManager
         Menu_TitleEdit.Text = SetOutputTitleText(Menu_TitleEdit)
         '--- Populate the Sequences
         PopulateListViewSeq(sender, e)
+        If LstV_Seq.Items.Count > 0 AndAlso LstV_Seq.Items(LstV_Seq.Items.Count - 1).SubItems.Count < 9 Then Exit Sub ' PopulateListViewSeq closed the form on an unfinished row
 
         '--- Set flags and parameters for this form
         Slist = False
@@ -424,6 +425,7 @@ Partial Public Class Frm_SequenceManager
     ''' LevelShort.
     ''' </summary>
     Private Sub CheckBadLevels() Handles Me.Shown
+        If LstV_Seq.Items.Count > 0 AndAlso LstV_Seq.Items(LstV_Seq.Items.Count - 1).SubItems.Count < 9 Then Exit Sub ' Load closed the form on this unfinished row (Mono still raises Shown)
         Dim Lnum As Integer
         Dim BadLevels As String = ""
         Dim PoS, A As String

@@ -200,6 +200,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
     Private Sub Frm_WebContestTeamReports_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If Combo_Reports.Items.Count = 0 Then Exit Sub ' Load closed the form (Mono still raises Shown)
         ' The selection handler runs before the flags are re-read and before any automatic upload,
         ' so both use the selected report.
         Combo_Reports_SelectionChangeCommitted(sender, e)

@@ -379,6 +379,21 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' Print results on a contest with no results reports (the example's): the message, then the form's
+    ' Load closes it; Mono still raises its Shown, which must leave the program up.
+    <Fact>
+    Public Sub PrintResultsWithNoReportsGivesTheMessageAndTheProgramStaysUp()
+        Using Ok As New Timer With {.Interval = 150}                          ' answers the messages, not the report form
+            AddHandler Ok.Tick, Sub() Application.OpenForms.OfType(Of Frm_MsgBox).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.OK)
+            Ok.Start()
+            OpenExample()
+            ReportNmbr = 0                                                   ' as at the start (the judge analyses leave 999)
+            Dim m = Project1.My.MyProject.Forms.Frm_MainForm
+            m.menu_results_printresults.PerformClick()
+            Assert.True(m.Visible And Not m.IsDisposed)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheReportsDesignerLinksASequenceAndSavesTheReport()
         Using AnswerFiles("")

@@ -66,6 +66,18 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    ' A sequence whose class is not acceptable: the message, then Load closes the form on that
+    ' row (Mono still raises Shown); the rest of Load and Shown must leave the program up.
+    <Fact>
+    Public Sub ASequenceWithAnUnacceptableClassGivesTheMessageAndTheProgramStaysUp()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            PutX("seq01_level", "???") : SaveCtxFile()
+            Frms.Frm_MainForm.menu_sequence_makenew.PerformClick()
+            Assert.True(Frms.Frm_MainForm.Visible And Not Frms.Frm_MainForm.IsDisposed)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub LevelNamesAreSavedInTheContest()
         Using TestEnv.Answer(DialogResult.Yes)
