@@ -211,7 +211,7 @@ Public Class ResultsTests
     ' each pilot's rank, name and scores on one line as the text output has them, the footer once
     <Fact>
     Public Sub ThePrintedResultsReportHasThePilotsLinesAndItsFooterOnce()
-        Dim Word = "Zulu" & Guid.NewGuid().ToString("N").Substring(0, 8), Since = Now.AddSeconds(-2)
+        Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString(), Since = Now.AddSeconds(-2)   ' digits: the PDF sets an "ff" as one ligature
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
             EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})
@@ -299,7 +299,7 @@ Public Class ResultsTests
     ' The team results printed after their preview are titled "Provisional" once, as the preview is
     <Fact>
     Public Sub TeamResultsPrintedAfterThePreviewSayProvisionalOnce()
-        Dim Word = "Zulu" & Guid.NewGuid().ToString("N").Substring(0, 8), Since = Now.AddSeconds(-2)
+        Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString(), Since = Now.AddSeconds(-2)   ' digits: the PDF sets an "ff" as one ligature
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
             EnterMarks("3", {"80", "80", "80"}, {"70", "60", "70"})

@@ -145,7 +145,7 @@ Public Class SharedTests
     ' (1/100 inch = 0.72 pt): printed by Output > Print, the register's club name lands where drawn
     <Fact>
     Public Sub APrintedTextLandsWhereThePageRoutineDrawsIt()
-        Dim Word = "Wombat" & Guid.NewGuid().ToString("N").Substring(0, 8), Since = Now.AddSeconds(-2)
+        Dim Word = "Wombat" & New Random().Next(10000000, 99999999).ToString(), Since = Now.AddSeconds(-2)   ' digits: the PDF sets an "ff" as one ligature
         NewWorkDir()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Main = Project1.My.MyProject.Forms.Frm_MainForm
