@@ -19,6 +19,11 @@ Public Module TestEnv
             Try : F.Dispose() : Catch : End Try
             Fi.SetValue(MyForms, Nothing)
         Next
+        ' The update check that the main window's start sets off 5 s later runs on a thread of its own,
+        ' which a test class ending meanwhile leaves to its domain's unload: aborted inside the FTP
+        ' client, it hangs the run. So its timer starts none here; FtpTests starts the check itself.
+        Dim Checker = GetType(Project1.Module_ftp).GetField("_Update_Timer1", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        CType(Checker.GetValue(Nothing), Timer).Stop() : Checker.SetValue(Nothing, New Timer)
         Dim d As String = Path.Combine(Path.GetTempPath(), "aero-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(d)
         Environment.CurrentDirectory = d
