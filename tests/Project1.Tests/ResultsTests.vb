@@ -192,21 +192,6 @@ Public Class ResultsTests
         End Using
     End Sub
 
-    ''' <summary>The text (pdftotext -layout) of the PDF printed since Since that holds Word.</summary>
-    Private Function PrintedPdfText(Word As String, Since As Date) As String
-        Dim Dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        For i = 1 To 60
-            Threading.Thread.Sleep(500)
-            If Not Directory.Exists(Dir) Then Continue For
-            For Each f In Directory.GetFiles(Dir, "*.pdf").Where(Function(x) File.GetLastWriteTime(x) >= Since)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim Txt = p.StandardOutput.ReadToEnd() : p.WaitForExit()
-                If Txt.Contains(Word) Then Return Txt.Replace(ChrW(&HFB01), "fi")        ' the "fi" ligature
-            Next
-        Next
-        Return ""
-    End Function
-
     ' Two sequences printed through the report's page routine to the PDF printer: each heading once,
     ' each pilot's rank, name and scores on one line as the text output has them, the footer once
     <Fact>

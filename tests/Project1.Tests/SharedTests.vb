@@ -158,18 +158,7 @@ Public Class SharedTests
             f.Output_Print.PerformClick()                                   ' the club at (PmrgL + 120, PmrgT + 49)
             Main.Close()
         End Using
-        Dim Out = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim Box = System.Text.RegularExpressions.Match.Empty
-        For i = 1 To 60
-            Threading.Thread.Sleep(500)
-            For Each Pdf In If(Directory.Exists(Out), Directory.GetFiles(Out, "*.pdf"), {}).Where(Function(x) File.GetLastWriteTime(x) >= Since)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & Pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Box = System.Text.RegularExpressions.Regex.Match(p.StandardOutput.ReadToEnd(), "xMin=""([\d.]+)"" yMin=""([\d.]+)""[^>]*>" & Word)
-                p.WaitForExit()
-                If Box.Success Then Exit For
-            Next
-            If Box.Success Then Exit For
-        Next
+        Dim Box = System.Text.RegularExpressions.Regex.Match(PrintedPdfText(Word, Since, "-bbox"), "xMin=""([\d.]+)"" yMin=""([\d.]+)""[^>]*>" & Word)
         Assert.True(Box.Success, "no printout of " & Word)
         Assert.InRange(Val(Box.Groups(1).Value), 0.72 * (PmrgL + 120) - 2, 0.72 * (PmrgL + 120) + 2)   ' points
         Assert.InRange(Val(Box.Groups(2).Value), 0.72 * (PmrgT + 49) - 2, 0.72 * (PmrgT + 49) + 4)

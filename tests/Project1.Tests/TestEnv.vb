@@ -73,4 +73,19 @@ Public Module TestEnv
         t.Start()
         Return t
     End Function
+
+    ''' <summary>The text (pdftotext with Mode: -layout or -bbox) of the PDF printed since Since that holds Word.</summary>
+    Public Function PrintedPdfText(Word As String, Since As Date, Optional Mode As String = "-layout") As String
+        Dim Dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For i = 1 To 60
+            Threading.Thread.Sleep(500)
+            If Not Directory.Exists(Dir) Then Continue For
+            For Each f In Directory.GetFiles(Dir, "*.pdf").Where(Function(x) File.GetLastWriteTime(x) >= Since)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", Mode & " """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim Txt = p.StandardOutput.ReadToEnd() : p.WaitForExit()
+                If Txt.Contains(Word) Then Return Txt.Replace(ChrW(&HFB01), "fi")        ' the "fi" ligature
+            Next
+        Next
+        Return ""
+    End Function
 End Module
