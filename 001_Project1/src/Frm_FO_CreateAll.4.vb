@@ -517,7 +517,7 @@ Partial Public Class Frm_FO_CreateAll
                     ' FO_All slot numbers are order positions. A value equal to the pilot number
                     ' means flying, +500 means cut and +700 means warm-up, so pilot 12 appears as
                     ' 12, 512 or 712.
-                    For I = 1 To 128
+                    For I = 1 To UBound(FO_All)
                         IsCut = False
                         If Val(FO_All(I)) = PilotNum Then
                             IsCut = False
@@ -533,7 +533,7 @@ Partial Public Class Frm_FO_CreateAll
                             Exit For
                         End If
                     Next
-                    If I <= 128 Then UblX = I
+                    If I <= UBound(FO_All) Then UblX = I
                     ' A pilot whose first and second levels both equal TestLevel reaches this
                     ' check a second time and is reported as a duplicate. Because of this, each
                     ' pilot fills at most one row, which keeps the PilotCount rows large enough.
