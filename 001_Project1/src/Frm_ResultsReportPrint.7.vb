@@ -146,7 +146,7 @@ Partial Friend Class Frm_ResultsReportPrint
         Dim Xs() As Integer = {0, 40, 80, 250, 330}
         If Ptf Then
             For X = 0 To Hdrs.Count - 1
-                e.Graphics.DrawString(Hdrs(X), FntArial_07I, Brushes.Black, PmrgL + ColumnX(X, Xs), PmrgT + Yadd)
+                e.Graphics.DrawString(Hdrs(X), FntArial_07I, Brushes.Black, PmrgL + ColumnX(X, Xs, Hdrs), PmrgT + Yadd)
             Next
         End If
         Yadd += 16
@@ -163,7 +163,7 @@ Partial Friend Class Frm_ResultsReportPrint
             If GetX(trpt & "hcranking") = "E" And GetX("pilot" & Strings.Right(PrtMtx(0, Jc), 3) & "_hc1") = "H" Then Continue For
             W = 0
             If Ptf Then
-                BackgroundStrips(e, PmrgL, PmrgT + Yadd - 1, ColumnX(Hdrs.Count, Xs), 14)
+                BackgroundStrips(e, PmrgL, PmrgT + Yadd - 1, ColumnX(Hdrs.Count, Xs, Hdrs), 14)
                 Dim Cells As New List(Of String)
                 Cells.Add(Trim(PrtMtx(1, Jc))) : Cells.Add(If(NatShow > 0, PrtMtx(3, Jc), ""))
                 Cells.Add(Trim(PrtMtx(2, Jc))) : Cells.Add(If(AcType > 0, PrtMtx(5, Jc), "")) : Cells.Add(If(AcRegn > 0, PrtMtx(6, Jc), ""))
@@ -175,7 +175,7 @@ Partial Friend Class Frm_ResultsReportPrint
                     Cells.Add(s)
                 Next
                 For X = 0 To Cells.Count - 1
-                    e.Graphics.DrawString(Cells(X), FntArial_09R, Brushes.Black, PmrgL + ColumnX(X, Xs), PmrgT + Yadd)
+                    e.Graphics.DrawString(Cells(X), FntArial_09R, Brushes.Black, PmrgL + ColumnX(X, Xs, Hdrs), PmrgT + Yadd)
                 Next
             End If
             Yadd += 15
@@ -193,10 +193,12 @@ Partial Friend Class Frm_ResultsReportPrint
         e.HasMorePages = False
     End Sub
 
-    ' The first five columns have fixed places; each later column is 62 points wide.
-    Private Function ColumnX(Col As Integer, Xs() As Integer) As Integer
+    ' The first five columns have fixed places; each later column is 62 points wide, or as wide as
+    ' its heading when that is wider, so no heading runs into the next one.
+    Private Function ColumnX(Col As Integer, Xs() As Integer, Hdrs As List(Of String)) As Integer
         If Col <= 4 Then Return Xs(Col)
-        Return Xs(4) + 60 + (Col - 5) * 62
+        ColumnX = Xs(4) + 60
+        For c = 5 To Col - 1 : ColumnX += Math.Max(62, GetStringWide(FntArial_07I, Hdrs(c)) + 6) : Next
     End Function
 #End Region
 

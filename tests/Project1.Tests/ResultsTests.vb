@@ -222,6 +222,7 @@ Public Class ResultsTests
             For Each h In {"Rank", "Pilot", "Sports Known", "Intermediate Known", "Totals", "O/all %", "Contest file:", "Scoring:"}
                 Assert.Equal(1, Text.RegularExpressions.Regex.Matches(Pdf, Text.RegularExpressions.Regex.Escape(h)).Count)
             Next
+            Assert.Matches("Sports Known +Intermediate Known +Totals +O/all %", Pdf)   ' the headings side by side, none over another
             Assert.Contains("File ● DRARATIA Version", Pdf)                     ' the program's name once in it
             For Each Ln In File.ReadAllLines(Txt).Where(Function(l) l.Length > 0 AndAlso Char.IsDigit(l(0)))
                 Assert.Matches(String.Join("\s+", Ln.Split(";"c).Select(Function(c) Text.RegularExpressions.Regex.Escape(c.Trim()))), Pdf)
