@@ -132,6 +132,7 @@ Partial Friend Class Frm_PilotToMark
                 End Try
 
                 Frm_PilotMarkSheet.ShowDialog()
+                Frm_PilotMarkSheet.Dispose()                            ' its Load adds the boxes of the pilot it opens on: the next sheet is a new form
                 Me.Enabled = True
                 Me.ControlBox = True                                    'Re-activate closure methods
                 ScoreSheetApproval(sender, e)

@@ -156,18 +156,32 @@ Public Class MarksTests
     End Sub
 
     <Fact>
-    Public Sub ChoosingASequenceAndPilotOpensHisSheet()
-        Using TestEnv.Answer(DialogResult.Yes)
+    Public Sub ChoosingASequenceAndPilotOpensHisSheetAndNextPilotTheNextWithItsOwnBoxesOnly()
+        Dim Boxes As New Dictionary(Of Integer, Integer)           ' pilot number: the marks boxes on his sheet
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If f Is Nothing Then Exit Sub
+                               If Not TypeOf f Is Frm_PilotMarkSheet Then f.DialogResult = DialogResult.Yes : Exit Sub
+                               If Boxes.ContainsKey(PilotNumber) Then Exit Sub
+                               Dim s = CType(f, Frm_PilotMarkSheet)
+                               Boxes(PilotNumber) = s.Pan_Marks.Controls.OfType(Of TextBox).Count
+                               If Boxes.Count = 1 Then s.BeginInvoke(Sub() s.Btn_NextPilot.PerformClick()) Else s.Close()
+                           End Sub
+        t.Start()
+        Try
             OpenExample()
             Dim p = Project1.My.MyProject.Forms.Frm_PilotToMark
             p.Show()
             p.ComboSeqGrp.SelectedIndex = p.ComboSeqGrp.Items.IndexOf(p.ComboSeqGrp.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
-            p.ComboPilotName.SelectedIndex = p.ComboPilotName.FindString("Smith John")
-            p.Btn_MakeSheet.PerformClick()                           ' the sheet shows until answered
-            Assert.Equal({1, 1}, {SequenceNumber, PilotNumber})
-            Assert.Equal(39, Project1.My.MyProject.Forms.Frm_PilotMarkSheet.TB_Ctrls.Count)   ' 3 judges x (10 figures + K), 6 penalties
+            p.ComboPilotName.SelectedIndex = p.ComboPilotName.FindString("Brown Jane")
+            p.Btn_MakeSheet.PerformClick()                           ' Next Pilot on the first sheet opens the second
+            Assert.Equal({2, 1}, Boxes.Keys)                         ' Jane Brown, then John Smith
+            Assert.Equal({33, 33}, Boxes.Values)                     ' 3 judges x (10 figures + K) each, none left from the sheet before
             Assert.True(p.Enabled)
-        End Using
+        Finally
+            t.Dispose()
+        End Try
     End Sub
 
     <Fact>
