@@ -252,6 +252,35 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub PilotOfTheLevelAddedAfterItsOrderWasStoredIsListedWhenTheFlyingOrdersOpen()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_FO_CreateAll
+            f.Show()
+            f.Btn_Randomise.PerformClick()                 ' sequence 1 (Sports): 001 and 002
+            f.Menu_SaveStay.PerformClick()
+            f.Close()
+            Dim p = Frms.Frm_PilotRegister
+            p.Show()
+            p.TxtNameFirst.Text = "Lou"
+            p.TxtNameLast.Text = "Latecomer"
+            p.ComboLev1.SelectedItem = "SPT"
+            p.Combo_HC1.SelectedIndex = 1
+            p.Btn_Register.PerformClick()
+            p.Menu_SaveStay.PerformClick()
+            p.Close()
+            Dim Listed = ""
+            f = Frms.Frm_FO_CreateAll
+            AddHandler f.Shown, Sub()
+                                    Listed = String.Join(" ", f.LstV_FlyOrd.Items.Cast(Of ListViewItem).SelectMany(Function(i) i.SubItems.Cast(Of ListViewItem.ListViewSubItem)).Select(Function(s) s.Text))
+                                    f.Close()
+                                End Sub
+            Frms.Frm_MainForm.menu_registration_FO_All.PerformClick()
+            Assert.Contains("Latecomer", Listed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PilotImportedFromAnotherContestIsRegistered()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
