@@ -551,6 +551,7 @@ Partial Friend Class Frm_PilotMarkSheet
         G.DrawString(Dtab(46, 2), FntArial_08R, Brushes.Black, X, Y)
         Pprint += 1
         e.HasMorePages = Pprint <= UBound(PSelected) AndAlso PSelected(Pprint) > 0
+        If e.HasMorePages Then PageCount += 1 ' the preview turns its pages up to PageCount
     End Sub
 
 End Class

@@ -238,6 +238,34 @@ Public Class MarksTests
         End Using
     End Sub
 
+    ' The batch preview turns to the second pilot's page: the page count grows with each page drawn
+    <Fact>
+    Public Sub RawSheetsBatchPreviewTurnsToTheLastPilotsPage()
+        Dim Shown As String = "", Ticks As Integer
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If d Is Nothing Then Exit Sub
+                               If TypeOf d IsNot Frm_PreviewSheet Then d.DialogResult = DialogResult.OK : Exit Sub
+                               Dim p = CType(d, Frm_PreviewSheet)
+                               Ticks += 1
+                               Dim Pages As PreviewPageInfo() = GetType(PrintPreviewControl).GetField("page_infos", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(p.PrintPrevCtrl)
+                               If (Pages Is Nothing OrElse Pages.Length = 0) And Ticks < 30 Then Exit Sub   ' until the pages are drawn
+                               p.Btn_DownToLast.PerformClick()
+                               Shown = p.Lab_MaxPages.Text : d.Close()
+                           End Sub
+        t.Start()
+        OpenExample()
+        StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
+        Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
+        r.Show()
+        r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+        r.Btn_SelectAll.PerformClick()
+        r.Menu_Preview.PerformClick()
+        t.Dispose()
+        Assert.Equal("Page 2 of 2", Shown)
+    End Sub
+
     <Fact>
     Public Sub RawSheetsCheckAllThenPrintPrintsTheTickedPilots()
         Using TestEnv.Answer(DialogResult.OK)
