@@ -457,6 +457,7 @@ Public Class Frm_PilotDisqualify
         If OK = False Then
             Status = "Normal"
             PilotStatus("", "")
+            SetAppearance() ' the boxes follow the lock of the sequence now chosen
         Else
             PilotStatus(xfailcode, failreason)
 

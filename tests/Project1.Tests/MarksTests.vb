@@ -315,6 +315,24 @@ Public Class MarksTests
         End Using
     End Sub
 
+    ' Disqualify a pilot: the entry boxes follow the lock of each sequence chosen in turn
+    <Fact>
+    Public Sub TheDisqualifyBoxesFollowTheLockOfTheSequenceChosen()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            PutX("seq02_lock", "Y")
+            Dim f = Project1.My.MyProject.Forms.Frm_PilotDisqualify
+            f.Show()
+            Dim Seq = Function(n As String) f.ComboSeq.Items.IndexOf(f.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith(n)))
+            OK = False                                               ' as the forms before it leave it
+            f.ComboSeq.SelectedIndex = Seq("Seq02")
+            Assert.False(f.Txt_DisqualReason.Enabled)
+            f.ComboSeq.SelectedIndex = Seq("Seq01")
+            Assert.True(f.Txt_DisqualReason.Enabled)
+            f.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheSheetsApprovalFlips()
         Using TestEnv.Answer(DialogResult.Yes)
