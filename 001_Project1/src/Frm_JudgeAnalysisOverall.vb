@@ -163,7 +163,7 @@ Partial Friend Class Frm_JudgeAnalysisOverall
             Msg_BtnDlg = "Y"
             Msg_Type = "I"
             Call ShowMessage(Me)
-            Me.Close()
+            BeginInvoke(New MethodInvoker(AddressOf Close)) ' after Load: closing disposes the form (FormClosing), which ShowDialog still needs
         Else
             Call CheckForWarmUpPilots(sender, e)    ' see if all selected seqs include them
             Call SetTotalsLabel(sender, e)          ' read / fail to read marks data file

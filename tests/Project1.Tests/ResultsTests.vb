@@ -365,6 +365,20 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' Overall judge analysis on the example (no FairPlay sequence): the message, then the form's Load
+    ' closes it; the program stays up
+    <Fact>
+    Public Sub OverallJudgeAnalysisWithNoFairPlaySequenceGivesTheMessageAndTheProgramStaysUp()
+        Using Ok As New Timer With {.Interval = 150}                          ' answers the messages
+            AddHandler Ok.Tick, Sub() Application.OpenForms.OfType(Of Frm_MsgBox).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.OK)
+            Ok.Start()
+            OpenExample()
+            Dim m = Project1.My.MyProject.Forms.Frm_MainForm
+            m.menu_results_overalljudgeanalysis.PerformClick()
+            Assert.True(m.Visible And Not m.IsDisposed)
+        End Using
+    End Sub
+
     ' Print results on a contest with no results reports (the example's): the message, then the form's
     ' Load closes it; Mono still raises its Shown, which must leave the program up.
     <Fact>
