@@ -386,7 +386,7 @@ Partial Public Class Frm_SequenceManager
                             ACt = Me.Combo_RepHdr.Text
                             ACt = ACt.Replace("'", "`")
                             LstV_Seq.Items(LstvLineEdited).SubItems(4).Text = ACt
-                            SeqDesc(12, LstvLineEdited + 1) = " " 'we actually add values for K13-K17 only when we write the K17 seq file for the contest
+                            SeqDesc(12, SeqNo) = " " 'we actually add values for K13-K17 only when we write the K17 seq file for the contest
                             Select Case Me.ComboK1K2K3.SelectedItem.ToString
                                 Case T1_Known
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K1_Known
@@ -396,19 +396,19 @@ Partial Public Class Frm_SequenceManager
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K1_4minFree
                                 Case T2_FreeKnownP
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K2_FreeKnownP
-                                    SeqDesc(12, LstvLineEdited + 1) = "K" : SeqDesc(13, LstvLineEdited + 1) = "P"
+                                    SeqDesc(12, SeqNo) = "K" : SeqDesc(13, SeqNo) = "P"
                                 Case T2_FreeKnownG
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K2_FreeKnownG
-                                    SeqDesc(12, LstvLineEdited + 1) = "K" : SeqDesc(13, LstvLineEdited + 1) = "G"
+                                    SeqDesc(12, SeqNo) = "K" : SeqDesc(13, SeqNo) = "G"
                                 Case T2_FreeUnkP
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K2_FreeUnkP
-                                    SeqDesc(12, LstvLineEdited + 1) = "U" : SeqDesc(13, LstvLineEdited + 1) = "P"
+                                    SeqDesc(12, SeqNo) = "U" : SeqDesc(13, SeqNo) = "P"
                                 Case T2_FreeUnkG
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K2_FreeUnkG
-                                    SeqDesc(12, LstvLineEdited + 1) = "U" : SeqDesc(13, LstvLineEdited + 1) = "G"
+                                    SeqDesc(12, SeqNo) = "U" : SeqDesc(13, SeqNo) = "G"
                                 Case T2_FreeProg
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K2_FreeProg
-                                    SeqDesc(12, LstvLineEdited + 1) = "F"
+                                    SeqDesc(12, SeqNo) = "F"
                                 Case T3_MixedKs
                                     LstV_Seq.Items(LstvLineEdited).SubItems(5).Text = K3_MixedKs
                             End Select
@@ -422,24 +422,24 @@ Partial Public Class Frm_SequenceManager
                             End If
 
                             If Rad_FPSystem.Checked Then
-                                SeqDesc(11, LstvLineEdited + 1) = " " 'eg ,1,0
+                                SeqDesc(11, SeqNo) = " " 'eg ,1,0
                                 If Rad_CJscoring.Checked Then
                                     LstV_Seq.Items(LstvLineEdited).SubItems(7).Text = ScFpScCJSs
-                                    SeqDesc(7, LstvLineEdited + 1) = "4"
+                                    SeqDesc(7, SeqNo) = "4"
                                 Else
                                     If Rad_CJnscoring.Checked Then
                                         LstV_Seq.Items(LstvLineEdited).SubItems(7).Text = ScFpNsCJSs
-                                        SeqDesc(7, LstvLineEdited + 1) = "2"
+                                        SeqDesc(7, SeqNo) = "2"
                                     End If
                                 End If
                             Else
-                                SeqDesc(7, LstvLineEdited + 1) = "3"
+                                SeqDesc(7, SeqNo) = "3"
                                 ' For years below 17, field 11 is "I"; from 17 on it is "H".
                                 If ContFileYear < 17 Then
-                                    SeqDesc(11, LstvLineEdited + 1) = "I" 'eg ,1,0 TX 16 single
+                                    SeqDesc(11, SeqNo) = "I" 'eg ,1,0 TX 16 single
                                     LstV_Seq.Items(LstvLineEdited).SubItems(7).Text = ScRawMkIAC
                                 Else
-                                    SeqDesc(11, LstvLineEdited + 1) = "H" 'Whole numbers
+                                    SeqDesc(11, SeqNo) = "H" 'Whole numbers
                                     LstV_Seq.Items(LstvLineEdited).SubItems(7).Text = ScRawMkCIV
                                 End If
                             End If
@@ -454,11 +454,11 @@ Partial Public Class Frm_SequenceManager
 
                             ' Puts the button back into add mode for the next entry.
                             Me.Btn_SeqAdd.Text = SeqAdd
-                            SeqDesc(0, LstvLineEdited + 1) = Combo_SeqName.Text
+                            SeqDesc(0, SeqNo) = Combo_SeqName.Text
                             If Chk_Active.CheckState = CheckState.Checked Then
-                                SeqDesc(1, LstvLineEdited + 1) = "Active"
+                                SeqDesc(1, SeqNo) = "Active"
                             Else
-                                SeqDesc(1, LstvLineEdited + 1) = "Not"
+                                SeqDesc(1, SeqNo) = "Not"
                             End If
 
                             '# # NT        NoviceFreeKts        -?
@@ -466,32 +466,32 @@ Partial Public Class Frm_SequenceManager
                             ACn = ComboSeqLevel.SelectedItem.ToString
                             ACt = Microsoft.VisualBasic.Left(ACn, 3)
                             ACn = Microsoft.VisualBasic.Right(ACn, Len(ACn) - 6)
-                            SeqDesc(2, LstvLineEdited + 1) = ACt & ACn 'needs a field width of 36 characters 
+                            SeqDesc(2, SeqNo) = ACt & ACn 'needs a field width of 36 characters 
 
                             ACn = "" : ACt = ""
                             Select Case Me.ComboK1K2K3.SelectedItem.ToString
                                 Case T1_Known
-                                    SeqDesc(3, LstvLineEdited + 1) = "K1" : ACn = "" : ACt = "Knwn"
+                                    SeqDesc(3, SeqNo) = "K1" : ACn = "" : ACt = "Knwn"
                                 Case T1_Unknown
-                                    SeqDesc(3, LstvLineEdited + 1) = "K1" : ACn = "" : ACt = "Unkn"
+                                    SeqDesc(3, SeqNo) = "K1" : ACn = "" : ACt = "Unkn"
                                 Case T1_4minFree
-                                    SeqDesc(3, LstvLineEdited + 1) = "K1" : ACn = "" : ACt = "4mFr"
+                                    SeqDesc(3, SeqNo) = "K1" : ACn = "" : ACt = "4mFr"
                                 Case T2_FreeKnownP, T2_FreeKnownG
-                                    SeqDesc(3, LstvLineEdited + 1) = "K2" : ACn = Txt_MaxK2.Text : ACt = "    "
+                                    SeqDesc(3, SeqNo) = "K2" : ACn = Txt_MaxK2.Text : ACt = "    "
                                 Case T2_FreeUnkP, T2_FreeUnkG
-                                    SeqDesc(3, LstvLineEdited + 1) = "K2" : ACn = Txt_MaxK2.Text : ACt = "    "
+                                    SeqDesc(3, SeqNo) = "K2" : ACn = Txt_MaxK2.Text : ACt = "    "
                                 Case T2_FreeProg
-                                    SeqDesc(3, LstvLineEdited + 1) = "K2" : ACn = Txt_MaxK2.Text : ACt = "    "
+                                    SeqDesc(3, SeqNo) = "K2" : ACn = Txt_MaxK2.Text : ACt = "    "
                                 Case T3_MixedKs
-                                    SeqDesc(3, LstvLineEdited + 1) = "K3" : ACn = Txt_MaxK2.Text : ACt = "Unkn"
+                                    SeqDesc(3, SeqNo) = "K3" : ACn = Txt_MaxK2.Text : ACt = "Unkn"
                             End Select
 
-                            SeqDesc(4, LstvLineEdited + 1) = Combo_RepHdr.Text
+                            SeqDesc(4, SeqNo) = Combo_RepHdr.Text
                             ' The maximum K is stored only for K2 and K3. The K1 styles get an
                             ' empty field.
-                            SeqDesc(6, LstvLineEdited + 1) = ACn
-                            SeqDesc(8, LstvLineEdited + 1) = SeqDesc(8, SeqsSoFar + 1)
-                            SeqDesc(10, LstvLineEdited + 1) = ACt
+                            SeqDesc(6, SeqNo) = ACn
+                            SeqDesc(8, SeqNo) = SeqDesc(8, SeqsSoFar + 1)
+                            SeqDesc(10, SeqNo) = ACt
                         End If
                         BtnClear_Click(sender, e)
                         SetIsUpdated(True)

@@ -393,4 +393,25 @@ Public Class SequenceTests
         Assert.Equal("Our Sequences", Reopened("admin_txtseqs"))
     End Sub
 
+    ' With the list sorted by level, Seq02 (INT) is the first row and Seq01 the second: editing
+    ' Seq01 changes what its own line of the printed list (SeqDesc) reads, not Seq02's.
+    <Fact>
+    Public Sub EditingASequenceInTheSortedListChangesItsOwnPrintedLine()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_SequenceManager
+            f.Show()
+            f.Menu_SortLevel.PerformClick()
+            Dim Row = f.LstV_Seq.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(8).Text = "Seq01")
+            Assert.Equal(1, Row.Index)
+            Row.Selected = True
+            f.Btn_EditSeq.PerformClick()
+            f.Combo_SeqName.Text = "Sports Known Revised"
+            f.Btn_SeqAdd.PerformClick()
+            Assert.Equal("Sports Known Revised", SeqDesc(0, 1))
+            Assert.Equal("Intermediate Known", SeqDesc(0, 2))
+            f.Close()
+        End Using
+    End Sub
+
 End Class
