@@ -36,8 +36,8 @@ Partial Module Module_Subs
     End Function
 
     ''' <summary>
-    ''' Builds Frm_FO_CreateAll's FO_RptHdr (1 title, 2 event, 3-10 club, dates, airfield and
-    ''' director with their labels, 11-18 and 21 the column headings, 19-20 the labels of the
+    ''' Builds Frm_FO_CreateAll's FO_RptHdr (1 title, 2 event, 3-10 club, dates, CD and
+    ''' CJ with their labels, 11-18 and 21 the column headings, 19-20 the labels of the
     ''' sequence or group lines) and FO_Table(1..13, line) from its flying-order list: 1 title
     ''' and 2 category on the first line (a group lists its sequences in 2), 3 the heading that
     ''' starts a block (warm-up, flying order, not in the order), 4 order, 5 line number, 6 pilot
@@ -59,8 +59,8 @@ Partial Module Module_Subs
                 ShowMessage(Nothing)
                 Return False
             End If
-            .FO_RptHdr = {"", RepNameUsr, NameEvent, "Club:", NameClub, "Dates:", NameDateRange, "Airfield:", NameAirfield,
-                          "Contest Director:", NameCD, "F/O", "Pno", "Pilot", "H/c", "A/c type", "A/c reg'n", "Multi", "Team",
+            .FO_RptHdr = {"", RepNameUsr, NameEvent, "Club:", NameClub, "Dates:", NameDateRange, "Contest Director:", NameCD,
+                          "Chief Judge:", NameCJ, "F/O", "Pno", "Pilot", "H/c", "A/c type", "A/c reg'n", "Multi", "Team",
                           If(IsGrp, "Group:", "Sequence:"), If(IsGrp, "Sequences:", "Category:"), "F/U"}
             If IsGrp Then
                 Dim Yn As String = CStr(GetX("group" & Nn & "_seqs"))

@@ -252,6 +252,21 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub FlyingOrderTextFileNamesTheDirectorAndTheChiefJudge()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_FO_CreateAll
+            f.Show()
+            f.ComboSeq.SelectedIndex = 0
+            GetxFlags() : Mid(Flags, 38, 1) = "N" : PutxFlags()           ' no title dialog
+            f.OutputTextFile.PerformClick()
+            Dim Txt = File.ReadAllText(Directory.GetFiles(DirWork, "Flying Order *.txt").Single())
+            Assert.Contains("CD: Anne Director, CJ: Peter Judge", Txt)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PilotImportedFromAnotherContestIsRegistered()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
