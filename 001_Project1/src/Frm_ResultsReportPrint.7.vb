@@ -143,10 +143,13 @@ Partial Friend Class Frm_ResultsReportPrint
         Hdrs.Add(If(AcType > 0, "A/c type", "")) : Hdrs.Add(If(AcRegn > 0, "A/c reg", ""))
         For jz = 7 To UBound(PrtMtx) - 3 : Hdrs.Add(Trim(PrtMtx(jz, 0))) : Next
         Hdrs.Add("Totals") : Hdrs.Add("O/all %")
-        Dim Xs() As Integer = {0, 40, 80, 250, 330}
+        ' column places: the first five are fixed; each later column is 62 points wide, or as wide as
+        ' its heading when that is wider, so no heading runs into the next one
+        Dim Xs As New List(Of Integer) From {0, 40, 80, 250, 330, 390}
+        For c = 5 To Hdrs.Count - 1 : Xs.Add(Xs(c) + Math.Max(62, GetStringWide(FntArial_07I, Hdrs(c)) + 6)) : Next
         If Ptf Then
             For X = 0 To Hdrs.Count - 1
-                e.Graphics.DrawString(Hdrs(X), FntArial_07I, Brushes.Black, PmrgL + ColumnX(X, Xs, Hdrs), PmrgT + Yadd)
+                e.Graphics.DrawString(Hdrs(X), FntArial_07I, Brushes.Black, PmrgL + Xs(X), PmrgT + Yadd)
             Next
         End If
         Yadd += 16
@@ -163,7 +166,7 @@ Partial Friend Class Frm_ResultsReportPrint
             If GetX(trpt & "hcranking") = "E" And GetX("pilot" & Strings.Right(PrtMtx(0, Jc), 3) & "_hc1") = "H" Then Continue For
             W = 0
             If Ptf Then
-                BackgroundStrips(e, PmrgL, PmrgT + Yadd - 1, ColumnX(Hdrs.Count, Xs, Hdrs), 14)
+                BackgroundStrips(e, PmrgL, PmrgT + Yadd - 1, Xs(Hdrs.Count), 14)
                 Dim Cells As New List(Of String)
                 Cells.Add(Trim(PrtMtx(1, Jc))) : Cells.Add(If(NatShow > 0, PrtMtx(3, Jc), ""))
                 Cells.Add(Trim(PrtMtx(2, Jc))) : Cells.Add(If(AcType > 0, PrtMtx(5, Jc), "")) : Cells.Add(If(AcRegn > 0, PrtMtx(6, Jc), ""))
@@ -175,7 +178,7 @@ Partial Friend Class Frm_ResultsReportPrint
                     Cells.Add(s)
                 Next
                 For X = 0 To Cells.Count - 1
-                    e.Graphics.DrawString(Cells(X), FntArial_09R, Brushes.Black, PmrgL + ColumnX(X, Xs, Hdrs), PmrgT + Yadd)
+                    e.Graphics.DrawString(Cells(X), FntArial_09R, Brushes.Black, PmrgL + Xs(X), PmrgT + Yadd)
                 Next
             End If
             Yadd += 15
@@ -193,13 +196,6 @@ Partial Friend Class Frm_ResultsReportPrint
         e.HasMorePages = False
     End Sub
 
-    ' The first five columns have fixed places; each later column is 62 points wide, or as wide as
-    ' its heading when that is wider, so no heading runs into the next one.
-    Private Function ColumnX(Col As Integer, Xs() As Integer, Hdrs As List(Of String)) As Integer
-        If Col <= 4 Then Return Xs(Col)
-        ColumnX = Xs(4) + 60
-        For c = 5 To Col - 1 : ColumnX += Math.Max(62, GetStringWide(FntArial_07I, Hdrs(c)) + 6) : Next
-    End Function
 #End Region
 
 #Region "Report data"
