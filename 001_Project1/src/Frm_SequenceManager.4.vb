@@ -175,7 +175,7 @@ Partial Public Class Frm_SequenceManager
         Menu_TitleEdit.Text = SetOutputTitleText(Menu_TitleEdit)
         '--- Populate the Sequences
         PopulateListViewSeq(sender, e)
-        If LstV_Seq.Items.Count > 0 AndAlso LstV_Seq.Items(LstV_Seq.Items.Count - 1).SubItems.Count < 9 Then Exit Sub ' PopulateListViewSeq closed the form on an unfinished row
+        If LastRowUnfinished() Then Exit Sub ' PopulateListViewSeq closed the form on it
 
         '--- Set flags and parameters for this form
         Slist = False
@@ -420,12 +420,17 @@ Partial Public Class Frm_SequenceManager
                 IsUpdated = False
         End Select
     End Sub
+    ' A row of fewer than 9 columns is one that PopulateListViewSeq stopped at
+    Private Function LastRowUnfinished() As Boolean
+        Return LstV_Seq.Items.Count > 0 AndAlso LstV_Seq.Items(LstV_Seq.Items.Count - 1).SubItems.Count < 9
+    End Function
+
     ''' <summary>
     ''' This runs on Shown, after Load has filled the list, so rows can be checked against
     ''' LevelShort.
     ''' </summary>
     Private Sub CheckBadLevels() Handles Me.Shown
-        If LstV_Seq.Items.Count > 0 AndAlso LstV_Seq.Items(LstV_Seq.Items.Count - 1).SubItems.Count < 9 Then Exit Sub ' Load closed the form on this unfinished row (Mono still raises Shown)
+        If LastRowUnfinished() Then Exit Sub ' Load closed the form on it (Mono still raises Shown)
         Dim Lnum As Integer
         Dim BadLevels As String = ""
         Dim PoS, A As String
