@@ -173,7 +173,7 @@ Public Class MarksTests
             OpenExample()
             Dim p = Project1.My.MyProject.Forms.Frm_PilotToMark
             p.Show()
-            p.ComboSeqGrp.SelectedIndex = p.ComboSeqGrp.Items.IndexOf(p.ComboSeqGrp.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            p.ComboSeqGrp.SelectedIndex = p.ComboSeqGrp.FindString("Seq01")
             p.ComboPilotName.SelectedIndex = p.ComboPilotName.FindString("Brown Jane")
             p.Btn_MakeSheet.PerformClick()                           ' Next Pilot on the first sheet opens the second
             Assert.Equal({2, 1}, Boxes.Keys)                         ' Jane Brown, then John Smith
@@ -224,7 +224,7 @@ Public Class MarksTests
             StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
             Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
             r.Show()
-            r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            r.ComboSeq.SelectedIndex = r.ComboSeq.FindString("Seq01")
             For Each It As ListViewItem In r.LstV_Pmark.Items
                 It.Checked = True
             Next
@@ -259,7 +259,7 @@ Public Class MarksTests
         StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
         Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
         r.Show()
-        r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+        r.ComboSeq.SelectedIndex = r.ComboSeq.FindString("Seq01")
         r.Btn_SelectAll.PerformClick()
         r.Menu_Preview.PerformClick()
         t.Dispose()
@@ -273,7 +273,7 @@ Public Class MarksTests
             StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
             Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
             r.Show()
-            r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            r.ComboSeq.SelectedIndex = r.ComboSeq.FindString("Seq01")
             Dim Doc = Project1.My.MyProject.Forms.Frm_PilotMarkSheet.PrintDocument1
             Dim Pages As Integer = 0
             AddHandler Doc.PrintPage, Sub() Pages += 1
@@ -293,7 +293,7 @@ Public Class MarksTests
             PutX("disqual01_p002", "04Low flying") : PutX("seq01_fps", "1") : SaveCtxFile()   ' processed sheets are FairPlay's
             Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
             r.Show()
-            r.ComboSeq.SelectedIndex = r.ComboSeq.Items.IndexOf(r.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01")))
+            r.ComboSeq.SelectedIndex = r.ComboSeq.FindString("Seq01")
             Assert.EndsWith(" - Disq.", r.LstV_Pmark.Items(1).SubItems(1).Text)
             Dim p = Project1.My.MyProject.Forms.Frm_ProcMarkSheets
             p.Show()
@@ -323,11 +323,10 @@ Public Class MarksTests
             PutX("seq02_lock", "Y")
             Dim f = Project1.My.MyProject.Forms.Frm_PilotDisqualify
             f.Show()
-            Dim Seq = Function(n As String) f.ComboSeq.Items.IndexOf(f.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith(n)))
             OK = False                                               ' as the forms before it leave it
-            f.ComboSeq.SelectedIndex = Seq("Seq02")
+            f.ComboSeq.SelectedIndex = f.ComboSeq.FindString("Seq02")
             Assert.False(f.Txt_DisqualReason.Enabled)
-            f.ComboSeq.SelectedIndex = Seq("Seq01")
+            f.ComboSeq.SelectedIndex = f.ComboSeq.FindString("Seq01")
             Assert.True(f.Txt_DisqualReason.Enabled)
             f.Close()
         End Using
