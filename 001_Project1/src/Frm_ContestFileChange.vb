@@ -243,9 +243,6 @@ Friend Class Frm_ContestFileChange
             ShowMessage(Me)
             Exit Sub
         End If
-        ' Image files are renamed here, before the blank-field and existing-file checks below.
-        ' Leaving at either of those points keeps the new image names.
-        CheckForStoredSeqImgs()
         If Txt_EventName.Text = "" Or
             Trim(Txt_Airfield.Text) = "" Or
             Trim(Txt_MainTrophy.Text) = "" Or
@@ -275,6 +272,10 @@ Friend Class Frm_ContestFileChange
                 ShowMessage(Me)
                 Exit Sub
             End If
+            ' Image files are renamed here, after the blank-field and existing-file checks.
+            OK = True
+            CheckForStoredSeqImgs()
+            If Not OK Then Exit Sub
             Try
                 My.Computer.FileSystem.RenameFile(CfnString & FileName1, FileName2)
                 ContestFilePath = CfnString & FileName2
@@ -297,12 +298,13 @@ Friend Class Frm_ContestFileChange
                 Msg_BtnDlg = "I"
                 Msg_Type = "C"
                 ShowMessage(Me)
-                ContestFilePath = CfnString
+                ContestFilePath = CfnString & FileName1
                 RecentFileList(1) = ContestFilePath
                 FileRecentFileList()
                 GetRecentFileNames(n)
                 Frm_MainForm.BuildRecentFilesMenu(sender, e)
                 Frm_MainForm.menu_file_close_Click(sender, e)
+                ContestFilePath = CfnString & FileName1
                 LoadCtxFile()
                 Frm_MainForm.ContestAdmin(sender, e)
                 Frm_MainForm.ClearRecentFilenames(sender, e)
@@ -342,7 +344,13 @@ Friend Class Frm_ContestFileChange
         If IsUpdated = True Then
             ' CloseExit_Click clears IsUpdated before it calls Me.Close, so the second FormClosing
             ' it triggers skips this prompt and the save is not repeated.
-            If SaveUpdatesYN() Then CloseExit_Click(sender, e)
+            If SaveUpdatesYN() Then
+                CloseExit_Click(sender, e)
+                If IsUpdated = True Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
+            End If
         End If
         ' This runs on every close, whether or not anything was edited or the user declined to
         ' save.
