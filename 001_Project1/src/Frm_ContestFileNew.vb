@@ -87,10 +87,13 @@ Friend Class Frm_ContestFileNew
             ' If teams.txt cannot be read, each list holds only the blank entry.
             ComboTeamCD.Items.Clear()
             ComboTeamCD.Items.Insert(0, "   ")
+            ComboTeamCD.SelectedIndex = 0
             ComboTeamFD.Items.Clear()
             ComboTeamFD.Items.Insert(0, "   ")
+            ComboTeamFD.SelectedIndex = 0
             ComboTeamSD.Items.Clear()
             ComboTeamSD.Items.Insert(0, "   ")
+            ComboTeamSD.SelectedIndex = 0
 
         End Try
 
@@ -311,10 +314,10 @@ Friend Class Frm_ContestFileNew
 
             ' And if there is an "&" in the filename ...
 
-            If ContestFilePath.Contains("&") Then
-                ' The replace runs on the whole path, so a folder name containing '&' changes as
-                ' well.
-                ContestFilePath = ContestFilePath.Replace("&", "and")
+            If TmpStrng.Contains("&") Then
+                ' The replace runs on the file name only, so a folder name containing '&' is
+                ' kept.
+                ContestFilePath = Microsoft.VisualBasic.Left(MyDialogContest.FileName, z) & TmpStrng.Replace("&", "and")
                 Msg_Text = "Filename changed ..."
                 Msg_Text &= "¦The '&&' in your filename has been changed to 'and' to"
                 Msg_Text &= "¦prevent later file system and print formatting problems."
@@ -412,7 +415,7 @@ Friend Class Frm_ContestFileNew
                 SaveClose_Click(sender, e)
                 ' The save leaves IsUpdated set if it stopped early, for example on a cancelled
                 ' dialog or an "N" from the field test. In that case the close is cancelled.
-                If Not IsUpdated Then
+                If IsUpdated Then
                     e.Cancel = True
                 End If
             End If
