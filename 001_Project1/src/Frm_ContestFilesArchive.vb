@@ -93,12 +93,12 @@ Public Class Frm_ContestFilesArchive
                 End If
                 Lab_Progress.Text = "List of files retrieved" : Lab_Progress.Refresh()
             Catch ex As Exception
-                Exit Sub
+                Throw
             End Try
             Timer1.Enabled = True
             Timer1.Start()
 
-            Lab_FileCount.Text = CStr(LstV_ArchivedFiles.Items.Count) + " contest files found in the DRARATIA Online archive"
+            Lab_FileCount.Text = CStr(LstV_ArchivedFiles.Items.Count - 1) + " contest files found in the DRARATIA Online archive"
             Lab_FileCount.Visible = True
             Lab_FileCount.Refresh()
         Catch ex As Exception
