@@ -84,9 +84,9 @@ Partial Public Class Frm_FO_CreateAll
         FO_FcstHdr = FO_FcstHdr & vbCrLf
         'Build col hdrs:
         For r2 = 11 To 13
-            ' Heading 12 is left out for report names starting "S"; the data loop below has its
-            ' own separate skip rules.
-            If r2 = 12 And RepNameDef.StartsWith("S") Then
+            ' Heading 12 is left out for "Seq:" reports, matching data field 6 in the data loop
+            ' below.
+            If r2 = 12 And RepNameDef.StartsWith("Flying Order - Seq:") Then
                 Continue For
             Else
                 FO_FcstHdr = FO_FcstHdr & FO_RptHdr(r2) & TAB
