@@ -135,7 +135,7 @@ Partial Public Class Frm_FO_CreateAll
             If GroupNum > 0 Then
                 Dim newVal As Integer = 0
                 For i As Integer = 0 To ComboSeq.Items.Count - 1
-                    If ComboSeq.Items.Item(i).ToString.StartsWith("G" & Format(GroupNum, "00")) Then
+                    If ComboSeq.Items.Item(i).ToString.StartsWith("Grp" & Format(GroupNum, "00")) Then
                         ComboSeq.SelectedIndex = CInt(newVal)
                         Pbx_Lock.Visible = False
                         Lab_Status.Visible = False
@@ -392,6 +392,7 @@ Partial Public Class Frm_FO_CreateAll
                 Msg_BtnDlg = "I"
                 Msg_Type = "I"
                 ShowMessage(Me)
+                Exit For
             End If
         Next
 
@@ -474,9 +475,9 @@ Partial Public Class Frm_FO_CreateAll
         Lab_SeqStyle.Text = SeqTypeText(SequenceNumber)
         GetxFlags()
         Dim value As Integer = CInt(Val(Mid(ComboSeq.SelectedItem.ToString, 4, 2)))
-        ' A sequence is stored here as Chr(value + 32), which differs by one from the sequence
+        ' A sequence is stored here as Chr(value + 31), which matches the sequence
         ' code written in SetFormForNewSeqGrp.
-        Mid(flags, 12, 1) = CStr(Chr(value + 32))
+        Mid(flags, 12, 1) = CStr(Chr(value + 31))
         Call PutxFlags()
 
         'Set up the lock image requirement
