@@ -6,7 +6,7 @@ Partial Public Class Frm_FO_CreateAll
 	Private Sub MakeGrpFOdata()
 		' Using a Flying Order Group from the Seq_file (eg Group01 file)
 		Dim sharedx, i As Integer
-		Dim Ttable(12) As String
+		Dim Ttable(48) As String
 
 		' Characters 4-5 of the selected text give the group number, e.g. "Grp07" gives 7.
 		GroupNum = CInt(Val(Mid(ComboSeq.SelectedItem.ToString, 4, 2)))
@@ -301,9 +301,9 @@ Partial Public Class Frm_FO_CreateAll
 			Imp = TempPilDat(i, 2)
 			If Imp > "" Then
 				If Imp.StartsWith("W") Then
-					' A warm-up row goes to the row given by the last character of its label, e.g.
+					' A warm-up row goes to the row given by the number after the W of its label, e.g.
 					' "W3" goes to row 3.
-					W = CInt(Val(Strings.Right(Imp, 1)))
+					W = CInt(Val(Mid(Imp, 2)))
 					For j = 1 To 10
 						PilotDat(W, j) = TempPilDat(i, j) 'Build PilotDat array
 						' Moved rows are cleared here, so the second pass below only places rows
@@ -312,10 +312,15 @@ Partial Public Class Frm_FO_CreateAll
 					Next j
 				ElseIf Imp = "   -" Then 'WOPS!! pilot removed from FO but still in pilot.dat
 					W = i + NumWups
-					For j = 1 To 10
-						PilotDat(W, j) = TempPilDat(i, j)
-						TempPilDat(i, j) = ""
-					Next j
+					Do While W <= SB AndAlso PilotDat(W, 4) > ""
+						W += 1
+					Loop
+					If W <= SB Then
+						For j = 1 To 10
+							PilotDat(W, j) = TempPilDat(i, j)
+							TempPilDat(i, j) = ""
+						Next j
+					End If
 
 				ElseIf IsNumeric(TempPilDat(i, 2)) Then
 					' A numbered pilot goes to his number plus the warm-up count, e.g. number 4
@@ -497,7 +502,7 @@ Partial Public Class Frm_FO_CreateAll
 			For j = 0 To Item - 1
 				' The outer loop runs over the list, so ItemsSelected comes out in ascending list
 				' order.
-				If LVsel.Item(j).ToString = LV.Item(i).ToString Then
+				If LVsel.Item(j) Is LV.Item(i) Then
 					ItemsSelected(Sel_Count) = i
 					Sel_Count += 1
 				End If
