@@ -450,7 +450,7 @@ Partial Public Class Frm_FO_CreateAll
                 If Trim(LstV_FlyOrd.Items(Y_Line).Text) = "-" Or LstV_FlyOrd.Items(Y_Line).Text.Contains("Cut") Then
                     'Put not ranked pilots on bottom of rank list with proper formatting note SortPlace sub.
                     If Cnt = 0 Then
-                        Cnt = BigNum
+                        Cnt = BigNum + 1
                     Else
                         Cnt += 1
                     End If
