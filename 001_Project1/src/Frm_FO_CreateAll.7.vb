@@ -209,12 +209,12 @@ RandomiseAgain:
         End If
         y = False
         For p = a To b
-            If LstV_FlyOrd.Items(p).SubItems(7).Text > "" Then 'SeqGrp col - ignore blank row
+            If LstV_FlyOrd.Items(p).SubItems(7).Text > "" And LstV_FlyOrd.Items(p).ForeColor <> Color.Gray Then 'SeqGrp col - ignore blank and greyed rows
                 g = Strings.Left(LstV_FlyOrd.Items(p).SubItems(7).Text, 1)
                 y = True
                 c = p
                 For pp = p + 1 To b
-                    If LstV_FlyOrd.Items(pp).SubItems(7).Text.StartsWith(g) And LstV_FlyOrd.Items(p).ForeColor <> Color.Gray Then
+                    If LstV_FlyOrd.Items(pp).SubItems(7).Text.StartsWith(g) And LstV_FlyOrd.Items(pp).ForeColor <> Color.Gray Then
                         ' The gap counts the rows between two flights with the same first SeqGrp
                         ' character. For example, with sep=2, rows 4 and 6 give a gap of 1 and
                         ' fail.
@@ -410,7 +410,7 @@ RandomiseAgain:
         Ltr = Lab_FoCopyPaste.Text
 
 
-        If Ltr.StartsWith(" S") Then
+        If Ltr.StartsWith(" Sequence F/Order copied") Then
             ' " Sequence F/Order copied:" is 25 characters, so this keeps only the name after it.
             Ltr = " Sequence F/Order pasted from:" & Strings.Right(Ltr, Len(Ltr) - 25)
         ElseIf Ltr.StartsWith(" Group F/Order copied") Then
