@@ -200,7 +200,7 @@ Partial Public Class Frm_FO_CreateAll
             ' Merge remaining non-multi a/c into viable FO ..
             For Cycles = 0 To LstV_FlyOrd.Items.Count - 1
                 ' Rows without a multi letter fill the remaining free slots in list order.
-                If LstV_FlyOrd.Items(Cycles).Text.StartsWith("W") = False And LstV_FlyOrd.Items(Cycles).SubItems(7).Text = "" Then
+                If LstV_FlyOrd.Items(Cycles).Text.StartsWith("W") = False And Trim$(LstV_FlyOrd.Items(Cycles).Text) <> "Cut" And LstV_FlyOrd.Items(Cycles).SubItems(7).Text = "" Then
                     For m = 1 To UBound(MultiDat)
                         If Allfos(m) = "" Then
                             Allfos(m) = LstV_FlyOrd.Items(Cycles).SubItems(1).Text
@@ -244,7 +244,7 @@ Partial Public Class Frm_FO_CreateAll
         LstV_FlyOrd.BeginUpdate()
         For Cycles = 0 To LstV_FlyOrd.Items.Count - 1
 
-            If LstV_FlyOrd.Items(Cycles).Text.StartsWith("W") = False Then
+            If LstV_FlyOrd.Items(Cycles).Text.StartsWith("W") = False And Trim$(LstV_FlyOrd.Items(Cycles).Text) <> "Cut" Then
                 Fld = LstV_FlyOrd.Items(Cycles).SubItems(1).Text
                 Indx = Array.IndexOf(Allfos, Fld)
                 ' Slot numbers include the warm-up slots, so subtracting NumWups numbers the
@@ -698,9 +698,9 @@ Partial Public Class Frm_FO_CreateAll
 
         If LstV_FlyOrd.Items.Count = 0 Or SetLockImage(Pbx_Lock) = True Then
             Menu_CutAllPilots.Enabled = False
+            Exit Sub
         Else
             Menu_CutAllPilots.Enabled = True
-            Exit Sub
         End If
 
         ' If not locked then check that there is something to delete. PSP15
