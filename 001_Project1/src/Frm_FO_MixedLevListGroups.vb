@@ -118,10 +118,15 @@ Public Class Frm_FO_MixedLevListGroups
         Frm_FO_MixedLevSelectSeqs.Yloc1 = Me.Location.Y
 
         SeleList = LstV_FlyOrdGrps.SelectedIndices
+        If SeleList.Count = 0 Then Exit Sub
+        Dim r As Integer = SeleList.Item(0)
+        Do While r > 0 AndAlso LstV_FlyOrdGrps.Items(r).ForeColor <> Color.Navy
+            r -= 1
+        Loop
 
-        ' The selection always sits on a header row here, whose text is the padded group number.
+        ' Row r is the group's header row, whose text is the padded group number.
         ' Val skips leading spaces, so "  7" gives 7.
-        Frm_FO_MixedLevSelectSeqs.GrpNoToEdit = CInt(Val(LstV_FlyOrdGrps.Items(SeleList.Item(0)).Text))
+        Frm_FO_MixedLevSelectSeqs.GrpNoToEdit = CInt(Val(LstV_FlyOrdGrps.Items(r).Text))
         Frm_FO_MixedLevSelectSeqs.ShowDialog()
         Btn_ClearAll_Click(sender, e)
 
