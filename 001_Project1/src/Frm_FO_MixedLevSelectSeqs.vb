@@ -76,12 +76,15 @@ Public Class Frm_FO_MixedLevSelectSeqs
                     ' Character n of this string is "Y" when sequence n belongs to the group;
                     ' positions 1 to 48 are checked.
                     If Mid(GrpSeqInfo(GrpNoToEdit, 2), Cnt1, 1) = "Y" Then
-                        strSeq = Lstv_Sequences.Items(CntA).SubItems(1).Text
+                        strSeq = Nothing
+                        For CntZ = 0 To Lstv_Sequences.Items.Count - 1
+                            If Trim(Lstv_Sequences.Items(CntZ).Text) = CStr(Cnt1) Then strSeq = Lstv_Sequences.Items(CntZ).SubItems(1).Text
+                        Next
                         For CntZ = 0 To Lstv_Sequences.Items.Count - 1
                             If Trim(Lstv_Sequences.Items(CntZ).Text) = CStr(Cnt1) Then
                                 Lstv_Sequences.Items(CntZ).ForeColor = System.Drawing.Color.Navy
                                 Lstv_Sequences.Items(CntZ).BackColor = System.Drawing.Color.PaleGreen
-                            ElseIf Lstv_Sequences.Items(CntZ).SubItems(1).Text = strSeq Then
+                            ElseIf strSeq IsNot Nothing AndAlso Lstv_Sequences.Items(CntZ).SubItems(1).Text = strSeq Then
                                 Lstv_Sequences.Items(CntZ).ForeColor = System.Drawing.Color.DimGray
                                 Lstv_Sequences.Items(CntZ).BackColor = System.Drawing.Color.Ivory
                             End If
