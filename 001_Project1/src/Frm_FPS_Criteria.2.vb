@@ -298,6 +298,7 @@ Partial Friend Class Frm_FPS_Criteria
         If n < 1 Or n > 100 Then
             TxtBoxError(6)
             OK = False
+            Exit Sub
         End If '....................... Default unknown score trigger
         ' The FPS2 values below are checked whichever mode is selected, so all four must be in
         ' range even when FPS1 is chosen.
@@ -317,21 +318,21 @@ Partial Friend Class Frm_FPS_Criteria
         p = If(IsNumeric(s.Replace(".", Dc)), CType(s.Replace(".", Dc), Double), 0)
         ' Here n still holds the figure lower SD, so the lower value may not exceed the upper one;
         ' e.g. lower 1.2 with upper 1.0 is rejected.
-        If s = "" Or n < 0.5 Or n > 9.99 Or n > p Then
+        If s = "" Or p < 0.5 Or p > 9.99 Or n > p Then
             TxtBoxError(7)
             OK = False
             Exit Sub
         End If
         s = Txt_FPS2seqSDlower.Text
         n = If(IsNumeric(s.Replace(".", Dc)), CType(s.Replace(".", Dc), Double), 0)
-        If s = "" Or n < 0.5 Or n > 9.99 Or n > p Then
+        If s = "" Or n < 0.5 Or n > 9.99 Then
             TxtBoxError(7)
             OK = False
             Exit Sub
         End If
         s = Txt_FPS2seqSDupper.Text
         p = If(IsNumeric(s.Replace(".", Dc)), CType(s.Replace(".", Dc), Double), 0)
-        If s = "" Or n < 0.5 Or n > 9.99 Or n > p Then
+        If s = "" Or p < 0.5 Or p > 9.99 Or n > p Then
             TxtBoxError(7)
             OK = False
             Exit Sub
