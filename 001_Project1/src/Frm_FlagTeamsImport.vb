@@ -52,8 +52,8 @@ Public Class Frm_FlagTeamsImport
                     Exit Sub
                 End If
 
-                ' The match is case-sensitive, so ".CTF" or ".CTX" fills no teams.
-                ext = Strings.Right(Txt, 3)
+                ' The match ignores case, so ".CTF" and ".CTX" are read as well.
+                ext = LCase(Strings.Right(Txt, 3))
                 contestdata = File.ReadAllText(Txt)
 
                 If ext = "ctf" Then
