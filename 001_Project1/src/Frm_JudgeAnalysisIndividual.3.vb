@@ -231,7 +231,7 @@ ThishereOneGoHere:
                     Wdstr2 = JdgMain(0, P)
                     ' The even row is indented by the width of the number prefix so that it
                     ' lines up under the pilot name above.
-                    OgSpacing = GetStringWide(FntArial_07R, CStr(P) & ": ")
+                    OgSpacing = GetStringWide(FntArial_07R, CStr(P / 2) & ": ")
                     If JudgeOK = True Then
                         JdgAnomaly = True
                         DrawRoundedRectangle(e, PmrgL - 3, PmrgT + Yadd - 15, XnInit + 40, 27, 3, 2)
@@ -945,6 +945,7 @@ Thishere4:
 
 ThishereSix:
 
+        If RI_ReportReqd = False Then GoTo ThishereNine
         Yadd = 0
 
         If Chk_Main.Checked = False And Chk_Sub1.Checked = False Then Call ShowColourCodes(e)
@@ -965,7 +966,6 @@ ThishereSix:
         N = CInt(RI_ReportData(0, 0)) + 1                        ' From the first line, get the number of K's used in the sequence
         M = (Jcol - 1) * N
 
-        If RI_ReportReqd = False Then GoTo ThishereNine
         ' The judge's block is the one headed with his column ("3. Name"), as the non-scoring
         ' chief judge of FPS 2 has no block and the blocks after his move up.
         For I = 0 To UBound(RI_ReportData, 1) Step N
@@ -1157,7 +1157,7 @@ ThishereEight:
 
         End If
         WideStr = GetStringWide(Fnt, HiLoStr)
-        If Wdstr2 = "Lo" Then WideStr -= 2
+        If HiLoStr = "Lo" Then WideStr -= 2
         e.Graphics.DrawString(HiLoStr, Fnt, Brushes.Black, PmrgL + 330 - WideStr, PmrgT + Yadd)
 
         Wdstr2 = RI_ReportData(Ps, 4)
@@ -1251,6 +1251,7 @@ ThishereEight:
         Wdstr2 = Jri
         WideStr = GetStringWide(FntArial_07B, Wdstr2)
         e.Graphics.DrawString(Wdstr2, FntArial_07B, Brushes.Black, PmrgL + 740 - WideStr, PmrgT + Yadd)
+        WideStr = GetStringWide(FntArial_07B, "100%")
         e.Graphics.DrawString("100%", FntArial_07B, Brushes.Black, PmrgL + 806 - WideStr, PmrgT + Yadd)
 
 
@@ -1345,10 +1346,12 @@ ThishereNine:
             Call CreateJudgeSubAnalysisTable(JdgCpbToAnal, MarksOK, JdgSa, JdgMa, Jcol, Jindx)
             If MarksOK Then
 
-                ' Only judges whose marks are valid are printed. Otherwise the routine leaves
-                ' without setting HasMorePages.
+                ' Only judges whose marks are valid are printed. Otherwise the next judge in
+                ' the list is tried.
                 GoTo ThishereStart
 
+            Else
+                GoTo ThishereNine
             End If
 
         Else
