@@ -38,7 +38,7 @@ Public Class Frm_JudgeAsstImport
             Dim j As Integer
             Dim Cat As String
 
-            ext = Strings.Right(CopyString, 3) ' get the extension
+            ext = LCase(Strings.Right(CopyString, 3)) ' get the extension
             ' Repainting stays off until EndUpdate below, which runs on every path through the
             ' Select.
             LstV_JdgList.BeginUpdate()
@@ -305,10 +305,10 @@ Public Class Frm_JudgeAsstImport
     '**********************
 
     Private Sub Btn_Import_Click(sender As Object, e As EventArgs) Handles Btn_Import.Click
-        ' Rows start at 1, so index 0 is never filled and the size depends on Jdgs and Asts from
-        ' the last count.
-        TxStore1 = New String(3, Jdgs) {}
-        TxStore2 = New String(3, Asts) {}
+        ' Rows start at 1, so index 0 is never filled and the size follows the current selection
+        ' in each list.
+        TxStore1 = New String(3, LstV_JdgList.SelectedItems.Count) {}
+        TxStore2 = New String(3, LstV_AstList.SelectedItems.Count) {}
         Dim j As Integer = 0
         Dim a As Integer = 0
         If LstV_JdgList.Items.Count > 0 Then
@@ -328,6 +328,7 @@ Public Class Frm_JudgeAsstImport
                 If LstV_AstList.Items(g).Selected = True Then
                     a += 1
                     TxStore2(0, a) = LstV_AstList.Items(g).Text
+                    TxStore2(1, a) = LstV_AstList.Items(g).SubItems(1).Text
                     TxStore2(2, a) = LstV_AstList.Items(g).SubItems(2).Text
                     TxStore2(3, a) = LstV_AstList.Items(g).SubItems(3).Text
 
