@@ -5,6 +5,7 @@ Partial Public Class Frm_JudgeAsstRegister
 
     Public WithEvents TxtNameLast As System.Windows.Forms.TextBox
     Public WithEvents Lab_NameInfo As System.Windows.Forms.Label
+    Private DiscardOnClose As Boolean = False
 
     Private Sub AnyTime_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim response As String = HandleKeyDownResponse(sender, e)
@@ -226,8 +227,7 @@ line100:
         LstV_AstList.ListViewItemSorter = New RegNameSort()
         LstV_AstList.EndUpdate()
         Lab_AsstListed.Text = AstsListed
-        ' OK is True only when at least one judge or assistant is listed. It later decides whether
-        ' Btn_Register can be enabled.
+        ' OK is True only when at least one judge or assistant is listed.
         If JdgsListed > 0 Or AstsListed > 0 Then OK = True
         '..................................................................................
         If JdgsListed < 18 And AstsListed < 18 Then Me.Height = 490
@@ -372,15 +372,15 @@ line35:         '...............................................................
     Private Sub LstV_JdgList_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstV_JdgList.SelectedIndexChanged
         Dim k As Integer, j As Integer
         Dim Indices As ListView.SelectedListViewItemCollection
+        If LstV_JdgList.SelectedItems.Count = 0 Then
+            Btn_Edit.Enabled = False
+            Exit Sub
+        End If
         ' Clearing the other list's selection leaves at most one list selected, so Edit acts on a
         ' single entry.
         For j = 0 To LstV_AstList.Items.Count - 1
             LstV_AstList.Items(j).Selected = False
         Next j
-        If LstV_JdgList.SelectedItems.Count = 0 Then
-            Btn_Edit.Enabled = False
-            Exit Sub
-        End If
 
         Indices = LstV_JdgList.SelectedItems
         If Indices.Count = 0 Then Exit Sub
@@ -409,13 +409,13 @@ line35:         '...............................................................
     Private Sub LstV_AstList_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles LstV_AstList.SelectedIndexChanged
         Dim k As Integer, j As Integer
         Dim Indices As ListView.SelectedListViewItemCollection
-        For j = 0 To LstV_JdgList.Items.Count - 1
-            LstV_JdgList.Items(j).Selected = False
-        Next j
         If LstV_AstList.SelectedItems.Count = 0 Then
             Btn_Edit.Enabled = False
             Exit Sub
         End If
+        For j = 0 To LstV_JdgList.Items.Count - 1
+            LstV_JdgList.Items(j).Selected = False
+        Next j
 
         Indices = LstV_AstList.SelectedItems
         If Indices.Count = 0 Then Exit Sub
@@ -517,15 +517,16 @@ line5:
         Else
             NameEntryHandler(TxtNameFirst, TxtNameLast, Lab_NameInfo, 34, JustOnce)
         End If
-        ' This last assignment wins: Btn_Register follows OK whatever the text fields hold.
-        Btn_Register.Enabled = OK
+        ' This last assignment wins: Btn_Register needs a filled field and a name that fits (OK
+        ' from the name handler).
+        Btn_Register.Enabled = OK And (TxtNameFirst.Text > "" Or Txt_MemNo.Text > "" Or Txt_Region.Text > "")
     End Sub
 
     Private Sub Btn_GetFromRegisterToEdit(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_Edit.Click, LstV_JdgList.DoubleClick, LstV_AstList.DoubleClick
         Dim Asst As String, kJ As String, CopyKey As String, sKey As String
         Dim Loc As Integer, k As Integer
 
-        If sender.name = "LstV_JdgList" Then
+        If sender.name = "LstV_JdgList" Or (sender.name <> "LstV_AstList" And LstV_JdgList.SelectedItems.Count > 0) Then
             Rad_Judge.Enabled = True
             Rad_Judge.Checked = True
             Rad_Asst.Enabled = True
@@ -633,18 +634,19 @@ line5:
     Private Sub Menu_DiscardExit_Click(sender As Object, e As EventArgs) Handles Menu_DiscardExit.Click
         ' Discard still offers to save when there are changes.
         If IsUpdated Then
-            If SaveUpdatesYN() Then SaveAllData(sender, e)
+            If SaveUpdatesYN() Then SaveAllData(sender, e) Else DiscardOnClose = True
         End If
         Me.Close()
     End Sub
 
     Private Sub FormIsClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing saves whenever judges are listed. When the save leaves OK False, the height,
-        ' context file and main form update are skipped.
-        If LstV_JdgList.Items.Count > 0 Then
+        ' Closing saves whenever judges are listed, unless changes were discarded. When the save
+        ' leaves OK False, the height, context file and main form update are skipped.
+        If LstV_JdgList.Items.Count > 0 And Not DiscardOnClose Then
             SaveAllData(sender, e)
             If OK = False Then Exit Sub
         End If
+        DiscardOnClose = False
         PutFormHeight(Me.Name, Me.Height)
         SaveCtxFile()
         My.Forms.Frm_MainForm.SetMainMenus_FileOpen(sender, e, True)
