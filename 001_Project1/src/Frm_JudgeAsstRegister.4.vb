@@ -228,7 +228,7 @@ Partial Public Class Frm_JudgeAsstRegister
                         If pad.EndsWith(")") Then pad = Strings.Left(pad, Len(pad) - 6)
                         padp = Strings.Right(LstV_JdgList.Items(I).Text, 2)
                         TempData = Trim(TxtNameFirst.Text) & " " & Trim(TxtNameLast.Text)
-                        If Not LstV_JdgList.Items(I).SubItems(1).Text.EndsWith(" - C/CJ") Then
+                        If LstV_JdgList.Items(I).SubItems(1).Text.EndsWith(" - C/CJ") Then
                             TempData &= " - C/CJ"
                         End If
                         LstV_JdgList.Items(I).SubItems(1).Text = TempData
@@ -258,7 +258,7 @@ Partial Public Class Frm_JudgeAsstRegister
                 LstV_JdgList.Sorting = SortOrder.Ascending
             End If
             For I = 0 To LstV_JdgList.Items.Count - 1
-                If LstV_JdgList.Items(I).SubItems(1).Text = TxtNameFirst.Text Then
+                If LstV_JdgList.Items(I).SubItems(1).Text = Trim(TxtNameFirst.Text) & " " & Trim(TxtNameLast.Text) Then
                     LstV_JdgList.Items(I).EnsureVisible()
                     Exit For
                 End If
@@ -323,7 +323,7 @@ Partial Public Class Frm_JudgeAsstRegister
             End If
 
             For I = 0 To LstV_AstList.Items.Count - 1
-                If LstV_AstList.Items(I).SubItems(1).Text = TxtNameFirst.Text Then
+                If LstV_AstList.Items(I).SubItems(1).Text = Trim(TxtNameFirst.Text) & " " & Trim(TxtNameLast.Text) Then
                     LstV_AstList.Items(I).EnsureVisible()
                     Exit For
                 End If
