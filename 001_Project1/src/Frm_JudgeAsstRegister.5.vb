@@ -235,14 +235,14 @@ Partial Public Class Frm_JudgeAsstRegister
                         ' "Jan van Berg" gives imp = 8, name1 "Jan van" and name2 "Berg". With no
                         ' space (imp = 0), or a space only at position 1, the whole name goes to
                         ' name2 and name1 is empty.
-                        imp = InStrRev(TxStore1(0, ipaz), " ", -1)                                '   Get "name2" for Ctx purposes
+                        imp = InStrRev(Trim(TxStore1(0, ipaz)), " ", -1)                          '   Get "name2" for Ctx purposes
 
                         Select Case imp
 
                             Case Is > 1                                                           '   Two names : name2 is LhStr$ needed for ctx
 
                                 Msg_txt1 = Strings.Left(Trim(TxStore1(0, ipaz)), imp - 1)
-                                bj = Strings.Right(Trim(TxStore1(0, ipaz)), Len(TxStore1(0, ipaz)) - imp)
+                                bj = Strings.Right(Trim(TxStore1(0, ipaz)), Len(Trim(TxStore1(0, ipaz))) - imp)
 
                             Case Else                                                             '   One name : name2 is "" needed for ctx
 
@@ -287,8 +287,8 @@ Partial Public Class Frm_JudgeAsstRegister
 
                         With itmX.SubItems
                             .Add(Trim(TxStore2(0, ipaz)))                                       '   Name (1,name)
-                            .Add(" ")                                                           '   Name (2,name)  blank for now
-                            .Add(Trim(TxStore2(2, ipaz)))                                       '   Nationality (1,nat)
+                            .Add(Trim(TxStore2(1, ipaz)))                                       '   Nationality (1,nat)
+                            .Add(Trim(TxStore2(2, ipaz)))                                       '   Membership ("M")
                             .Add(Trim(TxStore2(3, ipaz)))                                       '   Ctx ("entry31_mem")
                         End With
 
@@ -299,7 +299,7 @@ Partial Public Class Frm_JudgeAsstRegister
                             Case Is > 1
 
                                 Msg_txt1 = Strings.Left(Trim(TxStore2(0, ipaz)), imp - 1)
-                                bj = Strings.Right(Trim(TxStore2(0, ipaz)), Len(TxStore2(0, ipaz)) - imp)
+                                bj = Strings.Right(Trim(TxStore2(0, ipaz)), Len(Trim(TxStore2(0, ipaz))) - imp)
 
                             Case Else
 
