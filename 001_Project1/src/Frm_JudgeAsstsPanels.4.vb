@@ -154,7 +154,7 @@ Partial Public Class Frm_JudgeAsstsPanels
                             ' Settings 1, 3 and 4 make the chief judge Scoring ("A"); every other
                             ' setting makes it N/scoring ("N").
                             Case 1, 3, 4
-                                LstV_JdgSeq.Items(JdgNo).SubItems(1).Text = "Scoring"
+                                LstV_JdgSeq.Items(I).SubItems(1).Text = "Scoring"
                                 JdgAlloc(3, JdgNo) = "A"
                             Case Else
                                 LstV_JdgSeq.Items(I).SubItems(1).Text = "N/scoring"
@@ -458,13 +458,13 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
                 ' example, "01AJ02AJ03NC" (12 characters) becomes a 60-character string. Setting
                 ' "4" always gets "50AZ" in the same place.
                 If Len(JdgList) < 60 Then
-                    JdgList = Trim(JdgList).PadRight(56, " ") & "50NZ"
+                    JdgList = RTrim(JdgList).PadRight(56, " ") & "50NZ"
                 End If
             Case "4"
-                JdgList = Trim(JdgList).PadRight(56, " ") & "50AZ"
+                JdgList = RTrim(JdgList).PadRight(56, " ") & "50AZ"
         End Select
-        PutX(W & "judges", Trim(JdgList))
-        PutX(W & "assts", Trim(AstList))
+        PutX(W & "judges", RTrim(JdgList))
+        PutX(W & "assts", RTrim(AstList))
         SaveCtxFile()
         IsUpdated = False
         ' After saving, selections are cleared and the buttons are reset to match the now-empty
@@ -490,6 +490,7 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
                 End If
             End If
         Next
+        If I >= LstV_JdgSeq.Items.Count Then Exit Sub
         Select Case LstV_JdgSeq.Items(I).SubItems(1).Text
             Case "Scoring"
                 LstV_JdgSeq.Items(I).SubItems(1).Text = "N/scoring"
@@ -537,6 +538,8 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
             Msg_Type = "I"
             If CStr(ShowMessage(Me)) = "N" Then
                 InclAsts = False                            ' No Assistants
+            Else
+                InclAsts = True
             End If
         End If
         '*   Proceed to grab the Judges and optionally the Assistants allocated
@@ -584,7 +587,7 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
                 Mid(CopyJdgs, 57, 4) = "50AZ"                   ' Set N/scoring Cat in the LEFT-most pos.
         End Select
         '*   Proceed to grab the Assistants IF needed.
-        If AsstsNeeded = True Then
+        If InclAsts = True Then
             For I = 0 To JAmax - 1
                 '*   Build Asst list
                 Asst = LstV_JdgSeq.Items(I).SubItems(6).Text        ' Asst number
@@ -601,7 +604,7 @@ CheckCJstatusEnd:                                       ' Silent exit here if no
             Next
         End If
         CopyAsts = Trim(CopyAsts)
-        If AsstsNeeded = True Then
+        If InclAsts = True Then
             LblSeqCopied_1.Text = "Judges and Assistants copied"
             ' The label shows at most the first 44 characters of the selected sequence text.
             LblSeqCopied_2.Text = Mid(ComboSeq.SelectedItem, 1, 44)
