@@ -236,6 +236,7 @@ Partial Friend Class Frm_JuryRegister
         If xFno > 0 And (Mid(Flags, 72, 1) = "Y") Then
             Dim Dest As New Rectangle(PmrgL + 360, PmrgT + Yadd, 16, 16)
             e.Graphics.DrawImage(Img, Dest)
+            Img.Dispose()
         End If
         e.Graphics.DrawString(Nation, FntArial_09R, Brushes.Black, PmrgL + 379, PmrgT + Yadd)
         ' Each row takes 18 units: a 16-unit strip plus a 2-unit gap.
