@@ -111,8 +111,8 @@ Partial Public Class Frm_KPExportImport
         Dim c, StartChar, EndChar, ps As Integer
         q = Combo_StoredData.SelectedIndex : EndChar = 0 : c = 0 : StartChar = 0
         If Combo_StoredData.Items.Count > 0 Then
-            ' The first block whose title begins with the selected text is used.
-            StartChar = InStr(KP_usingthisdata, "<title>" & Combo_StoredData.SelectedItem.ToString)
+            ' The first block whose title is the selected text is used.
+            StartChar = InStr(KP_usingthisdata, "<title>" & Combo_StoredData.SelectedItem.ToString & vbNewLine)
         End If
         If StartChar > 0 Then ' Data found in the file
             EndChar = InStr(StartChar, KP_usingthisdata, vbNewLine & "<title>")
@@ -197,7 +197,8 @@ Partial Public Class Frm_KPExportImport
         LabOaK1YN.Text = "" : LabOaK2YN.Text = "" : LabOaK3YN.Text = ""
         LabImpOK1Val.Text = "" : LabImpOK2Val.Text = "" : LabImpOK3Val.Text = ""
         LabOK1Title.Text = "" : LabOK2Title.Text = "" : LabOK3Title.Text = ""
-        ' This runs even when no block was found, so it reads whatever KPimport already holds.
+        ' This runs only when a block was found, so the labels stay blank otherwise.
+        If StartChar > 0 Then
         For k1 = 1 To 3
             Pact = GetFx("oak" & k1 & "value", KPimport)
             Title = GetFx("oak" & k1 & "title", KPimport)
@@ -214,6 +215,7 @@ Partial Public Class Frm_KPExportImport
                     If KFacts <> "A" Then LabOaK3YN.Text = "-" Else LabOaK3YN.Text = "Yes" : LabImpOK3Val.Text = Pact : LabOK3Title.Text = Title
             End Select
         Next
+        End If
         ' Any figure K selects both. Otherwise, penalty values that sum to 0 select K only, and
         ' anything else selects P only.
         If ps > 0 Then
