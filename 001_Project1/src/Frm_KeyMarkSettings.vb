@@ -148,7 +148,7 @@ Public Class Frm_KeyMarkSettings
     End Sub
     Private Function TestIfChanged(Item As Control, nbr As Integer)
         Item.ForeColor = Color.DimGray
-        If Item.Text <> Trim(Mid(Fdata, nbr, 5)) Then
+        If Item.Text.Length <> 1 OrElse CStr(Asc(Item.Text)) <> Trim(Mid(Fdata, nbr, 5)) Then
             Item.ForeColor = Color.Black
             Item.BackColor = Color.GreenYellow
             IsUpdated = True
@@ -202,6 +202,8 @@ Public Class Frm_KeyMarkSettings
             Result = ShowMessage(Me)
             If Result = "Y" Then
                 Txt_PZ.Text = "X"
+                CheckDuplicateKeys()
+                If Not OK Then Exit Sub
                 PutX("admin_pzisused", "Y")
                 SaveCtxFile()
             Else
@@ -346,8 +348,8 @@ SkipPZ:
         Msg_BtnDlg = "YN"
         Msg_Type = "E"
         If ShowMessage(Me) <> "Y" Then Exit Sub
-        ' Suppresses TextChanged while all boxes are rewritten, so the highlighting is not
-        ' refreshed until a box later changes or loses focus.
+        ' Suppresses TextChanged while all boxes are rewritten; the highlighting is refreshed
+        ' once afterwards.
         NotYet = True
         For Each ctrl As Control In Panel_Keys.Controls
             Select Case ctrl.Name
@@ -380,6 +382,7 @@ SkipPZ:
             End Select
         Next
         NotYet = False
+        CheckIfChanged()
     End Sub
 
     Private Sub FormIsClosing() Handles Me.Closing
