@@ -21,7 +21,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         ' still on screen (LastPil), and this handler stops.
         If OK = False Then
             For p = 0 To ComboPilotName.Items.Count - 1
-                If Val(Mid(ComboPilotName.Items(p).ToString, 2, 3)) = LastPil Then
+                If Val(Mid(ComboPilotName.Items(p).ToString, 1, 3)) = LastPil Then
                     Del_KP = True
                     ComboPilotName.SelectedIndex = p
                     Exit Sub
@@ -374,7 +374,9 @@ Partial Public Class Frm_KfactorsAndPenalties
                     Lab_Note3.Height = 65
                     Lab_Note3.Location = New Point(4, 109)
 
+                    Dim oldImg As Image = Pan_FigNote.BackgroundImage
                     Pan_FigNote.BackgroundImage = Image.FromFile(DirAppc + "/KPmsgYellow.png")
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                     Pan_FigNote.Height = 183
                     Pan_FigNote.Visible = True
                 End If
@@ -394,7 +396,9 @@ Partial Public Class Frm_KfactorsAndPenalties
                     Lab_Note1.Location = New Point(4, 144)
                     Lab_Note2.Location = New Point(4, 6)
                     Lab_Note3.Location = New Point(4, 64)
+                    Dim oldImg As Image = Pan_FigNote.BackgroundImage
                     Pan_FigNote.BackgroundImage = Image.FromFile(DirAppc + "/KPmsgGreen.png")
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                     Pan_FigNote.Height = 130
                     Pan_FigNote.Visible = True
                 End If
@@ -417,7 +421,9 @@ Partial Public Class Frm_KfactorsAndPenalties
                     Lab_Note2.Location = New Point(4, 51)
                     Lab_Note3.Height = 52
                     Lab_Note3.Location = New Point(4, 109)
+                    Dim oldImg As Image = Pan_FigNote.BackgroundImage
                     Pan_FigNote.BackgroundImage = Image.FromFile(DirAppc + "/KPmsgGreen.png")
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                     Pan_FigNote.Height = 171
                     Pan_FigNote.Visible = True
                 End If
