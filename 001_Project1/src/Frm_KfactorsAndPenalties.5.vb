@@ -369,7 +369,7 @@ Partial Public Class Frm_KfactorsAndPenalties
         ' elsewhere.
         Dim OK As Integer = 0
         Dim I As Integer = InStr(KPimport, "<knownkfacts>")
-        Dim P As Integer = InStr(I, KPimport, vbCrLf) 'eg 9=CR, 12=LF, 122 chars in entire line
+        Dim P As Integer = If(I > 0, InStr(I, KPimport, vbCrLf), 0) 'eg 9=CR, 12=LF, 122 chars in entire line
         ' Both tags are 13 characters long, so the value is the rest of the line after the tag,
         ' and a gap over 13 means at least one character follows it. With the tag at 1 and CRLF at
         ' 20, Mid takes 6 characters from 14. The "<knownkfacts>" line wins when both tags are
@@ -379,7 +379,7 @@ Partial Public Class Frm_KfactorsAndPenalties
             OK = 1
         Else
             I = InStr(KPimport, "<fknwnkfacts>")
-            P = InStr(I, KPimport, vbCrLf) 'eg 9=CR, 12=LF, 122 chars in entire line
+            P = If(I > 0, InStr(I, KPimport, vbCrLf), 0) 'eg 9=CR, 12=LF, 122 chars in entire line
             If (P - I) > 13 Then
                 AKeys = Mid(KPimport, I + 13, P - I - 13)
                 OK = 2
