@@ -40,7 +40,7 @@ Partial Public Class Frm_KfactorsAndPenalties
             Tbox = CType(Pan_Ko.Controls.Item("Txt_Ot0" & j), TextBox)
             Tbox.Text = OaKdat
 
-            OaKdat = Val(Mid(OakData, 15 + (j - 1) * 20, 4))
+            OaKdat = Val(Mid(OakData, 16 + (j - 1) * 20, 4))
 
             Tbox = CType(Pan_Ko.Controls.Item("Txt_OK0" & j), TextBox)
             Tbox.Text = OaKdat
@@ -74,11 +74,11 @@ Partial Public Class Frm_KfactorsAndPenalties
         ' Pad each string and then elipse it if necessary: "2 pts (1 for...", "1 pt: 1st, ...", "15s: 1st, ...",16s:...",18s:...", 
         For j = 1 To 2                       ' two sets of Point Scores: 0x2 and 1x2, each  stored in 61 characters
             OaKdat = Trim(Mid(PendatB, 28, 1))
-            Chk = CType(Pan_Ko.Controls.Item("Chk_Pn" & CStr(j).PadLeft(2, "0"c)), CheckBox)
+            Chk = CType(Pan_Ko.Controls.Item("Chk_Pn" & CStr(j + 8).PadLeft(2, "0"c)), CheckBox)
             SetCheckState(Chk, OaKdat)
 
             OaKdat = Trim(Mid(PendatB, 1, 15))
-            Tbox = CType(Pan_Ko.Controls.Item("Txt_Pn" & CStr(j).PadLeft(2, "0"c)), TextBox)
+            Tbox = CType(Pan_Ko.Controls.Item("Txt_Pn" & CStr(j + 8).PadLeft(2, "0"c)), TextBox)
             Tbox.Text = OaKdat
 
             ' The point-score fields are three 4-character numbers at offsets 16, 20 and 24.
@@ -97,10 +97,10 @@ Partial Public Class Frm_KfactorsAndPenalties
                     Tbox.Text = Mins
                     Tbox = CType(Pan_Ko.Controls.Item("Txt_Va09"), TextBox)   ' Q1 [secs]
                     Tbox.Text = Secs
+                    SecsToMinsSecs(Time1, Mins, Secs)
                     Tbox = CType(Pan_Ko.Controls.Item("Txt_Va16"), TextBox)   ' Q2 [min:sec]
                     Tbox.Text = Mins
 
-                    SecsToMinsSecs(Time1, Mins, Secs)
                     Tbox = CType(Pan_Ko.Controls.Item("Txt_Va10"), TextBox)   ' Q2 [secs]
                     Tbox.Text = Secs                              ' [secs]  
                     Tbox = CType(Pan_Ko.Controls.Item("Txt_Va11"), TextBox)   ' Q3 [secs]
@@ -233,9 +233,9 @@ Partial Public Class Frm_KfactorsAndPenalties
         Array.Sort(NewFdat, NewKdat)      ' make sure the NewKdat array is in sequence A-K
         Loop1 = 1
         Loop2 = Array.IndexOf(NewFdat, "A")          ' now that the array is sorted we can point at the first fixed-fig in the sequence
-        OK = True
+        OK = Loop2 >= 0
         atext = ""
-        Do
+        Do While Loop2 >= 0 AndAlso Loop2 <= 20 AndAlso Loop1 <= 10
             ' Values are compared as strings, so a master "8" and a pilot "08" count as a
             ' mismatch.
             If OaKdat(Loop1) <> NewKdat(Loop2) Then
@@ -244,7 +244,7 @@ Partial Public Class Frm_KfactorsAndPenalties
             End If
             Loop1 += 1
             Loop2 += 1
-        Loop Until Loop2 > 20
+        Loop
         If atext.EndsWith(", ") Then atext = Strings.Left(atext, Len(atext) - 2)
 
         Dim LongName As String
