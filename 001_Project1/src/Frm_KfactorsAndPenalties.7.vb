@@ -256,7 +256,7 @@ Txt_Kf16.MouseDown, Txt_Kf17.MouseDown, Txt_Kf18.MouseDown, Txt_Kf19.MouseDown, 
                         ' The number is the item's 1-based position plus one, e.g. the third item
                         ' gives "SupFam: 4".
                         LabTxt = "SupFam: " & I + 1
-                    ElseIf Dat.StartsWith("[ Clear") Then
+                    ElseIf Dat.StartsWith("Clear this figure") Then
                         JustClear = True
                     End If
 
