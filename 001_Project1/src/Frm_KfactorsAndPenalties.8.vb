@@ -78,6 +78,7 @@ Partial Public Class Frm_KfactorsAndPenalties
                     NextSlot()
                     Exit Sub
                 ElseIf TransMark = "SetLink" Then
+                    Dim PrevLab As String = Lab_FP_xx.Text : Dim PrevColour As Color = Lab_FP_xx.ForeColor
                     Lab_FP_xx.Text = "Link figure"
                     Lab_FP_xx.ForeColor = Color.DarkRed
                     LinkFiguresCount()
@@ -97,6 +98,7 @@ Partial Public Class Frm_KfactorsAndPenalties
                     Else
                         Msg_Text = "Ooops ..."
                         Msg_Text += "¦Too many link figures!"
+                        Lab_FP_xx.Text = PrevLab : Lab_FP_xx.ForeColor = PrevColour
                         Msg_BtnTxt = "O"
                         Msg_BtnDlg = "Y"
                         Msg_Type = "I"
@@ -154,7 +156,7 @@ Partial Public Class Frm_KfactorsAndPenalties
                         End If
 
                         If AddOne = True Then
-                            KfInFocus += 1
+                            If KfInFocus < 20 Then KfInFocus += 1
                             Tbox = CType(Kf_Panel.Controls("Txt_Kf" & Format(KfInFocus, "00")), TextBox)
                             Tbox.Focus()
                             SetIsUpdatedTrue()
