@@ -177,7 +177,7 @@ Public Class Frm_KfactsSFinsert
                         End If
                     End If
                 Else    'Not a free figure code.
-                    If NumLkEntry = True And (KeyChar < "2" Or KeyChar > "7") Then
+                    If NumLkEntry = True And KeyCode >= 96 And KeyCode <= 105 Then
                         ' With NumLock on, keypad digits arrive as codes 96 to 105, which Chr and
                         ' UCase turn into letters; subtracting 16 maps them back to digits.
                         ' Example: keypad 2 is 98, giving "b", then "B" (66), and 66 - 16 = 50 is
