@@ -112,12 +112,12 @@ Partial Public Class Frm_KpFileEditCreate
         Try
             Wkg_Title = Combo_DataSets.Items(Cbx - 1).ToString  'Starting at zero index.
             Menu_DeleteThisDataSet.ToolTipText = Wkg_Title
-            ' Matches the first set whose title starts with Wkg_Title, so duplicate titles resolve
+            ' Matches the first set whose title is Wkg_Title, so duplicate titles resolve
             ' to the earliest set.
-            Dim x As Integer = InStr(AllFile, "<title>" & Wkg_Title)
+            Dim x As Integer = InStr(AllFile, "<title>" & Wkg_Title & vbCrLf)
             If x < 1 Then Exit Sub
             Dim y As Integer = InStr(x + 5, AllFile, "<title>")
-            If y < 1 Then y = Len(AllFile)
+            If y < 1 Then y = Len(AllFile) + 1
             ' Cuts from this set's "<title>" to just before the next one, dropping the two
             ' line-break characters before it and adding one CRLF back. With x = 100 and y = 250,
             ' Mid takes positions 100 to 247.
