@@ -161,8 +161,8 @@ Partial Public Class Frm_KpFileEditCreate
         If CBox1.Checked = True Then
             'only bother with text box checking if checkbox is checked
             'time pairs cannot be less than 00.00 and cannot exceed 59.59 ...
-            If VaTx2.Text < "0" Or VaTx3.Text > "59" _
-                Or VaTx4.Text < "0" Or VaTx5.Text > "59" Then
+            If VaTx2.Text < "0" Or Val(VaTx3.Text) > 59 _
+                Or VaTx4.Text < "0" Or Val(VaTx5.Text) > 59 Then
 
                 Msg_Text = "Check ...¦"
                 Msg_Text &= "Penalty 9 values not acceptable"
@@ -287,9 +287,11 @@ Partial Public Class Frm_KpFileEditCreate
             Case 8
             Case 32
                 eventArgs.Handled = True
-                Kf_Over = eventSender.name
-                Dim tBox2 As TextBox = Pan_Kf.Controls(Kf_Over)
-                CtxMenuOps(tBox2)
+                If CType(eventSender, Control).Name.StartsWith("Txt_Kf") Then
+                    Kf_Over = eventSender.name
+                    Dim tBox2 As TextBox = Pan_Kf.Controls(Kf_Over)
+                    CtxMenuOps(tBox2)
+                End If
             Case 48 To 57
             Case Else
                 KeyAsc = 0
