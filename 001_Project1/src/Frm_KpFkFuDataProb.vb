@@ -62,7 +62,14 @@ Public Class Frm_KpFkFuDataProb
             ' once.
             If StoFdat(Fcnt) > "" Then Exit For
         Next Fcnt
-        'index "Fcnt" is now at the last non-blank entry in the stored data
+        Dim N As Integer
+        For N = 20 To Fcnt + 1 Step -1
+            If NewFdat(N) > "" Then
+                Fcnt = N
+                Exit For
+            End If
+        Next N
+        'index "Fcnt" is now at the last non-blank entry in the stored or downloaded data
 
         If FlightType = "G" And SeqType = SeqFu Then    'Glider-operator running Free/Unknown
             CheckData(FlagRevFUdata, FlightType)
