@@ -99,13 +99,14 @@ Private Sub Frm_ArchiveContestFiles_Shown(sender As Object, e As EventArgs) Hand
         ' up to the following CR LF, so stored lines keep their tag. It stops when no further "<"
         ' is found.
         pStart = InStr(WorkLine, "<title>")
+        If pStart = 0 Then pStart = 1
         Do
             pStop = InStr(pStart, WorkLine, "<")
-            If pStop > 3 Then
+            If pStop > 0 Then
                 pStart = InStr(pStop, WorkLine, CStr(vbCrLf))
-                ' If the last line has no CR LF, this adds an empty string. pStart then moves past
-                ' the final "<", so the loop ends.
-                If pStart = 0 Then pStart = pStop
+                ' If the last line has no CR LF, this takes the rest of the text. pStart then moves
+                ' past the end, so the loop ends.
+                If pStart = 0 Then pStart = Len(WorkLine) + 1
                 Dim TitleLine As String = Mid(WorkLine, pStop, (pStart - pStop))
                 KPdataSets.Add(TitleLine)
                 ' Steps over the two-character CR LF so the next search begins on the following
@@ -119,7 +120,7 @@ Private Sub Frm_ArchiveContestFiles_Shown(sender As Object, e As EventArgs) Hand
         ' Output the K+P item 'titles' to the listviewer
         LstV_KPdatafile.BeginUpdate()
         TitleCount = 0
-        Do
+        Do While TitleCount < KPdataSets.Count
             ' Only "<title>" lines are listed, with the tag removed. Other tagged lines stay in
             ' KPdataSets but are not shown.
             If KPdataSets.Item(TitleCount).StartsWith("<title>") Then
