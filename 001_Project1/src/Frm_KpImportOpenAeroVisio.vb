@@ -152,8 +152,8 @@ Public Class Frm_KpImportOpenAeroVisio
         FileName = Microsoft.VisualBasic.Right(TargetFile, Len(TargetFile) - XX)
         LstV_FilePath.Items(0).Text = FileName
         LstV_FilePath.Items(0).ToolTipText = TargetFile & " "
-        ' This test is case-sensitive, so a file ending ".SEQ" hides the OpenAero picture.
-        Select Case Microsoft.VisualBasic.Right(FileName, 4)
+        ' This test ignores case, so a file ending ".SEQ" also shows the OpenAero picture.
+        Select Case LCase(Microsoft.VisualBasic.Right(FileName, 4))
             Case ".seq"
                 Pbx_OpenAero.Visible = True
             Case Else
@@ -306,10 +306,10 @@ Public Class Frm_KpImportOpenAeroVisio
                 '
                 If F1 = "Not found" And
                     F2 = "Not found" And F3 = "Not found" Then
+                    ListItm.SubItems.Add("Not found")
                 Else
                     ' This is only reached when at least one of the three tags was found. If all
-                    ' three read "Not found", no type column is added and the row has only two
-                    ' subitems.
+                    ' three read "Not found", the type column reads "Not found" instead.
                     Select Case SeqType
                         Case SeqFk
                             FigsMax = 5
@@ -359,7 +359,7 @@ Public Class Frm_KpImportOpenAeroVisio
                                 Else
                                     ListItm.SubItems.Add("Figure type?")
                                     ListItm.ForeColor = Color.DarkCyan
-                                    LtrCnts(14) += 1   ' Unknown types count
+                                    LtrCnts(0) += 1    ' Unknown types count (slot 0 is not a letter slot)
                                     Problems = True
                                 End If
                             End If
@@ -484,6 +484,8 @@ Public Class Frm_KpImportOpenAeroVisio
                                     LstV_OpenAeroFigures.Items(FF).SubItems(2).Text = "Free figure"
                                     LstV_OpenAeroFigures.Items(FF).ForeColor = Color.DarkRed
                                     LtrCnts(12) += 1
+                                ElseIf LstV_OpenAeroFigures.Items(FF).SubItems(2).Text = "Free figure" Then
+                                    LtrCnts(12) += 1
                                 End If
                             Next
                             ' After a "Y" the loop runs again and rebuilds the notes. It exits at
@@ -498,9 +500,12 @@ Public Class Frm_KpImportOpenAeroVisio
                         If ShowMessage(Me) = "Y" Then
                             LtrCnts(13) = 0  ' 'Link figure' count.
                             For FF = 0 To LstV_OpenAeroFigures.Items.Count - 1
-                                If LstV_OpenAeroFigures.Items(FF).SubItems(2).Text = "Not found" Then
+                                If LstV_OpenAeroFigures.Items(FF).SubItems(2).Text = "Not found" Or
+                                    LstV_OpenAeroFigures.Items(FF).SubItems(2).Text = "Figure type?" Then
                                     LstV_OpenAeroFigures.Items(FF).SubItems(2).Text = "Link figure"
                                     LstV_OpenAeroFigures.Items(FF).ForeColor = Color.DarkRed
+                                    LtrCnts(13) += 1
+                                ElseIf LstV_OpenAeroFigures.Items(FF).SubItems(2).Text = "Link figure" Then
                                     LtrCnts(13) += 1
                                 End If
                             Next
