@@ -451,8 +451,8 @@ Nop:                Next
                         ctx1 = GetX(Tx3 + "rate") : If ctx1 = "" Then ctx1 = "(no rate)" Else ctx1 = ctx1 + "/s"
                         Tx1 = Tx1 + ":  min = " + Tx2 + ",  max = " + Tx4 + ",  rate = " + ctx1
                         Fcntr = GetStringWide(FntArial_10R, Tx1)
-                        If Qx3 > 0 Then Qx3 = Qx3 + Fcntr
                         If Ptf = True Then e.Graphics.DrawString(Tx1, FntArial_10R, Brushes.Black, PmrgL + 80 + Qx3, PmrgT + Yadd)
+                        Qx3 = Qx3 + Fcntr + GetStringWide(FntArial_10R, "   ")
                     End If
                 Next
             End If
