@@ -159,8 +159,8 @@ Partial Friend Class Frm_MainForm
 
         Dim Cn = ContestFilePath
 
-        ' This takes the last four characters, e.g. "Event.ctx" gives ".ctx". The Select below is
-        ' case-sensitive, so ".CTX" falls to Case Else and clears the path.
+        ' This takes the last four characters, e.g. "Event.ctx" gives ".ctx". The Select below
+        ' compares it in lower case, so ".CTX" is treated as ".ctx".
         CnameSfx = Strings.Right(Cn, 4)         'gets file extension alone with period
         CnameBare = GetContestFilename(ContestFilePath)  'gets file name less extension alone
 
@@ -169,7 +169,7 @@ Partial Friend Class Frm_MainForm
         ' CpathBare = "C:\A".
         CpathBare = Strings.Left(ContestFilePath, (i - 1))  'path only, no file name 
 
-        Select Case CnameSfx
+        Select Case LCase(CnameSfx)
             Case ".ctx"
                 'A v5 .ctx format file has been selected. 
                 'Check if the file is not in the \datax subfolder, then ask whether to use it in its existing place or
