@@ -351,7 +351,7 @@ Partial Friend Class Frm_MainForm
     End Sub
 
     Public Sub ShowMainFormText()
-        Dim TT As New ToolTip
+        Static TT As New ToolTip
         TextFilename.Text = GetCtxFilename(ContestFilePath) & ".ctx"
         ' The full path goes in the tooltip only when a path is set. Otherwise the tooltip is
         ' emptied.
@@ -432,6 +432,7 @@ Partial Friend Class Frm_MainForm
         Dim Right1, Left1, Bottom1, Top1 As Integer
         Dim newR, newL, newT, newB As Integer
         Dim Landscaped As Boolean = False
+        Dim Landscape1 As Boolean
         Dim XXchar, YYchar As Integer
         ' The dialog opens on the shared page settings, and these margins are kept so they can be
         ' restored if the new ones are rejected.
@@ -440,6 +441,7 @@ Partial Friend Class Frm_MainForm
         Left1 = PageSetupDialog1.PageSettings.Margins.Left
         Top1 = PageSetupDialog1.PageSettings.Margins.Top
         Bottom1 = PageSetupDialog1.PageSettings.Margins.Bottom
+        Landscape1 = PageSetupDialog1.PageSettings.Landscape
         If PageSetupDialog1.ShowDialog() = DialogResult.OK Then
             If PageSetupDialog1.PageSettings.Landscape Then
                 Landscaped = True
@@ -476,6 +478,7 @@ Partial Friend Class Frm_MainForm
                 PageSetupDialog1.PageSettings.Margins.Left = Left1
                 PageSetupDialog1.PageSettings.Margins.Top = Top1
                 PageSetupDialog1.PageSettings.Margins.Bottom = Bottom1
+                PageSetupDialog1.PageSettings.Landscape = Landscape1
                 Exit Sub
             End If
             Pset.Margins.Right = newR
