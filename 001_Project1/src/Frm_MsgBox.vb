@@ -20,6 +20,7 @@ Public Class Frm_MsgBox
         If Msg_Type <> "M" Then
             'create 36x56 PictureBox and load ! symbol
             Dim picBox As PictureBox = New PictureBox : Me.Controls.Add(picBox)
+            AddHandler Me.FormClosed, Sub(s As Object, ev As FormClosedEventArgs) If picBox.BackgroundImage IsNot Nothing Then picBox.BackgroundImage.Dispose()
             With picBox
                 .Width = 36 : .Height = 56 : .BackgroundImageLayout = ImageLayout.Center : .Location = New Point(10, 13) : .BackColor = Color.Transparent
             End With
