@@ -432,8 +432,8 @@ SearchMark:
             Dim photoDate2 = val2.SubItems(1).Text
             ' The key is cut from fixed positions of the column 1 text made in FileList and
             ' compared as text, so both must use the same layout.
-            Dim photodate1x = Mid(photoDate1, 3, 2) + Mid(photoDate1, 1, 2) + Mid(photoDate1, 7, 2) + Mid(photoDate1, 10, 2)
-            Dim photodate2x = Mid(photoDate2, 3, 2) + Mid(photoDate2, 1, 2) + Mid(photoDate2, 7, 2) + Mid(photoDate2, 10, 2)
+            Dim photodate1x = Mid(photoDate1, 4, 2) + Mid(photoDate1, 1, 2) + Mid(photoDate1, 7, 2) + Mid(photoDate1, 10, 2)
+            Dim photodate2x = Mid(photoDate2, 4, 2) + Mid(photoDate2, 1, 2) + Mid(photoDate2, 7, 2) + Mid(photoDate2, 10, 2)
             If photodate1x > photodate2x Then
                 Return 1
             ElseIf photodate1x < photodate2x Then
@@ -553,6 +553,15 @@ SearchMark:
 		Dim filecount As Integer
 		Dim tx As String = ""
 		If Lstv_Photos.SelectedItems.Count = 0 Then Exit Sub
+		If Lab_ExtFolder.Text = "(not set)" Then
+			Msg_Text = "No external folder ..."
+			Msg_Text = Msg_Text & "¦Choose an external folder first."
+			Msg_BtnTxt = "O"
+			Msg_BtnDlg = "Y"
+			Msg_Type = "I"
+			Call ShowMessage(Me)
+			Exit Sub
+		End If
 
 		Tnum = 0
         filecount = 0
