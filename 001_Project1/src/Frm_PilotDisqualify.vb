@@ -18,6 +18,8 @@ Public Class Frm_PilotDisqualify
     ''' starts.
     ''' </summary>
     Friend RestartHere As Integer
+    Private RestartSeq As Integer
+    Private RestartPilot As Integer
     Friend nseq As Integer
     ''' <summary>
     ''' Holds PilotNumber as it was when the form opened or the sequence last changed. It is
@@ -119,7 +121,7 @@ Public Class Frm_PilotDisqualify
 
 
         'Exit if there are no sequences ... ***************************************************************************************
-        If nseq = 0 Then Me.Close() : Exit Sub
+        If nseq = 0 Then AddHandler Shown, AddressOf NoSequences : Exit Sub
 
 
         '*** Set flag to normal in case this form was entered from Tally&Total form *****************************************
@@ -720,12 +722,10 @@ Public Class Frm_PilotDisqualify
 
                 'Disable the sub options until both text boxes are entered *** *** 
                 If x > "" And y > "" Then
-                    ' In the Normal state, both actions become available once both boxes hold
+                    ' In the Normal state, Disqualify becomes available once both boxes hold
                     ' text.
                     Btn_Disqualify.Enabled = True
                     Menu_Disqualify.Enabled = True
-                    Btn_ReInstate.Enabled = True
-                    Menu_ReInstate.Enabled = True
                 End If
 
             Case "Disqualified"
@@ -971,6 +971,7 @@ Public Class Frm_PilotDisqualify
         If OutputList.Visible = False Then
             OutputList.Show(Btn_Output, 0, 0)
             '*** Trap mouseleave event here ***
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
 
@@ -1309,10 +1310,11 @@ Public Class Frm_PilotDisqualify
 
 
         '*** Loop thru the sequences in index order ***
-        For SeqNum = 1 To UBound(SeqDesc, 2)
+        If RestartHere = 0 Then RestartSeq = 1 : RestartPilot = 0
+        For SeqNum = RestartSeq To UBound(SeqDesc, 2)
 
             '*** Loop thru the pilot entries ***
-            For PilotNum = 0 To PilotCount - 1
+            For PilotNum = If(SeqNum = RestartSeq, RestartPilot, 0) To PilotCount - 1
 
                 '*** Set the disqual ID for this pilot and sequence ***
                 DisqualID = "disqual" & SeqNum.ToString.PadLeft(2, "0") & "_p" & (PilotNum + 1).ToString.PadLeft(3, "0")
@@ -1399,7 +1401,7 @@ Public Class Frm_PilotDisqualify
 
                     '*** Print the disqualify text *** *** *** *** *** *** *** *** *** *** *** *** *** *** *** *** *** 
                     If Ptf = True Then
-                        If DisqualDetails.StartsWith("D") Then
+                        If Explanation.StartsWith("D") Then
                             'Bold text if the entry starts with a "D"
                             e.Graphics.DrawString(Explanation, FntArial_09B, Brushes.Black, PmrgL + 15, PmrgT + Yadd)
                         Else
@@ -1420,10 +1422,9 @@ Public Class Frm_PilotDisqualify
                         ' RestartHere = 1 makes the next page print the continuation header
                         ' instead of the title.
                         RestartHere = 1
+                        RestartSeq = SeqNum : RestartPilot = PilotNum + 1
                         If Ptf = True Then Call PageContinued_On(e)
 
-
-                        PageCount += 1
 
                         '*** Test if page is required ***
                         If Ptf = False Then
@@ -1467,7 +1468,7 @@ Public Class Frm_PilotDisqualify
 
 
         'If no disqualified pilots were listed, say so ##########################
-        If PilotsListed = 0 Then
+        If PilotsListed = 0 And RestartHere = 0 Then
             Yadd = Yadd + 5
             If Ptf = True Then _
                   e.Graphics.DrawString("There are no disqualified Pilots in this contest.", FntArial_09R, Brushes.Black, PmrgL, PmrgT + Yadd)
