@@ -135,6 +135,7 @@ Public Class Frm_PilotImportCSV
         ' With no CRLF anywhere, InStr gives 0 and DatLine is empty, so a one-line file or one
         ' with LF-only endings gets the null line message. The header taken here still ends in its
         ' CR; the parse loop below leaves it out.
+        If InStr(DatFile, vbCrLf) > 0 AndAlso Not DatFile.EndsWith(vbCrLf) Then DatFile &= vbCrLf
         Dim CrLf = InStr(DatFile, vbCrLf)
         DatLine = Strings.Left(DatFile, CrLf)               ' the header line
         If DatLine = "" Then
@@ -150,8 +151,8 @@ Public Class Frm_PilotImportCSV
         End If
         '
         Ln = 1                                              ' get the number of data lines
-        ' Ln counts CRLF pairs, so only CRLF-terminated lines become rows and text after the last
-        ' CRLF is never read. Example: "H\r\nA\r\nB\r\n" gives Ln = 3, the header plus two data
+        ' Ln counts CRLF pairs, so only CRLF-terminated lines become rows; a final line without
+        ' one had a CRLF added above. Example: "H\r\nA\r\nB\r\n" gives Ln = 3, the header plus two data
         ' rows.
         Dim NxtCrLf = CrLf + 2
         Do
