@@ -32,7 +32,7 @@ Public Class Frm_PilotImportDRARATIA
 
             txfi = IO.File.ReadAllText(CopyString)
 
-            Typ = Strings.Right(CopyString, 3)
+            Typ = LCase(Strings.Right(CopyString, 3))
 
             '===============================================================
             If Typ = "ctf" Then
@@ -111,6 +111,7 @@ Public Class Frm_PilotImportDRARATIA
                 ShowMessage(Me)
                 Me.Close()
                 Frm_PilotRegister.Focus()
+                OK = False
                 Exit Sub
             End If
             '===============================================================
