@@ -513,12 +513,12 @@ Partial Friend Class Frm_PilotMarkSheet
                     End If
                 Next Fa
             End If
-            If Len(CHZ9file) > 2 Then CHZ9file = "s" & CHZ9file
+            If InStr(CHZ9file, ",") > 0 Then CHZ9file = "s" & CHZ9file
             ' CHZquery is set before the message is shown, so the question is not put again while
             ' it stays set.
             If CHZ9file > "" And CHZquery = False Then  'Ask whether editing should be resumed ...
                 LogFN = "In figure" & CHZ9file & " half or more of the Judges"
-                If Len(CHZ9file) > 2 Then
+                If InStr(CHZ9file, ",") > 0 Then
                     LogFN = LogFN & " have "
                 Else
                     LogFN = LogFN & " has "
