@@ -67,6 +67,9 @@ Partial Friend Class Frm_PilotMarkSheet
                 RwMkTable(2, p + cn - 1) = Trim(RawShtInf(3, i))
                 n = 0
                 For hz = 1 To 15
+                    If hz = 15 And FPsetting = 4 Then
+                        hz = Val(Strings.Left(J15_FP4, 2))
+                    End If
                     OK = False
                     For q = 1 To 15
                         If Trim(RawShtInf(1, q)) > "" Then
@@ -78,6 +81,9 @@ Partial Friend Class Frm_PilotMarkSheet
                     Next q
                     If OK Then
                         n = n + 1
+                        If hz = 50 Then
+                            hz = 15
+                        End If
                         cellVal = Trim(PilotMarks(hz, 20 + i))
                         If cellVal = "Bk" Then
                             cellVal = ""
@@ -243,6 +249,7 @@ Partial Friend Class Frm_PilotMarkSheet
                             HzAvTable(i, p) = "Blk"
                             ' Setting this flag is enough to make ResolveAverages run.
                             HzAvTable(1, 0) = "Blk"
+                            HzAvTable(1, p) = "Blk"
                         End If
                     Next i
                 Next p
@@ -261,7 +268,7 @@ Partial Friend Class Frm_PilotMarkSheet
                                 ' but still count in the divisor.
                                 If ContFileYear >= 14 And txt > "" And txt <> D0 Then
                                     avmk = avmk + txt
-                                ElseIf ContFileYear < 14 Then
+                                ElseIf ContFileYear < 14 And txt > "" Then
                                     avmk = avmk + txt
                                 End If
                                 cn = cn + 1
@@ -417,7 +424,7 @@ Partial Friend Class Frm_PilotMarkSheet
             Dim m, cn, i As Integer
             Dim cell As String
             For p As Integer = 1 To Figs + OvKs
-                If HzAvTable(1, p) = "AV" Or HzAvTable(1, p) = "CA" Then
+                If HzAvTable(1, p) = "AV" Or HzAvTable(1, p) = "CA" Or HzAvTable(1, p) = "Blk" Then
                     n = 0
                     m = 0
                     cn = 0
@@ -432,7 +439,7 @@ Partial Friend Class Frm_PilotMarkSheet
                             cn = cn + 1
                         End If
                     Next i
-                    If cn > m And FPsetting = 3 Then
+                    If cn > m - cn And FPsetting = 3 Then
                         avmk = -1
                     ElseIf m >= 1 Then
                         avg = n / m
@@ -453,7 +460,7 @@ Partial Friend Class Frm_PilotMarkSheet
                         avmk = 0
                     End If
                     For i = 3 To Jdgs + 2
-                        If RwMkTable(i, p) = "AV" Or RwMkTable(i, p) = "CA" Or RwMkTable(i, p) = "Blk" Then
+                        If RwMkTable(i, p) = "AV" Or RwMkTable(i, p) = "CA" Or RwMkTable(i, p) = "Blk" Or HzAvTable(i, p) = "Blk" Then
                             If avmk >= 0 Then
                                 RwMkTable(i, p) = Format(avmk, Df2)
                             Else
