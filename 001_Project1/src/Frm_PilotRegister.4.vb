@@ -511,7 +511,7 @@ write:
 
             ' The form height is stored and the main menus reset only when no save was needed or
             ' the save passed.
-            If SaveUpdatesYN() Then SaveEverything(sender, e) : If Not OK Then Exit Sub
+            If SaveUpdatesYN() Then SaveEverything(sender, e) : If Not OK Then e.Cancel = True : Exit Sub
         End If
         PutFormHeight(Name, Height)
         Frm_MainForm.SetMainMenus_FileOpen(sender, e, True)
