@@ -126,7 +126,8 @@ Partial Public Class Frm_PilotRegister
                 Case 1 : LstV_Reg.Items(Psel).SubItems(Lhc2).Text = "Full"
                 Case Else : LstV_Reg.Items(Psel).SubItems(Lhc2).Text = "H/C"
             End Select
-            LstV_Reg.Items(Psel).SubItems(Lnat).Text = ComboTeam.SelectedItem.ToString
+            Pbad = "" : If ComboTeam.SelectedIndex > 0 Then Pbad = ComboTeam.SelectedItem.ToString
+            LstV_Reg.Items(Psel).SubItems(Lnat).Text = Pbad
 
             Select Case Check_Active.CheckState
                 Case CheckState.Checked
@@ -194,6 +195,7 @@ Partial Public Class Frm_PilotRegister
             Blvl1 = ""
             If ComboLev1.SelectedIndex > 0 Then Blvl1 = ComboLev1.SelectedItem.ToString
             Ctrl.SubItems.Add(Blvl1)
+            If Blvl1 = "" Then Combo_HC1.SelectedIndex = 0
             Select Case Combo_HC1.SelectedIndex
                 Case 0 : Ctrl.SubItems.Add(" ")
                 Case 1 : Ctrl.SubItems.Add("Full")
@@ -202,6 +204,7 @@ Partial Public Class Frm_PilotRegister
             Blvl2 = ""
             If ComboLev2.SelectedIndex > 0 Then Blvl2 = ComboLev2.SelectedItem.ToString
             Ctrl.SubItems.Add(Blvl2)
+            If Blvl2 = "" Then Combo_HC2.SelectedIndex = 0
             Select Case Combo_HC2.SelectedIndex
                 Case 0 : Ctrl.SubItems.Add(" ")
                 Case 1 : Ctrl.SubItems.Add("Full")
@@ -437,11 +440,12 @@ Partial Public Class Frm_PilotRegister
         Call ImportPilotData(Message)
 
         Adj = 0
+        Adv = 6
 
         Do
             For Pv = 0 To LstV_Reg.Items.Count - 1
                 If Trim(LstV_Reg.Items(Pv).Text) > "" Then
-                    Plvl = Trim(LstV_Reg.Items(Pv).SubItems(Lvl1).Text)
+                    Plvl = Trim(LstV_Reg.Items(Pv).SubItems(If(Adv > 7, Lvl2, Lvl1)).Text)
                     If Plvl > "" And InStr(Levels, Plvl) < 1 Then   'oops!
                         Adj = Adj + 1
                         If Adv > 7 Then Lev2Used = True
