@@ -240,7 +240,7 @@ AC_FINI:
         If Not OK Then Close() : Exit Sub
         ResString = ""
         For i = 0 To UBound(OutBlk, 2)
-            For j = 0 To 14
+            For j = 0 To UBound(OutBlk, 1)
                 ' Every cell, the last included, is followed by a tab.
                 ResString &= OutBlk(j, i) & TAB
             Next j
