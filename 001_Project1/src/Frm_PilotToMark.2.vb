@@ -102,7 +102,7 @@ Partial Class Frm_PilotToMark
             ' prefix "seq03_".
             SequenceNumber = Mid(ComboSeqGrp.SelectedItem.ToString, 4, 2)
             seq = "seq" & SequenceNumber.ToString.PadLeft(2, "0") & "_"
-            SeqFO = GetX(seq & "_flyorder")
+            SeqFO = GetX(seq & "flyorder")
             FPsetting = GetX(seq & "fps")
             Jdgs = GetX(seq & "judges")
             ' A sequence without judges sets OK to False.
