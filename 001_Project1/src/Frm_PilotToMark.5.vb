@@ -33,7 +33,7 @@ Partial Friend Class Frm_PilotToMark
 
         FormIsLoaded = False
         ' Only the first five characters of the selected pilot entry are stored.
-        If ComboPilotName.Items.Count > 0 Then PutX("admin_ptomarkstyle", Strings.Left(ComboPilotName.SelectedItem.ToString, 5))
+        If ComboPilotName.Items.Count > 0 AndAlso ComboPilotName.SelectedItem IsNot Nothing Then PutX("admin_ptomarkstyle", Strings.Left(ComboPilotName.SelectedItem.ToString, 5))
         SaveCtxFile()
         Frm_MainForm.SetMainMenus_FileOpen(sender, e, True)
 
