@@ -388,7 +388,7 @@ Public Class Frm_PreviewSheet
      Handles Me.FormClosing
 
         ' Save the screen zoom setting into the ctx file, just b/c it's easy to do e.g. here.
-        If Trim(Combo_Zoom.Text) = "" Or Val(Combo_Zoom.Text) < 50 Or Val(Combo_Zoom.Text) > 500 Then Combo_Zoom.Text = " 100"
+        If Trim(Combo_Zoom.Text) = "" Or Val(Combo_Zoom.Text) < 50 Or Val(Combo_Zoom.Text) > 400 Then Combo_Zoom.Text = " 100"
         ' Same encoding as the zoom handler: 135 Mod 26 = 5 gives "E", and Int(135 / 26) = 5 gives
         ' "E". An empty or out-of-range entry is replaced by 100 first.
         Dim z1 As String = Chr(Val(Combo_Zoom.Text) Mod 26 + 64)
