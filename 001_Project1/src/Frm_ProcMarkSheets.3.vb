@@ -201,8 +201,9 @@ Partial Public Class Frm_ProcMarkSheets
     Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
         If OutputList.Visible = False Then
             OutputList.Show(Btn_Output, 0, 0)
-            ' The handler is attached only when the list opens and is detached again in
-            ' HideOutputList, so it is never added twice.
+            ' The handler is attached only when the list opens, after any earlier one is
+            ' detached, so it is never added twice.
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         ' Restarted on every mouse move, so the list stays open while the pointer is on the
