@@ -54,6 +54,7 @@ Partial Public Class Frm_ProcMarkSheets
                 Ptf = True
             End If
 
+            If Ptf Then e.Graphics.ResetClip() Else e.Graphics.SetClip(Rectangle.Empty)
             If Ptf Then Page_Logo(sender, e)
             Xadd = 0
             Yadd = 0
@@ -219,6 +220,7 @@ Partial Public Class Frm_ProcMarkSheets
                         With e.Graphics
                             .SmoothingMode = SmoothingMode.AntiAlias
                             .DrawImage(img, x2)
+                            img.Dispose()
                             .DrawRectangle(Pens.Black, PmrgL, PmrgT + 2, 104, 145)      '           draw the border
                         End With
                     Else
@@ -251,13 +253,14 @@ Partial Public Class Frm_ProcMarkSheets
                         XT = GetStringWide(FntArial_12B, FP)
                         x3 = New Rectangle((PmrgL + MNA), (PmrgT - 4), 48, 48)
                         e.Graphics.DrawImage(img, x3)
+                        img.Dispose()
                     Else
                         CHZ = (0)
 
                     End If
 
                 Catch ex As Exception
-
+                    CHZ = (0)
                 End Try
             End If
 
@@ -312,8 +315,8 @@ Partial Public Class Frm_ProcMarkSheets
                     If FPData.EndsWith(",  ") Then FPData = Strings.Left(FPData, Len(FPData) - 3)
                     e.Graphics.DrawString(FPData, FntArial_08R, Brushes.Black, (PmrgL + MNA + 75), (PmrgT + Yadd))
                     FP = Val(Mid(RawShtInf(1, J), 1, 2)) & " - " & Trim(Mid(RawShtInf(1, J), 4, Len(RawShtInf(1, J)) - 3)) & ",  "
-                    FPData = ""
-                    If J < Noj Then Yadd = Yadd + 14
+                    FPData = FP
+                    Yadd = Yadd + 14
                 End If
             Next
             If FP > "" Then
@@ -366,6 +369,7 @@ Partial Public Class Frm_ProcMarkSheets
             ' Each figure takes two rows of PdataFP. Ln (odd) holds the raw marks and factor, and
             ' Ln + 1 holds the processed values. Ln therefore steps 1, 3, 5 ... For Figs + OaKs =
             ' 12 the loop prints Ln = 1 to 23.
+            TTLMARK = 0
             Ln = (1)
             Do
 
@@ -582,8 +586,8 @@ Partial Public Class Frm_ProcMarkSheets
             ' keep this order.
             SequenceNumber = SeqCno : PilotNumber = PilotNo
             GetPilotMarks()                                                         '               get pilot mark data
+            PenaltyChz = 0 : ChzRow = Val(Strings.Left(RawShtInf(1, 1), 2))
             If (Val(RawShtInf(0, 3)) > 0) Then
-                PenaltyChz = 0 : ChzRow = Val(Strings.Left(RawShtInf(1, 1), 2))
                 ' The eight cNO penalties are counts in PilotMarks columns 24 to 31. Each count is
                 ' weighted by RawShtInf(3, 4) to RawShtInf(3, 11) in order.
                 For J = 1 To 8                                                      'check if cNO penalties apply
