@@ -126,6 +126,7 @@ Partial Public Class Frm_ProcMarkSheets
             Return Nothing
         End If
 
+        MarkedPilots = 0
         For A = 0 To LstV_Pmark.Items.Count - 1
             ' Only list entries drawn in black count as marked pilots.
             If LstV_Pmark.Items(A).ForeColor = System.Drawing.Color.Black Then MarkedPilots += 1
