@@ -25,6 +25,7 @@ Public Class Frm_RemoteFilesAcknowledge
 
         If Not OK Then  'user...stop trying
             MyftpClose(Myftp)
+            Me.Close()
             Return
         End If
 
@@ -32,7 +33,7 @@ Public Class Frm_RemoteFilesAcknowledge
 
         MyftpClose(Myftp)
 
-        ' On failure the timer never starts, so nothing here closes the form.
+        ' On failure the timer never starts, so the form is closed here directly.
         If OK Then
             Lab_Sent.Visible = True
             Application.DoEvents()
@@ -40,6 +41,8 @@ Public Class Frm_RemoteFilesAcknowledge
             ' Keeps "sent!" visible for 600 ms before the form closes.
             Me.Timer1.Interval = 600
             Me.Timer1.Start()
+        Else
+            Me.Close()
         End If
     End Sub
 
