@@ -49,7 +49,7 @@ Public Class Frm_RemoteFilesServerSetup
         ' masked and the button shows "abc".
         Btn_PwReveal_Click(sender, e)
 
-        ' Rad_Server's handler restores this value rather than a fixed "F", so switching to LAN
+        ' Rad_Server's handler restores this value when it is an FTP type, else uses "F", so switching to LAN
         ' and back keeps the stored type.
         WasFtpType = ftp_type                                           ' was the URI (F)TP an FTP or a (L)AN type 
         Select Case ftp_type
@@ -99,12 +99,6 @@ Public Class Frm_RemoteFilesServerSetup
             Lab_TargetFolder.ForeColor = Color.Gray
 
             HdrStrip_1.Text = "   1. Set the Remote Server URI and optional Sub-Folder"
-
-            If ftp_type = "Y" Then
-                Chk_Active.Checked = False
-            Else
-                Chk_Active.Checked = False
-            End If
 
         Else
 
@@ -261,6 +255,7 @@ Public Class Frm_RemoteFilesServerSetup
         ' Documents.
         Dim tx1 As String = Trim(Lab_TargetFolder.Text)
         DoBrowsing(tx1)                                   ' browse to get folder path
+        If tx1 = Trim(Lab_TargetFolder.Text) Then Exit Sub
         Lab_TargetFolder.Text = tx1
         FormDataUpdated()
         RestartTestItems()                                ' reset the network test activity
@@ -269,6 +264,7 @@ Public Class Frm_RemoteFilesServerSetup
     Private Sub Btn_BrowseTabStore_Click(sender As Object, e As EventArgs) Handles Btn_BrowseTabStore.Click
         Dim tx1 As String = Trim(Lab_PackageCache.Text)
         DoBrowsing(tx1)                                   ' browse to get folder path
+        If tx1 = Trim(Lab_PackageCache.Text) Then Exit Sub
         Lab_PackageCache.Text = tx1
         FormDataUpdated()
         RestartTestItems()                                ' reset the network test activity
@@ -280,8 +276,8 @@ Public Class Frm_RemoteFilesServerSetup
 
         ' An empty start path opens the browser in Documents. tx1 is ByRef, so the caller receives
         ' whatever this leaves in it.
-        If tx1 = "" Then tx1 = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-        FolderBrowser.SelectedPath = tx1
+        Dim WasPath As String = tx1
+        If tx1 = "" Then FolderBrowser.SelectedPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments Else FolderBrowser.SelectedPath = tx1
 
         If FolderBrowser.ShowDialog() = DialogResult.OK Then
 
@@ -298,6 +294,7 @@ Public Class Frm_RemoteFilesServerSetup
                     Msg_Type = "I"
 
                     ShowMessage(Me)
+                    tx1 = WasPath
                 Else
                 End If
             End If
@@ -371,9 +368,9 @@ Public Class Frm_RemoteFilesServerSetup
                 ftp_portnum = Txt_FtpPort.Text                          ' the port number
                 tablet_localnet = Trim(Lab_TargetFolder.Text)           ' the folder path - if a network drive
                 tablet_cache = Trim(Lab_PackageCache.Text)              ' the tablet cache - must be a local drive
-                ' The file written next gets the code exactly as typed, which may contain
-                ' upper-case A-F. Only PutX and the box receive the lower-case form below.
-                tablet_hash = Txt_HashCode.Text                         ' the hash code
+                ' The file written next gets the lower-case form of the code, as do PutX and
+                ' the box below.
+                tablet_hash = LCase(Txt_HashCode.Text)                  ' the hash code
 
                 PutFiledRTSdata()                                       ' put the data into the Ftp.ini file in the aerobatics folder
 
@@ -409,9 +406,15 @@ Public Class Frm_RemoteFilesServerSetup
     Private Sub FormIsClosing(sender As Object, e As System.EventArgs) Handles Me.FormClosing
 
         If IsUpdated Then
-            ' e is plain EventArgs here, so this handler cannot cancel the close whatever the save
-            ' returns.
-            If SaveUpdatesYN() Then Btn_SaveStay_Click(sender, e)
+            ' e is declared as plain EventArgs here, so it is cast to cancel the close when the save
+            ' is refused.
+            If SaveUpdatesYN() Then
+                Btn_SaveStay_Click(sender, e)
+                If Not OK Then
+                    DirectCast(e, FormClosingEventArgs).Cancel = True
+                    Exit Sub
+                End If
+            End If
         End If
         ' Closes the info windows that Help and Overview may have opened from this form.
         Frm_InfoRemoteTabletReview.Close()
@@ -437,7 +440,7 @@ Public Class Frm_RemoteFilesServerSetup
         ' Skips the switch while Load sets the radios to stored values.
         If NotNow Then Exit Sub
         If Rad_Server.Checked Then
-            ftp_type = WasFtpType
+            If WasFtpType = "F" Or WasFtpType = "f" Then ftp_type = WasFtpType Else ftp_type = "F"
         Else
             ftp_type = "L"
         End If
@@ -585,6 +588,8 @@ Public Class Frm_RemoteFilesServerSetup
             ShowMessage(Me)
 
             Exit Sub
+        Finally
+            MyftpClose(Myftp)
         End Try
 
         ' Reached only when every step from the upload to the local delete has finished.
@@ -642,8 +647,7 @@ Public Class Frm_RemoteFilesServerSetup
         If Asc(e.KeyChar) = 8 Then
         Else
 
-            ' LCase lets upper-case A-F through. Save stores the lower-case form for PutX and the
-            ' box.
+            ' LCase lets upper-case A-F through. Save stores the lower-case form.
             If InStr("0123456789abcdef", LCase(e.KeyChar)) = 0 Then e.Handled = True                    ' disallow keypresses not in list
         End If
     End Sub
