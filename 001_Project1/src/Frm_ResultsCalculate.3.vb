@@ -1034,7 +1034,7 @@ StartPass:
                                                             ' whole number of the averaged PZ score for 2021 and later
                                                             Select Case ContFileYear
                                                                 Case Is >= 21
-                                                                    PZint = CInt(Math.Abs(PZavge))
+                                                                    PZint = CInt(Fix(Math.Abs(PZavge)))
                                                                 Case Is > 22
                                                                     PZint = CInt(Fix(PZavge))
                                                             End Select
@@ -1058,6 +1058,7 @@ StartPass:
                                                                 ' when the average's text already ends in Dc
                                                                 ' followed by 0 or 5.
                                                                 If Not CStr(PZavge).EndsWith(Dc & "0") And Not CStr(PZavge).EndsWith(Dc & "5") Then
+                                                                    PZint = CInt(Fix(PZavge))
                                                                     Frac = PZavge - PZint
                                                                     Select Case Frac
                                                                         Case Is < 0.25 : Frac = 0
@@ -1180,11 +1181,11 @@ StartPass:
                                             SixtyPC &= StrA.PadRight(15)
                                             If FPS2 = True Then
                                                 SixtyPC &= ("Total FPS2 Level Of Anomaly " & Format(ZJ, Df3)).PadRight(34)
-                                                SixtyPC &= ("vs. 0.6 x " & (NumJdgs - 1) & " = " & Format(0.6 * (NumJdgs - 1), Df3)).PadRight(22)
+                                                SixtyPC &= ("vs. 0.6 x " & (NumJdgs - Col) & " = " & Format(0.6 * (NumJdgs - Col), Df3)).PadRight(22)
                                                 SixtyPC &= ("Number of FPS Missing Values " & RowZ)
                                             Else
                                                 SixtyPC &= ("Number of FPS Missing Values " & RowZ).PadRight(32)
-                                                SixtyPC &= ("vs. 0.6 x " & (NumJdgs - 1) & " = " & Format(0.6 * (NumJdgs - 1), Df3)).PadRight(22)
+                                                SixtyPC &= ("vs. 0.6 x " & (NumJdgs - Col) & " = " & Format(0.6 * (NumJdgs - Col), Df3)).PadRight(22)
                                             End If
                                             StrE = GetX("pilot" & Strings.Right(StrA, 3) & "_name1") + " " + GetX("pilot" & Strings.Right(StrA, 3) & "_name2")
                                             SixtyPC &= "   " & StrE
