@@ -274,7 +274,7 @@ Partial Public Class Frm_ResultsCalculate
                     ' Record the sequence score data in PropFP.log
                     FPS2log = Tab6Dat(0, Sc) ' sequence name, not pilot name !
                     FPS2log += " J" + CStr(Ci).PadRight(4)                                 ' add judge string
-                    FPS2log += Format(Val(Tab6Dat(Ci, Sc)), Df3).PadLeft(8)    'raw score
+                    FPS2log += Format(Val(Tab6Dat(Ci, Sc).TrimStart("H"c, "i"c, "L"c, "o"c)), Df3).PadLeft(8)    'raw score
                     FPS2log += Format(NSCq, Df3).PadLeft(11)           'normalised score
                     FPS2log += Format(FV, Df3).PadLeft(11)             ' fitted value for this judge and sequence
                     FPS2log += Format(uSd, Df3).PadLeft(8)    ' uncertainty (capped)
