@@ -553,9 +553,8 @@ Partial Public Class Frm_ResultsCalculate
         Call KillOldLogFile(tx1)
         If OK = False Then Exit Sub
 
-        Builder.AppendLine(tx1 & vbCrLf & SoftVer & " at " & TimeNow & vbCrLf)
-
         If GrpNo = 1 Then
+            Builder.AppendLine(tx1 & vbCrLf & SoftVer & " at " & TimeNow & vbCrLf)
             Builder.Append("Tables of Fitted Values" & vbCrLf & vbCrLf)
         Else
             Builder.Append(Log04(1))
