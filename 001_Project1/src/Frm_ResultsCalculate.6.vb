@@ -392,9 +392,9 @@ Partial Public Class Frm_ResultsCalculate
     Private Sub KillOldLogFile(ByVal Fname As String) 'Fname = "Fxxx-name"
         ' OK is reset on every call, so an earlier failure does not block later logs.
         OK = True
-        If File.Exists(DirLogN + Fname) Then
+        If File.Exists(DirLogN + "/" + Fname + ".txt") Then
             Try
-                File.Delete(DirLogN + Fname)
+                File.Delete(DirLogN + "/" + Fname + ".txt")
             Catch ex As Exception
                 ' The failure list drops the first character of the name.
                 FailNames += Strings.Right(Fname, Len(Fname) - 1) + vbCrLf
