@@ -83,7 +83,7 @@ Partial Friend Class Frm_ResultsReportPrint
 		End If
 
 		retstr = Mid(Flags, 31, 1)   '1 is num sort, 2 is alpha
-		If retstr = "2" Then Rad_RepSortNum.Checked = True Else Rad_RepSortAlph.Checked = True
+		If retstr = "2" Then Rad_RepSortAlph.Checked = True Else Rad_RepSortNum.Checked = True
 		' Anything other than "1" or "2" is reset to "1" before the flags are saved.
 		If Not Mid(Flags, 31, 1) = "1" And Not Mid(Flags, 31, 1) = "2" Then Mid(Flags, 31, 1) = "1"
 
@@ -177,6 +177,7 @@ Partial Friend Class Frm_ResultsReportPrint
 	Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
 		If OutputList.Visible = False Then
 			OutputList.Show(Btn_Output, 0, 0)
+			RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
 			AddHandler OutputList.MouseLeave, AddressOf HideOutputList
 		End If
 		Timer_DropList.Start()
