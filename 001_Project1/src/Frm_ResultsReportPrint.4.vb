@@ -213,6 +213,8 @@ Partial Class Frm_ResultsReportPrint
             ToolStrip_RankTrack.Text = "Pilot Rank Tracking off - click to turn on"
             OutputText.Enabled = True
             OutputCSV.Enabled = True
+            Output_Print.Enabled = True
+            OutputPreview.Enabled = True
             Lab_Ranked.Visible = False
 
         Else
@@ -374,8 +376,8 @@ Partial Class Frm_ResultsReportPrint
             PutX("recycle_start", String.Concat(CalcFrom).PadLeft(3, "0"))
             PutX("recycle_stop", String.Concat(CalcUntil).PadLeft(3, "0"))
         End If
-        Output_Print.Enabled = True
-        OutputPreview.Enabled = True
+        Output_Print.Enabled = (NumSeqs = 1 Or GetX("recycle_yn") <> "Y")
+        OutputPreview.Enabled = (NumSeqs = 1 Or GetX("recycle_yn") <> "Y")
         OutputText.Enabled = False
         OutputCSV.Enabled = False
     End Sub
@@ -415,8 +417,8 @@ Partial Class Frm_ResultsReportPrint
             Chk_Scores.Checked = False
             NoReportsMessage()
         Else
-            OutputPreview.Enabled = True
-            Output_Print.Enabled = True
+            OutputPreview.Enabled = (NumSeqs = 1)
+            Output_Print.Enabled = (NumSeqs = 1)
 
             Select Case PrgRpts
                 Case "1"
