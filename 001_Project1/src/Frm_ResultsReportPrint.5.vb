@@ -20,6 +20,7 @@ Partial Friend Class Frm_ResultsReportPrint
         Dim s As String
         Dim HcRnk As String
         Dim RTstr As String = ""
+        Dim AnyRow As Boolean = False
 
         ReportSeqs = "" ' to be structured as (say seqs 10,11 & 12) '101112' 
         VpFail = False
@@ -181,6 +182,7 @@ Partial Friend Class Frm_ResultsReportPrint
             If Not SexOK Or Not PilotsOK Then Continue For
             ' Excluded higher-class pilots likewise, before any of their row is written
             If HcRnk = "E" And GetX("pilot" & pln & "_hc1") = "H" Then Continue For
+            AnyRow = True
             s = Trim(PrtMtx(1, Jcount))
 
             If IsNumeric(s) Then
@@ -197,7 +199,7 @@ Partial Friend Class Frm_ResultsReportPrint
                     Case "1" ' "Def+Reset" ' M1 Option 1 (29) + REPEATED (as singles) (28) ' rank only (reset) the next pilot (even if out of age band)
                         RTstr = CStr(RnkNo) : RankUpd = True ' Rank column has no entries if BOTH M+F, individual as 1,2,3
                     Case Else
-                        RTstr = s
+                        If Not RankUpd Then RTstr = s
                 End Select
                 If RankUpd = True Then
                     RnkNo += 1
@@ -207,6 +209,7 @@ Partial Friend Class Frm_ResultsReportPrint
                 RTstr = s
             End If
             TxRes = TxRes + (RTS_Nxt(RTstr, Typ, -3) + "  ") '-3 to format the report ranking column
+            If ctr > 0 Then TxRes = TxRes + RTS_Nxt(Trim(PrtMtx(UBound(PrtMtx), Jcount)), Typ, 4) ' Level (can be "")
 
             If NatShow > 0 Then TxRes = TxRes & PrtMtx(3, Jcount) & " " ' Nationality
             If JRcolYN = "Y" And (JnrShow > 0 Or RkyShow > 0 _
@@ -221,8 +224,6 @@ Partial Friend Class Frm_ResultsReportPrint
                     TxRes = TxRes & Space(7)
                 End If
             End If
-
-            If ctr > 0 Then TxRes = TxRes + RTS_Nxt(Trim(PrtMtx(UBound(PrtMtx), Jcount)), Typ, 4) ' Level (can be "")
 
             If MF_show > 0 Then
                 Sex = GetX("pilot" & pln & "_sex")
@@ -301,7 +302,7 @@ Partial Friend Class Frm_ResultsReportPrint
         TxRes = TxRes & vbCrLf
 
         '2/1/2014 new code: Print Warning that specified Pilots do not have any data to report
-        If PilotsOK = False Then
+        If AnyRow = False Then
             TxRes = TxRes & "No pilots marks are available For this report" & vbCrLf & vbCrLf
         Else ' 3/1/14 peril of char x0d717 added here if vb string is length < 30
             If SF_ThisRpt Then TxRes = TxRes & Sfacts & vbCrLf & vbCrLf
