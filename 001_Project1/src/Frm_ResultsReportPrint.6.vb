@@ -32,6 +32,7 @@ Partial Friend Class Frm_ResultsReportPrint
         PenCls = New Pen(Brushes.Red)
         BshClr = Brushes.White
         PenLine = New Pen(Brushes.LightGray)
+        Try
         curv = 0.5
         e.Graphics.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias
         PenCls.Width = 1
@@ -367,6 +368,10 @@ Layout2:
         PagePrintedAtOn(e)
         ' The score plot is always the last page.
         e.HasMorePages = False
+        Finally
+            PenCls.Dispose()
+            PenLine.Dispose()
+        End Try
 
     End Sub
 
