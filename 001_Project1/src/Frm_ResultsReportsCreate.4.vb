@@ -82,9 +82,9 @@ startagain:
                     GoTo startagain
                 Else
                     ' ReportNmbr here is the local copy of the combo index x, declared in this
-                    ' block, so the message shows the list position and hides the ReportNmbr used
-                    ' by the panel routines.
-                    Msg_Text = "This title is already used for Report #" & ReportNmbr
+                    ' block, and hides the ReportNmbr used by the panel routines; the message
+                    ' takes the report number from the matching item.
+                    Msg_Text = "This title is already used for Report #" & Val(Mid$(Combo_Reports.Items(x).ToString, 4, 2))
                     Msg_Text = Msg_Text & "¦When revising a Report title you must give it a unique name."
                     Msg_BtnTxt = "O"
                     Msg_BtnDlg = "Y"
@@ -365,9 +365,9 @@ endofproc:
                 Rad_RankAllPilots.Enabled = True
                 Rad_RankGender.Enabled = True
 
+                Rad_RankGender.Text = vbNewLine & "Show the order" & vbNewLine & "of Females only"
                 If codestr = "f" Then
                     Rad_RankGender.Checked = True
-                    Rad_RankGender.Text = vbNewLine & "Show the order" & vbNewLine & "of Females only"
                 Else
                     Rad_RankAllPilots.Checked = True
                 End If
@@ -378,9 +378,9 @@ endofproc:
                 Chk_MandF.Checked = False
                 Rad_RankAllPilots.Enabled = True
                 Rad_RankGender.Enabled = True
+                Rad_RankGender.Text = vbNewLine & "Show the order" & vbNewLine & "of Males only"
                 If codestr = "m" Then
                     Rad_RankGender.Checked = True
-                    Rad_RankGender.Text = vbNewLine & "Show the order" & vbNewLine & "of Males only"
                 Else
                     Rad_RankAllPilots.Checked = True
                 End If
