@@ -334,7 +334,7 @@ Partial Friend Class Frm_ResultsReportsCreate
             Msg_BtnTxt = "Yes¦No"
             Msg_BtnDlg = "YN" : Msg_Type = "I"
             ' Any answer but "Y" leaves here, and nothing below this point is written.
-            If ShowMessage(Me) <> "Y" Then Exit Sub
+            If ShowMessage(Me) <> "Y" Then OK = False : Exit Sub
 
         End If
 
@@ -555,6 +555,8 @@ Partial Friend Class Frm_ResultsReportsCreate
 
         End If
 
+
+        OK = True
 
         'Title
         '------
