@@ -29,6 +29,7 @@ Partial Friend Class Frm_ResultsReportsCreate
         ' Static, so the report index survives between PrintPage calls. It is reset to 1 only when
         ' the heading is printed, which means each new copy starts again from report 1.
         Static idx As Integer
+        Static SeqFrom As Integer
         Dim Idt As Integer
         Dim Xtr, Ytr, Ztr As String
         Dim SkipTo As Boolean = False
@@ -51,8 +52,8 @@ PageStart:
         Yadd = 0
 
         ' RestartHere records where the previous page broke so this handler can resume there on
-        ' the next call: 1 resumes at Includes, 2 at Participants, 3 at the next report. Zero
-        ' means a fresh copy that starts with the page heading.
+        ' the next call: 1 resumes at Includes, 2 at Participants, 3 at the next report, 4 at the
+        ' next sequence (SeqFrom). Zero means a fresh copy that starts with the page heading.
         If RestartHere = 0 Then
         Else
             If Ptf = True Then
@@ -67,6 +68,8 @@ PageStart:
                     GoTo Participants
                 Case 3
                     GoTo NextReport
+                Case 4
+                    GoTo ResumeSeqs
             End Select
         End If
 
@@ -103,6 +106,7 @@ PageStart:
 LeadIn: '* =-=-=-   Leading Seqs & Title
 
         RestartHere = 1
+        SeqFrom = 1
         ' Report keys are grouped under a three-digit prefix, for example idx 12 gives
         ' "report012_". Reports are listed until the first missing number, so a gap ends the list.
         Rep = "report" & idx.ToString.PadLeft(3, "0"c) & "_"
@@ -133,10 +137,12 @@ LeadIn: '* =-=-=-   Leading Seqs & Title
             e.Graphics.DrawString(Dta, FntArial_08R, Brushes.Black, PmrgL + 10, PmrgT + Yadd + 1)
         End If
 
+ResumeSeqs:
+        Rep = "report" & idx.ToString.PadLeft(3, "0"c) & "_"
         Idt = 1
         ' Rseqs holds two-digit sequence numbers run together. For example, "0103" gives sequences
         ' 1 and 3, and any length over 2 means more than one sequence.
-        For NumSeqs = 1 To Len(Rseqs) / 2
+        For NumSeqs = SeqFrom To Len(Rseqs) / 2
             Idt = Val(Mid(Rseqs, 1 + ((NumSeqs - 1) * 2), 2))
 
             '* if Seq not marked as Active 
@@ -196,6 +202,8 @@ NextSeq:
             If PrintMaxHeight - Yadd < 120 Then
                 '* end page and send to printer
                 Yadd += 25
+                RestartHere = 4
+                SeqFrom = NumSeqs + 1
                 If Ptf = True Then
                     PageContinued_On(e)
                 End If
@@ -616,6 +624,8 @@ EndOfReports:
         NumSeqs = 0
         FilSeqs = 1
         SeqNo = 1
+        RestartHere = 0
+        PrintCopy = 1
 
         '* print only to pre-loaded Printer
         If SkipDialog = True Then
