@@ -72,8 +72,8 @@ Partial Public Class Frm_ResultsTeamPrint
                 Module_Variables.TeamDat(2, o) = PrtMtx(2, n)
                 Module_Variables.TeamDat(3, o) = PrtMtx(5, n)
                 Module_Variables.TeamDat(4, o) = PrtMtx(6, n)
-                scoreText = ""
                 For p = 5 To Tcols - 6
+                    scoreText = ""
                     ' Score columns sit two to the right in PrtMtx; the header row is rewritten
                     ' for every pilot with the same values.
                     Module_Variables.TeamDat(p, 0) = PrtMtx(p + 2, 0)
