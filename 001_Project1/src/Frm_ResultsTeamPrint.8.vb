@@ -70,7 +70,7 @@ Partial Public Class Frm_ResultsTeamPrint
             ' An "M" in the last PrtMtx row selects the multi-level wording.
             If PrtMtx(UBound(PrtMtx), 0) = "M" Then OutDta = OutDta & "Consolidated multi-level Results" Else OutDta = OutDta & "Consolidated Results"
         End If
-        If GetX("report" & (ReportNmbr).ToString.PadLeft(3, Chr(48)) & "_chktrophy") = "Y" And Trim(NameMainTrophy) > "" Then OutDta = OutDta & NameMainTrophy & vbCrLf
+        If GetX("report" & (ReportNmbr).ToString.PadLeft(3, Chr(48)) & "_chktrophy") = "Y" And Trim(NameMainTrophy) > "" Then OutDta = OutDta & vbCrLf & NameMainTrophy & vbCrLf
         If GetX("report" & (ReportNmbr).ToString.PadLeft(3, Chr(48)) & "_chksponsor") = "Y" And Trim(NameSponsors) > "" Then OutDta = OutDta & "Sponsored by: " & NameSponsors & vbCrLf
         OutDta = OutDta & vbCrLf & vbCrLf
 
@@ -141,8 +141,9 @@ Partial Public Class Frm_ResultsTeamPrint
                     If OS_MF > 0 Then OutDta = OutDta & (Tmc).PadRight(3, Chr(32)) : OS = OS + OS_MF
                     OutDta = OutDta & (TeamDat(2, TeamP1 + Tnxt)).PadRight(27, Chr(32)) : OS = OS + OS_Pilot
                     If OS_Level > 0 Then
-                        ' The level cell is printed only when that pilot has a level value.
-                        If TeamDat(Tcols - 3, TeamP1 + Tnxt) > Nothing Then OutDta = OutDta & (TeamDat(Tcols - 3, TeamP1 + Tnxt)).PadRight(5, Chr(32)) : OS = OS + OS_Level
+                        ' The level cell is left blank when that pilot has no level value.
+                        If TeamDat(Tcols - 3, TeamP1 + Tnxt) > Nothing Then OutDta = OutDta & (TeamDat(Tcols - 3, TeamP1 + Tnxt)).PadRight(5, Chr(32)) Else OutDta = OutDta & "".PadRight(5, Chr(32))
+                        OS = OS + OS_Level
                     End If
                     If GetX("report" & (ReportNmbr).ToString.PadLeft(3, Chr(48)) & "_actype") = "Y" Then OutDta = OutDta & (TeamDat(3, TeamP1 + Tnxt)).PadRight(16, Chr(32)) : OS = OS + OS_AcTyp
                     If GetX("report" & (ReportNmbr).ToString.PadLeft(3, Chr(48)) & "_acreg") = "Y" Then OutDta = OutDta & (TeamDat(4, TeamP1 + Tnxt)).PadRight(11, Chr(32)) : OS = OS + OS_AcReg
