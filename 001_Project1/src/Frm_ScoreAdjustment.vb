@@ -157,7 +157,7 @@ Public Class Frm_ScoreAdjustment
         GetxFlags()
         DoFlagSettings()
 
-        SortLevels()
+        SortSequences()
         SortPilots()
 
         Btn_EditFactor.Enabled = False
@@ -339,14 +339,14 @@ Public Class Frm_ScoreAdjustment
         '     Test if its in the valid range ... Reset Ok & exit if not ....
         ' ***********************************************************
         OK = True
-        ' An empty box counts as factor 1. Val reads "1.000" as 1 whatever the decimal separator.
-        If Txt_Factor.Text = "" Then Txt_Factor.Text = "1.000"
+        ' An empty box counts as factor 1, written with the local decimal separator.
+        If Txt_Factor.Text = "" Then Txt_Factor.Text = "1" & Dc & "000"
         If Not IsNumeric(Txt_Factor.Text) Then
             OK = False
         Else
             ' Factor 1 skips the range test and is always accepted.
-            If Val(Txt_Factor.Text) = 1 Then
-                Txt_Factor.Text = "1.000"
+            If CDbl(Txt_Factor.Text) = 1 Then
+                Txt_Factor.Text = "1" & Dc & "000"
             Else
                 Dim vvv As Double
                 vvv = CDbl(RoundNmbr(Txt_Factor.Text, 2))
@@ -873,8 +873,9 @@ Public Class Frm_ScoreAdjustment
         MaxLines = LstV_PilotFactors.Items.Count
         Pline = 0
 Repeat1:
-        ' Without this guard, an empty list would make the Do loop read Items(0) and fail.
-        If MaxLines > 0 Then
+        ' Without this guard, an empty list, or a page resumed after the last row, would make the
+        ' Do loop read past the list and fail.
+        If MaxLines > 0 And Pline < MaxLines Then
             e.Graphics.DrawString("Pilot", FntArial_07I, Brushes.Black, PmrgL + 16, PmrgT + Yadd)
             e.Graphics.DrawString("Level", FntArial_07I, Brushes.Black, PmrgL + 60, PmrgT + Yadd)
             e.Graphics.DrawString("Pilots name", FntArial_07I, Brushes.Black, PmrgL + 110, PmrgT + Yadd)
@@ -916,7 +917,6 @@ Repeat1:
                 ' one row. The next PrintPage call resumes at Pline.
                 If (PmrgT + Yadd) > (PrintMaxHeight - 20) Then
                     Yadd += 32
-                    If Ptf Then PageContinued_On(e)
                     PageContinued_On(e)
                     PageCount += 1
                     RestartHere = 1
@@ -935,7 +935,7 @@ Repeat1:
         MaxLines = LstV_Sequences.Items.Count
         Pline = 0
 Repeat2:
-        If MaxLines > 0 Then
+        If MaxLines > 0 And Pline < MaxLines Then
 
             e.Graphics.DrawString("Seq", FntArial_07I, Brushes.Black, PmrgL + 16, PmrgT + Yadd)
             e.Graphics.DrawString("Level", FntArial_07I, Brushes.Black, PmrgL + 60, PmrgT + Yadd)
@@ -967,7 +967,6 @@ Repeat2:
 
                 If (PmrgT + Yadd) > (PrintMaxHeight - 20) Then
                     Yadd += 32
-                    If Ptf Then PageContinued_On(e)
                     PageContinued_On(e)
                     PageCount += 1
                     RestartHere = 2
