@@ -138,6 +138,7 @@ Partial Public Class Frm_SequenceImageEditor
       Pan_RePos.Visible = True
     End If
 
+    G.Dispose()
     Timer_TitleRefresh.Start()
 
   End Sub
@@ -614,6 +615,7 @@ Partial Public Class Frm_SequenceImageEditor
     G.TranslateTransform(CSng(OffsetX), CSng(OffsetY))
     G.ScaleTransform(CSng(Zoom), CSng(Zoom))
     G.DrawImage(WkgSeqImg, New Point(0, 0))
+    G.Dispose()
     SetIsUpdated(True)
 
   End Sub
@@ -679,7 +681,8 @@ Partial Public Class Frm_SequenceImageEditor
     Else
       If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) Then
         Dim f As New FileStream(DirSeqs & "/" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
-        SeqImg = CType(Bitmap.FromStream(f), Bitmap) : f.Close()
+        Dim tImg As Image = Bitmap.FromStream(f)
+        SeqImg = New Bitmap(tImg) : tImg.Dispose() : f.Close()
         WkgSeqImg = SeqImg
         ImageIsFromFile = True : SetUpEnables(False) : Btn_ClearGrab.Enabled = False
         HdrStrip_2.Text = ImgSrc1
@@ -758,6 +761,7 @@ Partial Public Class Frm_SequenceImageEditor
     ' attached twice.
     If Not OutputList.Visible Then
       OutputList.Show(Btn_Output, 0, 0)
+      RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
       AddHandler OutputList.MouseLeave, AddressOf HideOutputList
     End If
 
