@@ -138,6 +138,10 @@ Partial Public Class Frm_SequenceImageEditor
             g6.DrawImage(BmRes, DstPts, SrcRect, UseMm)
 
             FileTheImage(BmFileCopy)
+            g4.Dispose()
+            g5.Dispose()
+            g6.Dispose()
+            BmFileCopy.Dispose()
             BmPrt.Dispose()
             BmRes.Dispose()
 
@@ -194,7 +198,9 @@ Partial Public Class Frm_SequenceImageEditor
 
         ' Read in the bitmap from the file ...
         Dim fs = New FileStream(DirSeqs & "/" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
-        SeqImg = CType(Image.FromStream(fs), Bitmap)
+        Dim FsImg = Image.FromStream(fs)
+        SeqImg = New Bitmap(FsImg)
+        FsImg.Dispose()
         fs.Close()
         WkgSeqImg = SeqImg
         ImageIsFromFile = True
@@ -210,7 +216,7 @@ Partial Public Class Frm_SequenceImageEditor
     End Sub
 
     Private Sub FileTheImage(ByVal Bm3 As Bitmap)
-        Dim BmFile = New Bitmap(Bm3.Width, Bm3.Height)
+        Dim BmFile As Bitmap
         ' Works on a clone, so the caller's bitmap is left without title or arrow.
         BmFile = CType(Bm3.Clone(), Bitmap)
 
@@ -227,6 +233,8 @@ Partial Public Class Frm_SequenceImageEditor
         ' image.
         g7.DrawString(ImgTitle2.Replace("≡ ", ""), FntArial_08B, Brushes.Navy, 7, 18)
         WindArrow(g7, 80)
+        g7.Dispose()
+        pen.Dispose()
         ' Save full circles image for use by 'print full size' option
         BmFile.Save(DirSeqs & "/" & Lab_Ident.Text, Imaging.ImageFormat.Png)
         BmFile.Dispose()
@@ -239,7 +247,7 @@ Partial Public Class Frm_SequenceImageEditor
         Try
             ' Get the pixels
             Dim TotPix As Integer = Bm2.Height * Bm2.Width * 4
-            Dim Bits As System.Drawing.Imaging.BitmapData = Bm2.LockBits(New Rectangle(0, 0, Bm2.Width - 1, Bm2.Height - 1),
+            Dim Bits As System.Drawing.Imaging.BitmapData = Bm2.LockBits(New Rectangle(0, 0, Bm2.Width, Bm2.Height),
               System.Drawing.Imaging.ImageLockMode.ReadWrite, Bm2.PixelFormat)
             Dim pi0 As IntPtr = Bits.Scan0
             Dim pix(TotPix - 1) As Byte
@@ -289,7 +297,7 @@ Partial Public Class Frm_SequenceImageEditor
 
         ImgBlnkLines = 0
         Dim TotPix As Integer = BmFin0.Height * BmFin0.Width * 4
-        Dim Bits As System.Drawing.Imaging.BitmapData = BmFin0.LockBits(New Rectangle(0, 0, BmFin0.Width - 1, BmFin0.Height - 1),
+        Dim Bits As System.Drawing.Imaging.BitmapData = BmFin0.LockBits(New Rectangle(0, 0, BmFin0.Width, BmFin0.Height),
           System.Drawing.Imaging.ImageLockMode.ReadWrite, BmFin0.PixelFormat)
         Dim pi0 As IntPtr = Bits.Scan0
         Dim pix(TotPix - 1) As Byte
@@ -469,7 +477,7 @@ Partial Public Class Frm_SequenceImageEditor
                     End If
 
                     PrintFooter(sender, e)
-                    If Pick < UBound(SeqImgList) Then
+                    If Pick < UBound(SeqImgList) + 1 Then
                         e.HasMorePages = True
                         PageCount += 1
                         Exit Do ' Print next page
@@ -525,6 +533,7 @@ Partial Public Class Frm_SequenceImageEditor
                 gB = Graphics.FromImage(BmPrt)
                 gB.ScaleTransform(ImgScale, ImgScale)
                 gB.DrawImage(Img, New Point(7, 0))
+                Img.Dispose()
 
                 Dim rect1B = New Rectangle
                 ' Draw a border for the image ...
@@ -579,8 +588,9 @@ Partial Public Class Frm_SequenceImageEditor
         FooterBuild("")
         FooterPrint(sender, e)
 
-        ' Each footer counts a copy; while copies remain, RestartHere 0 and PageCount 1 restart
-        ' the list from the top for the next copy.
+        ' The footer of the last page counts a copy; while copies remain, RestartHere 0 and
+        ' PageCount 1 restart the list from the top for the next copy.
+        If Pick <= UBound(SeqImgList) Then Exit Sub
         PrintCopy += 1
         If PrintCopy <= PrintCopies Then
             RestartHere = 0
@@ -608,7 +618,8 @@ Partial Public Class Frm_SequenceImageEditor
             SenderName = sender.name
             ' List or four-up is chosen by the name of the control that raised the event.
             If SenderName = "Output_PrintList" OrElse SenderName = "ToolStrip_PrintList" OrElse
-            SenderName = "ToolStrip_DialogList" OrElse SenderName = "Menu_PrintList" OrElse SenderName = "Menu_DialogList" OrElse SenderName = "dialog" Then
+            SenderName = "ToolStrip_DialogList" OrElse SenderName = "Menu_PrintList" OrElse SenderName = "Menu_DialogList" OrElse SenderName = "dialog" OrElse
+            SenderName = "Output_DialogList" Then
                 PrintList = True
             Else
                 PrintList = False
