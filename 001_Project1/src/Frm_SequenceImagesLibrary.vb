@@ -102,7 +102,11 @@ Public Class Frm_SequenceImagesLibrary
                 'retrieve the file path from the selected line
                 Dim fs As New FileStream(LstV_ImageList.SelectedItems(0).SubItems(2).Text, FileMode.Open, FileAccess.Read)
 
-                SeqImg = Image.FromStream(fs)
+                Using TmpImg As Image = Image.FromStream(fs)
+                    Dim CopyImg As New Bitmap(TmpImg)
+                    CopyImg.SetResolution(TmpImg.HorizontalResolution, TmpImg.VerticalResolution)
+                    SeqImg = CopyImg
+                End Using
                 fs.Close()
 
                 'now load the image 
@@ -117,6 +121,7 @@ Public Class Frm_SequenceImagesLibrary
                 ViewImage.ScaleTransform(0.8, 0.8)
 
                 ViewImage.DrawImage(SeqImg, New Point(0, 0))
+                ViewImage.Dispose()
             End If
         End If
 
@@ -141,7 +146,7 @@ Public Class Frm_SequenceImagesLibrary
             LstV_ImageList.SelectedItems(0).Selected = False
 
         Catch ex As Exception
-
+            NotNow = False
         End Try
 
     End Sub
@@ -149,6 +154,7 @@ Public Class Frm_SequenceImagesLibrary
     'button to copy the selected image back into the editor
     Private Sub Btn_CopyTransfer_Click(sender As Object, e As EventArgs) Handles Btn_CopyTransfer.Click, LstV_ImageList.DoubleClick
 
+        If LstV_ImageList.SelectedItems.Count = 0 Then Exit Sub
         CopyString = LstV_ImageList.SelectedItems(0).SubItems(2).Text
 
         Me.Close()
