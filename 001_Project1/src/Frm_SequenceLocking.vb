@@ -118,6 +118,7 @@ Public Class Frm_SequenceLocking
         Catch ex As Exception
             SortBy = 0
         End Try
+        LastColSorted = SortBy
         SortSequences()
         DoTheLineColours()
         AdjustForm(Me, 365, Lstv_Seq)
@@ -160,11 +161,13 @@ Public Class Frm_SequenceLocking
     End Sub
     Private Sub SortSequences()
         ResetColHeaderTexts()
-        With Lstv_Seq.Columns(SortBy)
-            '   We have to set the header text to show - or not -
-            '   the up arrow before doing the sort.
-            .Text = .Text & UpOrDn
-        End With
+        If SortBy <> 0 Then
+            With Lstv_Seq.Columns(SortBy)
+                '   We have to set the header text to show - or not -
+                '   the up arrow before doing the sort.
+                .Text = .Text & UpOrDn
+            End With
+        End If
         Lstv_Seq.BeginUpdate()
         Select Case SortBy
             Case 0
