@@ -318,12 +318,14 @@ Partial Public Class Frm_SequenceManager
         ' Set the file sort order here from the Context-menu's returned string ...
         Dim RtnStr As String = sender.ToString
         ' The arrow suffix added by SortSequences is stripped so the text matches the Case labels;
-        ' "Lock status" and any unmatched text leave SortBy at its previous value.
+        ' any unmatched text leaves SortBy at its previous value.
         RtnStr = RtnStr.Replace(" ↓", "")
         RtnStr = RtnStr.Replace(" ↑", "")
 
         Select Case RtnStr
 
+            Case "Lock status"
+                SortBy = 0
             Case "Level or category"
                 SortBy = 1
             Case "Sequence title"
@@ -469,7 +471,7 @@ Partial Public Class Frm_SequenceManager
                         ' Builds the lock key with a two-digit number, e.g. SeqNo 5 gives
                         ' "seq05_lock".
                         TempStr = "seq" & (SeqNo).ToString.PadLeft(2, "0"c) & "_lock"
-                        PutX(TempStr, "N")
+                        PutX(TempStr, "Y")
                         IsUpdated = True
                         SeqData()
                         LstV_Seq.Items(Clicked_at).ImageIndex = 1 ' Lock to a red padlock ...
