@@ -204,18 +204,23 @@ Partial Public Class Frm_SequenceManager
                 ' The page-break test runs after every scanned index, including rows skipped for
                 ' another level. SeqCount already points at the next index when printing resumes.
                 SeqCount += 1
-                ' On the last index the loop exits before the height test, so the level loop moves
-                ' on even when the page is nearly full.
-                If SeqCount > nseq Then
-                    Exit While
-                End If
+                ' On the last index a full page still breaks, and printing resumes at the next level.
                 If PmrgT + Yadd > PrintMaxHeight - 20 Then
+                    If SeqCount > nseq Then
+                        SeqCount = 1
+                        Level += 1
+                    End If
                     Yadd = Yadd + 20
                     If Ptf Then PageContinued_On(e)
                     PrintBGthisline = False
                     e.HasMorePages = True
                     PageCount += 1
-                    Return
+                    ' Past the last chosen page the copy ends here.
+                    If PageCount <= PrintLastPage Then Return
+                    GoTo CopyDone
+                End If
+                If SeqCount > nseq Then
+                    Exit While
                 End If
             End While
             SeqCount = 1
@@ -229,6 +234,7 @@ Partial Public Class Frm_SequenceManager
         FooterPrint(sender, e)
 
         ' Each extra copy restarts the layout from case 0 and page 1 within the same print job.
+CopyDone:
         PrintCopy = PrintCopy + 1
         If PrintCopy <= PrintCopies Then
             ReStartHere = 0
