@@ -54,8 +54,8 @@ Public Class Frm_SequenceTruncate
         End If
         Combo_FirstFig.Items.Clear() : Combo_LastFig.Items.Clear()
         For N = 1 To SeqFigs                                                                ' Set the combo-boxes
-            ' The first-figure list stops one short of the last figure.
-            If N < SeqFigs Then Combo_FirstFig.Items.Add(" " & N)                           ' Set the FirstFig list (if more than one figure!)
+            ' The first-figure list stops one short of the last figure, unless there is only one.
+            If N < SeqFigs Or SeqFigs = 1 Then Combo_FirstFig.Items.Add(" " & N)           ' Set the FirstFig list
             Combo_LastFig.Items.Add(" " & N)                                                ' Set the LastFig list
         Next
 
@@ -411,13 +411,13 @@ Public Class Frm_SequenceTruncate
 
 
         If Pilots > 0 Then
-            Do
+            Do Until Ploop > Pilots
                 Call BackgroundStrips(e, PmrgL + 45, PmrgT + Yadd, 250, 16)                 ' Do highlighter
                 ' Ploop is 1-based while the combo items are 0-based.
                 e.Graphics.DrawString(Combo_Pilots.Items(Ploop - 1), FntArial_10R, Brushes.Black, PmrgL + 50, PmrgT + Yadd)
                 Yadd += 17
                 Ploop += 1
-                ' The check runs after each line, so every page draws at least one pilot; the 70
+                ' The check runs after each line; the 70
                 ' leaves room for the continuation note.
                 If Yadd + 70 > PrintMaxHeight Then                                          'Reached the bottom of the page.
                     Yadd += 20
@@ -426,7 +426,7 @@ Public Class Frm_SequenceTruncate
                     Exit Sub
                 End If
 
-            Loop Until Ploop > Pilots
+            Loop
         End If
 
         FooterType = 1                                                                     'We set-up LeftString as calculated figure - total K value
