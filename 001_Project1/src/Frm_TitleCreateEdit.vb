@@ -10,7 +10,7 @@ Public Class Frm_TitleCreateEdit
  
   Private Sub Btn_OK_Click(sender As System.Object, e As System.EventArgs) Handles Btn_OK.Click 'Update a revised title with current data
     '==============================================================================================================================================
-    If Txt_Title.Text = "" Then
+    If Trim(Txt_Title.Text) = "" Then
       Msg_Text = "No title given .."
       Msg_Text &= "¦You must enter a suitable title, or click Abort to exit!"
       Msg_BtnTxt = "O" : Msg_BtnDlg = "Y"
