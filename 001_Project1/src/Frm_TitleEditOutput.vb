@@ -57,13 +57,14 @@ Public Class Frm_TitleEditOutput
 
             ' Getting here means title editing is disabled
             Case Else
-                ' Execution carries on after this Close(), so the default-title label and cursor
-                ' lines below still run.
+                ' Execution stops after this Close(), so the default-title label and cursor
+                ' lines below do not run.
                 Close()
+                Return
         End Select
 
         ' Any non-empty string compares greater than "", so the two cases cover every value.
-        Select Case RepNameUsr
+        Select Case RepNameDef
             Case = ""
                 Lab_DefaultTitle.Text = " (nothing stored)"
             Case > ""
