@@ -426,20 +426,21 @@ Partial Public Class Frm_UserSettings
 
         t_cnt = FreeFile()
 
-' The write is retried for as long as the user picks Retry. Notepad opens afterwards whether or
-' not the write succeeded.
+' The write is retried for as long as the user picks Retry. Notepad opens afterwards only if
+' the write succeeded.
 TryAgain2:
         Try
             If My.Computer.FileSystem.FileExists(DirSupp & "/draratia_actypes.txt") Then My.Computer.FileSystem.DeleteFile(DirSupp & "/draratia_actypes.txt")
             File.WriteAllText(DirSupp & "/draratia_actypes.txt", test_line)
         Catch ex As Exception
-            msg_text = "¦"
-            msg_text = msg_text & "¦"
+            msg_text = "The A/c Types list could not be saved."
+            msg_text = msg_text & "¦" & ex.Message
             msg_text = msg_text & "¦"
             msg_btntxt = "Retry¦Cancel"
             msg_btndlg = "RN"
             msg_type = "I"
             If ShowMessage(Me) = "R" Then GoTo TryAgain2
+            Exit Sub
 
         End Try
 
@@ -491,8 +492,9 @@ TryAgain2:
                 msg_btndlg = "YN"
                 msg_type = "I"
                 ' Any answer other than Yes skips every later save step in this handler. The form
-                ' still closes, because e.Cancel is never set.
+                ' stays open, because e.Cancel is set.
                 If ShowMessage(Me) <> "Y" Then
+                    e.Cancel = True
                     Exit Sub
                 End If
             End If
@@ -519,8 +521,9 @@ TryAgain2:
             msg_btndlg = "Y"
             msg_type = "I"
             ShowMessage(Me)
-            ' The blank case stores "059" but leaves RTsep unchanged.
+            ' The blank case stores "059" and sets RTsep to the semicolon.
             PutX("admin_rtsdelimiter", "059")
+            RTsep = Chr(59)
         Else
             ' The delimiter is stored as three digits, so "9" becomes "009". Val reads only
             ' leading digits, so text that does not start with a number gives Chr(0).
