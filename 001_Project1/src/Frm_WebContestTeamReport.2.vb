@@ -100,13 +100,13 @@ Partial Public Class Frm_WebContestTeamReport
         End Select
 
         Dim sortFlag As String = Mid(Module_Variables.Flags, 31, 1)
-        If sortFlag <> "1" OrElse sortFlag = "2" Then Mid(Module_Variables.Flags, 31, 1) = "1"
+        If sortFlag <> "1" AndAlso sortFlag <> "2" Then Mid(Module_Variables.Flags, 31, 1) = "1"
 
         Select Case Mid(Module_Variables.Flags, 31, 1)
             Case "1"
                 Rad_RepSortNum.Checked = True
             Case Else
-                Rad_RepSortAlph.Checked = False
+                Rad_RepSortAlph.Checked = True
         End Select
 
         Select Case Mid(Module_Variables.Flags, 40, 1)
