@@ -332,7 +332,7 @@ Partial Public Class Frm_WebContestTeamReport
                     Srpt = "B"
                 End If
                 Call PutX(Rtok & "weboutput", Srpt)
-                If Srpt > "" Then Btn_WebOut.Enabled = True
+                If Srpt > "" Then Btn_WebOut.Enabled = True Else Btn_WebOut.Enabled = False
                 Lab_SetReport.Visible = False
                 Pbx_SetReport1.Visible = False
                 Pbx_SetReport2.Visible = False
@@ -356,7 +356,7 @@ Partial Public Class Frm_WebContestTeamReport
                 End If
                 Call PutX(Rtok & "hcranking", Srpt)
 
-            Case "Rad_DisqAsText", "Rad_DisqAsBlank", "Rad_DisqExcluded"
+            Case "Rad_DisqAsText", "Rad_DisqAsBlank", "Rad_DisqExcluded", "Lab_DisqAsText"
                 If Rad_DisqAsText.Checked = True Then
                     Srpt = "D"
                 ElseIf Rad_DisqAsBlank.Checked = True Then
@@ -537,11 +537,14 @@ Partial Public Class Frm_WebContestTeamReport
         SeqExcl = Val(GetX(Rtok & "seqexcld"))
         ColExcl = 0
         If SeqExcl > 0 Then
-            Repno = InStr(ReportSeqs, CStr(SeqExcl).PadLeft(2, "0"c))
+            Repno = 0
+            For n As Integer = 1 To Len(ReportSeqs) \ 2
+                If Mid(ReportSeqs, 1 + ((n - 1) * 2), 2) = CStr(SeqExcl).PadLeft(2, "0"c) Then Repno = n
+            Next n
             ' ColExcl is the report column of the excluded sequence, from its pair position in
-            ' ReportSeqs. For example, with "010203" and SeqExcl 2, "02" is found at 3, giving 7 +
-            ' (3 - 1) / 2 = 8. ColExcl stays 0 when no sequence is excluded.
-            ColExcl = 7 + ((Repno - 1) / 2)
+            ' ReportSeqs. For example, with "010203" and SeqExcl 2, "02" is the second pair, giving 7 +
+            ' (2 - 1) = 8. ColExcl stays 0 when no sequence is excluded.
+            If Repno > 0 Then ColExcl = 7 + (Repno - 1)
         End If
 
         Call DisplayFiledInfo(sender, e)
