@@ -35,6 +35,8 @@ DO_Again:
                 Pp = InStr(P1, Rstring, CRLF, CompareMethod.Text)
                 Temp = Mid(Rstring, P2 + 1, Pp - P2 - 1)
                 Rstring = TxReplace(Rstring, Temp, "", P2)
+                ' Continue from where the removed text began, since the string is now shorter.
+                Pp = P2 + 1
                 L = True
             End If
         End If
