@@ -103,7 +103,8 @@ Partial Public Class Frm_WebContestTeamReport
                             If PnSng Then PnSng = False Else St = St.Replace("#FFFFFF", "#ECF7FF") : PnSng = True
                             TxPensToEnd = Rsp & St & Res
                             PnLine = True
-                            TtlPen += PltMk * Vt ' Um, assume that all points are KG
+                            TotPen = PltMk
+                            TtlPen += TotPen * Vt ' Um, assume that all points are KG
                         End If
                     End If
                     If PnLine Then
