@@ -3,11 +3,13 @@ Public Class Frm_WebIndexLogoSize
     Friend IndexLogoSize, ScrnWide, ScrnHigh, Zoom As Integer
     Friend IsUpdated As Boolean
     Friend IndexLogoImage As Image = Nothing
+    Private LogoFileName As String = ""
 
     Private Sub Frm_WebIndexLogoSize_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Make sure that we don't send the form to complete oblivion.
         Me.MaximumSize = New Size(0.95 * LCD.Width, 0.95 * LCD.Height)
+        LogoFileName = CopyString
         IndexLogoImage = Image.FromFile(CopyString)
         Pbox_Logo.Image = IndexLogoImage     ' Set the first image
 
@@ -18,11 +20,12 @@ Public Class Frm_WebIndexLogoSize
         Zoom = (Asc(XFlagChar) - 64) * 5     ' Work out the zoom factor. If zero, then there either isn't one, or it's less than 5%
         ' This also keeps the value inside the slider's 5 to 200 range, since setting Value
         ' outside that range throws.
-        If Zoom < 5 Or Zoom > 200 Then Zoom = 50
+        If Zoom < 5 Or Zoom > 200 Then Zoom = 100
         Tbar_Zoom.Value = Zoom      ' Show it on the slider
         ' Called directly because setting Value to the value it already holds, such as the default
         ' 100, raises no ValueChanged.
         Tbar_Zoom_ValueChanged(sender, e)
+        IsUpdated = False
 
     End Sub
 
@@ -33,7 +36,7 @@ Public Class Frm_WebIndexLogoSize
             ' Get the size of the image, and calculate the zoom
             Lab_Zoom.Text = Zoom & "%"
             Lab_BrowserSize.Text = "Logo image size in browser: "
-            Lab_FileName.Text = CopyString
+            Lab_FileName.Text = LogoFileName
             Lab_OriginalSize.Text = "Original image size: " & IndexLogoImage.Width & " by " & IndexLogoImage.Height & " pixels"
             Lab_BrowserSize.Text = "Image size in browser: " & Int(0.5 + IndexLogoImage.Width * Zoom / 100) & " by " & Int(0.5 + IndexLogoImage.Height * Zoom / 100) & " pixels"
             ' ImageHigh holds the scaled width and ImageWide the scaled height, in the order
@@ -41,7 +44,9 @@ Public Class Frm_WebIndexLogoSize
             Dim ImageHigh As Integer = CInt(IndexLogoImage.Width * Zoom / 100) ' The proposed new size
             Dim ImageWide As Integer = CInt(IndexLogoImage.Height * Zoom / 100)
             Dim NewWidth, NewHigh As Integer : NewWidth = 0 : NewHigh = 0
+            Dim OldImage As Image = Pbox_Logo.Image
             Pbox_Logo.Image = IndexLogoImage.GetThumbnailImage(ImageHigh, ImageWide, Nothing, IntPtr.Zero)                    ' Okey dokey, let's do it.
+            If OldImage IsNot Nothing AndAlso OldImage IsNot IndexLogoImage Then OldImage.Dispose()
             If ImageHigh <> Pbox_Logo.Width Then
                 ' We need to resize the width
                 NewWidth = CInt(ImageHigh)    ' If the width has changed.
@@ -91,5 +96,9 @@ Public Class Frm_WebIndexLogoSize
     Private Sub Frm_WebIndexLogoSize_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Closing the form without the button still saves a changed zoom.
         If IsUpdated Then SaveClose_Click(sender, e)
+        If IndexLogoImage IsNot Nothing Then
+            IndexLogoImage.Dispose()
+            IndexLogoImage = Nothing
+        End If
     End Sub
 End Class
