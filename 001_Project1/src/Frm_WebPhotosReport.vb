@@ -198,8 +198,7 @@ Public Class Frm_WebPhotosReport
             ' PageHeader holds the last header seen, so a repeat event with the same text changes
             ' nothing.
             PageHeader = Txt_PageHeader.Text
-            Btn_Proceed.Enabled = False
-            Btn_Upload.Enabled = False
+            SetSaveAndPreviewStatus(sender, e)
             IsUpdated = True
         End If
 
@@ -324,7 +323,7 @@ Public Class Frm_WebPhotosReport
             Msg_BtnTxt = "Tes¦No"
             Msg_BtnDlg = "YN"
             Msg_Type = "I"
-            If ShowMessage(Me) <> "Y" Then
+            If ShowMessage(Me) = "Y" Then
                 CreateNewWSFpath(Lab_WebStoreFolder.Text)
             End If
         End If
