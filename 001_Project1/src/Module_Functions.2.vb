@@ -200,8 +200,8 @@ Partial Module Module_Functions
         PmrgB = Pset.Margins.Left / 2.54
         Pwidth = Pset.PaperSize.Height
         Pheight = Pset.PaperSize.Width
-        PrintMaxWidth = Pwidth - PmrgT - PmrgB
-        PrintMaxHeight = Pheight - PmrgL - PmrgR
+        PrintMaxWidth = Pwidth - PmrgL - PmrgR
+        PrintMaxHeight = Pheight - PmrgT - PmrgB
         Return (Nothing)
     End Function
 
@@ -316,12 +316,12 @@ Partial Module Module_Functions
             ' Returns False when no printer is found or the dialog is cancelled. On OK the chosen
             ' printer name goes into both the document and Pset.
             If .ShowDialog = DialogResult.OK Then
+                PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
                 Select Case PrintDocument1.PrinterSettings.PrintRange
                     Case PrintRange.AllPages : PrintFirstPage = 1 : PrintLastPage = 999
                     Case PrintRange.SomePages : PrintFirstPage = PrintDocument1.PrinterSettings.FromPage : PrintLastPage = PrintDocument1.PrinterSettings.ToPage
                     Case PrintRange.CurrentPage : PrintFirstPage = PrintCurrentPageNo : PrintLastPage = PrintCurrentPageNo
                 End Select
-                PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
                 PrintDocument1.PrinterSettings.PrinterName = .PrinterSettings.PrinterName
                 Pset.PrinterSettings.PrinterName = .PrinterSettings.PrinterName
                 PrintCopies = .PrinterSettings.Copies : PrintCopy = 1
