@@ -58,16 +58,16 @@ Partial Module Module_Functions
             Swap = False
             For I = 1 To P - 1
                 If (MultiRegs(2, I) = "??" Or MultiRegs(2, (I + 1)) = "??") And MultiRegs(1, I) = MultiRegs(1, (I + 1)) Then
-                    If (MultiRegs(1, I)) > (MultiRegs(1, (I + 1))) Then
+                    If (MultiRegs(0, I)) > (MultiRegs(0, (I + 1))) Then
                         H1 = MultiRegs(0, I)
                         H2 = MultiRegs(1, I)
                         H3 = MultiRegs(2, I)
-                        MultiRegs(0, (I + 1)) = MultiRegs(0, I)
-                        MultiRegs(1, (I + 1)) = MultiRegs(1, I)
-                        MultiRegs(2, (I + 1)) = MultiRegs(2, I)
-                        MultiRegs(0, I) = H1
-                        MultiRegs(1, I) = H2
-                        MultiRegs(2, I) = H3
+                        MultiRegs(0, I) = MultiRegs(0, (I + 1))
+                        MultiRegs(1, I) = MultiRegs(1, (I + 1))
+                        MultiRegs(2, I) = MultiRegs(2, (I + 1))
+                        MultiRegs(0, (I + 1)) = H1
+                        MultiRegs(1, (I + 1)) = H2
+                        MultiRegs(2, (I + 1)) = H3
                         Swap = True
                     End If
                 End If
@@ -87,7 +87,7 @@ Partial Module Module_Functions
                 H2 = MultiRegs(1, I)
                 L = 0
                 If MultiRegs(1, (I + 1)) = H2 Then
-                    For J = I To PilotCount
+                    For J = I To P
                         If MultiRegs(1, J) = H2 Then
                             L = L + 1    ' count of crews from this TeamID
                             ' Members of one team become A1, A2, A3 and so on. The next team takes
@@ -123,9 +123,9 @@ Partial Module Module_Functions
         'The string passed is either P123 or T1_P123 for T1
         For I As Integer = 1 To UBound(DisQualPilots)
             If DisQualPilots(I) > "" Then
-                ' The match is on the last four characters only, so a disqualification for any
-                ' sequence counts here. Index 0 of DisQualPilots is never checked.
-                If Right(DisQualPilots(I), 4) = P123 Then Return True
+                ' The match is on the trailing characters only, as many as the argument has, so a
+                ' disqualification for any sequence counts here. Index 0 of DisQualPilots is never checked.
+                If Right(DisQualPilots(I), Len(P123)) = P123 Then Return True
             End If
         Next I
         Return False
@@ -255,9 +255,9 @@ Partial Module Module_Functions
                 If Trim(GrpSeqInfo(I, 2)) > Nothing Then
                     ComboMtrx(0, Ans) = "Grp" & I.ToString.PadLeft(2, "0")
                     ComboMtrx(2, Ans) = GrpSeqInfo(I, 1)
-                    I = I + 1
                     Ans = Ans + 1
                 End If
+                I = I + 1
             Loop
         Else
             ComboLen = 0
@@ -455,10 +455,10 @@ Partial Module Module_Functions
         Brt = Asc(Mid(Flags, 92, 1)) - 75
         Con = Asc(Mid(Flags, 93, 1)) - 75
         OK = True
-        If Brt < -10 Or Brt > 10 Then Brt = -5 : OK = False
-        If Con < -10 Or Con > 10 Then Con = 5 : OK = False
-        ' "FP" decodes to F (70) - 75 = -5 and P (80) - 75 = 5, the same defaults set just above.
-        If OK = False Then Mid(Flags, 92, 2) = "FP" : PutxFlags()
+        If Brt < -10 Or Brt > 10 Then Brt = -5 : Mid(Flags, 92, 1) = "F" : OK = False
+        If Con < -10 Or Con > 10 Then Con = 5 : Mid(Flags, 93, 1) = "P" : OK = False
+        ' "F" decodes to F (70) - 75 = -5 and "P" to P (80) - 75 = 5, the same defaults set just above.
+        If OK = False Then PutxFlags()
 
         Return Brt And Con
 
