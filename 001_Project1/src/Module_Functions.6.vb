@@ -4,7 +4,9 @@ Partial Module Module_Functions
         Dim img As Bitmap = Nothing
         Try
             Using fs As System.IO.Stream = System.IO.File.OpenRead(SourceLoc)
-                img = CType(Bitmap.FromStream(fs), Bitmap)
+                Using tmp As Image = Image.FromStream(fs)
+                    img = New Bitmap(tmp)
+                End Using
             End Using
         Catch ex As Exception
         End Try
