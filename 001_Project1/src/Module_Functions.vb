@@ -248,7 +248,7 @@ Partial Module Module_Functions
         ElseIf nm1 = "" And nm2 > "" Then
             i = InStr(nm2, " ")
             If i > 0 Then
-                Pname = Microsoft.VisualBasic.Left$(nm2, i - 1) & " " & Microsoft.VisualBasic.Right$(nm2, Len(nm2) - i - 1)
+                Pname = Microsoft.VisualBasic.Left$(nm2, i - 1) & " " & Microsoft.VisualBasic.Right$(nm2, Len(nm2) - i)
             Else
                 Pname = nm2
             End If
@@ -256,7 +256,7 @@ Partial Module Module_Functions
         ElseIf nm2 = "" And nm1 > "" Then
             i = InStr(nm1, " ")
             If i > 0 Then
-                Pname = Microsoft.VisualBasic.Left$(nm1, i - 1) & " " & Microsoft.VisualBasic.Right$(nm1, Len(nm1) - i - 1)
+                Pname = Microsoft.VisualBasic.Left$(nm1, i - 1) & " " & Microsoft.VisualBasic.Right$(nm1, Len(nm1) - i)
             Else
                 Pname = nm1
             End If
