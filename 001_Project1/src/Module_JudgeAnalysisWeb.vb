@@ -977,8 +977,7 @@ Module Module_JudgeAnalysisWeb
             SAfpCell = Mid(J_RevAnom, Sole7, Sole8 - Sole7)
             JSAnumCols = UBound(JdgSubS, 1) - 9
             JSArowNo = (UBound(JdgSubS, 2) / 2) - 1
-            ' When JSAnumCols is 0 or less, the row templates stay empty and only header text is
-            ' appended.
+            ' When JSAnumCols is 0 or less, the row templates and the header stay empty.
             If JSAnumCols > 0 Then
                 ' For example, 4 columns give 460 + 3 × 75 = 685, which replaces the "365" width.
                 PcolWidth = 460 + ((JSAnumCols - 1) * 75)
@@ -1005,7 +1004,7 @@ Module Module_JudgeAnalysisWeb
                 End If
                 MarkAnomEnd = TxReplace(MarkAnomEnd, "Judge x1", JgNam, 1)
             Next Idz
-            Smaster.Append(MarkAnomEnd & JScor)
+            Smaster.Append(MarkAnomEnd)
             Idy = 1
             Do
                 Style1 = ScoreRow : Style2 = ScoreFpRow : JgNam = Trim(JdgSubS(2, Idy))
@@ -1204,7 +1203,11 @@ Module Module_JudgeAnalysisWeb
                 Else : HiLoTxt = "-&nbsp;&nbsp;"
                 End If
                 RIaverage = RI_ReportData(Sk, 4)
-                TotalMarks = Format(Math.Abs(RIaverage - PilMarmCount), Df2) & ACsepS
+                If IsNumeric(RIaverage) And IsNumeric(PilMarmCount) Then
+                    TotalMarks = Format(Math.Abs(RIaverage - PilMarmCount), Df2) & ACsepS
+                Else
+                    TotalMarks = ACsepS
+                End If
                 JrAnKtPl = RI_ReportData(Sk, 6) & ACsepS
                 PrAnKtPl = RI_ReportData(Sk, 7) & ACsepS
 
