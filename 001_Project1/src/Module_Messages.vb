@@ -48,6 +48,7 @@ Module Module_Messages
                         Reply = "N"
                 End Select
         End Select
+        Msg.Dispose()
         Return Reply
     End Function
 
