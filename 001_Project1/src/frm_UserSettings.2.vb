@@ -65,6 +65,7 @@ Partial Public Class Frm_UserSettings
         lf = pf & "Created using DRARATIA build:   " & bb
 
         lf = lf & vbCrLf & "Unique Reference Number:  " & fn
+        bb = ""
 
         If fn <> "(not found)" Then
             ' Characters 7-12 of the reference are read as hh:mm:ss. bb now carries this
