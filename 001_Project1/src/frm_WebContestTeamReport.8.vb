@@ -276,6 +276,7 @@ Partial Public Class Frm_WebContestTeamReport
                     Invts & " src=" & Invts & SeqDiagIdent & Invts & ""
             TxPensToEnd = TxReplace(TxPensToEnd, k1k2K3, reph1, 1)
             BoxHt = BoxHt + CInt(SeqImage.Height * FigImgSz)
+            SeqImage.Dispose()
         End If
 
         TtlPp = 63
@@ -295,6 +296,9 @@ Partial Public Class Frm_WebContestTeamReport
                 PhotoBoxPic.Image = PhotoX.GetThumbnailImage(60, 84, Nothing, New System.IntPtr)
                 CreateWWWphotoName = Lab_WebStoreFolder.Text & "/photo_" & HexisedName & ".jpg"
                 PhotoBoxPic.Image.Save(CreateWWWphotoName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                PhotoBoxPic.Image.Dispose()
+                PhotoBoxPic.Dispose()
+                PhotoX.Dispose()
                 PstrtEndPhp = TxReplace(PstrtEndPhp, "5x5-transparent.gif", "photo_" & HexisedName & ".jpg", 1)
                 PstrtEndPhp = TxReplace(PstrtEndPhp, "width=" & Chr(34) & "5" & Chr(34), "width=" & Chr(34) & "60" & Chr(34), 1)
                 PstrtEndPhp = TxReplace(PstrtEndPhp, "height=" & Chr(34) & "5" & Chr(34), "height=" & Chr(34) & "84" & Chr(34), 1)
@@ -637,7 +641,7 @@ Partial Public Class Frm_WebContestTeamReport
                 End If
                 If ProcMark = "OK" Then
                     k1k2K3 = "<span style=" & Chr(34) & "font-size: 8pt" & Chr(34) & ">" 'Set normal text
-                    reph1 = "</span"
+                    reph1 = "</span>"
                     ProcMark = k1k2K3 & ProcMark & reph1
                 End If
                 If PlCtMk = True Then
@@ -660,6 +664,7 @@ Partial Public Class Frm_WebContestTeamReport
             If PilDat2(CJcol + 1, FldNo) <> "HZ" Then
                 If JdgHOA(FldNo, 0) = 0 Or JdgHOA(FldNo, 1) = 0 Then
                     HdrLine = Df2       'Flag to show sheet is un judgeable
+                    CellTxt = Df2
                 Else
                     CellTxt = JdgHOA(FldNo, 0) / JdgHOA(FldNo, 1)     'Average marks 
                     HdrLine = RoundNmbr(CellTxt, 2)
