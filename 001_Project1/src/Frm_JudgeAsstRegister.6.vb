@@ -115,6 +115,7 @@ PointOfReEntry_here_4_5:
                             End If
                             Dim thumbRect As New Rectangle(PmrgL + 252, CInt(PmrgT + Yadd + 0.5), 16, 16)
                             If Ptf Then e.Graphics.DrawImage(iconThumb, thumbRect)
+                            iconThumb.Dispose()
                         End If
                     End If
                     ' TopOfs is reused here as an x offset. Without flags the nation text moves
@@ -207,6 +208,7 @@ PointOfReEntry_here_Retry_2:
                             End If
                             Dim thumbRect As New Rectangle(PmrgL + 252, CInt(PmrgT + Yadd + 0.5), 16, 16)
                             If Ptf Then e.Graphics.DrawImage(iconThumb, thumbRect)
+                            iconThumb.Dispose()
                         End If
                     End If
                     TopOfs = -24 : If Mid(Flags, 72, 1) = "Y" Then TopOfs = 0
