@@ -290,6 +290,7 @@ Resume1:
                         Dim myImage As Image = Image.FromFile(DirAppc & "/flags/" & Flag_Name(i) & Flag_TLA(i) & "16.png")
                         Dim flagRectangle = New Rectangle(PmrgL + 192, PmrgT + Yadd + 1, 16, 16)
                         e.Graphics.DrawImage(myImage, flagRectangle)
+                        myImage.Dispose()
                     End If
                     i = 0
                     ' With flags on, the nation text moves 24 units right to clear the 16-unit
@@ -304,6 +305,7 @@ Resume1:
                         Dim myImage As Image = Image.FromFile(DirAppc & "/flags/" & Flag_Name(i) & Flag_TLA(i) & "16.png")
                         Dim flagRectangle = New Rectangle(PmrgL + GotoX + 170, PmrgT + Yadd + 1, 16, 16)
                         e.Graphics.DrawImage(myImage, flagRectangle)
+                        myImage.Dispose()
                     End If
                     e.Graphics.DrawString(Bit2, FntArial_10R, Brushes.Black,
                                           PmrgL + GotoX + 192, PmrgT + Yadd) ' Asst Nat
