@@ -325,7 +325,8 @@ Public Class RegistrationTests
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
             Dim Other = DirConx & "/Other Contest.ctx"
-            File.WriteAllText(Other, File.ReadAllText(ContestFilePath).Replace("<judge03_name1>Hans", "<judge03_name1>Zoe"))
+            File.WriteAllText(Other, File.ReadAllText(ContestFilePath).Replace("<judge03_name1>Hans", "<judge03_name1>Zoe") &
+                              "<asst01_name1>Ann" & vbCrLf & "<asst01_name2>Lee" & vbCrLf & "<asst01_nat>FRA" & vbCrLf)
             File.SetLastWriteTime(Other, Date.Now.AddMinutes(1))
             Dim Imp = Frms.Frm_JudgeAsstImport
             AddHandler Imp.Shown, Sub()
@@ -335,6 +336,7 @@ Public Class RegistrationTests
                                       ' A click on the list counts the selection and enables Import.
                                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).
                                           Invoke(Imp.LstV_JdgList, {EventArgs.Empty})
+                                      Imp.LstV_AstList.Items(0).Selected = True          ' as the keyboard adds it: no recount
                                       Imp.Btn_Import.PerformClick()
                                   End Sub
             Dim f = Frms.Frm_JudgeAsstRegister
@@ -344,6 +346,8 @@ Public Class RegistrationTests
             f.Close()
             Assert.Equal("Zoe", Reopened("judge04_name1"))
             Assert.Equal("GER", Reopened("judge04_nat"))
+            Assert.Equal("Lee", Reopened("asst01_name2"))
+            Assert.Equal("FRA", Reopened("asst01_nat"))
         End Using
     End Sub
 
