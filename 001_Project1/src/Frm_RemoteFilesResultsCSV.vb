@@ -34,12 +34,12 @@ Public Class Frm_RemoteFilesResultsCSV
         'arguments 30,31,32,33,34
         GetxFlags()
 
-        ' Character 31 of Flags holds the report sort: "2" means numeric, anything else means
-        ' alphabetical.
+        ' Character 31 of Flags holds the report sort: "2" means alphabetical, anything else means
+        ' numeric.
         If Mid$(Flags, 31, 1) = "2" Then
-            Rad_RepSortNum.Checked = True
-        Else
             Rad_RepSortAlph.Checked = True
+        Else
+            Rad_RepSortNum.Checked = True
         End If
     End Sub
 
@@ -88,7 +88,7 @@ Public Class Frm_RemoteFilesResultsCSV
         'arguments 30,31,32,33,34
         GetxFlags()
 
-        If Not Rad_RepSortNum.Checked Then
+        If Rad_RepSortNum.Checked Then
             Mid$(Flags, 31, 1) = "1"
         Else
             Mid$(Flags, 31, 1) = "2"
