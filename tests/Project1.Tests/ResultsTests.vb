@@ -110,6 +110,21 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' Five judges: judge 3's PZ in pilot 1's figure 1 fails low and, in a contest of 2021 on, becomes
+    ' the average of the other marks there to the half point, 7.5: pilot 1 scores as if all gave 7.5
+    <Fact>
+    Public Sub FairPlayReplacesAFailedPZByTheAverageToTheHalfPoint()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            EnterMarks("1", {"75", "75", "75", "75", "75"}, {"70", "70", "70", "70", "70"}, {"60", "60", "60", "60", "60"})
+            PutX("marks_01p001J03", "PZ" & String.Concat(Enumerable.Repeat("75", 9)) & Space(20) & "75")
+            PutX("seq01_judges", "01AC02AJ03AJ04AJ05AJ") : PutX("fps2_on", "N") : PutX("pilot003_active", "A")
+            PutX("seq01_flyorder", "001002003") : SaveCtxFile()
+            Calculate()
+            Assert.Equal(7.5 * 188, CDbl(FinMtx(UBound(FinMtx, 1) - 2, 1)), 3)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AMissingMarksSheetGetsTheProblemListAndThePilotIsLeftOut()
         Using TestEnv.Answer(DialogResult.OK)
@@ -177,6 +192,11 @@ Public Class ResultsTests
             Assert.Contains("John Smith", File.ReadAllText(Txt))
             Assert.Contains("Rank;Pilot;", File.ReadAllText(Txt))                ' the contest's delimiter, 059
             Assert.Contains(Format(1504, Df2), File.ReadAllText(Txt))
+            ' a women-only report ranked among the women ("f") numbers them from 1
+            PutX("report001_chkmforboth", "f") : SaveCtxFile()
+            r.MakeTextResultsReport(Txt, "R")
+            Assert.Matches("(?m)^1;\s*Jane Brown;", File.ReadAllText(Txt))
+            PutX("report001_chkmforboth", "B")
             ' a higher-class pilot the report excludes leaves no part of his line
             PutX("report001_hcranking", "E") : PutX("pilot001_hc1", "H") : SaveCtxFile()
             r.MakeTextResultsReport(Txt, "R")
