@@ -220,6 +220,7 @@ Public Class FileHelpTests
         Assert.Equal(Beta, ContestFilePath)
         Dim Kept As Byte() = File.ReadAllBytes(Other)
         File.WriteAllText(DirSeqs & "/SeqImg_s01_Beta Cup.png", "png")
+        Dim StaysOpen As Boolean
         Dim Change = Sub(Name As String, Field As String)
                          Using Drive(DialogResult.Yes, "", Function(d)
                                                                Dim c = TryCast(d, Frm_ContestFileChange)
@@ -229,7 +230,11 @@ Public Class FileHelpTests
                                                                                  c.Txt_EventName.Text = Name & " 2026"
                                                                                  c.Txt_Airfield.Text = Field
                                                                                  c.Btn_CloseExit.PerformClick()
-                                                                                 If c.Visible Then c.Close()     ' a refused save leaves it open
+                                                                                 If c.Visible Then               ' a refused save leaves it open,
+                                                                                     c.Close()                   ' and so does saving on closing
+                                                                                     StaysOpen = c.Visible
+                                                                                     c.IsUpdated = False : c.Close()
+                                                                                 End If
                                                                              End Sub)
                                                                Return True
                                                            End Function)
@@ -240,6 +245,10 @@ Public Class FileHelpTests
         Assert.Equal(Beta, ContestFilePath)
         Assert.Contains("<admin_place>North Field", File.ReadAllText(Beta))
         Assert.Contains("<admin_title>Beta Cup 2026", File.ReadAllText(Beta))
+        Change("Other Open", "West Field")                          ' another file's name: refused, nothing renamed
+        Assert.True(StaysOpen)
+        Assert.Equal(Beta, ContestFilePath)
+        Assert.True(File.Exists(DirSeqs & "/SeqImg_s01_Beta Cup.png"))
         Change("Gamma Trophy", "South Field")                       ' a new file name; "Yes" renames the images too
         Dim Gamma As String = Beta.Replace("Beta Cup.ctx", "Gamma Trophy.ctx")
         Assert.Equal(Gamma, ContestFilePath)
