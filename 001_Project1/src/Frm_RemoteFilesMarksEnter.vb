@@ -41,6 +41,7 @@ Public Class Frm_RemoteFilesMarksEnter
                 Next
             End If
         Catch ex As Exception
+            MyftpClose(Myftp)
             Msg_Text = "Remote files access failure ...¦" & ex.Message
             Msg_BtnTxt = "O" : Msg_BtnDlg = "Y" : Msg_Type = "I" : ShowMessage(Me)
             Exit Sub
@@ -91,6 +92,7 @@ Public Class Frm_RemoteFilesMarksEnter
             Next
             If LCase(ftp_type) = "f" Then MyftpClose(Myftp)
         Catch ex As Exception
+            MyftpClose(Myftp)
             Msg_Text = "Remote files access failure ...¦" & ex.Message
             Msg_BtnTxt = "O" : Msg_BtnDlg = "Y" : Msg_Type = "I" : ShowMessage(Me)
         End Try
