@@ -99,6 +99,22 @@ Public Class FileHelpTests
     <Fact>
     Public Sub NewContestWritesTheTagsFlagsAndSupportText()
         Dim f = Main()
+        Dim StaysOpen As Boolean
+        Using Drive(DialogResult.Yes, "", Function(d)
+                                              If d.Text = "Save As" Then d.DialogResult = DialogResult.Cancel : Return True
+                                              Dim n = TryCast(d, Frm_ContestFileNew)
+                                              If n Is Nothing Then Return False
+                                              d.BeginInvoke(Sub()
+                                                                n.TextEventName.Text = "Spring Open"
+                                                                n.Close()                   ' "Save", then Cancel in the file dialog
+                                                                StaysOpen = n.Visible
+                                                                n.IsUpdated = False : n.Close()
+                                                            End Sub)
+                                              Return True
+                                          End Function)
+            Item("menu_filehandler").PerformClick()
+        End Using
+        Assert.True(StaysOpen)
         Dim Ctx As String = NewContest("Spring Open")
         Dim Text As String = File.ReadAllText(Ctx)
         For Each Tag In {"<admin_title>Spring Open", "<admin_place>New Field", "<officer_cdname1>Cath", "<officer_sdname1>Sam", "<data>",
