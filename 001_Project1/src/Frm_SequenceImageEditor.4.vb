@@ -528,7 +528,8 @@ Partial Public Class Frm_SequenceImageEditor
          ' OK is the shared success flag that callers test after this sub.
          OK = True
          stream = New FileStream(Source, FileMode.Open, FileAccess.Read)
-         SeqImg = Image.FromStream(stream)
+         Dim StreamImg = Image.FromStream(stream)
+         SeqImg = New Bitmap(StreamImg) : StreamImg.Dispose()
          stream.Close()
 
       Catch ex As Exception
