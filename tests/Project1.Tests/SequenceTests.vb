@@ -62,6 +62,12 @@ Public Class SequenceTests
             SkipDialog = True : PrintFirstPage = 1 : PrintLastPage = 9 : PrintCopy = 1 : PrintCopies = 1
             f.PrintDocument1.Print()
             Assert.Single(Preview.GetPreviewPageInfo())
+            ' On short pages the list runs to more pages; a range of page 1 prints page 1 alone.
+            Preview = New PreviewPrintController
+            f.PrintDocument1.PrintController = Preview
+            SkipDialog = True : PrintMaxHeight = 200 : PrintLastPage = 1 : PrintCopy = 1
+            f.PrintDocument1.Print()
+            Assert.Single(Preview.GetPreviewPageInfo())
             f.Close()
         End Using
     End Sub
