@@ -84,6 +84,22 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    ' A click on the padlock of an unlocked row locks the sequence, in the list and in the contest.
+    <Fact>
+    Public Sub APadlockClickInTheSequenceListLocksTheSequence()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_SequenceManager
+            f.Show()
+            Cursor.Position = New Drawing.Point(f.Left + 20, f.Top + 200)
+            Dim Row = f.LstV_Seq.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(8).Text = "Seq01")
+            Row.Selected = True
+            Assert.Equal(1, Row.ImageIndex)
+            f.Close()
+            Assert.Equal("Y", Reopened("seq01_lock"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub LevelNamesAreSavedInTheContest()
         Using TestEnv.Answer(DialogResult.Yes)
