@@ -100,6 +100,20 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    ' A sequence of one figure: the truncation form opens with that figure to choose.
+    <Fact>
+    Public Sub TheTruncationFormOpensOnAOneFigureSequence()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            PutX("seq01_knownkfacts", " 18") : SaveCtxFile()
+            Frms.Frm_KfactorsAndPenalties.Show()
+            Dim t = Frms.Frm_SequenceTruncate
+            t.Show()
+            Assert.Equal(1, t.Combo_FirstFig.Items.Count)
+            t.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub LevelNamesAreSavedInTheContest()
         Using TestEnv.Answer(DialogResult.Yes)
