@@ -34,9 +34,8 @@ Public Class Frm_JuryAndOfficialsImport
             Dim Fx As String
 
 
-            ' The extension test is case-sensitive, so "CTX" or "CTF" matches neither case and no
-            ' names are loaded.
-            Select Case Strings.Right(CopyString, 3)
+            ' The extension test ignores case, so "CTX" and "CTF" are read as well.
+            Select Case LCase(Strings.Right(CopyString, 3))
 
                 Case "ctx"
                     ' read as a string that can be parsed
