@@ -25,9 +25,9 @@ Public Class Frm_KeyPersonnelImport
         kt = 0
         '
         OK = False
-        ' This match is case-sensitive, so any other ending, "CTX" included, shows an empty
+        ' This match ignores case, so "CTX" is read as well; any other ending shows an empty
         ' dialog.
-        Ext = Microsoft.VisualBasic.Right(CopyString, 3)
+        Ext = LCase(Microsoft.VisualBasic.Right(CopyString, 3))
         '
         Btn_ClearAll.Enabled = False
         Btn_CheckAll.Enabled = False
