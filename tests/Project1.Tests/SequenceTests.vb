@@ -147,6 +147,23 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub TeamsComeFromAnotherContestWhoseNameEndsInCapitals()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            ' The other contest is the newest file, so the contest chooser offers it first.
+            Dim Other = DirConx & "/OTHER CONTEST.CTX"
+            File.WriteAllText(Other, File.ReadAllText(ContestFilePath).Replace("<team_01>AUSAustralia", "<team_01>HUNHungary"))
+            File.SetLastWriteTime(Other, Date.Now.AddMinutes(1))
+            Dim f = Frms.Frm_FlagSetTLAs
+            f.Show()
+            YesNo = "Contest"
+            Frms.Frm_FlagTeamsImport.Show()
+            Frms.Frm_FlagTeamsImport.Btn_Import.PerformClick()
+            Assert.Equal("HUNAUTBEL", Strings.Left(f.ImpFlagTLA, 9))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KfactorsAndPenaltiesAreSavedForTheSequence()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
