@@ -159,6 +159,20 @@ Public Class RegistrationTests
             f.Btn_SaveClose.PerformClick()
             Assert.Equal("All levels", Reopened("group01_title"))
             Assert.StartsWith("YY", Reopened("group01_seqs"))
+            ' The list of groups: a click on the group enables Edit; the selection then cleared, or
+            ' moved by keyboard onto one of its sequence rows (no click), Edit opens that group.
+            Dim g = Frms.Frm_FO_MixedLevListGroups
+            g.Show()
+            g.LstV_FlyOrdGrps.Items(0).Selected = True
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g.LstV_FlyOrdGrps, {EventArgs.Empty})
+            g.LstV_FlyOrdGrps.Items(0).Selected = False
+            g.Btn_EditGroup.PerformClick()
+            g.LstV_FlyOrdGrps.Items(1).Selected = True
+            Dim Opened = ""
+            f = Frms.Frm_FO_MixedLevSelectSeqs
+            AddHandler f.Load, Sub() Opened = f.Lab_GroupNo.Text
+            g.Btn_EditGroup.PerformClick()
+            Assert.Equal("Edit Group 1", Opened)
         End Using
     End Sub
 
