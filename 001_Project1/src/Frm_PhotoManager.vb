@@ -180,7 +180,9 @@ Public Class Frm_PhotoManager
                 ' Unlike Image.FromFile, this does not keep the .jpg open after the Using block,
                 ' so the file can still be deleted or replaced.
                 Using fs As Stream = File.OpenRead(thisPdir)
-                    thisPhoto = Image.FromStream(fs)
+                    Using tmp As Image = Image.FromStream(fs)
+                        thisPhoto = New Bitmap(tmp)
+                    End Using
                 End Using
                 Lab_PhotoDisplayArea.Visible = False
                 Btn_DeletePhoto.Enabled = True
