@@ -338,11 +338,12 @@ Public Class WebTests
     Public Sub FairPlayScoreSheetPage_IsWrittenForALockedSequence()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
-            ' FairPlay (FPS1) with three pilots, the sequence locked: the score sheets take the FairPlay pages
+            ' FairPlay (FPS1) with three pilots, the sequence locked: the score sheets take the FairPlay pages;
+            ' pilot 3's figure 1 (K 18) has only zeros, so it scores 0
             PutX("seq01_fps", "1") : PutX("seq01_lock", "Y") : PutX("fps2_on", "N")
             PutX("pilot003_active", "A") : PutX("seq01_flyorder", "001002003") : PutX("report001_chkmforboth", "B")
             For j = 1 To 3
-                PutX("marks_01p003J" & CStr(j).PadLeft(2, "0"c), String.Concat(Enumerable.Repeat("90", 10)) & Space(20) & "90")
+                PutX("marks_01p003J" & CStr(j).PadLeft(2, "0"c), "00" & String.Concat(Enumerable.Repeat("90", 9)) & Space(20) & "90")
             Next
             SaveCtxFile()
             Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
@@ -355,6 +356,7 @@ Public Class WebTests
                 Assert.Contains("Sports : " & GetX("seq01_title"), Sheet)
                 Assert.Contains("(80.000)", Sheet)                             ' 1504 of 10 x 188, as printed
                 Assert.DoesNotContain("MxP", Sheet)
+                Assert.Contains("<td>0.00</td><td>0.00&nbsp;</td>", File.ReadAllText(Web & "/pilot_p003s01.htm"))
             Next
             r.Close()
         End Using
