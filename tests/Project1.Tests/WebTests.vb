@@ -63,11 +63,13 @@ Public Class WebTests
     Public Sub ContestResultsPage_IsWrittenFromTheTemplate_WithTheRankedPilots()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
+            PutX("pilot002_name1", "") : PutX("pilot002_name2", "Anna Berg") : SaveCtxFile()     ' the whole name in one part
             Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
             r.Show()
             Run(r, "Output_Preview_Click", r.Output_Preview)
             Dim Page As String = File.ReadAllText(Web & "/results_seq01.htm")
             Assert.Contains(GetxSomeName("pilot", 1), Page)
+            Assert.Contains("Anna Berg", Page)
             Assert.True(Page.IndexOf(GetxSomeName("pilot", 1)) < Page.IndexOf(GetxSomeName("pilot", 2)))
             Assert.Contains("1504.00", Page)
             Assert.DoesNotContain("<!--", Page)
