@@ -117,6 +117,7 @@ Public Class Frm_FlightSummarySht
         '
         If OutputList.Visible = False Then
             OutputList.Show(Btn_Output, 0, 0)
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         ' Restarted on every mouse move over the button, so the 250 ms check keeps running while
