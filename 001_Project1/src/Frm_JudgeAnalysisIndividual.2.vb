@@ -271,6 +271,7 @@ Partial Public Class Frm_JudgeAnalysisIndividual
     Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
         If Not OutputList.Visible Then
             OutputList.Show(Btn_Output, 0, 0)
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         ' The timer polls every 250 ms and hides the list once the mouse is no longer over it.
