@@ -423,6 +423,7 @@ Partial Friend Class Frm_JudgeAnalysisOverall
             ' The mouse-leave handler is added each time the list opens and removed when
             ' HideOutputList hides it.
             Me.OutputList.Show(Btn_Output, 0, 0)
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         Timer_DropList.Start()
