@@ -259,6 +259,7 @@ Partial Friend Class Frm_JuryRegister
             OutputList.Show(Btn_Output, 0, 0)
             ' The handler is only added while the list is hidden, so it is never attached twice.
             ' HideOutputList removes it.
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         Timer_DropList.Start()
