@@ -92,6 +92,7 @@ Friend Class Frm_KeyPersonnel
             OutputList.Show(Btn_Output, 0, 0)
             ' The handler is added only when the list is being shown, and HideOutputList removes
             ' it. It is therefore never attached more than once.
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         ' Each mouse move restarts the 250 ms check, so the list stays open while the pointer
