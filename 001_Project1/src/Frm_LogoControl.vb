@@ -112,6 +112,7 @@ ShowHelp:
             SaveList.Show(Btn_CloseForm, 0, 0)
             ' The handler is added only when the list is being shown and is removed in
             ' HideSaveList, so at most one subscription exists.
+            RemoveHandler SaveList.MouseLeave, AddressOf HideSaveList
             AddHandler SaveList.MouseLeave, AddressOf HideSaveList
             Timer_DropList.Start()
         End If
