@@ -239,6 +239,7 @@ Public Class Frm_PenaltiesReport
         ' so only one is attached at a time.
         If Not OutputList.Visible Then                          ' Shows the Output Options drop-down List
             OutputList.Show(Btn_Output, 0, 0)
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList  ' unsure why this can't be pre set on the Menu Strip
         End If
         Timer_DropList.Start()
