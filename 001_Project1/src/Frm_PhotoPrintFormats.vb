@@ -382,6 +382,7 @@ Public Class Frm_PhotoPrintFormats
             OutputList.Show(Btn_Output, 0, 0)
             ' The handler is added only when the list is not yet visible and is removed in
             ' HideOutputList, so it is never attached twice.
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         ' The timer re-checks the pointer every 250 ms and keeps the list open only while the
