@@ -346,6 +346,7 @@ Public Class Frm_RawMarkSheets
     Private Sub ShowOutputList(sender As Object, e As MouseEventArgs) Handles Btn_Output.MouseMove
         If OutputList.Visible = False Then
             OutputList.Show(Btn_Output, 0, 0)
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
         Timer_DropList.Start()
