@@ -177,6 +177,7 @@ Partial Public Class Frm_ResultsTeamPrint
             ' The handler is added only while the list is hidden, so repeated mouse moves do not
             ' stack it.
             OutputList.Show(Btn_Output, 0, 0)
+            RemoveHandler OutputList.MouseLeave, AddressOf HideOutputList
             AddHandler OutputList.MouseLeave, AddressOf HideOutputList
         End If
 
