@@ -276,7 +276,7 @@ PointOfReEntry:
         Hm.Append("<table cellpadding=""3"" cellspacing=""0"">" & vbCrLf)
         For i = 0 To UBound(OutBlk, 2)
             Hm.Append("<tr>")
-            For j = 0 To 14
+            For j = 0 To UBound(OutBlk, 1)
                 Cell = OutBlk(j, i)
                 If i = 0 And j = 0 Then
                     Hm.Append("<td colspan=""15""><b>" & System.Net.WebUtility.HtmlEncode(Cell) & "</b></td>")
