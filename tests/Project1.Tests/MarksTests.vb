@@ -221,7 +221,8 @@ Public Class MarksTests
     Public Sub RawSheetsBatchPrintOnePagePerPilot()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
-            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060")
+            StoreMarks("<marks_01p001J01>80808080808080808080", "<marks_01p002J01>60606060606060606060",
+                       "<marks_01p002J02>70707070707070707070", "<marks_01p002J03>Bk707070707070707070")   ' judge 3 left figure 1 blank
             Dim r = Project1.My.MyProject.Forms.Frm_RawMarkSheets
             r.Show()
             r.ComboSeq.SelectedIndex = r.ComboSeq.FindString("Seq01")
@@ -235,6 +236,8 @@ Public Class MarksTests
             Assert.Equal({1, 2}, PSelected.Skip(1))
             Assert.Equal(2, CType(Doc.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
             Assert.Equal("6" & Dc & "0", Dtab(7, 4))
+            Assert.Equal("6" & Dc & "50", Dtab(7, 6))                   ' in FPS setting 3 a blank mark gets the average of the others
+            Assert.Equal("6" & Dc & "50", Dtab(7, 19))                  ' and so counts in the mean
         End Using
     End Sub
 
