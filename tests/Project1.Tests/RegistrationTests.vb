@@ -248,6 +248,35 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub DisqualificationsReportGoesOnFromWhereItsFirstPageEnded()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            For p = 5 To 12                                          ' twelve pilots, each disqualified in both sequences
+                PutX("pilot" & Format(p, "000") & "_name1", "Pilot" & p)
+            Next
+            For s = 1 To 2
+                For p = 1 To 12
+                    PutX("disqual" & Format(s, "00") & "_p" & Format(p, "000"), "03Low flying")
+                Next
+            Next
+            SaveCtxFile() : GetxPilotCount()
+            Dim f = Frms.Frm_PilotDisqualify
+            f.Show()
+            Dim Pages As Integer = 0
+            AddHandler f.PrintDocument1.PrintPage, Sub(s As Object, e As PrintPageEventArgs)
+                                                       Pages += 1
+                                                       If Pages = 3 Then e.Cancel = True         ' a report that starts each page again never ends
+                                                   End Sub
+            f.Menu_TitleEdit.PerformClick()         ' title editing off: no title dialog before output
+            f.Menu_Preview.PerformClick()
+            Pages = 0
+            PagesOf(f.PrintDocument1)
+            Assert.Equal(2, Pages)                                   ' 24 records fill a page and go on to a second
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RandomisedFlyingOrderIsSavedForTheSequence()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
