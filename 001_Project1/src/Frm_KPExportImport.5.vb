@@ -312,7 +312,7 @@ Pens1:
 
         '--- find the fields to be canned ------------------------------------------
 
-        iPosv = InStr(KP_usingthisdata, "<title>" + ThisItem) - 1    '---------- the top bit to keep
+        iPosv = InStr(KP_usingthisdata, "<title>" + ThisItem + ControlChars.CrLf) - 1    '---------- the top bit to keep
         iPosh = InStr(iPosv, KP_usingthisdata, ControlChars.CrLf)    '---------- the end of this line
         If iPosh < 0 Then
             'This is an empty data set, so .....
@@ -482,9 +482,9 @@ Pens1:
         End If
 
 
-        ' The first occurrence of the old title text anywhere in the data is replaced, from there
-        ' to the end of its line.
-        iPosv = InStr(KP_usingthisdata, OldTitle)    '------------------- the top bit to keep
+        ' The first title line that is the old title is replaced, from just after its "<title>"
+        ' tag to the end of its line.
+        iPosv = InStr(KP_usingthisdata, "<title>" + OldTitle + ControlChars.CrLf) + Len("<title>")    '------------------- the top bit to keep
         iPose = InStr(iPosv, KP_usingthisdata, ControlChars.CrLf)    '------------------- the end of this line
 
         Dim MidString, StringAbove, StringBelow As String
