@@ -201,7 +201,7 @@ Partial Public Class Frm_KpFileEditCreate
         Wkg_Title = Combo_DataSets.Items(ComboIndex).ToString
         Combo_DataSets.Items(ComboIndex) = Trim(NewTxb.Text)
         ' Need to find and replace in the AllFile as well.
-        TitlePosition = InStr(AllFile, Wkg_Title)
+        TitlePosition = InStr(AllFile, "<title>" & Wkg_Title & vbCrLf)
         AllFile = TxReplace(AllFile, Wkg_Title, Trim(NewTxb.Text), TitlePosition)
         SetIsupdated(True)
       End If
