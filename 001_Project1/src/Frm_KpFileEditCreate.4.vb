@@ -377,7 +377,7 @@ Partial Public Class Frm_KpFileEditCreate
           ' We now need to find the end of the current data set
           EndDelete = InStr((StartDelete + 5), AllFile, "<title>")
           If EndDelete < 1 Then
-            EndDelete = Len(AllFile)
+            EndDelete = Len(AllFile) + 1
           End If
           Exit Do
         Else
