@@ -259,6 +259,26 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    ' A set whose title begins with a later set's title comes first: the later set is the one
+    ' loaded and saved.
+    <Fact>
+    Public Sub AKandPDataSetIsLoadedAndSavedByItsWholeTitle()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            File.WriteAllText(DirSupp & "/impexpkp.ctx", File.ReadAllText(DirSupp & "/impexpkp.ctx").Replace("<title>Sports Known 2026", "<title>Intermediate Known 2026 Glider"))
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            f.Txt_SaveTarget.Text = Directory.CreateDirectory("kpsets").FullName
+            f.Txt_SaveFileName.Text = "MySets"
+            f.Txt_TargetYear.Text = "2026"
+            f.Combo_DataSets.SelectedIndex = 1                      ' Intermediate Known 2026
+            Assert.Equal("30", f.Txt_Kf01.Text)
+            f.Txt_Kf02.Text = "27"
+            f.Btn_SaveTheFile.PerformClick()
+            Assert.Contains("<title>Intermediate Known 2026" & vbCrLf & "<knownkfacts> 30 27 33", File.ReadAllText("kpsets/mysets.ctx"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheShippedKandPLibraryIsCurrent_AndSoIsTheUpdateFetched()
         Using TestEnv.Answer(DialogResult.Yes)
