@@ -61,12 +61,12 @@ Public Module TestEnv
 
     ''' <summary>
     ''' While it lives, closes every modal dialog that opens with the given result (Frm_MsgBox's
-    ''' OK, Yes ...). Dispose it to stop answering.
+    ''' OK, Yes ...), the one opened last first. Dispose it to stop answering.
     ''' </summary>
     Public Function Answer(result As DialogResult) As IDisposable
         Dim t As New Timer With {.Interval = 150}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse()
                                    If f.Modal Then f.DialogResult = result : Exit For
                                Next
                            End Sub
