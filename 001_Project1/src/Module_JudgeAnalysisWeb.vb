@@ -162,8 +162,8 @@ Module Module_JudgeAnalysisWeb
                 Frm_ResultsCalculate.Lab_JudgeIdent.Text = JdgHeader & Jsole
                 Frm_ResultsCalculate.Lab_JudgeIdent.Refresh()
 
-                CreateJudgeSubAnalysisTable(JdgCpb, RtnPilotNames, MarkAnomalies,
-                                            ScoreAnomalies, JdgCol, Jindx)
+                CreateJudgeSubAnalysisTable(JdgCpb, RtnPilotNames, ScoreAnomalies,
+                                            MarkAnomalies, JdgCol, Jindx)
 
                 If ContFileYear < 23 Then ' old conreg system
                     JdgHeader = "/ConSys_JudgeAnalysisSingle_PZ.htm"
@@ -220,9 +220,9 @@ Module Module_JudgeAnalysisWeb
                 ' Both calls take the same piece. Mark anomalies use the text up to SAcols0 and
                 ' score anomalies the text from SAcols0 on, so this order keeps the two tables in
                 ' page order.
-                MakeJfile_MarkAnomalies(Sfile6, ScoreAnomalies, JdgCpb, Sm)
+                MakeJfile_MarkAnomalies(Sfile6, MarkAnomalies, JdgCpb, Sm)
 
-                MakeJfile_ScoreAnomalies(Sfile6, MarkAnomalies, JdgCpb, Sm)
+                MakeJfile_ScoreAnomalies(Sfile6, ScoreAnomalies, JdgCpb, Sm)
 
                 MakeJfile_StyleGraphic(Sfile7, Jindx, Sm)
 
