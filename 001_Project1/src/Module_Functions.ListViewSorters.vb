@@ -337,7 +337,7 @@ Partial Module Module_Functions
         Public Function Compare(x As Object, y As Object) As Integer Implements _
                 System.Collections.IComparer.Compare
             ' While LstV_DoNothing is set, every pair is equal and no key is read.
-            If LstV_DoNothing Then Return 0 'Issue 460 no sort
+            If LstV_DoNothing Then Return 0 ' no sort
 
             ' Get the ListViewItems.
             Dim item_x As ListViewItem = DirectCast(x, ListViewItem)
