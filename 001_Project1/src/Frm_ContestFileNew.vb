@@ -267,7 +267,7 @@ Friend Class Frm_ContestFileNew
                     ' "dangerous" for at the filing-system level
 
                     z = LastSlash(MyDialogContest.FileName)
-                    ' This keeps only what follows the last backslash. For example,
+                    ' This keeps only what follows the last slash or backslash. For example,
                     ' "C:\Conx\Spring Open.ctx" gives z = 8 and length 23, so the 15 characters
                     ' "Spring Open.ctx" are kept.
                     TmpStrng = Microsoft.VisualBasic.Right(MyDialogContest.FileName,

@@ -172,7 +172,7 @@ Public Class Frm_FileLocations
 
         For Each FileLocation In MoveFiles
 
-            ' Takes the name after the last backslash, for example "C:\A\b.txt": slash at 5,
+            ' Takes the name after the last slash or backslash, for example "C:\A\b.txt": slash at 5,
             ' length 10, Right 5 gives "b.txt".
             WhereSlash = LastSlash(FileLocation)
             FileName = Microsoft.VisualBasic.Right(FileLocation, Len(FileLocation) - WhereSlash)

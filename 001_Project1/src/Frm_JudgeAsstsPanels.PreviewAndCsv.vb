@@ -93,7 +93,7 @@ Partial Public Class Frm_JudgeAsstsPanels
                     MessageBox.Show(Me, "You haven't set filename!", "Warning!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
                 TxtFileName = SaveFileDialog1.FileName
-                ' This is the position of the last backslash. For example, "C:\Work\a.csv" leaves
+                ' This is the position of the last slash or backslash. For example, "C:\Work\a.csv" leaves
                 ' WorkFolder as "C:\Work" for the next export.
                 DotPos = LastSlash(TxtFileName)
                 WorkFolder = Strings.Left(TxtFileName, DotPos - 1)

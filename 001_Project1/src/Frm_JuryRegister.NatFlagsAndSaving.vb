@@ -389,7 +389,7 @@ Partial Friend Class Frm_JuryRegister
         For Each Fullname In My.Computer.FileSystem.GetFiles(DirPhot)
             If Fullname.EndsWith(".jpg") Then
                 X = LastSlash(Fullname)
-                ' Takes the text between the last backslash and the extension, e.g. "C:\Photos\Ann
+                ' Takes the text between the last slash or backslash and the extension, e.g. "C:\Photos\Ann
                 ' Lee.jpg" gives X = 10 and Namer = Mid(..., 11, 7) = "Ann Lee".
                 Namer = Mid(Fullname, X + 1, Len(Fullname) - X - 4)
                 If NameB = Namer Then

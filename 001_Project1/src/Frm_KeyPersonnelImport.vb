@@ -18,7 +18,7 @@ Public Class Frm_KeyPersonnelImport
             Me.Close()
             Exit Sub
         End If
-        ' Sk is the position of the last backslash, so the Right call keeps just the file name.
+        ' Sk is the position of the last slash or backslash, so the Right call keeps just the file name.
         ' For "C:\a\b.ctx", Sk = 5 and Right takes 10 - 5 = 5 characters, giving "b.ctx".
         Sk = LastSlash(CopyString)
         HdrStrip_1.Text = "  Source file: " & Microsoft.VisualBasic.Right(CopyString, Len(CopyString) - Sk)

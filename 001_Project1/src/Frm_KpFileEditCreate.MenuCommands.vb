@@ -428,8 +428,8 @@ Partial Public Class Frm_KpFileEditCreate
 
     Dim TextStr As String = Txt_ImportFrom.Text
     Dim Cnt As Integer = LastSlash(TextStr)
-    ' With no backslash, the save folder is left unchanged. Otherwise it becomes the text before
-    ' the last backslash, for example "Dir\file.ctx" gives "Dir".
+    ' With no slash or backslash, the save folder is left unchanged. Otherwise it becomes the text before
+    ' the last slash or backslash, for example "Dir\file.ctx" gives "Dir".
     If Cnt > 0 Then Txt_SaveTarget.Text = Strings.Left(TextStr, Cnt - 1)
 
   End Sub

@@ -17,8 +17,8 @@ Partial Friend Class Frm_MainForm
                 System.Threading.Thread.Sleep(1000)
                 Dim Bpos As Integer
                 Bpos = LastSlash(ContestFilePath)
-                ' With no backslash Bpos is 0 and the whole string is kept. Example: in
-                ' "C:\A\Open.ctf" the last backslash is at position 5, which leaves the right 8
+                ' With no slash or backslash Bpos is 0 and the whole string is kept. Example: in
+                ' "C:\A\Open.ctf" the last slash or backslash is at position 5, which leaves the right 8
                 ' characters, "Open.ctf".
                 CnameBare = Microsoft.VisualBasic.Right(ContestFilePath, Len(ContestFilePath) - Bpos)
                 ' Every ".ctf" in the name is replaced, not only the extension.

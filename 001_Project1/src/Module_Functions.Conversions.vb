@@ -33,7 +33,7 @@ Partial Module Module_Functions
             CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-triangle1.png", WebStoreFolder)
             CopyFileToTargetFolder(DirAppc & "/DRARATIA_indexbullet-triangle2.png", WebStoreFolder)
             CopyFileToTargetFolder(DirAppc & "/webpic_bg.jpg", WebStoreFolder)
-            ' Only the text after the last backslash is kept, so this file lands directly in
+            ' Only the text after the last slash or backslash is kept, so this file lands directly in
             ' WebStoreFolder, not in a flags subfolder.
             CopyFileToTargetFolder(DirAppc & "/flags/FAI OfficialFAI16.png", WebStoreFolder)
             CopyFileToTargetFolder(DirAppc & "/cellback_left_50x30_bronze.png", WebStoreFolder)
@@ -51,7 +51,7 @@ Partial Module Module_Functions
     End Function
 
     Public Function CopyFileToTargetFolder(ByVal SourceFile As String, ByVal DestFolder As String) As Boolean
-        ' SourceName is everything after the last backslash, or the whole string if there is none.
+        ' SourceName is everything after the last slash or backslash, or the whole string if there is none.
         Dim ExtPos As Integer = LastSlash(SourceFile)
         Dim SourceName = Right(SourceFile, Len(SourceFile) - ExtPos)
         ' A file that already exists at the destination is never overwritten, so a changed source
