@@ -66,7 +66,7 @@ Partial Public Class Frm_JudgeAsstsPanels
         Dim ColCount As Integer
         Dim TxtRec As String
         Dim TxtFileName As String
-        Dim DotPos As Integer
+        Dim SlashPos As Integer
         Dim SaveFileDialog1 As SaveFileDialog
         Call TableRepData()
         TxtRec = ""
@@ -95,8 +95,8 @@ Partial Public Class Frm_JudgeAsstsPanels
                 TxtFileName = SaveFileDialog1.FileName
                 ' This is the position of the last slash or backslash. For example, "C:\Work\a.csv" leaves
                 ' WorkFolder as "C:\Work" for the next export.
-                DotPos = LastSlash(TxtFileName)
-                WorkFolder = Strings.Left(TxtFileName, DotPos - 1)
+                SlashPos = LastSlash(TxtFileName)
+                WorkFolder = Strings.Left(TxtFileName, SlashPos - 1)
                 Try
                     ' An existing file is deleted first. If the delete fails, nothing is written.
                     If My.Computer.FileSystem.FileExists(TxtFileName) Then My.Computer.FileSystem.DeleteFile(TxtFileName)

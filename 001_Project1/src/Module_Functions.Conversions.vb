@@ -52,8 +52,8 @@ Partial Module Module_Functions
 
     Public Function CopyFileToTargetFolder(ByVal SourceFile As String, ByVal DestFolder As String) As Boolean
         ' SourceName is everything after the last slash or backslash, or the whole string if there is none.
-        Dim ExtPos As Integer = LastSlash(SourceFile)
-        Dim SourceName = Right(SourceFile, Len(SourceFile) - ExtPos)
+        Dim SlashPos As Integer = LastSlash(SourceFile)
+        Dim SourceName = Right(SourceFile, Len(SourceFile) - SlashPos)
         ' A file that already exists at the destination is never overwritten, so a changed source
         ' file does not replace an older copy.
         If Not My.Computer.FileSystem.FileExists(DestFolder & "/" & SourceName) Then
