@@ -4,7 +4,7 @@ Partial Public Class Frm_WebContestTeamReport
     Private Sub DeleteLineLabels(ByRef Rstring As String)
 
         Const SS As String = "<!--"
-        Const CRLF As String = vbLf
+        Const LF As String = vbLf
         Const CR As String = vbCr
 
         Dim L As Boolean
@@ -32,7 +32,7 @@ DO_Again:
                 ' vbCrLf & "<!--a" & vbCrLf gives P2 = 2, Pp = 10 and a Temp 7 long, leaving "x" &
                 ' vbCrLf.
                 P2 = InStrRev(Rstring, CR, P1, CompareMethod.Text)
-                Pp = InStr(P1, Rstring, CRLF, CompareMethod.Text)
+                Pp = InStr(P1, Rstring, LF, CompareMethod.Text)
                 Temp = Mid(Rstring, P2 + 1, Pp - P2 - 1)
                 Rstring = TxReplace(Rstring, Temp, "", P2)
                 ' Continue from where the removed text began, since the string is now shorter.
