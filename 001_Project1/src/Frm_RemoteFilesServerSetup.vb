@@ -374,7 +374,6 @@ Public Class Frm_RemoteFilesServerSetup
 
                 PutFiledRTSdata()                                       ' put the data into the Ftp.ini file in the aerobatics folder
 
-                tablet_hash = LCase(Txt_HashCode.Text)                  ' save the updated tablet hash code
                 PutX("tablet_hashcode", tablet_hash)
                 ' Setting the box raises TextChanged, which marks the form as changed again, so
                 ' IsUpdated must be cleared after this line, not before it.
