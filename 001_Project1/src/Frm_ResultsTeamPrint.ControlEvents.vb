@@ -34,8 +34,7 @@ Partial Public Class Frm_ResultsTeamPrint
         ' The seqs setting is a run of two-digit sequence numbers and the report's sequence
         ' columns start at column 5. With "010203" and SeqExcl 2, the position is 3, so ColExcl =
         ' 5 + 1 = 6.
-        position = InStr(S, CStr(SeqExcl).PadLeft(2, "0"))
-        Do While position Mod 2 = 0 And position > 0 : position = InStr(position + 1, S, CStr(SeqExcl).PadLeft(2, "0")) : Loop
+        position = SeqPairPosition(S, SeqExcl)
         ' If the excluded sequence is not in the list, InStr returns 0 and 4.5 is rounded to even,
         ' giving 4.
         ColExcl = 5 + ((position - 1) / 2)

@@ -35,8 +35,7 @@ Partial Public Class Frm_ResultsTeamPrint
         SeqNos = GetX(trep & "seqs")
         SeqExcl = Val(GetX(trep & "seqexcld"))
         ' Finds where the excluded sequence, padded to two digits, starts a pair in the seqs string.
-        Dim SS As String = GetX(trep & "seqs") : Dim ii = InStr(SS, SeqExcl.ToString.PadLeft(2, CChar("0")))
-        Do While ii Mod 2 = 0 And ii > 0 : ii = InStr(ii + 1, SS, SeqExcl.ToString.PadLeft(2, CChar("0"))) : Loop
+        Dim SS As String = GetX(trep & "seqs") : Dim ii = SeqPairPosition(SS, SeqExcl)
         ' Each sequence takes two characters, so position 5 of "010203" (sequence 3) gives column
         ' 5 + 2 = 7.
         ColExcl = 5 + (ii - 1) / 2

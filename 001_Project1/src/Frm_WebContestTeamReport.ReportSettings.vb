@@ -537,14 +537,11 @@ Partial Public Class Frm_WebContestTeamReport
         SeqExcl = Val(GetX(Rtok & "seqexcld"))
         ColExcl = 0
         If SeqExcl > 0 Then
-            Repno = 0
-            For n As Integer = 1 To Len(ReportSeqs) \ 2
-                If Mid(ReportSeqs, 1 + ((n - 1) * 2), 2) = CStr(SeqExcl).PadLeft(2, "0"c) Then Repno = n
-            Next n
+            Repno = SeqPairPosition(ReportSeqs, SeqExcl)
             ' ColExcl is the report column of the excluded sequence, from its pair position in
-            ' ReportSeqs. For example, with "010203" and SeqExcl 2, "02" is the second pair, giving 7 +
-            ' (2 - 1) = 8. ColExcl stays 0 when no sequence is excluded.
-            If Repno > 0 Then ColExcl = 7 + (Repno - 1)
+            ' ReportSeqs. For example, with "010203" and SeqExcl 2, "02" is found at 3, giving 7 +
+            ' (3 - 1) / 2 = 8. ColExcl stays 0 when no sequence is excluded or it is not listed.
+            If Repno > 0 Then ColExcl = 7 + ((Repno - 1) / 2)
         End If
 
         Call DisplayFiledInfo(sender, e)

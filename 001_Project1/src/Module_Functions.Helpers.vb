@@ -524,6 +524,16 @@ Partial Module Module_Functions
         Return Rmeds
     End Function
 
+    ''' <summary>
+    ''' Where sequence SeqNo starts a pair in Seqs, a run of two-digit sequence numbers, or 0 when
+    ''' it is not there. A match across two pairs is passed over: "020111" and 11 give 5, not 4.
+    ''' </summary>
+    Public Function SeqPairPosition(ByVal Seqs As String, ByVal SeqNo As Integer) As Integer
+        Dim Pos As Integer = InStr(Seqs, CStr(SeqNo).PadLeft(2, "0"c))
+        Do While Pos Mod 2 = 0 And Pos > 0 : Pos = InStr(Pos + 1, Seqs, CStr(SeqNo).PadLeft(2, "0"c)) : Loop
+        Return Pos
+    End Function
+
     Public Function GetRepSeqsLockStatus(ByVal Rsqs As String)
         Dim Lock As String = "Y"
         ' Rsqs holds 2-character sequence numbers. / gives a Double that is rounded to even when
