@@ -680,9 +680,7 @@ Partial Public Class Frm_SequenceImageEditor
       End If
     Else
       If My.Computer.FileSystem.FileExists(DirSeqs & "/" & Lab_Ident.Text) Then
-        Dim f As New FileStream(DirSeqs & "/" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
-        Dim tImg As Image = Bitmap.FromStream(f)
-        SeqImg = New Bitmap(tImg) : tImg.Dispose() : f.Close()
+        SeqImg = GetImage(DirSeqs & "/" & Lab_Ident.Text)
         WkgSeqImg = SeqImg
         ImageIsFromFile = True : SetUpEnables(False) : Btn_ClearGrab.Enabled = False
         HdrStrip_2.Text = ImgSrc1

@@ -197,11 +197,7 @@ Partial Public Class Frm_SequenceImageEditor
         UpdateCombosForStoredSeqs()
 
         ' Read in the bitmap from the file ...
-        Dim fs = New FileStream(DirSeqs & "/" & Lab_Ident.Text, FileMode.Open, FileAccess.Read)
-        Dim FsImg = Image.FromStream(fs)
-        SeqImg = New Bitmap(FsImg)
-        FsImg.Dispose()
-        fs.Close()
+        SeqImg = GetImage(DirSeqs & "/" & Lab_Ident.Text)
         WkgSeqImg = SeqImg
         ImageIsFromFile = True
         SetUpEnables(False)
