@@ -385,7 +385,7 @@ SkipPZ:
         CheckIfChanged()
     End Sub
 
-    Private Sub FormIsClosing() Handles Me.Closing
+    Private Sub FormIsClosing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If IsUpdated = True Then
             Msg_Text = "Some data has been changed ..."
             Msg_Text &= "¦Do you want to save your changes?"
@@ -397,8 +397,9 @@ SkipPZ:
             ' Any answer other than Yes closes the form without writing.
             If Result <> "Y" Then Exit Sub
             ' SaveAll shows its own prompts and may stop without writing if it finds a duplicate
-            ' key.
+            ' key; the form then stays open so the key can be revised.
             SaveAll()
+            If Not OK Then e.Cancel = True
         End If
     End Sub
 End Class

@@ -360,4 +360,16 @@ Public Class MarksTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ClosingKeySettingsWithADuplicateKeyAndYesToSaveKeepsThemOpen()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim k = Project1.My.MyProject.Forms.Frm_KeyMarkSettings
+            k.Show()
+            k.Txt_85.Text = k.Txt_80.Text                            ' 8.5 on the key of 8.0
+            k.Close()                                                ' Yes to save: the duplicate stops the save
+            Assert.True(k.Visible)
+        End Using
+    End Sub
+
 End Class
