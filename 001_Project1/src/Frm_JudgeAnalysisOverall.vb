@@ -189,7 +189,7 @@ Partial Friend Class Frm_JudgeAnalysisOverall
             ' "Y" is the first button, "Lock it". The lock is written and the context file saved
             ' at once, and the row is shown as locked without reloading the list.
             If ShowMessage(Nothing) = "Y" Then
-                Call PutX("seq" & CStr(SeqNo + 1).PadLeft(2, "0") & "_lock", "Y")
+                Call PutX("seq" & Mid(Lstv_Seq.Items(SeqNo).Text, 4, 2) & "_lock", "Y")
                 Call SaveCtxFile()
                 Lstv_Seq.Items(SeqNo).Checked = True
                 Lstv_Seq.Items(SeqNo).SubItems.Item(2).Text = "Locked"
@@ -1910,11 +1910,11 @@ SkipPLine:
         End If
         DumMe = " "
         Jtms = 0
-        ' The file name lists list positions, not sequence numbers: checking rows 1 and 3 gives "
+        ' The file name lists the checked sequence numbers: checking Seq01 and Seq03 gives "
         ' 1+3", and the trailing "+" is cut below.
         For j = 0 To Lstv_Seq.Items.Count - 1
             If Lstv_Seq.Items(j).Checked = True Then                ' these are the seq numbers to study ...
-                DumMe &= CStr(j + 1) & "+"
+                DumMe &= CStr(Val(Mid(Lstv_Seq.Items(j).Text, 4, 2))) & "+"
                 Jtms += 1
             End If
         Next

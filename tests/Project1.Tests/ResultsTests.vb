@@ -457,6 +457,21 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' Sequence 2 alone is FairPlay, so it is the first row: locking that row locks sequence 2
+    <Fact>
+    Public Sub TheOverallAnalysisLocksTheSequenceOfTheRowChecked()
+        Using TestEnv.Answer(DialogResult.Yes)                               ' "Lock it"
+            OpenExample()
+            PutX("seq02_fps", "1") : SaveCtxFile()
+            Dim o = Project1.My.MyProject.Forms.Frm_JudgeAnalysisOverall
+            o.Show()
+            o.Lstv_Seq.Items(0).Checked = True
+            Assert.Equal("Y", GetX("seq02_lock"))
+            Assert.Equal("N", GetX("seq01_lock"))
+            o.Close()
+        End Using
+    End Sub
+
     ' FPS 2: the chief judge (judge 1, first on the panel) does not score; judge 3 puts pilot 2 above
     ' pilot 1, judge 2 ranks as the panel.
     <Fact>
