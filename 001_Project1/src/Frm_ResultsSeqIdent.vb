@@ -14,7 +14,7 @@ Public Class Frm_ResultsSeqIdent
         OK = False
         Lab_SeqInfo1.Text = "Seq" & Format(SeqNum, "00") & ":  " & TempStr & "  " & LevShToLong(TempStr)
         ' Key prefix reused on save; SeqNum 3 gives "seq03_", so the keys become "seq03_title",
-        ' "seq03_type" and "seq03_freetype".
+        ' "seq03_type", "seq03_freetype" and "seq03_porg".
         tf = "seq" & CStr(SeqNum).PadLeft(2, "0"c) & "_"
         TempStr = CStr(GetX(tf & "title"))
         Lab_SeqInfo2.Text = TempStr
@@ -70,9 +70,10 @@ Public Class Frm_ResultsSeqIdent
             FreeSeqInfo = " "
             FreeSeqType = " "
         End If
-        ' Both keys use the tf prefix set in Load, so this must run after Load.
+        ' All three keys use the tf prefix set in Load, so this must run after Load.
         PutX(tf & "type", TempInfo)
         PutX(tf & "freetype", FreeSeqInfo)
+        PutX(tf & "porg", FreeSeqType)
 
         ' The chosen type code is also handed back to the caller through CopyString.
         CopyString = TempInfo

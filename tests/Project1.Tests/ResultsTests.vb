@@ -575,4 +575,17 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AFreeSequenceTypeIsFiledWithItsPowerOrGlider()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim s = Project1.My.MyProject.Forms.Frm_ResultsSeqIdent
+            s.SeqNum = 1
+            s.Show()
+            s.Rad_FreeUnkGlider.Checked = True
+            s.Btn_Continue.PerformClick()
+            Assert.Equal({"Funk", "U", "G"}, {GetX("seq01_type"), GetX("seq01_freetype"), GetX("seq01_porg")})
+        End Using
+    End Sub
+
 End Class
