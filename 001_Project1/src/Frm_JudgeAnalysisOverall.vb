@@ -1371,8 +1371,9 @@ Restart3:
                 ' On abort or problem the loop stops part way; callers test Calc_Abort before
                 ' printing.
                 If Calc_Abort Or Calc_Prblm Then Exit Sub
-                ' build up the data in JdgDat1 with any variation necessary
-                If OK = True Then
+                ' build up the data in JdgDat1 with any variation necessary; a sequence with no
+                ' marks yet leaves the tables of the last calculation, so it is unchecked below
+                If OK = True And InStr(DraratiaCtx, "<marks_" & CStr(SeqNo).PadLeft(2, "0") & "p") > 0 Then
                     Juds = GetX("seq" & CStr(SeqNo).PadLeft(2, "0") & "_judges")
                     jx = 0
                     Do

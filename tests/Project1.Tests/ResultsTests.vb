@@ -472,6 +472,23 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' A locked FairPlay sequence with no marks yet gives the overall analysis no data
+    <Fact>
+    Public Sub TheOverallAnalysisLeavesOutASequenceWithNoMarks()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            PutX("seq02_fps", "1") : PutX("seq02_lock", "Y") : SaveCtxFile()
+            Dim o = Project1.My.MyProject.Forms.Frm_JudgeAnalysisOverall
+            o.Show()
+            o.Lstv_Seq.Items(0).Checked = True
+            o.Menu_Preview.Enabled = True                                       ' as checking a sequence does
+            o.Menu_Preview.PerformClick()
+            Assert.False(o.SomeData)
+            Assert.False(o.Lstv_Seq.Items(0).Checked)
+            o.Close()
+        End Using
+    End Sub
+
     ' FPS 2: the chief judge (judge 1, first on the panel) does not score; judge 3 puts pilot 2 above
     ' pilot 1, judge 2 ranks as the panel.
     <Fact>
