@@ -9,16 +9,15 @@ Partial Public Class Frm_SequenceImageEditor
    Public WithEvents Lab_FunkImg As System.Windows.Forms.Label
    Public WithEvents Lab_FreeImg As System.Windows.Forms.Label
 
-   Private Sub Rad_SortPnum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rad_SortNat.CheckedChanged
+   Private Sub Rad_SortPnum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rad_SortPnum.CheckedChanged, Rad_SortPname.CheckedChanged, Rad_SortNat.CheckedChanged
       ' -----------------------------------------------------------------------------------------
       ' Sub to set the new sort option into the .ctx file
       ' -----------------------------------------------------------------------------------------
       GetxFlags()
       If Rad_SortPnum.Checked Then
          ' Character 11 of Flags holds the sort mode: "N" for pilot number, "n" for nationality,
-         ' and "A" otherwise. Only Rad_SortNat's CheckedChanged is wired to this handler. It fires
-         ' both when that button becomes checked and when it is cleared, so the Else branch covers
-         ' the name sort.
+         ' and "A" otherwise (the name sort). The CheckedChanged of all three sort buttons is wired
+         ' to this handler, so a switch between any two of them is saved.
          Mid(Flags, 11, 1) = "N"
       ElseIf Rad_SortNat.Checked Then
          Mid(Flags, 11, 1) = "n"

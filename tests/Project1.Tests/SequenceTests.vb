@@ -376,6 +376,23 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    ' The example contest sorts pilots by number (Flags character 11 "N") and its sequences by level.
+    <Fact>
+    Public Sub ThePilotSortChosenInTheImageEditorIsSaved()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        Dim f = Frms.Frm_SequenceImageEditor
+        f.Show()
+        Assert.True(f.Rad_SortPnum.Checked And f.Rad_Level.Checked)
+        f.Rad_SortPname.PerformClick()
+        GetxFlags() : Assert.Equal("A", Mid(Flags, 11, 1))
+        f.Rad_SortPnum.PerformClick()
+        GetxFlags() : Assert.Equal("N", Mid(Flags, 11, 1))
+        f.Rad_Title.PerformClick()
+        Assert.True(f.Rad_SortPnum.Checked)
+    End Sub
+
     ''' <summary>Runs a form's print document through a preview controller and counts the pages.</summary>
     Private Shared Function PagesPrinted(Doc As PrintDocument) As Integer
         Dim Preview As New PreviewPrintController
