@@ -393,6 +393,22 @@ Public Class SequenceTests
         Assert.True(f.Rad_SortPnum.Checked)
     End Sub
 
+    <Fact>
+    Public Sub TheGrabFrameTakesTheLeftAndTopFactorsSetInImageQuality()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        Dim q = Frms.Frm_SequenceImageQuality
+        q.Show()
+        q.Chk_1.Checked = True : q.NUD_Left.Value = 1.25D : q.NUD_Top.Value = 1.5D
+        q.Btn_SaveClose.PerformClick()
+        Dim g = Frms.Frm_SequenceImageGrab
+        g.Show()
+        Assert.Equal(1.25, g.LftFactor)
+        Assert.Equal(1.5, g.TopFactor)
+        g.Close()
+    End Sub
+
     ''' <summary>Runs a form's print document through a preview controller and counts the pages.</summary>
     Private Shared Function PagesPrinted(Doc As PrintDocument) As Integer
         Dim Preview As New PreviewPrintController
