@@ -284,7 +284,7 @@ Partial Module Module_Functions
 
                 EndPnt = InStr(StrtPnt, DatFile, vbCrLf) 'first find the exact length of the next line.
                 If EndPnt > 0 Then
-                    TestLn = Mid(DatFile, StrtPnt, EndPnt - StrtPnt - 1) 'Read the next data line up to end point
+                    TestLn = Mid(DatFile, StrtPnt, EndPnt - StrtPnt) 'Read the next data line up to end point
                     StrtPnt = 1 'set starting point.
                     Pnt = 1
 
@@ -301,8 +301,8 @@ Partial Module Module_Functions
                             DatTable(Ix, X1) = Mid(TestLn, StrtPnt, Pnt - StrtPnt)
                             StrtPnt = Pnt + 1
                         Else 'no comma found ... end of the line
-                            If StrtPnt < Len(TestLn) Then
-                                DatTable(Ix, X1) = Mid(TestLn, StrtPnt, Len(TestLn) - StrtPnt)
+                            If StrtPnt <= Len(TestLn) Then
+                                DatTable(Ix, X1) = Mid(TestLn, StrtPnt, Len(TestLn) - StrtPnt + 1)
                             Else
                                 DatTable(Ix, X1) = ""
                             End If

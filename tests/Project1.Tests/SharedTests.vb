@@ -33,6 +33,13 @@ Public Class SharedTests
     End Sub
 
     <Fact>
+    Public Sub PutCSVintoArray_KeepsTheLastFieldOfEachLineWhole()
+        Dim T(0, 0) As String, Cl, Ln As Integer
+        Assert.True(PutCSVintoArray("No,Name" & vbCrLf & "7,Ann Lee" & vbCrLf, T, Cl, Ln))
+        Assert.Equal({"No", "Name", "7", "Ann Lee"}, {T(0, 1), T(0, 2), T(1, 1), T(1, 2)})
+    End Sub
+
+    <Fact>
     Public Sub SequenceComboSort_OrdersByNumberTitleOrLevel()
         NewContest()
         Dim f As New Form With {.Name = "Frm_Test"}
