@@ -363,6 +363,8 @@ Partial Friend Class Frm_JuryRegister
         TempNam = Txt_Jury4first.Text & " " & Txt_Jury4last.Text
         OldNam = GetX(ty & "jury4name1") & " " & GetX(ty & "jury4name2")
         If TempNam <> OldNam And OldNam > "" Then Call CheckPhoto(TempNam, OldNam)
+        ' "Re-edit the name" cleared OK: nothing is committed and IsUpdated stays set.
+        If Not OK Then Exit Sub
 
         PutX(ty & "jury1name1", Txt_Jury1first.Text)
         PutX(ty & "jury1name2", Txt_Jury1last.Text)
@@ -436,9 +438,11 @@ Partial Friend Class Frm_JuryRegister
     End Sub
 
     Private Sub FormIsClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Unsaved edits are committed on any close, including the window's close box.
+        ' Unsaved edits are committed on any close, including the window's close box, unless
+        ' "Re-edit the name" is chosen in the photo query, which keeps the form open.
         If IsUpdated Then
             Call SaveAndClose(sender, e)
+            If Not OK Then e.Cancel = True : Exit Sub
         End If
         SaveCtxFile()
         Frm_MainForm.SetMainMenus_FileOpen(sender, e, True)

@@ -145,6 +145,29 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    ' "Re-edit the name" (Abort) in the photo query keeps the old name and the form open, from
+    ' the Close button and from the close box alike.
+    <Fact>
+    Public Sub ReEditingANameLinkedToAPhotoKeepsTheOldNameAndTheFormOpen()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim j = Frms.Frm_JuryRegister
+            j.Show()
+            j.Txt_Jury1first.Text = "Ann" : j.Txt_Jury1last.Text = "Jury"
+            j.Btn_CloseForm.PerformClick()
+        End Using
+        File.WriteAllText(DirPhot & "/Ann Jury.jpg", "")
+        Using TestEnv.Answer(DialogResult.Abort)
+            Dim j = Frms.Frm_JuryRegister
+            j.Show()
+            j.Txt_Jury1first.Text = "Anne"
+            j.Btn_CloseForm.PerformClick()
+            j.Close()
+            Assert.True(j.Visible)
+        End Using
+        Assert.Equal("Ann", Reopened("officer_jury1name1"))
+    End Sub
+
     <Fact>
     Public Sub MixedLevelGroupIsSavedWithItsSequences()
         Using TestEnv.Answer(DialogResult.Yes)
