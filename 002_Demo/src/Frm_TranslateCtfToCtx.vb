@@ -899,7 +899,7 @@ Public Class Frm_TranslateCtfToCtx
         ' Extract the tablet hash and delimiter data
         Try
             Lbx.Items.Add("<tablet_hashcode>" & Trim(Mid(Txx, 5, 16)) & Chr(13) & Chr(10))
-            Lbx.Items.Add("<tablet_delimiter>" & Trim(Mid(ScoresAdjfs, 21, 3)) & Chr(13) & Chr(10))
+            Lbx.Items.Add("<tablet_delimiter>" & Trim(Mid(Txx, 21, 3)) & Chr(13) & Chr(10))
             Lbx.TopIndex = Lbx.Items.Count - 1
         Catch ex As Exception
             FailCause = "Tablet data"

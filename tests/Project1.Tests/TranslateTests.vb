@@ -38,7 +38,7 @@ Public Class TranslateTests
         For Each Tag In {"<admin_title>Translator Test Contest", "<admin_place>Test Airfield", "<officer_cdname1>Anne",
                          "<officer_cdname2>Director", "<level_03>SPTSports", "<team_02>Blue Team", "<judge02_name2>Dupont",
                          "<pilot003_name2>Martin", "<pilot002_actype>Extra 200", "<seq01_title>Sports Known",
-                         "<seq02_flyorder>003", "<admin_icfn>TestContest"}
+                         "<seq02_flyorder>003", "<admin_icfn>TestContest", "<tablet_delimiter>059"}
             Assert.Contains(Tag & vbCrLf, Ctx)
         Next
         ' Lines are saved sorted by tag.
