@@ -140,8 +140,7 @@ Public Class Frm_HelpSysMain
                 MenuBarItem.ForeColor = Color.Navy
                 MenuBarItem.BackColor = Color.White
                 Me.HelpMenu.Items.Add(MenuBarItem)
-                LFntS = LFntE + 2
-                LFntE = InStr(LFntS, CFile, vbCrLf)
+                Call GetNextMenuItem(CFile, LFntS, LFntE, MenuItem)
             ElseIf MenuItem = "<separator>" Then
                 For Each Lbl As ToolStripMenuItem In Me.HelpMenu.Items
                     If Lbl.Name = TopName Then
