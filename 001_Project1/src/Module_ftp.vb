@@ -64,8 +64,8 @@ Module Module_ftp
                     Myftp.Login(ftp_username, ftp_password)                                  ' this throws error if wrong
                     FtpMsgText = FtpMsgText & "¦  □  Username and password login successful"
                     FtpMsgText = FtpMsgText & "¦          Username = " & ftp_username
-                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = " & Password
-                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = " & ftp_password
+                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = ********"
+                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = ********"
                     ftp_user_basic = True
 
                 Catch ex2 As Exception
@@ -85,8 +85,8 @@ Module Module_ftp
                     Myftp.Login(ftp_username, ftp_password)                                  ' this throws error if wrong
                     FtpMsgText = FtpMsgText & "¦  □  Username and password login successful"
                     FtpMsgText = FtpMsgText & "¦          Username = " & ftp_username
-                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = " & Password
-                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = " & ftp_password
+                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = ********"
+                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = ********"
                     ftp_user_full = True
 
                 End Try
@@ -103,8 +103,8 @@ Module Module_ftp
                     Myftp.Login(ftp_username, ftp_password)                                  ' this throws error if wrong
                     FtpMsgText = FtpMsgText & "¦  □  Username and password login successful"
                     FtpMsgText = FtpMsgText & "¦          Username = " & ftp_username
-                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = " & Password
-                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = " & ftp_password
+                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = ********"
+                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = ********"
                     ftp_user_basic = True
 
                 Catch ex2 As Exception
@@ -124,8 +124,8 @@ Module Module_ftp
                     Myftp.Login(ftp_username, ftp_password)                                  ' this throws error if wrong
                     FtpMsgText = FtpMsgText & "¦  □  Username and password login successful"
                     FtpMsgText = FtpMsgText & "¦          Username = " & ftp_username
-                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = " & Password
-                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = " & ftp_password
+                    If Password > "" Then FtpMsgText = FtpMsgText & "¦          Entered Pw = ********"
+                    FtpMsgText = FtpMsgText & "¦          Decrypted Pw = ********"
                     ftp_user_full = True
 
                 End Try

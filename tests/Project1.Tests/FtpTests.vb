@@ -152,6 +152,26 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub WrongSubFolder_MessageLeavesOutThePassword()
+        NewFolders()
+        Dim server() As String = File.ReadAllLines(DirAppc & "/ftpserver.txt"), shown As String = "", f As New Ftp
+        ftp_host = server(0) : ftp_username = server(1) : ftp_password = "pw-of-aero" : ftp_folder = "no-such-folder"
+        ftp_portnum = "0" : ftp_actpsv = "P"
+        Dim reader As New Timer With {.Interval = 150}
+        AddHandler reader.Tick, Sub()
+                                    For Each m In Application.OpenForms.OfType(Of Frm_MsgBox).Where(Function(x) x.Modal).ToArray()
+                                        shown &= String.Join(" ", m.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                                        m.DialogResult = DialogResult.OK
+                                    Next
+                                End Sub
+        reader.Start()
+        Module_ftp.ConnectFtp(Nothing, EventArgs.Empty, f)
+        reader.Stop()
+        Assert.Contains("Change to specified sub-folder not successful", shown)
+        Assert.DoesNotContain("pw-of-aero", shown)
+    End Sub
+
+    <Fact>
     Public Sub PhotoArchive_FetchesTheArchiveThumbnails()
         NewFolders()
         Dim jpg As New MemoryStream
