@@ -194,8 +194,8 @@ Partial Public Class Frm_WebFilesExplorer
                         sx = InStr(FtpDataFile, DragSource.SelectedItems(ix).Text)
                         ' Each entry holds its flag character directly before the file name, so sx
                         ' - 1 is that flag; a match sets it to "S" so the upload manager treats
-                        ' the file as selected.
-                        If sx > 0 Then Mid(FtpDataFile, sx - 1, 1) = "S" Else Mid(FtpDataFile, sx - 1, 1) = "N"
+                        ' the file as selected, and a name not in the data is added as an "S" entry.
+                        If sx > 0 Then Mid(FtpDataFile, sx - 1, 1) = "S" Else FtpDataFile &= vbCrLf & "S" & DragSource.SelectedItems(ix).Text
                     Next ix
                     StoreFTPdataFile()
                     AutoWasTrue = AutoWebUpload

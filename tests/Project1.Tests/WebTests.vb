@@ -241,6 +241,28 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub Explorer_DropOfALocalFileTheDataFileLacks_UploadsIt()
+        Dim x As Frm_WebFilesExplorer
+        Using f As New Ftp : f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(Folder) : If f.FileExists("drop.htm") Then f.DeleteFile("drop.htm")
+        End Using
+        Using TestEnv.Answer(DialogResult.OK)
+            File.WriteAllText(OpenExample() & "/drop.htm", "drop")
+            SetServer()
+            GetFtpDataFileInfo("Explore")
+            x = Project1.My.MyProject.Forms.Frm_WebFilesExplorer
+            x.Show()
+            FtpTests.WaitFor(Function() Not x.Timer_ftp.Enabled, 30)        ' the server's list has come
+        End Using
+        FtpDataFile = FtpDataFile.Replace("Sdrop.htm", "")                 ' the stored upload data does not hold it
+        x.Lstv_LocalFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "drop.htm").Selected = True
+        x.DragSource = x.Lstv_LocalFiles : x.DragDest = x.LstV_RemoteFiles   ' dragged onto the server list
+        Run(x, "Move_and_Drop")                                             ' the upload closes itself when done
+        FtpTests.WaitFor(Function() Not x.Timer_ftp.Enabled, 30)
+        Assert.Contains("drop.htm", ServerFiles())
+        x.Close()
+    End Sub
+
+    <Fact>
     Public Sub ServerSetups_RoundTripTestsPassOnTheLocalServer()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
