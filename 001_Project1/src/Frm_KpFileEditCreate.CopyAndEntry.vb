@@ -214,8 +214,9 @@ Partial Public Class Frm_KpFileEditCreate
                 Exit Sub
             End If
         End If
-        MaxTime = Val(VaTx3.Text) * 60 + Val(VaTx3.Text)
-        MinTime = Val(VaTx2.Text) * 60 + Val(VaTx2.Text)
+        ' Penalty 10 limits are seconds only, one box each, so no minutes are added in.
+        MaxTime = Val(VaTx3.Text)
+        MinTime = Val(VaTx2.Text)
         DataSetCopy &= "<pen10active>"
         If CBox1.Checked = True Then
             DataSetCopy &= "A" & vbCrLf

@@ -280,6 +280,20 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub PenaltyTenLimitsAreKeptInSeconds()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            f.Chk_Pn10.Checked = True
+            f.Txt_Va12.Text = "5"
+            f.Txt_Va13.Text = "20"
+            f.Menu_CopyKsAndPs.PerformClick()
+            Assert.Contains("<pen10maxval>20" & vbCrLf & "<pen10minval>5" & vbCrLf, f.DataSetCopy)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheShippedKandPLibraryIsCurrent_AndSoIsTheUpdateFetched()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
