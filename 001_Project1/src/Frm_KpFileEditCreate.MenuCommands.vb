@@ -222,7 +222,7 @@ Partial Public Class Frm_KpFileEditCreate
     NewBtn.Visible = False
     Btn_AddNewSet.Enabled = True
     Btn_EditDataSetTitle.Enabled = True
-    Lab_SetNumber.Text = "KP Set № " & Combo_DataSets.Items.Count.ToString.PadLeft(2, "0"c)
+    Lab_SetNumber.Text = "KP Set № " & (Combo_DataSets.SelectedIndex + 1).ToString.PadLeft(2, "0"c)
     Combo_DataSets.Enabled = True
 
     AddNewSet = False

@@ -280,6 +280,22 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub ARenamedKandPDataSetKeepsItsNumber_AndIsTheOneDeleted()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            f.Btn_EditDataSetTitle.PerformClick()                   ' set 01, Sports Known 2026
+            f.NewTxb.Text = "Sports Known 2027"
+            f.NewBtn.PerformClick()
+            Assert.Equal("KP Set № 01", f.Lab_SetNumber.Text)
+            f.Menu_DeleteThisDataSet.PerformClick()
+            Assert.DoesNotContain("<title>Sports Known 2027", f.AllFile)
+            Assert.Contains("<title>Intermediate Known 2026", f.AllFile)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PenaltyTenLimitsAreKeptInSeconds()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
