@@ -400,6 +400,8 @@ Partial Public Class Frm_KpFileEditCreate
     Menu_RestoreLastDataSet.ToolTipText = "Restore To: " & DelDatName
 
     ClearTheForm(sender, e)
+    ' The cleared screen holds no set, so the selection below must not save it over one.
+    SetIsupdated(False)
     FillCombo_DataTitles(sender, e)
     If DestinationSet > (Combo_DataSets.Items.Count - 2) Then
       Combo_DataSets.SelectedIndex = Combo_DataSets.Items.Count - 2

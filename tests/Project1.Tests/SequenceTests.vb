@@ -296,6 +296,21 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub DeletingAKandPDataSetLeavesTheNextSetAsItWas()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            File.AppendAllText(DirSupp & "/impexpkp.ctx", "<title>Advanced Known 2026" & vbCrLf & "<knownkfacts> 40 41" & vbCrLf &
+                                                          "<title>Unlimited Known 2026" & vbCrLf & "<knownkfacts> 50 51" & vbCrLf)
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            f.Combo_DataSets.SelectedIndex = 2                      ' set 03, Advanced Known 2026
+            f.Menu_DeleteThisDataSet.PerformClick()
+            Assert.DoesNotContain("<title>Advanced Known 2026", f.AllFile)
+            Assert.Contains("<title>Unlimited Known 2026" & vbCrLf & "<knownkfacts> 50 51", f.AllFile)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PenaltyTenLimitsAreKeptInSeconds()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
