@@ -403,14 +403,17 @@ Partial Public Class Frm_KpFileEditCreate
     ' The cleared screen holds no set, so the selection below must not save it over one.
     SetIsupdated(False)
     FillCombo_DataTitles(sender, e)
-    If DestinationSet > (Combo_DataSets.Items.Count - 2) Then
-      Combo_DataSets.SelectedIndex = Combo_DataSets.Items.Count - 2
+    ' Once the last set is deleted the new last one is selected, or none when none is left.
+    If DestinationSet > Combo_DataSets.Items.Count Then
+      Combo_DataSets.SelectedIndex = Combo_DataSets.Items.Count - 1
     ElseIf DestinationSet = 1 And Combo_DataSets.Items.Count > 0 Then
       Combo_DataSets.SelectedIndex = 0
     Else
       ' DestinationSet counts from 1 and SelectedIndex from 0.
       Combo_DataSets.SelectedIndex = DestinationSet - 1
     End If
+    ' The change handler sets the label only when the selection moves, so it is set here too.
+    Lab_SetNumber.Text = "KP Set № " & (Combo_DataSets.SelectedIndex + 1).ToString.PadLeft(2, "0"c)
     Make_DatFile(sender, e)
     Populate_Form(sender, e)
 

@@ -311,6 +311,22 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub AfterAKandPDeleteTheSetLeftIsOnShow_AndTheOnlySetCanGo()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            f.Combo_DataSets.SelectedIndex = 1                      ' set 02, Intermediate Known 2026
+            f.Menu_DeleteThisDataSet.PerformClick()
+            Assert.Equal("Sports Known 2026", f.Combo_DataSets.Text)
+            Assert.Equal("KP Set № 01", f.Lab_SetNumber.Text)
+            Assert.Equal("18", f.Txt_Kf01.Text)
+            f.Menu_DeleteThisDataSet.PerformClick()
+            Assert.DoesNotContain("<title>", f.AllFile)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PenaltyTenLimitsAreKeptInSeconds()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
