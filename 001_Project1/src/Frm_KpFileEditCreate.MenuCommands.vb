@@ -611,7 +611,8 @@ Partial Public Class Frm_KpFileEditCreate
       ' AllFile.
       Call File.WriteAllText(Txt_SaveTarget.Text & "/" & Txt_SaveFileName.Text & ".ctx", AllFile & vbCrLf)
     End If
-    SetIsupdated(False)
+    ' A set on show that failed its checks above is not in the file, so it stays unsaved.
+    If OK Then SetIsupdated(False)
 
     Txt_Kf01.Focus()
     Txt_Kf01.SelectionLength = 0

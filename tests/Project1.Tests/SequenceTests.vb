@@ -327,6 +327,23 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub AKandPSetThatFailsItsCheckIsNotShownAsSaved()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim f = Frms.Frm_KpFileEditCreate
+            f.Show()
+            f.Txt_SaveTarget.Text = Directory.CreateDirectory("kpsets").FullName
+            f.Txt_SaveFileName.Text = "MySets"
+            f.Txt_TargetYear.Text = "2026"
+            f.Txt_Kf02.Text = "25"
+            f.Chk_Pn09.Checked = True
+            f.Txt_Va09.Text = "75"                                  ' seconds past 59
+            f.Btn_SaveTheFile.PerformClick()
+            Assert.Equal("Save the file Now", f.Btn_SaveTheFile.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PenaltyTenLimitsAreKeptInSeconds()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
