@@ -32,7 +32,9 @@ Partial Public Class Frm_KPExportImport
         End If
 
         If Rad_DraratiaKP.Checked And Combo_StoredData.Items.Count = 0 Then
-            If Tnum > Combo_StoredData.Items.Count - 1 Then Tnum -= 1
+            ' Tnum is shared with other screens (a pilot list sort leaves 1 to 4), so it is held to
+            ' the list's last index, which with the list empty is -1, no selection.
+            If Tnum > Combo_StoredData.Items.Count - 1 Then Tnum = Combo_StoredData.Items.Count - 1
             Combo_StoredData.SelectedIndex = Tnum
             PreviewImp(sender, e)
             ImpKstyles_CheckedChanged(e, New EventArgs)

@@ -422,6 +422,40 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub EmptyingTheLibraryAfterThePilotListIsSortedLeavesTheScreenUp()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        Tnum = 3                                                    ' as a pilot list sort on last name leaves it
+        Dim Thrown As Exception = Nothing, Left As Integer = -2
+        Dim k = Frms.Frm_KPExportImport
+        AddHandler k.Shown, Sub() k.BeginInvoke(Sub()
+                                                    Try
+                                                        k.menu_DeleteAllKP.PerformClick()
+                                                        Left = k.Combo_StoredData.Items.Count
+                                                    Catch ex As Exception
+                                                        Thrown = ex
+                                                    Finally
+                                                        k.Close()
+                                                    End Try
+                                                End Sub)
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               Dim m = Application.OpenForms.OfType(Of Frm_MsgBox).FirstOrDefault()
+                               If m IsNot Nothing Then m.DialogResult = DialogResult.Yes
+                           End Sub
+        t.Start()
+        Try
+            Frms.Frm_KfactorsAndPenalties.Show()
+            Frms.Frm_KfactorsAndPenalties.MainMenu_ImportKP.PerformClick()
+        Finally
+            t.Stop()
+        End Try
+        Assert.Null(Thrown)
+        Assert.Equal(0, Left)
+    End Sub
+
+    <Fact>
     Public Sub ASequenceDiagramFromTheLibraryIsSavedAsPng()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
