@@ -76,76 +76,70 @@ Start:
                 GoTo Get_Direct_Start
         End Select
 
-        If Ptf = True Then
-            e.Graphics.DrawString(FO_RptHdr(1), FntArial_14B, Brushes.Black, PmrgL, PmrgT + 5)       'LINE  1
-            'Print heading details
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(1), FntArial_14B, Brushes.Black, PmrgL, PmrgT + 5)       'LINE  1
+        'Print heading details
 
-            Yadd = Yadd + 32
-            e.Graphics.DrawString(FO_RptHdr(2), FntArial_12R, Brushes.Black, PmrgL, PmrgT + Yadd)        'Line 2
-            Yadd = Yadd + 25
-            e.Graphics.DrawString(FO_RptHdr(3), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(4), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-            Yadd = Yadd + 14
-            e.Graphics.DrawString(FO_RptHdr(5), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(6), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-            Yadd = Yadd + 14
-            e.Graphics.DrawString(FO_RptHdr(7), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(8), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-            Yadd = Yadd + 14
-            e.Graphics.DrawString(FO_RptHdr(9), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(10), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-            ' On a first page, the heading leaves Yadd at 32 + 25 + 14 + 14 + 14 + 20 = 119 below
-            ' PmrgT.
-            Yadd = Yadd + 20
-        End If
+        Yadd = Yadd + 32
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(2), FntArial_12R, Brushes.Black, PmrgL, PmrgT + Yadd)        'Line 2
+        Yadd = Yadd + 25
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(3), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(4), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+        Yadd = Yadd + 14
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(5), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(6), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+        Yadd = Yadd + 14
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(7), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(8), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+        Yadd = Yadd + 14
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(9), FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
+        If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(10), FntArial_08R, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+        ' On a first page, the heading leaves Yadd at 32 + 25 + 14 + 14 + 14 + 20 = 119 below
+        ' PmrgT.
+        Yadd = Yadd + 20
         TabLine = 1
 Get_Direct_Start:
         '   Print first section on the separate on each page
-        If Ptf = True Then
-            ' The group layout is used only when the selected item starts with "G". The sequence
-            ' list stops at the first empty column 2.
-            If ComboSeq.SelectedItem.ToString.StartsWith("G") Then
-                e.Graphics.DrawString("Group title:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
-                e.Graphics.DrawString(FO_Table(1, 1), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+        ' The group layout is used only when the selected item starts with "G". The sequence
+        ' list stops at the first empty column 2.
+        If ComboSeq.SelectedItem.ToString.StartsWith("G") Then
+            If Ptf = True Then e.Graphics.DrawString("Group title:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_Table(1, 1), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+            Yadd = Yadd + 16
+            If Lab_Version.Text <> "F/O 1st Version" Then
+                If Ptf = True Then e.Graphics.DrawString("Flying Order:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
+                If Ptf = True Then e.Graphics.DrawString(Lab_Version.Text.Replace("F/O ", ""), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
                 Yadd = Yadd + 16
-                If Lab_Version.Text <> "F/O 1st Version" Then
-                    e.Graphics.DrawString("Flying Order:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
-                    e.Graphics.DrawString(Lab_Version.Text.Replace("F/O ", ""), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-                    Yadd = Yadd + 16
-                End If
-                e.Graphics.DrawString("Sequences:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
-                For o = 0 To UBound(FO_Table, 2) - TabLine
-                    SeqTime = FO_Table(2, o + TabLine)
-                    If SeqTime > "" Then
-                        e.Graphics.DrawString(Strings.Left(SeqTime, 3), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-                        ' The first 3 characters go at +120 and everything after the 6th at +160.
-                        ' An entry shorter than 6 characters gives a negative length, and
-                        ' Strings.Right throws on that.
-                        e.Graphics.DrawString(Strings.Right(SeqTime, Len(SeqTime) - 6), FntArial_08B, Brushes.Black, PmrgL + 160, PmrgT + Yadd)
-                        Yadd = Yadd + 16
-                    Else
-                        Exit For
-                    End If
-                Next
             End If
+            If Ptf = True Then e.Graphics.DrawString("Sequences:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
+            For o = 0 To UBound(FO_Table, 2) - TabLine
+                SeqTime = FO_Table(2, o + TabLine)
+                If SeqTime > "" Then
+                    If Ptf = True Then e.Graphics.DrawString(Strings.Left(SeqTime, 3), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+                    ' The first 3 characters go at +120 and everything after the 6th at +160.
+                    ' An entry shorter than 6 characters gives a negative length, and
+                    ' Strings.Right throws on that.
+                    If Ptf = True Then e.Graphics.DrawString(Strings.Right(SeqTime, Len(SeqTime) - 6), FntArial_08B, Brushes.Black, PmrgL + 160, PmrgT + Yadd)
+                    Yadd = Yadd + 16
+                Else
+                    Exit For
+                End If
+            Next
         End If
         ' Every page after this one takes the continuation path.
         RestartHere = 1                     'Next pass is restart after logo
 Next_Seq:
-        If Ptf = True Then
-            If ComboSeq.SelectedItem.ToString.StartsWith("S") Then
-                Yadd = Yadd + 8
-                e.Graphics.DrawString("Sequence title:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
-                e.Graphics.DrawString(FO_Table(1, TabLine), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+        If ComboSeq.SelectedItem.ToString.StartsWith("S") Then
+            Yadd = Yadd + 8
+            If Ptf = True Then e.Graphics.DrawString("Sequence title:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_Table(1, TabLine), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+            Yadd = Yadd + 16
+            If Ptf = True Then e.Graphics.DrawString("Category:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_Table(2, TabLine), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
+            Yadd = Yadd + 16
+            If Lab_Version.Text <> "F/O 1st Version" Then
+                If Ptf = True Then e.Graphics.DrawString("Flying Order:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
+                If Ptf = True Then e.Graphics.DrawString(Lab_Version.Text.Replace("F/O ", ""), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
                 Yadd = Yadd + 16
-                e.Graphics.DrawString("Category:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
-                e.Graphics.DrawString(FO_Table(2, TabLine), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-                Yadd = Yadd + 16
-                If Lab_Version.Text <> "F/O 1st Version" Then
-                    e.Graphics.DrawString("Flying Order:", FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd)
-                    e.Graphics.DrawString(Lab_Version.Text.Replace("F/O ", ""), FntArial_08B, Brushes.Black, PmrgL + 120, PmrgT + Yadd)
-                    Yadd = Yadd + 16
-                End If
             End If
         End If
         Yadd = Yadd + 10
@@ -164,15 +158,15 @@ Next_Seq:
             End If
         Next n
         If RestartHere < 2 Then
-            e.Graphics.DrawString(FO_RptHdr(11), FntArial_08I, Brushes.Black, PmrgL, PmrgT + Yadd)       'Print last line above the table.
-            If s > 0 Then e.Graphics.DrawString(FO_RptHdr(12), FntArial_08I, Brushes.Black, PmrgL + 30, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(13), FntArial_08I, Brushes.Black, PmrgL + 50 + s, PmrgT + Yadd)
-            If ProbFound = True Then e.Graphics.DrawString(FO_RptHdr(21), FntArial_08I, Brushes.Black, PmrgL + 220 + s, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(14), FntArial_08I, Brushes.Black, PmrgL + 250 + s, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(15), FntArial_08I, Brushes.Black, PmrgL + 300 + s, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(16), FntArial_08I, Brushes.Black, PmrgL + 440 + s, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(17), FntArial_08I, Brushes.Black, PmrgL + 530 + s, PmrgT + Yadd)
-            e.Graphics.DrawString(FO_RptHdr(18), FntArial_08I, Brushes.Black, PmrgL + 600 + s, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(11), FntArial_08I, Brushes.Black, PmrgL, PmrgT + Yadd)       'Print last line above the table.
+            If s > 0 And Ptf = True Then e.Graphics.DrawString(FO_RptHdr(12), FntArial_08I, Brushes.Black, PmrgL + 30, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(13), FntArial_08I, Brushes.Black, PmrgL + 50 + s, PmrgT + Yadd)
+            If ProbFound = True And Ptf = True Then e.Graphics.DrawString(FO_RptHdr(21), FntArial_08I, Brushes.Black, PmrgL + 220 + s, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(14), FntArial_08I, Brushes.Black, PmrgL + 250 + s, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(15), FntArial_08I, Brushes.Black, PmrgL + 300 + s, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(16), FntArial_08I, Brushes.Black, PmrgL + 440 + s, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(17), FntArial_08I, Brushes.Black, PmrgL + 530 + s, PmrgT + Yadd)
+            If Ptf = True Then e.Graphics.DrawString(FO_RptHdr(18), FntArial_08I, Brushes.Black, PmrgL + 600 + s, PmrgT + Yadd)
             Yadd = Yadd + 8
         End If
         '-------------------------------------------------
@@ -180,16 +174,17 @@ Next_Seq:
         '-------------------------------------------------
 Restart:
         Do
-            If Ptf = False Then GoTo Fin
             SeqTime = Trim(FO_Table(3, TabLine))
             ' A row whose column 3 matches a group sub-heading gets a shaded heading strip and an
             ' extra 28 units before the pilot row.
             If SeqTime = GrpHdr1 Or SeqTime = GrpHdr2 Or SeqTime = GrpHdr3 Then
                 PrintBGthisline = False
-                BackgroundStrips(e, PmrgL, PmrgT + Yadd, m, 17)
-                e.Graphics.DrawString(SeqTime, FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd + 10)
+                If Ptf = True Then BackgroundStrips(e, PmrgL, PmrgT + Yadd, m, 17)
+                If Ptf = True Then e.Graphics.DrawString(SeqTime, FntArial_08B, Brushes.Black, PmrgL, PmrgT + Yadd + 10)
                 Yadd = Yadd + 28
             End If
+            ' A page before the range takes its rows without drawing them.
+            If Ptf = False Then GoTo Next_Row
             SeqTime = Trim(FO_Table(4, TabLine))
             ' Subtracting the measured width right-aligns the order number so it ends near PmrgL +
             ' 25.
@@ -235,6 +230,7 @@ Restart:
                 o = 0
             End If
             e.Graphics.DrawString(SeqTime, FntArial_10R, Brushes.Black, PmrgL + 600 + o + s, PmrgT + Yadd)
+Next_Row:
             TabLine += 1
             Yadd = Yadd + 18                            'Depends on width of app name - must have 2 or 3 lines
             ' A page ends once fewer than 70 units remain below the current row. Example: with
@@ -269,6 +265,8 @@ Restart:
                             PageCount -= 1          'If last line of last page - take off extra PageCount addition
                             Exit Do
                         End If
+                    Else
+                        Exit Sub                        'Last page of the range printed
                     End If
                 End If
             End If

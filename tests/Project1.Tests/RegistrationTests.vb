@@ -48,6 +48,22 @@ Public Class RegistrationTests
         Return Pc.GetPreviewPageInfo().Length
     End Function
 
+    ''' <summary>Prints a document to the PDF printer, pages First to Last, and returns the text of the printout that holds Word.</summary>
+    Private Shared Function PrintedPages(Doc As PrintDocument, First As Integer, Last As Integer, Word As String) As String
+        Dim Since = Now
+        PrintFirstPage = First : PrintLastPage = Last : PrintCopy = 1 : PrintCopies = 1
+        Doc.PrinterSettings.PrinterName = "PDF"
+        Doc.PrintController = Module_Functions.PagePrintController()
+        SkipDialog = True
+        Doc.Print()
+        Return PrintedPdfText(Word, Since)
+    End Function
+
+    ''' <summary>The names "Zz<number> Word" in a printout's text, in their order.</summary>
+    Private Shared Function Names(Txt As String, Word As String) As List(Of String)
+        Return System.Text.RegularExpressions.Regex.Matches(Txt, "Zz\d+ " & Word).Cast(Of System.Text.RegularExpressions.Match).Select(Function(m) m.Value).ToList()
+    End Function
+
     <Fact>
     Public Sub RegisteringAPilotWritesItsTags()
         Using TestEnv.Answer(DialogResult.Yes)
@@ -314,6 +330,31 @@ Public Class RegistrationTests
             Assert.Equal(6, Fo.Length)
             Assert.Contains("001", Fo)
             Assert.Contains("002", Fo)
+        End Using
+    End Sub
+
+    ' A flying order printed from page 2 to page 2 holds the rows of that page of the whole order
+    <Fact>
+    Public Sub FlyingOrderPrintedFromItsSecondPageHoldsTheRowsOfThatPage()
+        Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString()   ' digits: the PDF sets an "ff" as one ligature
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim Fo = "001002"
+            For n = 5 To 124                                                   ' 122 Sports pilots: three pages
+                Dim k = "pilot" & Format(n, "000") & "_"
+                PutX(k & "name1", "Zz" & n) : PutX(k & "name2", Word) : PutX(k & "lev1", "SPT") : PutX(k & "active", "A")
+                Fo &= Format(n, "000")
+            Next
+            PutX("seq01_flyorder", Fo) : SaveCtxFile()
+            Dim f = Frms.Frm_FO_CreateAll
+            f.Show()
+            f.ComboSeq.SelectedItem = f.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01"))
+            GetxFlags() : Mid(Flags, 38, 1) = "N" : PutxFlags()               ' no title dialog
+            f.ToolStrip_Preview.PerformClick()                                 ' sets the page up as printing does
+            Dim Whole = PrintedPages(f.PrintDocument1, 1, 999, Word).Split(ChrW(12))
+            Assert.NotEmpty(Names(Whole(1), Word))
+            Assert.Equal(Names(Whole(1), Word), Names(PrintedPages(f.PrintDocument1, 2, 2, Word), Word))
+            f.Close()
         End Using
     End Sub
 
