@@ -531,8 +531,8 @@ Public Class Frm_PhotoPrintFormats
 
 ' Pages outside PrintFirstPage to PrintLastPage are laid out with Ptf False, so nothing is drawn.
 ' Control then jumps back here for the next page instead of returning to the print system. Only a
-' drawn page returns with HasMorePages True. In 1-per-page mode PrintItem still advances on a
-' skipped page, so page N always holds the Nth printable row.
+' drawn page with a wanted page after it returns with HasMorePages True. PrintItem still advances
+' on a skipped page, so page N always holds the rows of page N.
 brk:
         ' ----------------------------------------------------------------------------
         '  Page set up
@@ -609,7 +609,7 @@ brk:
                         End If
                         Dim oRectangle As New Rectangle(PmrgL + Space + 2,
                             PmrgT + Yadd - 1, 48, 48)
-                        e.Graphics.DrawImage(oImage, oRectangle)
+                        If Ptf Then e.Graphics.DrawImage(oImage, oRectangle)
                         ' 52 is the 48-wide flag plus a 4-unit gap. The name and role lines shift
                         ' right by it, while the event and date lines do not.
                         PsAdd = 52
@@ -790,6 +790,9 @@ brk:
                     Next
                     If LastItem = True Then Exit For
                 Next
+            Else
+                PrintItem += 20                 'A page outside the range takes its twenty people undrawn
+                If PrintItem >= UBound(TxStore3, 2) Then LastItem = True
             End If
 
             ' The footer starts at 970, below the last caption line at 739 + 175 + 24 = 938.
@@ -807,13 +810,13 @@ brk:
             FooterOfst = 0
         End If
         FooterBuild("")
-        FooterPrint(sender, e)
+        If Ptf Then FooterPrint(sender, e)
 
         PageCount += 1
 
         ' FirstLoop never changes, so the ElseIf branch below is simply the LastItem case.
         If Not LastItem Then
-            If Ptf Then
+            If Ptf And PageCount <= PrintLastPage Then
                 e.HasMorePages = True
                 Exit Sub
             End If

@@ -266,6 +266,34 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    ' Twenty to a page, printed from page 2: the printout holds the people of pages 2 and 3 of the
+    ' whole set; printed to page 1 alone, it is one page
+    <Fact>
+    Public Sub TwentyToAPagePrintedFromItsSecondPageHoldsThePeopleOfThosePages()
+        Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString()   ' digits: the PDF sets an "ff" as one ligature
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            For n = 5 To 34                                                    ' with the example's people, three pages
+                Dim k = "pilot" & Format(n, "000") & "_"
+                PutX(k & "name1", "Zz" & n) : PutX(k & "name2", Word) : PutX(k & "active", "A")
+                Using b As New Bitmap(30, 40) : b.Save(DirPhot & "/Zz" & n & " " & Word & ".jpg", Imaging.ImageFormat.Jpeg) : End Using
+            Next
+            SaveCtxFile()
+            Dim p = Frms.Frm_PhotoPrintFormats
+            p.Show()
+            p.Rad_20pp.Checked = True
+            p.Menu_TitleEdit.PerformClick()
+            p.Btn_SelectAll.PerformClick()
+            p.Menu_Preview.PerformClick()                                      ' builds the list of people and sets the page up
+            p.PrintItem = 0
+            Dim Whole = PrintedPages(p.PrintDocument1, 1, 999, Word).Split(ChrW(12))
+            Assert.NotEmpty(Names(Whole(1), Word))
+            Assert.Equal(Names(Whole(1) & Whole(2), Word), Names(PrintedPages(p.PrintDocument1, 2, 999, Word), Word))
+            PrintFirstPage = 1 : PrintLastPage = 1
+            Assert.Equal(1, PagesOf(p.PrintDocument1))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DisqualifyingAndReinstatingAFigureAreRecorded()
         Using TestEnv.Answer(DialogResult.Yes)
