@@ -471,7 +471,8 @@ Public Class Frm_PhotoPrintFormats
 
         ' TxStore3 is reused here with a print layout. Row 0 holds the event name, the date range
         ' and the page mode ("1" or "20") in column 2. Rows 1 upward hold one selected person
-        ' each: number, name, aircraft or position, short team, long team.
+        ' each: number, name (after the list's 3-character photo mark, "●  " or "□  "), aircraft or
+        ' position, short team, long team.
         ReDim TxStore3(4, 10)
 
         TxStore3(0, 0) = NameEvent
@@ -585,7 +586,7 @@ brk:
             Yadd += 100
             PsAdd = 0
 
-            Nme = TxStore3(1, PrintItem)
+            Nme = Mid(TxStore3(1, PrintItem), 4)
             Pos = Strings.Trim(TxStore3(3, PrintItem))
             Dim TmpStr As String
             TmpStr = TxStore3(2, PrintItem)
@@ -659,7 +660,7 @@ brk:
             'draw the bounding box
             If Ptf Then e.Graphics.DrawRectangle(Pens.Black, PmrgL + Space, PmrgT + Yadd, 402, 566)
 
-            Strg = TxStore3(1, PrintItem)
+            Strg = Mid(TxStore3(1, PrintItem), 4)
             FixBadChrs(Strg, False, False, False)
             Dim oImage1 As Image = Image.FromFile(DirPhot & "/" & Strg & ".jpg")
             ' The photo sits 3 units inside the 402 x 566 box on every side: 3 + 396 + 3 = 402 and
@@ -700,7 +701,7 @@ brk:
                         End If
 
                         Pos = ""
-                        Nme = TxStore3(1, PrintItem)
+                        Nme = Mid(TxStore3(1, PrintItem), 4)
                         FixBadChrs(Nme, False, False, False)
                         PsAdd = 0
 

@@ -251,6 +251,7 @@ Public Class RegistrationTests
 
     <Fact>
     Public Sub BadgeSheetsOfThePeopleWithAPhotoArePrinted()
+        Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString()   ' digits: the PDF sets an "ff" as one ligature
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
             Using b As New Bitmap(300, 400)
@@ -263,6 +264,18 @@ Public Class RegistrationTests
             p.Menu_Preview.PerformClick()
             p.PrintItem = 0
             Assert.True(PagesOf(p.PrintDocument1) > 0)
+            ' One to a page: the page of a person with a photo names him without the list's photo mark.
+            PutX("pilot001_name2", Word) : SaveCtxFile()
+            File.Move(DirPhot & "/John Smith.jpg", DirPhot & "/John " & Word & ".jpg")
+            p.Close()
+            p = Frms.Frm_PhotoPrintFormats
+            p.Show()
+            p.Rad_1pp.Checked = True
+            p.Btn_SelectAll.PerformClick()
+            p.Menu_Preview.PerformClick()
+            Dim Pdf = PrintedPages(p.PrintDocument1, 1, 999, Word)
+            Assert.Contains("John " & Word, Pdf)
+            Assert.DoesNotMatch("[●□]\s*John", Pdf)
         End Using
     End Sub
 
