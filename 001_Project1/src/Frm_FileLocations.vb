@@ -120,8 +120,9 @@ Public Class Frm_FileLocations
 
                 If RadBtn.Checked Then
                     ' Relies on names pairing up: "Rad_BackupFiles" minus "Rad" gives
-                    ' "Txt_BackupFilesFolder". Renaming either control breaks this lookup.
-                    S = "Txt" & RadBtn.Name.Remove(0, 3) & "Folder"
+                    ' "Txt_BackupFilesFolder", and "Rad_ContestFilesCtf" gives "Txt_ContestCtfFolder"
+                    ' as the contest boxes drop "Files". Renaming either control breaks this lookup.
+                    S = "Txt" & RadBtn.Name.Remove(0, 3).Replace("ContestFiles", "Contest") & "Folder"
 
                     SelTxtBox = Pan_Locations.Controls(S)
                     TxBxName = SelTxtBox.Name

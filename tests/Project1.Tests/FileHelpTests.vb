@@ -346,6 +346,21 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
+    Public Sub FileLocationsBrowseForTheContestFilesStartsAtTheirFolder()
+        Dim f = Example()
+        Dim l = Frms.Frm_FileLocations
+        l.Show()
+        For Each r In {l.Rad_ContestFilesCtf, l.Rad_ContestFilesCtx}
+            Using TestEnv.Answer(DialogResult.Cancel)       ' the folder dialog cancelled: its start folder stays
+                r.Checked = True
+                l.Btn_Browse.PerformClick()
+            End Using
+            Assert.Equal(If(r Is l.Rad_ContestFilesCtf, DirCont, DirConx), l.Txt_NewFolder.Text)
+        Next
+        l.Close()
+    End Sub
+
+    <Fact>
     Public Sub RestoreSupportFilesCopiesTheDefaults()
         Dim f = Main()
         File.WriteAllText(DirSupp & "/levels.txt", "<level_01>Mine" & vbCrLf)
