@@ -163,6 +163,8 @@ Public Class Frm_FileLocations
             Exit Sub
         End If
 
+        ' The kind picked may have changed since Browse, so its folder is read again here.
+        IdentifySelectedFolder()
         Application.DoEvents()
 
         FilesMoved = 0
@@ -410,8 +412,8 @@ Public Class Frm_FileLocations
         Dim Boxes As Integer = 0
 
         Btn_MakeChanges.Enabled = False
-        ' Case-insensitive. OldFolderPath is only refreshed by IdentifySelectedFolder, on Shown
-        ' and on Browse.
+        ' Case-insensitive. OldFolderPath is only refreshed by IdentifySelectedFolder, on Shown,
+        ' on Browse and on Make the change.
         If OldFolderPath <> Nothing And UCase(OldFolderPath) = UCase(Txt_NewFolder.Text) Then
             Msg_Text = "Not this one ...¦"
             Msg_Text &= "¦You can't use the same folder!"

@@ -346,6 +346,23 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
+    Public Sub FileLocationsMoveTheKindPickedAfterTheBrowse()
+        Dim f = Example()
+        Dim OldBack = DirBack
+        Dim NewPhot = Directory.CreateDirectory("phot2").FullName.Replace("\", "/")
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim l = Frms.Frm_FileLocations
+            l.Show()
+            l.NewFolderPath = NewPhot : l.Txt_NewFolder.Text = NewPhot     ' as Browse sets it, for the backups
+            l.Rad_PhotoFiles.Checked = True                                ' then the photos are picked
+            l.Btn_MakeChanges.PerformClick()
+            l.Close()
+        End Using
+        Assert.Equal(NewPhot, DirPhot)
+        Assert.Equal(OldBack, DirBack)
+    End Sub
+
+    <Fact>
     Public Sub FileLocationsBrowseForTheContestFilesStartsAtTheirFolder()
         Dim f = Example()
         Dim l = Frms.Frm_FileLocations
