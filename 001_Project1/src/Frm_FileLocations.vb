@@ -324,9 +324,9 @@ Public Class Frm_FileLocations
             ' Mid(S, 7, 7) = "C:\Logs".
             T = Mid(S, Wa + Len(NameStr), IntD - Wa - Len(NameStr))
 
-            ' Replace swaps every occurrence of T in the whole file, not only the one after this
-            ' tag.
-            S = S.Replace(T, NewDirPath)
+            ' Only the tag's own line is swapped: "c:/aerobatics/data" is also the start of the
+            ' <datax> folder.
+            S = S.Replace(NameStr & T, NameStr & NewDirPath)
 
             IO.File.WriteAllText("c:/aerobatics/filelocs5.ctx", S)
 

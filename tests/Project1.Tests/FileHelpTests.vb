@@ -346,6 +346,25 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
+    Public Sub FileLocationsMoveTheOldContestFilesAndKeepTheNewContestFolder()
+        Dim f = Example()
+        Dim OldConx = DirConx
+        Dim NewData = Directory.CreateDirectory("data2").FullName.Replace("\", "/")
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim l = Frms.Frm_FileLocations
+            l.Show()
+            l.Rad_ContestFilesCtf.Checked = True
+            l.NewFolderPath = NewData : l.Txt_NewFolder.Text = NewData
+            l.Btn_MakeChanges.Enabled = True
+            l.Btn_MakeChanges.PerformClick()
+            l.Close()
+        End Using
+        Dim Locs = File.ReadAllText("c:/aerobatics/filelocs5.ctx")
+        Assert.Contains("<data>" & NewData & vbCrLf, Locs)
+        Assert.Contains("<datax>" & OldConx & vbCrLf, Locs)        ' "c:/aerobatics/data" starts it too
+    End Sub
+
+    <Fact>
     Public Sub FileLocationsMoveTheKindPickedAfterTheBrowse()
         Dim f = Example()
         Dim OldBack = DirBack
