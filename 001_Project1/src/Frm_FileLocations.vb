@@ -203,9 +203,9 @@ Public Class Frm_FileLocations
                                 ' below.
                                 FileLocation = ""
                             Case Else
-                                ' Abort only leaves the loop. The setting is still switched below,
-                                ' even if some files stay behind.
-                                Exit For
+                                ' Abort stops the process as a failure below does: files moved so
+                                ' far stay in the new folder, and the setting is not changed.
+                                Exit Sub
                         End Select
                     Else
                         My.Computer.FileSystem.DeleteFile(NewFolderPath & "/" & FileName)

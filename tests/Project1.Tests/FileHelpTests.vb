@@ -382,6 +382,25 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
+    Public Sub FileLocationsAbortAtAnOverwriteKeepsTheOldFolder()
+        Dim f = Example()
+        Dim OldBack = DirBack
+        File.WriteAllText(DirBack & "/Backup1.ctx", "one")
+        Dim NewBack = Directory.CreateDirectory("bak2").FullName.Replace("\", "/")
+        File.WriteAllText(NewBack & "/Backup1.ctx", "two")
+        Using TestEnv.Answer(DialogResult.Abort)            ' Abort at "Overwrite existing file?"
+            Dim l = Frms.Frm_FileLocations
+            l.Show()
+            l.NewFolderPath = NewBack : l.Txt_NewFolder.Text = NewBack
+            l.Btn_MakeChanges.Enabled = True
+            l.Btn_MakeChanges.PerformClick()
+            l.Close()
+        End Using
+        Assert.Equal(OldBack, DirBack)
+        Assert.Contains("<backups>" & OldBack & vbCrLf, File.ReadAllText("c:/aerobatics/filelocs5.ctx"))
+    End Sub
+
+    <Fact>
     Public Sub FileLocationsBrowseForTheContestFilesStartsAtTheirFolder()
         Dim f = Example()
         Dim l = Frms.Frm_FileLocations
