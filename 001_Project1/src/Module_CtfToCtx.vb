@@ -176,6 +176,8 @@ Module Module_CtfToCtx
     Public Function LoadCtxFile()
 
         DraratiaCtx = System.IO.File.ReadAllText(ContestFilePath)
+        ' A last line with no CRLF gets one, as the tag lookups end each value at a CRLF.
+        If Not DraratiaCtx.EndsWith(vbCrLf) Then DraratiaCtx &= vbCrLf
 
         Return Nothing
     End Function

@@ -307,6 +307,17 @@ Public Class FileHelpTests
     End Sub
 
     <Fact>
+    Public Sub AContestWhoseLastLineHasNoLineBreakTakesAChangeToIt()
+        Dim f = Example()
+        ' Saved by an editor that drops the last CRLF: the last line is then "<web_wsfpath>".
+        File.WriteAllText(ContestFilePath, File.ReadAllText(ContestFilePath).TrimEnd(ChrW(13), ChrW(10)))
+        LoadCtxFile()
+        PutX("web_wsfpath", "c:/web")
+        SaveCtxFile()
+        Assert.Contains("<web_wsfpath>c:/web" & vbCrLf, File.ReadAllText(ContestFilePath))
+    End Sub
+
+    <Fact>
     Public Sub EmailCopyCopiesTheContestAndSequenceImages()
         Dim f = Example()
         File.WriteAllText(DirSeqs & "/Q1 DRARATIA v5 Example Contest File.png", "png")
