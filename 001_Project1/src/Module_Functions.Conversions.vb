@@ -128,9 +128,7 @@ Partial Module Module_Functions
                 If Mid(xfile, ok + 6, 5) = "Scale" Then
                     Scale = True
                     Resol = False
-                End If
-            Case Else
-                If Mid(xfile, ok + 6, 5) = "Resol" Then
+                ElseIf Mid(xfile, ok + 6, 5) = "Resol" Then
                     Resol = True
                     Scale = False
                 End If

@@ -521,6 +521,25 @@ Public Class SequenceTests
         g.Close()
     End Sub
 
+    <Fact>
+    Public Sub TheImageQualityFormKeepsTheResolutionFactorsItSaved()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        Dim q = Frms.Frm_SequenceImageQuality
+        q.Show()
+        q.Chk_1.Checked = True : q.Chk_2.Checked = False        ' display resolution factors, not text scale
+        q.NUD_Left.Value = 1.5D
+        q.Btn_SaveClose.PerformClick()
+        q = Frms.Frm_SequenceImageQuality                       ' opened again, as in the next session
+        q.Show()
+        Assert.True(q.Chk_1.Checked)
+        q.Btn_SaveClose.PerformClick()
+        Dim Saved = File.ReadAllText(DirSupp & "/imgfactors.xml")
+        Assert.Contains("<type>Resol</type>", Saved)
+        Assert.Contains("<left>" & Format(1.5D, "0.00") & "</left>", Saved)
+    End Sub
+
     ''' <summary>Runs a form's print document through a preview controller and counts the pages.</summary>
     Private Shared Function PagesPrinted(Doc As PrintDocument) As Integer
         Dim Preview As New PreviewPrintController
