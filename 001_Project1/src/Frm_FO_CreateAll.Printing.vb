@@ -280,8 +280,8 @@ Next_Row:
             End If
         Loop
 
-' Also reached when Ptf is False. The footer is drawn here, then the copy count decides whether
-' another copy follows.
+' Reached at the end of the table, with Ptf False too when the range starts after the last page.
+' The footer is drawn here, then the copy count decides whether another copy follows.
 Fin:    'Must be the end of the table .....
 
         Yadd = Yadd + 18                        'Not sure I need this - perhaps it's for the blue underline
