@@ -1138,9 +1138,9 @@ Public Class Frm_PenaltiesReport
                     Des = Microsoft.VisualBasic.Right(CStr(pensSum), Len(CStr(pensSum)) - 1)
                     If Des.StartsWith(Dc) Then Des = "0" & Des
                     If Val(Des) < 0.5 Then
-                        temp = Microsoft.VisualBasic.Left(CStr(pensSum), 1) & Dc & "0"
+                        temp = CStr(Int(pensSum)) & Dc & "0"
                     Else
-                        temp = Microsoft.VisualBasic.Left(Des, 1) & Dc & "5"
+                        temp = CStr(Int(pensSum)) & Dc & "5"
                     End If
 
                     ' Assign the Average line to the HZ line and set the final answer to average

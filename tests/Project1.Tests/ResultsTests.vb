@@ -605,4 +605,21 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AMinorityHzInARawSequenceTakesTheAverageOfTheOtherMarksToTheHalfPointBelow()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("3", {"75", "80", "80"}, {"70", "70", "70"})
+            PutX("marks_01p001J03", "HZ" & String.Concat(Enumerable.Repeat("80", 9)) & Space(20) & "80") : SaveCtxFile()
+            Dim p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
+            p.Show()
+            p.Rad_ZerosOnly.PerformClick()
+            p.Lstv_Seq.Items(0).Checked = True
+            p.Menu_Preview.Enabled = True
+            p.Menu_Preview.PerformClick()
+            Assert.Equal("Final mark: " & Format(23 / 3, Df3), p.ZeroTab(19, 2))   ' 7.5, 8.0 and the HZ as 7.5
+            p.Close()
+        End Using
+    End Sub
+
 End Class
