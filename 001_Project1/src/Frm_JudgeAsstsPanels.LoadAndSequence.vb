@@ -409,7 +409,7 @@ Partial Public Class Frm_JudgeAsstsPanels
                                 AstN = Mid(TxAsts, 1 + (AnmbrX - 1) * 2, 2)
                                 NumX = LstV_AstReg.Items.Count - 1
                                 AX = 0
-                                Do
+                                Do While AX <= NumX
                                     ' Assistants are matched on column 1, not 2, because the
                                     ' assistant list puts the number before the name detail.
                                     If LstV_AstReg.Items.Item(AX).SubItems(1).Text = AstN Then
@@ -424,7 +424,7 @@ Partial Public Class Frm_JudgeAsstsPanels
 
                                     End If
                                     AX = AX + 1
-                                Loop Until AX > NumX
+                                Loop
                             Else
                                 ' No assistant entry for this slot ends the judge search too; the
                                 ' judge row is already filled.

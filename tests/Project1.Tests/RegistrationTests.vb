@@ -546,4 +546,16 @@ Public Class RegistrationTests
         Assert.True(Archive.All(Function(n) n.StartsWith(NameToHex("zza nineteen"))))
     End Sub
 
+    <Fact>
+    Public Sub PanelWhoseAssistantIsNoLongerRegisteredStillShowsItsJudges()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            PutX("seq01_assts", "01") : SaveCtxFile()                  ' the example registers no assistant
+            Dim f = Frms.Frm_JudgeAsstsPanels
+            f.Show()
+            f.ComboSeq.SelectedIndex = f.ComboSeq.FindString("Seq01")
+            Assert.Equal({"01", "02", "03"}, f.LstV_JdgSeq.Items.Cast(Of ListViewItem).Take(3).Select(Function(i) i.Text))
+        End Using
+    End Sub
+
 End Class
