@@ -268,7 +268,7 @@ Partial Class Frm_PilotToMark
                 End If
 
                 ' or 50 % Tech Director?
-                If Mid(Jdgs, i, 4) = "50AZ" Then
+                If Mid(Jdgs, i - 3, 4) = "50AZ" Then
                     CJmsg = "AZ"
                 End If
             Next i

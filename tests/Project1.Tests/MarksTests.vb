@@ -372,4 +372,16 @@ Public Class MarksTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub APanelWithTheHalfTechDirectorNeedsNoScoringChiefJudgeOnIt()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            PutX("seq01_fps", "4") : PutX("seq01_judges", "02AJ03AJ".PadRight(56) & "50AZ") : SaveCtxFile()
+            Dim p = Project1.My.MyProject.Forms.Frm_PilotToMark
+            p.Show()
+            p.ComboSeqGrp.SelectedIndex = p.ComboSeqGrp.FindString("Seq01")
+            Assert.True(p.Btn_MakeSheet.Enabled)
+        End Using
+    End Sub
+
 End Class
