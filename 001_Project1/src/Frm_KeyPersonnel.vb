@@ -229,7 +229,7 @@ Friend Class Frm_KeyPersonnel
                 TxBx = CType(Item, TextBox)
                 wix = Microsoft.VisualBasic.Strings.Right(TxBx.Name, 2)
                 TxBx.Name = "Txt_Key" & wix
-                If Trim(TxBx.Text) > "" Then PutX(KeyTx & wix, TxBx.Text)
+                If Trim(TxBx.Text) > "" Then PutX(KeyTx & wix, TxBx.Text) Else Delx(KeyTx & wix)
             End If
         Next
     End Sub

@@ -161,6 +161,21 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub KeyPersonClearedFromItsBoxIsGoneWhenTheFormReopens()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim k = Frms.Frm_KeyPersonnel
+            k.Show()
+            k.Txt_Key01.Text = ""                       ' the example's Chief Marshal
+            k.Close()
+            k = Frms.Frm_KeyPersonnel
+            k.Show()
+            Assert.Equal("", k.Txt_Key01.Text)
+            k.Close()
+        End Using
+    End Sub
+
     ' "Re-edit the name" (Abort) in the photo query keeps the old name and the form open, from
     ' the Close button and from the close box alike.
     <Fact>
