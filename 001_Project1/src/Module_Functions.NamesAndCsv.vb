@@ -172,6 +172,8 @@ Partial Module Module_Functions
         '   Ln should be 2 or more.
         '   Cl is not clear at this time, so it is checked and corrected where required.
         OK = True
+        ' A last line with no vbCrLf gets one, so it is counted and read like the lines above it.
+        If InStr(DatFile, vbCrLf) > 0 And Not DatFile.EndsWith(vbCrLf) Then DatFile &= vbCrLf
         ' With no vbCrLf anywhere, LastPnt is 0 and TestLn is empty, so such a file is reported as
         ' having a null line.
         Dim LastPnt As Integer = InStr(DatFile, vbCrLf)
@@ -201,8 +203,7 @@ Partial Module Module_Functions
 
         '(Ln count begins at 1, but the table coding begins with 0, thus we save and use only Ln - 1 lines.)
         StrtPnt = LastPnt + 2
-        ' Ln ends as the number of lines closed by vbCrLf. Text after the last vbCrLf is neither
-        ' counted nor read. For "T" & vbCrLf & "A" & vbCrLf, Ln is 2.
+        ' Ln ends as the number of lines closed by vbCrLf. For "T" & vbCrLf & "A" & vbCrLf, Ln is 2.
         Do
             LastPnt = InStr(StrtPnt, DatFile, vbCrLf) 'Find the end of the next line.
             If LastPnt > 0 Then

@@ -40,6 +40,15 @@ Public Class SharedTests
     End Sub
 
     <Fact>
+    Public Sub PutCSVintoArray_ReadsALastLineWithNoLineBreak()
+        Dim T(0, 0) As String, Cl, Ln As Integer
+        Using TestEnv.Answer(DialogResult.OK)                 ' closes a message, should one show
+            Assert.True(PutCSVintoArray("No,Name" & vbCrLf & "7,Ann Lee", T, Cl, Ln))
+        End Using
+        Assert.Equal("Ann Lee", T(1, 2))
+    End Sub
+
+    <Fact>
     Public Sub SequenceComboSort_OrdersByNumberTitleOrLevel()
         NewContest()
         Dim f As New Form With {.Name = "Frm_Test"}
