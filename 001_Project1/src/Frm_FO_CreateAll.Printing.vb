@@ -244,7 +244,9 @@ Next_Row:
                     GoTo Start                          'Loop back to Start line
                 Else
                     PageCount += 1
-                    If PageCount <= PrintLastPage Then  'Stop here IF more lines to print...
+                    ' Once no rows remain the copy ends at Fin, also past the range's last page: Fin draws
+                    ' the footer and counts the copy.
+                    If PageCount <= PrintLastPage Or TabLine > UBound(FO_Table, 2) Then  'Stop here IF more lines to print...
                         If TabLine <= UBound(FO_Table, 2) Then
                             e.HasMorePages = True
                             Exit Sub

@@ -414,6 +414,30 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    ' 43 Sports pilots fill page 1 with the last row: pages 1 to 1, two copies, print it twice
+    <Fact>
+    Public Sub FlyingOrderWhoseLastRowFillsThePagePrintsEachCopyOfThatPage()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Dim Fo = "001002"
+            For n = 5 To 45
+                Dim k = "pilot" & Format(n, "000") & "_"
+                PutX(k & "name1", "Zz" & n) : PutX(k & "lev1", "SPT") : PutX(k & "active", "A")
+                Fo &= Format(n, "000")
+            Next
+            PutX("seq01_flyorder", Fo) : SaveCtxFile()
+            Dim f = Frms.Frm_FO_CreateAll
+            f.Show()
+            f.ComboSeq.SelectedItem = f.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01"))
+            GetxFlags() : Mid(Flags, 38, 1) = "N" : PutxFlags()               ' no title dialog
+            f.ToolStrip_Preview.PerformClick()                                 ' sets the page up as printing does
+            Assert.Equal(1, PagesOf(f.PrintDocument1))
+            PrintFirstPage = 1 : PrintLastPage = 1 : PrintCopy = 1 : PrintCopies = 2
+            Assert.Equal(2, PagesOf(f.PrintDocument1))
+            f.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PilotOfTheLevelAddedAfterItsOrderWasStoredIsListedWhenTheFlyingOrdersOpen()
         Using TestEnv.Answer(DialogResult.Yes)
