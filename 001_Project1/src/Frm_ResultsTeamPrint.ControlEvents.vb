@@ -178,8 +178,9 @@ Partial Public Class Frm_ResultsTeamPrint
         Xloc = Xloc - 140
         Yloc = Yloc - 70
         ' The load handler is rerun after the designer closes, so the form picks up the report
-        ' changes.
+        ' changes. Shown does not fire again, so the form is marked as showing here.
         Call Frm_TeamResults_Load(sender, e)
+        FormIsShowing = True
     End Sub
 
     Private Sub Toolstrip_Highlight_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Highlight.Click

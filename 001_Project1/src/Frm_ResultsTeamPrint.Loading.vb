@@ -9,7 +9,8 @@ Partial Public Class Frm_ResultsTeamPrint
 
         LocateForm(Me, Xloc, 70, Yloc, 35)
         LoadCtxFile()
-        ' Stays False until the Shown event sets it True.
+        ' Stays False until the Shown event (or, after the designer's rerun of this handler, its
+        ' caller) sets it True.
         FormIsShowing = False
         ReDim ReportLines(1, 1)
 

@@ -324,6 +324,23 @@ Public Class ResultsTests
         Assert.DoesNotContain("Provisional - Provisional", Pdf)
     End Sub
 
+    ' Team results after the report designer (which reruns the form's load) follow the report then chosen
+    <Fact>
+    Public Sub TeamResultsFollowTheReportChosenAfterTheDesigner()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"})
+            PutX("report002_title", "Second") : PutX("report002_seqs", "01") : SaveCtxFile()
+            Dim t = Project1.My.MyProject.Forms.Frm_ResultsTeamPrint, d = Project1.My.MyProject.Forms.Frm_ResultsReportsCreate
+            t.Show()
+            AddHandler d.Shown, Sub() d.Menu_DiscardExit.PerformClick()
+            t.Menu_Designer.PerformClick()
+            t.Combo_Reports.SelectedIndex = 1 - t.Combo_Reports.SelectedIndex
+            Assert.Equal(CInt(Val(Mid(t.Combo_Reports.Text, 4, 2))), ReportNmbr)
+            t.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PenaltiesArePrintedAndTakenOffTheScore()
         Using AnswerFiles("")
