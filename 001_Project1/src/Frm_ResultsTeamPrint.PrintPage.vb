@@ -450,12 +450,13 @@ RestartPoint2:
 
                     Yadd += 16
                     Tnxt += 1
-                    ' Three cases follow. The end of the table closes the team. A full page saves
-                    ' ReStartHere 2 so the next page continues with member Tnxt. An empty rank
-                    ' column on the next row means another member of this team.
+                    ' Three cases follow. The end of the table closes the team. A full page with
+                    ' another member of this team to come saves ReStartHere 2 so the next page
+                    ' continues with member Tnxt. An empty rank column on the next row means
+                    ' another member of this team.
                     If TeamP1 + Tnxt > Trows Then
                         Tnxt = 0
-                    ElseIf Yadd > 0 And Yadd > PrintMaxHeight - 50 Then
+                    ElseIf Yadd > 0 And Yadd > PrintMaxHeight - 50 And TeamDat(Tcols, TeamP1 + Tnxt) = "" Then
                         Yadd += 30
                         If Ptf = True Then Call PageContinued_On(e)
                         ReStartHere = 2

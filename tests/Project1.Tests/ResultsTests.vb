@@ -341,6 +341,34 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ''' <summary>GBR (pilots 1, 2) over FRA (pilots 3, 4) previewed in teams of two, with flags; pages of Height.</summary>
+    Private Function TwoTeams(Title As String, Height As Integer) As Frm_ResultsTeamPrint
+        OpenExample()
+        EnterMarks("3", {"80", "80", "80"}, {"70", "70", "70"}, {"60", "60", "60"}, {"60", "60", "60"})
+        PutX("seq01_flyorder", "001002003004") : PutX("pilot003_lev1", "SPT") : PutX("pilot004_lev1", "SPT") : PutX("pilot004_nat", "FRA")
+        PutX("report001_title", Title) : PutX("report001_chknat", "Y") : SaveCtxFile()
+        Dim t = Project1.My.MyProject.Forms.Frm_ResultsTeamPrint
+        t.Show()
+        t.Txt_TeamMemNo.Text = "2"
+        t.Menu_Preview.PerformClick()
+        PrintMaxHeight = Height : SkipDialog = True
+        Return t
+    End Function
+
+    ' A page full right after GBR's last member: GBR's totals end it and FRA's pilot is printed once
+    <Fact>
+    Public Sub ATeamPageFullAfterTheTeamsLastMemberLeavesTheNextTeamWhole()
+        Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString(), Since = Now.AddSeconds(-2)
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim t = TwoTeams(Word, 170)
+            t.PrintDocument1.PrinterSettings.PrinterName = "PDF"
+            t.PrintDocument1.PrintController = New StandardPrintController
+            t.PrintDocument1.Print()
+            t.Close()
+        End Using
+        Assert.Single(Text.RegularExpressions.Regex.Matches(PrintedPdfText(Word, Since), "Martin"))
+    End Sub
+
     <Fact>
     Public Sub PenaltiesArePrintedAndTakenOffTheScore()
         Using AnswerFiles("")
