@@ -264,9 +264,10 @@ RestartPoint1:
                     If GetX(Rtok & "chknat") = "Y" Then
 
                         Dim Fimg1 As Image = GetFlagImage(Hre2, 48)
-                        ' The team name moves right by 26 only when a flag image was found. The
-                        ' anti-alias mode stays on for the rest of this page's drawing.
-                        If OK Then
+                        ' The team name moves right by 26 only when a flag image was found and the
+                        ' page is printed. The anti-alias mode stays on for the rest of this page's
+                        ' drawing.
+                        If OK And Ptf = True Then
                             Dim Bounds As New Rectangle(PmrgL + OS_Team + 2, PmrgT + Yadd - 4, 20, 20)
                             e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
                             e.Graphics.DrawImage(Fimg1, Bounds)

@@ -369,6 +369,24 @@ Public Class ResultsTests
         Assert.Single(Text.RegularExpressions.Regex.Matches(PrintedPdfText(Word, Since), "Martin"))
     End Sub
 
+    ' Printing from page 2 with flags: GBR's flag (red here), on the page left out, is not on page 2
+    <Fact>
+    Public Sub TeamResultsPrintedFromPage2LeaveOutTheFlagsOfPage1()
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim t = TwoTeams("Overall", 170), App = DirAppc, Pc As New PreviewPrintController
+            DirAppc = DirWork : FileIO.FileSystem.CopyDirectory(App & "/flags", DirAppc & "/flags")
+            Using B As New Drawing.Bitmap(4, 4)
+                Drawing.Graphics.FromImage(B).Clear(Drawing.Color.Red) : B.Save(DirAppc & "/flags/Great BritainGBR48.png")
+            End Using
+            PrintFirstPage = 2 : PrintLastPage = 999 : PrintCopy = 1 : PrintCopies = 1
+            t.PrintDocument1.PrintController = Pc
+            t.PrintDocument1.Print()
+            DirAppc = App : t.Close()
+            Dim P As New Drawing.Bitmap(Pc.GetPreviewPageInfo()(0).Image)
+            Assert.DoesNotContain(Drawing.Color.Red.ToArgb(), From x In Enumerable.Range(0, P.Width) From y In Enumerable.Range(0, P.Height \ 3) Select P.GetPixel(x, y).ToArgb())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PenaltiesArePrintedAndTakenOffTheScore()
         Using AnswerFiles("")
