@@ -198,6 +198,7 @@ Partial Public Class Frm_WebIndexPage
     ''' </summary>
     Private Sub Ckb_BoldItalic_CheckedChanged(sender As Object, e As EventArgs) Handles Ckb_EventBold.CheckedChanged, Ckb_EventItalic.CheckedChanged, Ckb_HeaderBold.CheckedChanged, Ckb_HeaderItalic.CheckedChanged
         ' Bold/unbold, Italic/not italic toggles 
+        If FrmShown = False Then Exit Sub
         Select Case Ckb_HeaderBold.Checked
             Case True : PutX(wtok & "indextitle1bold", "Y")
             Case Else : PutX(wtok & "indextitle1bold", "N")

@@ -159,6 +159,22 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub IndexPage_KeepsTheStoredTitleStyles()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            For Each k In {"1bold", "1italic", "2bold", "2italic"} : PutX("web_indextitle" & k, "Y") : Next
+            SaveCtxFile()
+            Dim p = Project1.My.MyProject.Forms.Frm_WebIndexPage
+            p.Show()
+            Assert.True(p.Ckb_EventBold.Checked And p.Ckb_EventItalic.Checked)
+            Assert.Equal("YY", GetX("web_indextitle2bold") & GetX("web_indextitle2italic"))
+            p.Ckb_EventBold.Checked = False                                   ' the user's click still saves
+            Assert.Equal("NY", GetX("web_indextitle2bold") & GetX("web_indextitle2italic"))
+            p.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WebFilenamesReport_PreviewsAndPrintsEveryReportOverThePages()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
