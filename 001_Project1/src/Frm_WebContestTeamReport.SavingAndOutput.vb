@@ -505,6 +505,7 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
     Private Sub Output_UploadToWeb(sender As Object, e As EventArgs) Handles Output_Upload.Click, Menu_AutoUpload.Click, CtxMenu_OutputUpload.Click
+        OK = True
         CheckWSFmessage(sender, e)
         If OK = False Then Exit Sub
 

@@ -236,6 +236,28 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub Upload_AfterKeepingTheStoreFolder_SendsTheResultsPage()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            SetServer()
+        End Using
+        Using f As New Ftp
+            f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(Folder)
+            If ServerFiles().Contains("results_seq01.htm") Then f.DeleteFile("results_seq01.htm")
+        End Using
+        Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+        r.Show()
+        Dim Answerer As New Timer With {.Interval = 150}                        ' the messages only: the upload form closes itself when done
+        AddHandler Answerer.Tick, Sub() Application.OpenForms.OfType(Of Frm_MsgBox).Where(Function(m) m.Modal).ToList().ForEach(Sub(m) m.DialogResult = DialogResult.OK)
+        Answerer.Start()
+        r.Btn_BrowseContRep.PerformClick()                                      ' not answered Yes: the folder stays
+        Run(r, "Output_UploadToWeb", r.Output_Upload)
+        Answerer.Stop()
+        Assert.Contains("results_seq01.htm", ServerFiles())
+        r.Close()
+    End Sub
+
+    <Fact>
     Public Sub Explorer_KeepsTheDataFileWhole_AsGoneFilesLeave_AndListsNewFilesForUpload()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
