@@ -726,9 +726,12 @@ Module Module_ftp
         Dim stx As String
         Dim yr As String
         Dim stxx As String = ftp_folder
+        Dim Creds() As String = {ftp_host, ftp_username, ftp_password, ftp_type, ftp_portnum, ftp_actpsv}
 
         DownloadOneFtpFile("draratia-v5", "webchampdata.txt", DirSupp, "webchampdata.txt", YNmsg:=True)
         ftp_folder = stxx
+        ftp_host = Creds(0) : ftp_username = Creds(1) : ftp_password = Creds(2)
+        ftp_type = Creds(3) : ftp_portnum = Creds(4) : ftp_actpsv = Creds(5)
 
         Try
             stx = System.IO.File.ReadAllText(DirSupp & "/webchampdata.txt")

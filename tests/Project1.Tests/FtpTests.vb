@@ -172,6 +172,18 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub WebChampData_LeavesTheUsersServerSettings()
+        NewFolders()
+        PutOnServer("draratia-online/draratia-v5", "webchampdata.txt", System.Text.Encoding.ASCII.GetBytes("CIVA " & Today.Year & vbCrLf & "End" & vbCrLf))
+        ftp_host = "ftp.user.example" : ftp_username = "me" : ftp_password = "pw" : ftp_type = "s" : ftp_portnum = "2121" : ftp_folder = "mine" : ftp_actpsv = "A"
+        Using Answer(DialogResult.OK)
+            Module_ftp.GetWebChampData()
+        End Using
+        Assert.Equal("CIVA " & Today.Year, IntDestData(1))
+        Assert.Equal({"ftp.user.example", "me", "pw", "s", "2121", "mine", "A"}, {ftp_host, ftp_username, ftp_password, ftp_type, ftp_portnum, ftp_folder, ftp_actpsv})
+    End Sub
+
+    <Fact>
     Public Sub PhotoArchive_FetchesTheArchiveThumbnails()
         NewFolders()
         Dim jpg As New MemoryStream
