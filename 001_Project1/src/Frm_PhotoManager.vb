@@ -154,6 +154,7 @@ Public Class Frm_PhotoManager
         Dim thisPhoto As Image
         Dim thisPdir As String
 
+        If Combo_ACROphotos.SelectedItem Is Nothing Then Exit Sub
         TxtThis = Combo_ACROphotos.SelectedItem.ToString
         ' Drops the one-character marker and trims the spaces, so "●  Smith" becomes DirPhot &
         ' "\Smith.jpg".

@@ -265,6 +265,18 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub WithNoPhotoStoredThePhotoCopyDialogReturnsToThePhotoManager()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            DraratiaCtx = ""                                        ' a contest with nobody entered yet
+            Dim m = Frms.Frm_PhotoManager
+            m.Show()
+            m.Btn_USB.PerformClick()                                ' the copy dialog, closed at once
+            Assert.Equal("No photos are stored ...", m.Combo_ACROphotos.Items(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BadgeSheetsOfThePeopleWithAPhotoArePrinted()
         Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString()   ' digits: the PDF sets an "ff" as one ligature
         Using TestEnv.Answer(DialogResult.Yes)
