@@ -285,6 +285,7 @@ ShowHelp:
         ' A newly chosen image starts at 50 px, whatever size was used before.
         LogoSize = 50
         GetImage()
+        If Not OK Then LogoNotReadable = True : Pbox_Logo.Image = Nothing : BadImageMessages(sender, e)
         FormatImage()
     End Sub
     Private Sub Rad_LogoON_CheckedChanged(sender As Object, e As EventArgs) Handles Rad_LogoON.CheckedChanged

@@ -642,6 +642,20 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
+    Public Sub ALogoFileThatIsNoImageShowsNoLogo()
+        Dim Bad As String = Path.GetTempFileName() & ".png"
+        File.WriteAllText(Bad, "not an image")
+        Using AnswerFiles(Bad)
+            OpenExample()
+            Dim l = Project1.My.MyProject.Forms.Frm_LogoControl
+            l.Show()
+            l.Btn_Browse.PerformClick()
+            Assert.Null(l.Pbox_Logo.Image)
+            l.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AMissingSequenceTypeIsAskedForAndFiled()
         Using AnswerFiles("")
             Dim Ctx = OpenExample()
