@@ -10,7 +10,7 @@ Public Class Frm_PhotoArchive
     Friend FileBytes, SelBytes, ImpExp_Show As Integer
     Friend ExpSort, ImpSort As Integer
     Friend PicsBytesToGo, PicsTtlNo, PicsBytesTtlSent As Integer
-    Friend FetchFile, SendFile, Wbytes, HasP, HasNoP As Integer
+    Friend SendFile, Wbytes, HasP, HasNoP As Integer
     Friend ArchIntPath, ArchFolder As String
     ''' <summary>
     ''' Index 0 is unused. The remaining entries are lower-case decoded names of archived full-size
@@ -31,8 +31,8 @@ Public Class Frm_PhotoArchive
     Friend Bmp As Bitmap
     Friend MyList As List(Of Limilabs.FTP.Client.FtpItem)
     ''' <summary>
-    ''' Every FTP action creates a new client in this one field, and the background refresh uses it
-    ''' too.
+    ''' Every FTP action of the UI creates a new client in this one field; the background refresh
+    ''' has a client of its own.
     ''' </summary>
     Private Myftp As Limilabs.FTP.Client.Ftp
 
@@ -1274,12 +1274,17 @@ Public Class Frm_PhotoArchive
 
     ''' <summary>
     ''' Runs on a worker thread, so it never touches controls. It reports only through RefreshMsg
-    ''' (and the Msg_ fields), which the timer reads on the UI thread. It shares Myftp, MyList and
-    ''' OK with the UI code.
+    ''' (and the Msg_ fields), which the timer reads on the UI thread. Its Myftp, MyList and FetchFile
+    ''' are its own, so a tab click, a delete or a second refresh meanwhile can't close, replace or
+    ''' move them; the listing is handed to the form's MyList for the import panel. It shares OK
+    ''' with the UI code.
     ''' </summary>
     Private Sub BackgroundArchUpdateThread()
         Dim dummy As New Object
         Dim evtarg As New EventArgs
+        Dim Myftp As Limilabs.FTP.Client.Ftp = Nothing
+        Dim MyList As List(Of Limilabs.FTP.Client.FtpItem)
+        Dim FetchFile As Integer
         Try
             RefreshMsg = "Opening an ftp stream" & Chr(13) & Chr(10) &
                      "with the DRARATIA Online server"
@@ -1294,6 +1299,7 @@ Public Class Frm_PhotoArchive
             End If
 
             MyList = Myftp.GetList()
+            Me.MyList = MyList
 
             'Update the local list of thumbnails
             RefreshMsg = "Lts5"

@@ -203,6 +203,31 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub PhotoArchive_ThumbnailsKeepComingWhileTheUserSwitchesToExport()
+        NewFolders()
+        Dim jpg As String = Path.GetTempFileName()
+        Using b As New Bitmap(71, 101) : b.Save(jpg, Imaging.ImageFormat.Jpeg) : End Using
+        Dim names = Enumerable.Range(1, 30).Select(Function(i) NameToHex("tab switch " & i) & "GBR").ToList()
+        Dim files = names.SelectMany(Function(n) {n & "s.jpg", n & "b.jpg"}).ToList()
+        OnServer("draratia-online/photo_archive", Sub(c) files.ForEach(Sub(n) c.Upload(n, jpg)))
+        Module_Startup.MakeFlagLists()
+        Dim fetched = Function() names.All(Function(n) File.Exists(DirWork & "/photoarchive_thumbs/" & n & "s.jpg"))
+        Try
+            Using Answer(DialogResult.OK)
+                Dim f As New Frm_PhotoArchive With {.ImpExp_Show = 0}
+                f.Show()
+                f.Tab_ImpExpPhotos.SelectedIndex = 1
+                Click(f.Tab_ImpExpPhotos)               ' while the thumbnails come in
+                WaitFor(fetched, 30)
+                f.Close()
+            End Using
+        Finally
+            OnServer("draratia-online/photo_archive", Sub(c) files.ForEach(Sub(n) c.DeleteFile(n)))
+        End Try
+        Assert.True(fetched())
+    End Sub
+
+    <Fact>
     Public Sub PhotoArchive_UploadsAStoredPhoto()
         CloseAll()
         NewWorkDir()
