@@ -614,8 +614,8 @@ Partial Public Class Frm_SequenceImageEditor
          If Not ShowMessage(Me) = "Y" Then Exit Sub
       End If
 
-      ' WkgSeqImg and CopyImage now refer to the same image object.
-      WkgSeqImg = CopyImage
+      ' WkgSeqImg gets its own clone, so a later grab that disposes it leaves CopyImage to paste again.
+      WkgSeqImg = CopyImage.Clone
       Me.Height = CopyImage.Height + 21
       Lab_NoImage.Visible = False
       Vscrollbar.Enabled = False

@@ -488,6 +488,29 @@ Public Class SequenceTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ACopiedImagePastesAgainAfterANewGrab()
+        ASequenceDiagramFromTheLibraryIsSavedAsPng()
+        Dim f = Frms.Frm_SequenceImageEditor
+        f.Btn_CopyImage.PerformClick()
+        Using TestEnv.Answer(DialogResult.Yes)
+            f.Btn_PasteImage.PerformClick()
+        End Using
+        Dim Grab As New Timer With {.Interval = 100}
+        AddHandler Grab.Tick, Sub()
+                                  If Frms.Frm_SequenceImageGrab.Visible Then Grab.Stop() : Frms.Frm_SequenceImageGrab.Btn_Grab.PerformClick()
+                              End Sub
+        Grab.Start()
+        f.Btn_GrabNew.PerformClick()
+        Dim Shown As String
+        Using TestEnv.Answer(DialogResult.Yes)
+            f.Btn_PasteImage.PerformClick()
+            Shown = f.HdrStrip_2.Text
+            f.Close()
+        End Using
+        Assert.Equal(f.ImgSrc4, Shown)
+    End Sub
+
     ' The example contest sorts pilots by number (Flags character 11 "N") and its sequences by level.
     <Fact>
     Public Sub ThePilotSortChosenInTheImageEditorIsSaved()
