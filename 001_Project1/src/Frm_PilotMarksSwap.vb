@@ -77,6 +77,8 @@ Friend Class Frm_PilotMarksSwap
         ' overwrites this value.
         CurrSeq = Val(RawShtInf(0, 1))
 
+        ' With no other pilot in the list there is nothing to swap with.
+        If ComboPilotNames.SelectedItem Is Nothing Then Exit Sub
         Pilot2 = Val(Mid(ComboPilotNames.SelectedItem.ToString, 1, 3))
 
         SetRawShtInf(SequenceNumber, Pilot2)

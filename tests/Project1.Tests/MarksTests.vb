@@ -384,4 +384,19 @@ Public Class MarksTests
         End Using
     End Sub
 
+    ' Swap with no other pilot in the list does nothing
+    <Fact>
+    Public Sub SwapWithNoOtherPilotDoesNothing()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            PutX("pilot002_active", "N") : SaveCtxFile()             ' pilot 1 alone in sequence 1
+            Project1.My.MyProject.Forms.Frm_PilotToMark.Show()
+            OpenSheet(1)
+            Dim w = Project1.My.MyProject.Forms.Frm_PilotMarksSwap
+            w.Show()                                                 ' as the sheet's Swap Pilots opens it
+            w.Btn_Swap.PerformClick()
+            Assert.True(w.Visible)
+        End Using
+    End Sub
+
 End Class
