@@ -375,8 +375,8 @@ Partial Class Frm_PilotToMark
             acg = GetX("group" & SelGrp.ToString.PadLeft(2, "0") & "_seqs")
 
             'Make PilotDat array ready to receive data
-            Ptotal = UBound(FoGrp)
             GetxGrpFO(FO_Group_initialised, SelGrp)
+            Ptotal = UBound(FoGrp)
             ' When a group order is stored, row n of PilotDat is slot n of FoGrp.
             ReDim PilotDat(7, FO_Group_initialised)
 
