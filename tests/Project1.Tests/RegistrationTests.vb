@@ -64,6 +64,25 @@ Public Class RegistrationTests
         Return System.Text.RegularExpressions.Regex.Matches(Txt, "Zz\d+ " & Word).Cast(Of System.Text.RegularExpressions.Match).Select(Function(m) m.Value).ToList()
     End Function
 
+    ''' <summary>The example with Sports pilots 5 to Last ("Zz<number> Name2") added to sequence 1's flying order, previewed in the flying orders form.</summary>
+    Private Shared Function SportsFlyingOrder(Last As Integer, Name2 As String) As Frm_FO_CreateAll
+        OpenExample()
+        Dim Fo = "001002"
+        For n = 5 To Last
+            Dim k = "pilot" & Format(n, "000") & "_"
+            PutX(k & "name1", "Zz" & n) : PutX(k & "lev1", "SPT") : PutX(k & "active", "A")
+            If Name2 > "" Then PutX(k & "name2", Name2)
+            Fo &= Format(n, "000")
+        Next
+        PutX("seq01_flyorder", Fo) : SaveCtxFile()
+        Dim f = Frms.Frm_FO_CreateAll
+        f.Show()
+        f.ComboSeq.SelectedItem = f.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01"))
+        GetxFlags() : Mid(Flags, 38, 1) = "N" : PutxFlags()               ' no title dialog
+        f.ToolStrip_Preview.PerformClick()                                 ' sets the page up as printing does
+        Return f
+    End Function
+
     <Fact>
     Public Sub RegisteringAPilotWritesItsTags()
         Using TestEnv.Answer(DialogResult.Yes)
@@ -406,19 +425,7 @@ Public Class RegistrationTests
     Public Sub FlyingOrderPrintedFromItsSecondPageHoldsTheRowsOfThatPage()
         Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString()   ' digits: the PDF sets an "ff" as one ligature
         Using TestEnv.Answer(DialogResult.Yes)
-            OpenExample()
-            Dim Fo = "001002"
-            For n = 5 To 124                                                   ' 122 Sports pilots: three pages
-                Dim k = "pilot" & Format(n, "000") & "_"
-                PutX(k & "name1", "Zz" & n) : PutX(k & "name2", Word) : PutX(k & "lev1", "SPT") : PutX(k & "active", "A")
-                Fo &= Format(n, "000")
-            Next
-            PutX("seq01_flyorder", Fo) : SaveCtxFile()
-            Dim f = Frms.Frm_FO_CreateAll
-            f.Show()
-            f.ComboSeq.SelectedItem = f.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01"))
-            GetxFlags() : Mid(Flags, 38, 1) = "N" : PutxFlags()               ' no title dialog
-            f.ToolStrip_Preview.PerformClick()                                 ' sets the page up as printing does
+            Dim f = SportsFlyingOrder(124, Word)                               ' 122 Sports pilots: three pages
             Dim Whole = PrintedPages(f.PrintDocument1, 1, 999, Word).Split(ChrW(12))
             Assert.NotEmpty(Names(Whole(1), Word))
             Assert.Equal(Names(Whole(1), Word), Names(PrintedPages(f.PrintDocument1, 2, 2, Word), Word))
@@ -430,19 +437,7 @@ Public Class RegistrationTests
     <Fact>
     Public Sub FlyingOrderWhoseLastRowFillsThePagePrintsEachCopyOfThatPage()
         Using TestEnv.Answer(DialogResult.Yes)
-            OpenExample()
-            Dim Fo = "001002"
-            For n = 5 To 45
-                Dim k = "pilot" & Format(n, "000") & "_"
-                PutX(k & "name1", "Zz" & n) : PutX(k & "lev1", "SPT") : PutX(k & "active", "A")
-                Fo &= Format(n, "000")
-            Next
-            PutX("seq01_flyorder", Fo) : SaveCtxFile()
-            Dim f = Frms.Frm_FO_CreateAll
-            f.Show()
-            f.ComboSeq.SelectedItem = f.ComboSeq.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("Seq01"))
-            GetxFlags() : Mid(Flags, 38, 1) = "N" : PutxFlags()               ' no title dialog
-            f.ToolStrip_Preview.PerformClick()                                 ' sets the page up as printing does
+            Dim f = SportsFlyingOrder(45, "")
             Assert.Equal(1, PagesOf(f.PrintDocument1))
             PrintFirstPage = 1 : PrintLastPage = 1 : PrintCopy = 1 : PrintCopies = 2
             Assert.Equal(2, PagesOf(f.PrintDocument1))
