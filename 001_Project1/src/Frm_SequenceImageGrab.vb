@@ -62,10 +62,12 @@ Public Class Frm_SequenceImageGrab
         ' tl stays empty only when no position was saved, because Val("") is 0 and the clamp
         ' leaves it alone. Then the default frame is used.
         If tl > "" Then
-            HlocX = Val(tl) * LftFactor
-            HlocY = Val(tt) * TopFactor
-            Rwide = Val(GetX(timg & "wide")) * WidFactor
-            Rhigh = Val(GetX(timg & "high")) * HgtFactor
+            ' The saved frame is in the form's own pixels, as FormIsClosing wrote it, so no factor
+            ' is applied to it again.
+            HlocX = Val(tl)
+            HlocY = Val(tt)
+            Rwide = Val(GetX(timg & "wide"))
+            Rhigh = Val(GetX(timg & "high"))
         Else
             Rwide = 462 : Rhigh = 648
             ' This keeps the default frame plus its 50 px of header and margin within LCD.Height.

@@ -545,6 +545,27 @@ Public Class SequenceTests
     End Sub
 
     <Fact>
+    Public Sub TheGrabFrameReopensWhereAndAsLargeAsItWasClosedAt125Percent()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+        End Using
+        Dim q = Frms.Frm_SequenceImageQuality
+        q.Show()
+        q.Rad_125.Checked = True                                ' text scale 125 %
+        q.Btn_SaveClose.PerformClick()
+        Dim g = Frms.Frm_SequenceImageGrab
+        g.Show()
+        FtpTests.WaitFor(Function() g.Width = g.Rwide + 20, 5)  ' the frame drawn
+        Dim Closed = g.Bounds
+        g.Close()
+        g = Frms.Frm_SequenceImageGrab
+        g.Show()
+        Assert.Equal(Closed.X + 5, g.HlocX)
+        Assert.Equal(Closed.Width - 20, g.Rwide)
+        g.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheImageQualityFormKeepsTheResolutionFactorsItSaved()
         Using TestEnv.Answer(DialogResult.Yes)
             OpenExample()
