@@ -445,6 +445,8 @@ PrintFoot:
         Xlen = GetStringWide(FntArial_08B, str)
         ' Example: a width of 1500 with PrintMaxWidth 700 gives Int(2.14) + 1 = 3 lines.
         Breaks = Int(Xlen / PrintMaxWidth) + 1
+        ' Room for every line, and one empty entry after the last to end the drawing loops.
+        ReDim Preserve TxStore1(1, Breaks + 1)
         If Breaks = 1 Then Exit Sub ' Does not take up more than one line ...
 
         ' Break text into multiple lines

@@ -592,6 +592,24 @@ Public Class RegistrationTests
         Assert.True(Archive.All(Function(n) n.StartsWith(NameToHex("zza nineteen"))))
     End Sub
 
+    ' 40 registered judges: their list wraps to more than 8 lines on the panels report
+    <Fact>
+    Public Sub PanelsReportWithALongListOfJudgesPrints()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            For n = 4 To 40
+                PutX("judge" & Format(n, "00") & "_name1", "Judgefirst" & n) : PutX("judge" & Format(n, "00") & "_name2", "Longsurname")
+            Next
+            SaveCtxFile()
+            Dim f = Frms.Frm_JudgeAsstsPanels
+            f.Show()
+            f.Menu_TitleEdit.PerformClick()                                  ' no title dialog
+            f.Output_Preview.PerformClick()                                  ' sets the page up
+            Assert.True(PagesOf(f.PrintDocument1) > 0)
+            f.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PanelWhoseAssistantIsNoLongerRegisteredStillShowsItsJudges()
         Using TestEnv.Answer(DialogResult.Yes)
