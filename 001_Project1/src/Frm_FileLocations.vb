@@ -204,7 +204,10 @@ Public Class Frm_FileLocations
                                 FileLocation = ""
                             Case Else
                                 ' Abort stops the process as a failure below does: files moved so
-                                ' far stay in the new folder, and the setting is not changed.
+                                ' far are moved back, and the setting is not changed.
+                                For Each Moved As String In MoveFiles
+                                    If Not My.Computer.FileSystem.FileExists(Moved) Then My.Computer.FileSystem.MoveFile(NewFolderPath & "/" & Mid(Moved, LastSlash(Moved) + 1), Moved)
+                                Next
                                 Exit Sub
                         End Select
                     Else
@@ -230,8 +233,10 @@ Public Class Frm_FileLocations
                 Msg_BtnDlg = "I"
                 Msg_Type = "I"
                 Dim E2 = ShowMessage(Me)
-                ' Files moved before the failure stay in the new folder, and the setting is not
-                ' changed.
+                ' Files moved before the failure are moved back, and the setting is not changed.
+                For Each Moved As String In MoveFiles
+                    If Not My.Computer.FileSystem.FileExists(Moved) Then My.Computer.FileSystem.MoveFile(NewFolderPath & "/" & Mid(Moved, LastSlash(Moved) + 1), Moved)
+                Next
                 Exit Sub
 
             End Try

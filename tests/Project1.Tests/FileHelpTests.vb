@@ -411,6 +411,26 @@ Public Class FileHelpTests
         Assert.Contains("<backups>" & OldBack & vbCrLf, File.ReadAllText("c:/aerobatics/filelocs5.ctx"))
     End Sub
 
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub FileLocationsAMoveStoppedPartwayMovesTheOthersBack(Abort As Boolean)
+        Dim f = Example()
+        File.WriteAllText(DirBack & "/Backup1.ctx", "one") : File.WriteAllText(DirBack & "/Backup2.ctx", "two")
+        Dim NewBack = Directory.CreateDirectory("bak2").FullName.Replace("\", "/")
+        ' In the way of the last file listed, once the others have moved: a folder ("Can't handle
+        ' the file") or a file (Abort at "Overwrite existing file?").
+        Dim InTheWay = NewBack & "/" & Path.GetFileName(Directory.GetFiles(DirBack).Last())
+        If Abort Then File.WriteAllText(InTheWay, "kept") Else Directory.CreateDirectory(InTheWay)
+        Using TestEnv.Answer(If(Abort, DialogResult.Abort, DialogResult.OK))
+            Dim l = Frms.Frm_FileLocations
+            l.Show()
+            l.NewFolderPath = NewBack : l.Txt_NewFolder.Text = NewBack
+            l.Btn_MakeChanges.Enabled = True
+            l.Btn_MakeChanges.PerformClick()
+            l.Close()
+        End Using
+        Assert.True(File.Exists(DirBack & "/Backup1.ctx") And File.Exists(DirBack & "/Backup2.ctx"))
+    End Sub
+
     <Fact>
     Public Sub FileLocationsBrowseForTheContestFilesStartsAtTheirFolder()
         Dim f = Example()
