@@ -750,7 +750,7 @@ Module Module_ftp
                     X = X + 1
                 End If
                 sp = y + 2
-            Loop
+            Loop While y > 0
 
             ' COde below identifies old data files for previous years
 

@@ -184,6 +184,22 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub WebChampData_AFileWithNoLineBreakIsReadToItsEnd()
+        NewFolders()
+        PutOnServer("draratia-online/draratia-v5", "webchampdata.txt", System.Text.Encoding.ASCII.GetBytes("CIVA " & Today.Year))
+        ' On a thread of its own, so that a read that never ends fails the test.
+        Dim T As New Threading.Thread(Sub()
+                                          Using Answer(DialogResult.OK)
+                                              Module_ftp.GetWebChampData()
+                                          End Using
+                                      End Sub) With {.IsBackground = True}
+        T.Start()
+        Dim Ended As Boolean = T.Join(20000)
+        If Not Ended Then T.Abort()
+        Assert.True(Ended)
+    End Sub
+
+    <Fact>
     Public Sub PhotoArchive_FetchesTheArchiveThumbnails()
         NewFolders()
         Dim jpg As New MemoryStream
