@@ -76,6 +76,7 @@ Module Module_ftp
 
                     Myftp = New Ftp
                     Myftp.SSLConfiguration.EnabledSslProtocols = Security.Authentication.SslProtocols.Tls12
+                    If ftp_actpsv = "A" Then Myftp.Mode = FtpMode.Active
 
                     Myftp.Connect(ftp_host)                                                 '  connect without port number
                     Myftp.AuthTLS()
@@ -115,6 +116,7 @@ Module Module_ftp
 
                     Myftp = New Ftp
                     Myftp.SSLConfiguration.EnabledSslProtocols = Security.Authentication.SslProtocols.Tls12
+                    If ftp_actpsv = "A" Then Myftp.Mode = FtpMode.Active
 
                     Myftp.Connect(ftp_host, CInt(Portnum))                              ' now try sftp.
                     Myftp.AuthTLS()

@@ -171,6 +171,18 @@ Public Class FtpTests
         Assert.DoesNotContain("pw-of-aero", shown)
     End Sub
 
+    <Theory, InlineData("0"), InlineData("21")>
+    Public Sub ActiveMode_IsKeptByTheTlsRetry(Port As String)
+        NewFolders()
+        Dim f As New Ftp
+        ' Nothing listens there, so the plain login fails and the TLS retry runs (and fails too).
+        ftp_host = "127.0.0.2" : ftp_username = "aero" : ftp_password = "pw" : ftp_folder = "" : ftp_portnum = Port : ftp_actpsv = "A"
+        Using Answer(DialogResult.OK)
+            Module_ftp.ConnectFtp(Nothing, EventArgs.Empty, f)
+        End Using
+        Assert.Equal(FtpMode.Active, f.Mode)            ' f is now the retry's client
+    End Sub
+
     <Fact>
     Public Sub WebChampData_LeavesTheUsersServerSettings()
         NewFolders()
