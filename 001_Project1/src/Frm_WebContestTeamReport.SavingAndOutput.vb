@@ -265,12 +265,13 @@ Partial Public Class Frm_WebContestTeamReport
     End Sub
 
     ''' <summary>
+    ''' The form stays open when the save fails (OK False, a report checked without its title).
     ''' Closing raises FormClosing, which runs Sub_SaveStay again only while IsUpdated is still set.
     ''' </summary>
     Private Sub SaveClose_Click(sender As Object, e As EventArgs) Handles Btn_CloseForm.Click
         KeepGoing = False
         Sub_SaveStay(sender, e, ReportNmbr)
-        If KeepGoing = False Then Me.Close()
+        If KeepGoing = False And OK Then Me.Close()
     End Sub
 
     ''' <summary>

@@ -126,6 +126,22 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub SaveAndClose_WithTheReportTitleEmpty_StaysOpen_AndSavesOnceItIsGiven()
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            Dim r = Project1.My.MyProject.Forms.Frm_WebContestTeamReport
+            r.Show()
+            r.Chk_RunContestResults.Checked = True : r.Txt_ContRepTitle.Text = ""
+            r.Btn_CloseForm.PerformClick()
+            Assert.True(r.Visible)                                               ' the title is asked for
+            r.Txt_ContRepTitle.Text = "Overall results"
+            r.Btn_CloseForm.PerformClick()
+            Assert.False(r.Visible)
+            Assert.Equal("Overall results", GetX("web_mainrpt01"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub IndexPage_ListsThePostedItems_AndKeepsThemInTheContestFile()
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
