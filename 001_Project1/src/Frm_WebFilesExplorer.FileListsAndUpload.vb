@@ -250,7 +250,7 @@ Partial Public Class Frm_WebFilesExplorer
         Lab_ExtFileData.Text = "In progress" : Lab_ExtFileData.Refresh()
 
         LstV_RemoteFiles.ListViewItemSorter = Nothing
-        ' EndUpdate for this list is called in FtpDone once the listing has arrived.
+        ' EndUpdate for this list is called in FtpDone once the listing has arrived or failed.
         LstV_RemoteFiles.BeginUpdate()
         While LstV_RemoteFiles.Items.Count > 0
             LstV_RemoteFiles.Items.Item(0).Remove()
@@ -301,7 +301,7 @@ Partial Public Class Frm_WebFilesExplorer
             Case "Working" : Lab_EmptyServerFolder.Text = "Fetching list of files ..." : Lab_EmptyServerFolder.Visible = True
                 Lab_EmptyServerFolder.Refresh() : Exit Sub
             Case "Failed"
-                Trigger = "" : Timer_ftp.Stop()
+                Trigger = "" : Timer_ftp.Stop() : LstV_RemoteFiles.EndUpdate()
                 Lab_EmptyServerFolder.BackColor = Color.MistyRose : Lab_EmptyServerFolder.Text = "Connection not successful"
                 Lab_EmptyServerFolder.Visible = True : Lab_EmptyServerFolder.Refresh() : Exit Sub
             ' Reached on "Dunnit". MyList is assigned before Trigger takes that value.

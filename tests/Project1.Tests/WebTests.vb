@@ -317,6 +317,25 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub Explorer_AfterAFailedConnection_TheServerListIsNotLeftFrozen()
+        Dim x As Frm_WebFilesExplorer
+        Dim L As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0) : L.Start()
+        Dim Port As String = CStr(CType(L.LocalEndpoint, Net.IPEndPoint).Port) : L.Stop()             ' a local port nothing listens on
+        Using TestEnv.Answer(DialogResult.OK)
+            OpenExample()
+            SetServer()
+            Dim s = Project1.My.MyProject.Forms.Frm_WebServerSetUp
+            s.Show() : s.Txt_FtpPort.Text = Port : s.Btn_Save.PerformClick() : s.Close()
+            x = Project1.My.MyProject.Forms.Frm_WebFilesExplorer
+            x.Show()
+            FtpTests.WaitFor(Function() Not x.Timer_ftp.Enabled, 30)
+        End Using
+        Assert.Equal("Connection not successful", x.Lab_EmptyServerFolder.Text)
+        Assert.False(x.LstV_RemoteFiles.Items.Add("a.htm").Bounds.IsEmpty)     ' a row put in the list is laid out
+        x.Close()
+    End Sub
+
+    <Fact>
     Public Sub ServerSetups_RoundTripTestsPassOnTheLocalServer()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
