@@ -191,7 +191,7 @@ Partial Public Class Frm_WebFilesExplorer
                     FTPdataFileCopy = FtpDataFile
                     ' Every selected local file is flagged, not only the dragged one.
                     For ix = 0 To DragSource.SelectedItems.Count - 1
-                        sx = InStr(FtpDataFile, DragSource.SelectedItems(ix).Text)
+                        sx = FtpDataEntryPos(DragSource.SelectedItems(ix).Text)
                         ' Each entry holds its flag character directly before the file name, so sx
                         ' - 1 is that flag; a match sets it to "S" so the upload manager treats
                         ' the file as selected, and a name not in the data is added as an "S" entry.

@@ -42,7 +42,7 @@ Partial Public Class Frm_WebFilesExplorer
                 ' For "C:\Web\res.htm" n is 7 and TempString2 becomes "res.htm".
                 n = LastSlash(FileTitle)       'finds position of first backslash starting from the right
                 TempString2 = Microsoft.VisualBasic.Right(FileTitle, Len(FileTitle) - n)
-                If InStr(FtpDataFile, TempString2) = 0 Then
+                If FtpDataEntryPos(TempString2) = 0 Then
                     ' Keeps one entry per line whether or not the data text already ends with a
                     ' line break.
                     ' A new file is listed for upload (S), as the upload manager lists it.
@@ -75,8 +75,8 @@ Partial Public Class Frm_WebFilesExplorer
 
                     FileTitle = FiTemp.Name 'Used as a marker from the ftp file
                     ' Each entry in FtpDataFile is one flag letter followed by the file name, so
-                    ' the flag is the character just before the first match of the name.
-                    n = InStr(FtpDataFile, FileTitle)
+                    ' the flag is the character just before the name in its own entry.
+                    n = FtpDataEntryPos(FileTitle)
                     FileTitle = Mid(FtpDataFile, n - 1, 1)
 
                     Select Case n
@@ -226,7 +226,7 @@ Partial Public Class Frm_WebFilesExplorer
         Avoid = True
         For j = 0 To Lstv_LocalFiles.Items.Count - 1
             FileTitle = Lstv_LocalFiles.Items.Item(j).Text
-            n = InStr(FtpDataFile, FileTitle)
+            n = FtpDataEntryPos(FileTitle)
             If n > 0 Then
                 TempString1 = Mid(FtpDataFile, n - 1, 1)
                 Select Case TempString1
@@ -463,7 +463,7 @@ Partial Public Class Frm_WebFilesExplorer
         ' Temporarily marks selected rows "S" and all others "N", so the upload sends exactly the
         ' selection.
         For j = 0 To Lstv_LocalFiles.Items.Count - 1
-            m = InStr(FtpDataFile, Lstv_LocalFiles.Items.Item(j).Text)
+            m = FtpDataEntryPos(Lstv_LocalFiles.Items.Item(j).Text)
             If m > 0 Then
                 Select Case Lstv_LocalFiles.Items.Item(j).Selected
                     Case TempUpload : Mid(FtpDataFile, m - 1, 1) = "S"
@@ -566,7 +566,7 @@ Partial Public Class Frm_WebFilesExplorer
             FtpDataFile = FTPdataFileCopy
             'If the file is selected in the list then 'N' in the ftpdataXXXX.txt file
             For j = 0 To Lstv_LocalFiles.Items.Count - 1
-                m = InStr(FtpDataFile, Lstv_LocalFiles.Items.Item(j).Text)
+                m = FtpDataEntryPos(Lstv_LocalFiles.Items.Item(j).Text)
                 Select Case Lstv_LocalFiles.Items.Item(j).Selected
                     Case TempUpload : Mid(FtpDataFile, m - 1, 1) = "N"
                 End Select
@@ -588,7 +588,7 @@ Partial Public Class Frm_WebFilesExplorer
         'For any unticked listview items, mark them as 'no'
 
         For j = 0 To Lstv_LocalFiles.Items.Count - 1
-            m = InStr(FtpDataFile, Lstv_LocalFiles.Items.Item(j).Text)
+            m = FtpDataEntryPos(Lstv_LocalFiles.Items.Item(j).Text)
             If m > 0 Then
                 Select Case Lstv_LocalFiles.Items.Item(j).ForeColor
                     ' Flags follow the row colour: Navy becomes "S", and DarkRed or any other

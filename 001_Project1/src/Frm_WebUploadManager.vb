@@ -215,7 +215,7 @@ Public Class Frm_WebUploadManager
                         Myftp1.Upload(filenm, FtpStatus(1, FpntrA))
                         Thread1Total += 1
 
-                        MdataPos = InStr(FtpDataFile, filenm)
+                        MdataPos = FtpDataEntryPos(filenm)
                         ' Overwrites the status letter just before the file name in the data file
                         ' with N, and flags the file for saving.
                         Mid(FtpDataFile, MdataPos - 1, 1) = "N" : IsUpdated = True
@@ -285,7 +285,7 @@ Public Class Frm_WebUploadManager
                         Myftp2.Upload(filenm, FtpStatus(1, FpntrA))
                         Thread2Total += 1
 
-                        MdataPos = InStr(FtpDataFile, filenm)
+                        MdataPos = FtpDataEntryPos(filenm)
                         Mid(FtpDataFile, MdataPos - 1, 1) = "N" : IsUpdated = True
 
                         FIL = My.Computer.FileSystem.GetFileInfo(FtpStatus(1, FpntrA))
@@ -542,7 +542,7 @@ Public Class Frm_WebUploadManager
             ChunkSize = LastSlash(FtpStatus(1, n))
             tempString = Microsoft.VisualBasic.Right(FtpStatus(1, n), Len(FtpStatus(1, n)) - ChunkSize)
 
-            ocp = InStr(FtpDataFile, tempString)   'Locate file in files sent database (ocp is character position, 0 if new)
+            ocp = FtpDataEntryPos(tempString)   'Locate file in files sent database (ocp is character position, 0 if new)
             Select Case ocp
                 Case Is > 0
                     ' In the ftp data file, the status letter sits in the character just before

@@ -612,6 +612,18 @@ Module Module_ftp
         Return 0
 
     End Function
+    Function FtpDataEntryPos(FileName As String) As Integer
+
+        ' Where FileName starts in its own upload entry of FtpDataFile (a line of the flag letter
+        ' and the name), or 0. A name found only inside a longer entry's name does not count.
+
+        Dim n As Integer = 0
+        Do
+            n = InStr(n + 1, FtpDataFile & vbCrLf, FileName & vbCr)
+        Loop Until n < 3 OrElse Mid(FtpDataFile, n - 2, 1) = vbLf
+        Return n
+
+    End Function
 
     Public Function EnCrypt(PlainText As String) As String
 

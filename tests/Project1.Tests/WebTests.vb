@@ -336,6 +336,30 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub Explorer_NewFileWhoseNameEndsAnotherEntry_IsListedAndUploaded_AndThatEntryStaysWhole()
+        Dim x As Frm_WebFilesExplorer
+        Using f As New Ftp : f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(Folder) : If f.FileExists("page.htm") Then f.DeleteFile("page.htm")
+        End Using
+        Using TestEnv.Answer(DialogResult.OK)
+            Dim Web = OpenExample()
+            SetServer()
+            File.WriteAllText(Web & "/old_page.htm", "old") : File.WriteAllText(Web & "/page.htm", "new")
+            GetFTPdataFile() : FtpDataFile &= "Nold_page.htm" & vbCrLf : StoreFTPdataFile()   ' sent before
+            x = Project1.My.MyProject.Forms.Frm_WebFilesExplorer
+            x.Show()
+            FtpTests.WaitFor(Function() Not x.Timer_ftp.Enabled, 30)
+        End Using
+        Assert.True(x.Lstv_LocalFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "page.htm").Checked)
+        x.Rad_NewFiles.Checked = True : x.Btn_Go.PerformClick()                     ' the upload closes itself when done
+        FtpTests.WaitFor(Function() Not x.Timer_ftp.Enabled, 30)
+        Assert.Contains("page.htm", ServerFiles())
+        GetFTPdataFile()
+        Assert.Contains(vbLf & "Nold_page.htm" & vbCr, FtpDataFile)
+        Assert.Contains(vbLf & "Npage.htm", FtpDataFile)
+        x.Close()
+    End Sub
+
+    <Fact>
     Public Sub ServerSetups_RoundTripTestsPassOnTheLocalServer()
         Using TestEnv.Answer(DialogResult.OK)
             OpenExample()
