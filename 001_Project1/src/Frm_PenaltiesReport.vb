@@ -1969,6 +1969,7 @@ PrintFooter:                                ' Add the calculations text and the 
         ReviewReportTitle(PenTitle)                                     ' allow edit of the Report's title text
         SetOutputTitleText(Menu_TitleEdit)              ' Ensures the changes are written to the CTX file.
         If OK = False Then Exit Sub                                        ' Drop out if the user elects not to print REPORT after review
+        NoCanDo = False
         Textstring = ""
         MakePenaltiesTable()
         If OK = False Then Exit Sub
@@ -2086,6 +2087,7 @@ Find_Zeros:
     ' and add it to the text for the file.
         If Mid(Flags, 37, 1) = "3" Then Textstring &= vbCrLf
         MakeZeroArray()
+        If OK = False Then Exit Sub                     ' No pilots, an illegal PZ or an aborted calculation: no file
         Textstring &= vbCrLf
 
         Textstring &= RepNameUsr & vbCrLf
@@ -2093,6 +2095,7 @@ Find_Zeros:
         Textstring &= "Contest date:" & NameDateRange & vbCrLf
         Textstring &= "Chief Judge: " & NameCJ & vbCrLf
 
+        If NoCanDo Then GoTo WriteCombinedLines         ' No zeros were found: no zero rows
         Zrow = 1                                        ' ZeroTab array row pointer 
         LastSeq = ""
         Do

@@ -699,4 +699,33 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Exports the zeros of sequence 1 (raw), where judge 3 gives both pilots Mark in every figure, to a
+    ''' file: its text, or Nothing when no file is written.
+    ''' </summary>
+    Private Function ZerosFile(Mark As String) As String
+        Dim Csv = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        Using AnswerFiles(Csv)
+            OpenExample()
+            EnterMarks("3", {"75", "80", Mark}, {"70", "70", Mark})
+            Dim p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
+            p.Show()
+            p.Rad_ZerosOnly.PerformClick()
+            p.Lstv_Seq.Items(0).Checked = True
+            p.Menu_CSV.PerformClick()
+            p.Close()
+        End Using
+        Return If(File.Exists(Csv), File.ReadAllText(Csv), Nothing)
+    End Function
+
+    ' No zero found: the file has the title and no empty rows; a PZ in a raw sequence stops the report
+    ' with its message: no file
+    <Fact>
+    Public Sub TheZerosFileHasNoEmptyRowsWhenNoZeroIsFound_AndNoneIsWrittenForAnIllegalPZ()
+        Dim Txt = ZerosFile("80")
+        Assert.Contains("Report of Hard Zeros awarded", Txt)
+        Assert.DoesNotContain(vbCrLf & TAB & TAB & vbCrLf, Txt)
+        Assert.Null(ZerosFile("PZ"))
+    End Sub
+
 End Class
