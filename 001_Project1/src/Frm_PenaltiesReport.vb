@@ -1545,6 +1545,7 @@ PrintCHZs_Pens:
                 ' For Flags values other than "2", the zeros section starts on a new page.
                 RestartHere = 4
                 PageCount += 1
+                If Not Ptf Then GoTo PrintAgn                       ' Pages outside the print range
                 e.HasMorePages = True                               ' Open a new page for the Zeros
                 Exit Sub
 
@@ -1553,17 +1554,16 @@ PrintCHZs:
         ' NoCanDo is set by MakeZeroTab when no zero was found.
         If NoCanDo Then e.HasMorePages = False : Exit Sub               ' Chickens out
 
-        If Ptf Then                                         ' Print the titles only if Printing is taking place
             If PenHdrPrtd = False Then
-                e.Graphics.DrawString(RepNameUsr, FntArial_14B, Brushes.Black, PmrgL, PmrgT)
+                If Ptf Then e.Graphics.DrawString(RepNameUsr, FntArial_14B, Brushes.Black, PmrgL, PmrgT)
                 Yadd += 24
-                e.Graphics.DrawString(NameEvent & ", " & NameAirfield, FntArial_12R, Brushes.Black, PmrgL, PmrgT + Yadd)
+                If Ptf Then e.Graphics.DrawString(NameEvent & ", " & NameAirfield, FntArial_12R, Brushes.Black, PmrgL, PmrgT + Yadd)
                 Yadd += 25
-                e.Graphics.DrawString("Contest date:", FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
-                e.Graphics.DrawString(NameDateRange, FntArial_08R, Brushes.Black, PmrgL + 80, PmrgT + Yadd)
+                If Ptf Then e.Graphics.DrawString("Contest date:", FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
+                If Ptf Then e.Graphics.DrawString(NameDateRange, FntArial_08R, Brushes.Black, PmrgL + 80, PmrgT + Yadd)
                 Yadd += 14
-                e.Graphics.DrawString("Chief Judge:", FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
-                e.Graphics.DrawString(NameCJ, FntArial_08R, Brushes.Black, PmrgL + 80, PmrgT + Yadd)
+                If Ptf Then e.Graphics.DrawString("Chief Judge:", FntArial_08R, Brushes.Black, PmrgL, PmrgT + Yadd)
+                If Ptf Then e.Graphics.DrawString(NameCJ, FntArial_08R, Brushes.Black, PmrgL + 80, PmrgT + Yadd)
                 PenHdrPrtd = True                          ' Prevent this title from printing twice.
             End If
 
@@ -1637,7 +1637,7 @@ PrintCHZs:
                 End If
                 Yadd += 15
                 PrintBGthisline = True                                         ' Start the background shading
-                BackgroundStrips(e, PmrgL, PmrgT + Yadd - 1, 200 + (colCountmax * 65), 16)
+                If Ptf Then BackgroundStrips(e, PmrgL, PmrgT + Yadd - 1, 200 + (colCountmax * 65), 16)
 
                 text = ZeroTab(3, Zrow)
                 If Ptf Then e.Graphics.DrawString(text, FntArial_07I, Brushes.Black, PmrgL + 165, PmrgT + Yadd + 18)
@@ -1662,7 +1662,7 @@ PrintCHZs:
                             If IsNumeric(Line) Then
                                 If CDbl(Line) = 0 Then Line = "0" & Dc & "0"
                             End If
-                            e.Graphics.DrawString(Line, FntArial_09R, Brushes.DarkBlue, PmrgL + 230 + ((activeC - 1) * 65), PmrgT + Yadd + 17)
+                            If Ptf Then e.Graphics.DrawString(Line, FntArial_09R, Brushes.DarkBlue, PmrgL + 230 + ((activeC - 1) * 65), PmrgT + Yadd + 17)
                         End If
                     Next
 
@@ -1708,10 +1708,12 @@ PrintCHZs:
                         e.HasMorePages = False
                         Exit Sub
                     End If
+                ElseIf Yadd > 600 Then                              ' Pages outside the print range
+                    PageCount += 1
+                    GoTo PrintAgn
                 End If
 
             Loop Until Zrow > UBound(ZeroTab, 2)
-        End If
 
 PrintFooter:                                ' Add the calculations text and the footer and exit
         FooterType = 1                          ' Set a Footer type

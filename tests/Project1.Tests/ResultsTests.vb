@@ -728,4 +728,30 @@ Public Class ResultsTests
         Assert.Null(ZerosFile("PZ"))
     End Sub
 
+    ' Penalties on page 1, then 13 zeros to a page: printed from page 3, the job gives page 3 alone, the
+    ' last figures of pilot 2
+    <Fact>
+    Public Sub TheZerosPrintedFromPage3AreThoseOfPage3Alone()
+        Dim Word = "Zulu" & New Random().Next(10000000, 99999999).ToString(), Since = Now.AddSeconds(-2)   ' digits: the PDF sets an "ff" as one ligature
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("3", {"75", "80", "HZ"}, {"70", "70", "HZ"})
+            PutX("pilot002_name2", Word) : SaveCtxFile()
+            Dim p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
+            p.Show()
+            p.Lstv_Seq.Items(0).Checked = True
+            p.Menu_Preview.Enabled = True
+            p.Menu_Preview.PerformClick()
+            p.PrintDocument1.PrinterSettings.PrinterName = "PDF"
+            p.PrintDocument1.PrintController = PagePrintController()
+            SkipDialog = True : PrintFirstPage = 3 : PrintLastPage = 999 : PrintCopy = 1 : PrintCopies = 1
+            p.PrintDocument1.Print()
+            p.Close()
+        End Using
+        Dim Pdf = PrintedPdfText(Word, Since)
+        Assert.Single(Pdf.Split(Chr(12)).Skip(1))                               ' one page
+        Assert.Contains("Fig: 10", Pdf)
+        Assert.DoesNotContain("Smith", Pdf)
+    End Sub
+
 End Class
