@@ -2112,7 +2112,7 @@ Find_Zeros:
             Textstring &= ZeroTab(1, Zrow + 1) & TAB & TAB                          ' Sequence title row
             For y As Integer = 4 To 17
                 If Not ZeroTab(y, Zrow) = "" Then
-                    Textstring &= "J" & CStr(y) & TAB
+                    Textstring &= "J" & CStr(y - 3) & TAB
                 End If
             Next
 

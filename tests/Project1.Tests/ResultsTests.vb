@@ -754,4 +754,10 @@ Public Class ResultsTests
         Assert.DoesNotContain("Smith", Pdf)
     End Sub
 
+    ' The zeros file heads the marks of judges 1 to 3 of the panel J1 to J3, as the printout does
+    <Fact>
+    Public Sub TheZerosFileHeadsEachJudgesMarksWithThePanelPlace()
+        Assert.Contains("Sports Known" & TAB & TAB & "J1" & TAB & "J2" & TAB & "J3" & TAB & vbCrLf, ZerosFile("HZ"))
+    End Sub
+
 End Class
