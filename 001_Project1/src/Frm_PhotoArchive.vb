@@ -933,6 +933,8 @@ Public Class Frm_PhotoArchive
         End Try
 
         MyftpClose(Myftp)
+        ' An FTP failure, or a full photo no longer on the server, leaves no name to fetch.
+        If ListPhotoName = "" Then Exit Sub
 
         ' The 3 characters just before "b.jpg" are the archive photo's team, e.g. "...GBRb.jpg"
         ' gives "GBR".

@@ -256,6 +256,38 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub PhotoArchive_ImportingAPhotoGoneFromTheServerKeepsThePersonsPhoto()
+        CloseAll()
+        NewWorkDir()
+        Dim jpg As New MemoryStream
+        Using b As New Bitmap(71, 101) : b.Save(jpg, Imaging.ImageFormat.Jpeg) : End Using
+        Dim baseName As String = NameToHex("gone photo") & "GBR"
+        PutOnServer("draratia-online/photo_archive", baseName & "s.jpg", jpg.ToArray())
+        PutOnServer("draratia-online/photo_archive", baseName & "b.jpg", jpg.ToArray())
+        Try
+            Using Answer(DialogResult.Yes)
+                Dim main = Project1.My.MyProject.Forms.Frm_MainForm
+                main.Show()
+                main.menu_file.DropDownItems("menu_file_examplecontest").PerformClick()
+                File.WriteAllBytes(DirPhot & "/John Smith.jpg", jpg.ToArray())
+                Dim f As New Frm_PhotoArchive With {.ImpExp_Show = 0}
+                f.Show()
+                Dim chk = Function() f.Flp_Import.Controls.Find("Chk_gone photo", True).FirstOrDefault()
+                WaitFor(Function() chk() IsNot Nothing, 30)
+                OnServer("draratia-online/photo_archive", Sub(c) c.DeleteFile(baseName & "b.jpg"))   ' another user deletes it
+                f.LstV_ArchNames.Items.Cast(Of ListViewItem).First(Function(i) i.Text.EndsWith("John Smith")).Selected = True
+                Click(f.LstV_ArchNames)
+                Click(chk())
+                f.Btn_GetNewPhoto.PerformClick()
+                f.Close()
+            End Using
+        Finally
+            OnServer("draratia-online/photo_archive", Sub(c) c.DeleteFile(baseName & "s.jpg"))
+        End Try
+        Assert.Equal(jpg.ToArray(), File.ReadAllBytes(DirPhot & "/John Smith.jpg"))
+    End Sub
+
+    <Fact>
     Public Sub PhotoArchive_UploadsAStoredPhoto()
         CloseAll()
         NewWorkDir()
