@@ -1337,7 +1337,7 @@ Public Class Frm_PhotoArchive
             For i As Integer = 1 To MyList.Count / 2 - 1
                 Do
                     FetchFile += 1
-                    If FetchFile > MyList.Count Then
+                    If FetchFile >= MyList.Count Then
                         RefreshMsg = "Lts3"
                         FtpWkg = False
                         MyftpClose(Myftp)

@@ -256,6 +256,30 @@ Public Class FtpTests
     End Sub
 
     <Fact>
+    Public Sub PhotoArchive_ShowsItsPhotosWhenSomeFullPhotosHaveNoThumbnail()
+        NewFolders()
+        Dim jpg As New MemoryStream
+        Using b As New Bitmap(71, 101) : b.Save(jpg, Imaging.ImageFormat.Jpeg) : End Using
+        Dim files = {"has thumbnail", "no thumbnail", "no thumbnail two"}.Select(Function(n) NameToHex(n) & "GBRb.jpg").ToList()
+        files.Add(NameToHex("has thumbnail") & "GBRs.jpg")
+        For Each n In files : PutOnServer("draratia-online/photo_archive", n, jpg.ToArray()) : Next
+        Module_Startup.MakeFlagLists()
+        Dim shown As Boolean
+        Try
+            Using Answer(DialogResult.OK)
+                Dim f As New Frm_PhotoArchive With {.ImpExp_Show = 0}
+                f.Show()
+                WaitFor(Function() f.Flp_Import.Controls.Find("Chk_has thumbnail", True).Any(), 20)
+                shown = f.Flp_Import.Controls.Find("Chk_has thumbnail", True).Any()
+                f.Close()
+            End Using
+        Finally
+            OnServer("draratia-online/photo_archive", Sub(c) files.ForEach(Sub(n) c.DeleteFile(n)))
+        End Try
+        Assert.True(shown)
+    End Sub
+
+    <Fact>
     Public Sub PhotoArchive_ImportingAPhotoGoneFromTheServerKeepsThePersonsPhoto()
         CloseAll()
         NewWorkDir()
