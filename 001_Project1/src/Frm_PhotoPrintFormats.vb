@@ -580,9 +580,12 @@ brk:
             'Set up the space required for the photo detail and box
             Dim Space As Int32 = 150
 
-            ' On the final row LastItem is set, so the copy logic below runs after this page's
-            ' footer.
-            If PrintItem >= UBound(TxStore3, 2) Then LastItem = True
+            ' On the final row with a photo LastItem is set, so the copy logic below runs after this
+            ' page's footer.
+            LastItem = True
+            For i As Int32 = PrintItem + 1 To UBound(TxStore3, 2)
+                If Not TxStore3(1, i).StartsWith("□") Then LastItem = False
+            Next
             Yadd += 100
             PsAdd = 0
 

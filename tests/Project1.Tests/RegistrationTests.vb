@@ -325,6 +325,23 @@ Public Class RegistrationTests
         End Using
     End Sub
 
+    ' One to a page, everyone selected and only John Smith with a photo: one page, his
+    <Fact>
+    Public Sub OneToAPageEndsWithTheLastSelectedPersonWithAPhoto()
+        Using TestEnv.Answer(DialogResult.Yes)
+            OpenExample()
+            Using b As New Bitmap(30, 40) : b.Save(DirPhot & "/John Smith.jpg", Imaging.ImageFormat.Jpeg) : End Using
+            Dim p = Frms.Frm_PhotoPrintFormats
+            p.Show()
+            p.Rad_1pp.Checked = True
+            p.Menu_TitleEdit.PerformClick()
+            p.Btn_SelectAll.PerformClick()
+            p.Menu_Preview.PerformClick()
+            p.PrintItem = 0 : PrintFirstPage = 1 : PrintLastPage = 999 : PrintCopy = 1 : PrintCopies = 1
+            Assert.Equal(1, PagesOf(p.PrintDocument1))
+        End Using
+    End Sub
+
     ' Twenty to a page, printed from page 2: the printout holds the people of pages 2 and 3 of the
     ' whole set; printed to page 1 alone, it is one page
     <Fact>
