@@ -116,8 +116,8 @@ Partial Friend Class Frm_JudgeAnalysisOverall
 
     ''' <summary>
     ''' Turns the cumulated JdgDat1 into the printed JdgDat2: team rows get their pilot counts and
-    ''' each judge's mean difference ("value Lo" when below the panel), SortList the used judge
-    ''' columns in print order, and the PZ and pilot counts are copied over.
+    ''' each judge's mean difference ("1.25Hi", or "0.50Lo" when below the panel), SortList the
+    ''' used judge columns in print order, and the PZ and pilot counts are copied over.
     ''' </summary>
     Private Sub Cumulations(ByRef JdgDat1(,) As String, ByRef JdgDat2(,) As String, ByRef SortList(,) As String, ByRef JdgPZ0(,) As String, ByRef JdgPZ1(,) As String, ByRef PilotsPerJudge0() As Integer, ByRef PilotsPerJudge1() As Integer, ByRef TotalMarks As Integer, FP As Integer, ByRef NumJdgs As Integer)
         Dim i, j, n As Integer
@@ -132,7 +132,7 @@ Partial Friend Class Frm_JudgeAnalysisOverall
                 If JdgDat2(0, j) = "###" Then Continue For
                 If n = 0 Then JdgDat2(i, j) = "-" : Continue For
                 d = TeamSums(i - 19, j) / n
-                JdgDat2(i, j) = Format(Math.Abs(d), Df2) & If(d < 0, " Lo", " Hi")
+                JdgDat2(i, j) = Format(Math.Abs(d), Df2) & If(d < 0, "Lo", "Hi")
             Next
         Next
         NumJdgs = 0
@@ -141,7 +141,8 @@ Partial Friend Class Frm_JudgeAnalysisOverall
             If JdgDat2(0, j) <> "###" Then
                 NumJdgs += 1
                 SortList(0, NumJdgs) = CStr(j) : SortList(1, NumJdgs) = JdgDat2(1, j)
-                JdgDat2(59, j) = Format(TeamSums(40, j) / Math.Max(1, Val(JdgDat2(15, j))), Df2)
+                d = TeamSums(40, j) / Math.Max(1, Val(JdgDat2(15, j)))
+                JdgDat2(59, j) = Format(Math.Abs(d), Df2) & If(d < 0, "Lo", "Hi")
             End If
         Next
         ReDim Preserve SortList(1, Math.Max(NumJdgs, 1))

@@ -520,6 +520,27 @@ Public Class ResultsTests
         End Using
     End Sub
 
+    ' The overall analysis's Excel file: each team cell whole, a Hi value in the second field, bracketed
+    ' for the judge's own team; the judges differ only in offset and spread, so 0.00 from the panel
+    <Fact>
+    Public Sub TheOverallAnalysisFileWritesEachTeamValueWhole()
+        Dim Csv = Path.Combine(Environment.CurrentDirectory, "overall.csv")
+        File.Delete(Csv)
+        Using AnswerFiles(Csv)
+            OpenExample()
+            EnterMarks("1", {"80", "90", "85"}, {"70", "80", "75"}, {"90", "Tn", "95"})
+            PutX("fps2_on", "N") : PutX("pilot003_active", "A") : PutX("seq01_flyorder", "001002003") : PutX("seq01_lock", "Y") : SaveCtxFile()
+            Dim o = Project1.My.MyProject.Forms.Frm_JudgeAnalysisOverall
+            o.Show()
+            o.Lstv_Seq.Items(0).Checked = True
+            o.Menu_CSV.Enabled = True                                           ' as clicking the sequence's row does
+            o.Menu_CSV.PerformClick()
+            Assert.Contains("GBR - GBR    2" & TAB & TAB & TAB & TAB & "[0.00 Hi]" & TAB & TAB & "0.00 Hi" & TAB, File.ReadAllText(Csv))
+            Assert.Equal("0.00Hi", o.JdgDat2(59, 3))                            ' the all-pilots line, as the print reads it
+            o.Close()
+        End Using
+    End Sub
+
     ' Sequence 2 alone is FairPlay, so it is the first row: locking that row locks sequence 2
     <Fact>
     Public Sub TheOverallAnalysisLocksTheSequenceOfTheRowChecked()
