@@ -787,6 +787,7 @@ Public Class Frm_PenaltiesReport
                     WebSheets = False
                     JdgAnalysis = False
                     RepeatCalc = False
+                    Calc_FpKer = False                                      ' Else an earlier criteria abort skips the calculation unasked
                     CJAseq = 0
                     ReportType = "Print"
                     SleepTime = 0
@@ -1815,7 +1816,7 @@ PrintFooter:                                ' Add the calculations text and the 
         ' ReviewReportTitle can clear OK when the user declines to go on.
         If OK = False Then Exit Sub                 ' Drop out if the user elects not to print REPORT after review
 
-        NoCanDo = False
+        NoCanDo = False : Calc_Abort = False    ' An abort left by an earlier calculation is not this preview's
         GetxFlags()                             ' Determine which Print job is required
         Select Case Mid(Flags, 37, 1)
             Case "2"                          '    Only collect the Penalties data

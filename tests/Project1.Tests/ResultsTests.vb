@@ -781,4 +781,35 @@ Public Class ResultsTests
         Assert.Contains("Sports Known" & TAB & TAB & "J1" & TAB & "J2" & TAB & "J3" & TAB & vbCrLf, ZerosFile("HZ"))
     End Sub
 
+    ' Calculations aborted at the FairPlay criteria message: the penalties still preview, and the next
+    ' zeros file asks again and, carried on, is written
+    <Fact>
+    Public Sub AfterAnAbortedCalculationThePenaltiesPreviewAndTheZerosFileIsWritten()
+        Dim Csv = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        Dim p As Frm_PenaltiesReport
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("1", {"80", "80", "HZ"}, {"70", "70", "HZ"})
+            PutX("fps2_on", "N") : PutX("fps1_knownpc", "65")
+            GetxFlags() : Mid(Flags, 38, 1) = "N" : PutxFlags() : SaveCtxFile()     ' no title to approve
+            p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
+            p.Show()
+            p.Rad_ZerosOnly.PerformClick()
+            p.Lstv_Seq.Items(0).Checked = True
+        End Using
+        Using TestEnv.Answer(DialogResult.No)                                   ' Abort calculations
+            p.Menu_CSV.PerformClick()
+        End Using
+        Using AnswerFiles(Csv)                                                  ' Carry on anyway
+            p.Rad_PensOnly.PerformClick()
+            p.Menu_Preview.Enabled = True                                       ' as checking a sequence does
+            p.Menu_Preview.PerformClick()
+            p.Rad_ZerosOnly.PerformClick()
+            p.Menu_CSV.PerformClick()
+        End Using
+        p.Close()
+        Assert.Same(p.PrintDocument1, Project1.My.MyProject.Forms.Frm_PreviewSheet.PrintPrevCtrl.Document)
+        Assert.True(File.Exists(Csv))
+    End Sub
+
 End Class
