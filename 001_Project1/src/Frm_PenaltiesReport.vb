@@ -1547,7 +1547,8 @@ PrintCHZs_Pens:
                 RestartHere = 4
                 PageCount += 1
                 If Not Ptf Then GoTo PrintAgn                       ' Pages outside the print range
-                e.HasMorePages = True                               ' Open a new page for the Zeros
+                If PageCount > PrintLastPage And PrintCopy < PrintCopies Then PrintCopy += 1 : PageCount = 1 : RestartHere = 0 ' Range printed: the next copy
+                e.HasMorePages = PageCount <= PrintLastPage         ' Open a new page for the Zeros, or none past the range
                 Exit Sub
 
         End Select

@@ -812,4 +812,21 @@ Public Class ResultsTests
         Assert.True(File.Exists(Csv))
     End Sub
 
+    ' Penalties on page 1, zeros on pages 2 and 3: printed to page 1, the job gives page 1 alone
+    <Fact>
+    Public Sub APrintRangeEndingOnThePenaltiesLeavesOutTheZerosPages()
+        Using AnswerFiles("")
+            OpenExample()
+            EnterMarks("3", {"75", "80", "HZ"}, {"70", "70", "HZ"})
+            Dim p = Project1.My.MyProject.Forms.Frm_PenaltiesReport
+            p.Show()
+            p.Lstv_Seq.Items(0).Checked = True
+            p.Menu_Preview.Enabled = True
+            p.Menu_Preview.PerformClick()
+            PrintFirstPage = 1 : PrintLastPage = 1 : PrintCopy = 1 : PrintCopies = 1
+            Assert.Equal(1, PagesOf(p.PrintDocument1))
+            p.Close()
+        End Using
+    End Sub
+
 End Class
