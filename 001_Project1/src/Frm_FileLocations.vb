@@ -205,9 +205,7 @@ Public Class Frm_FileLocations
                             Case Else
                                 ' Abort stops the process as a failure below does: files moved so
                                 ' far are moved back, and the setting is not changed.
-                                For Each Moved As String In MoveFiles
-                                    If Not My.Computer.FileSystem.FileExists(Moved) Then My.Computer.FileSystem.MoveFile(NewFolderPath & "/" & Mid(Moved, LastSlash(Moved) + 1), Moved)
-                                Next
+                                MoveBack(MoveFiles)
                                 Exit Sub
                         End Select
                     Else
@@ -234,9 +232,7 @@ Public Class Frm_FileLocations
                 Msg_Type = "I"
                 Dim E2 = ShowMessage(Me)
                 ' Files moved before the failure are moved back, and the setting is not changed.
-                For Each Moved As String In MoveFiles
-                    If Not My.Computer.FileSystem.FileExists(Moved) Then My.Computer.FileSystem.MoveFile(NewFolderPath & "/" & Mid(Moved, LastSlash(Moved) + 1), Moved)
-                Next
+                MoveBack(MoveFiles)
                 Exit Sub
 
             End Try
@@ -261,6 +257,16 @@ Public Class Frm_FileLocations
 
         Exit Sub
 
+    End Sub
+
+    ''' <summary>
+    ''' Moves the files of MoveFiles that are no longer in the old folder back from NewFolderPath,
+    ''' when a move is aborted or fails partway.
+    ''' </summary>
+    Private Sub MoveBack(MoveFiles As IEnumerable(Of String))
+        For Each Moved As String In MoveFiles
+            If Not My.Computer.FileSystem.FileExists(Moved) Then My.Computer.FileSystem.MoveFile(NewFolderPath & "/" & Mid(Moved, LastSlash(Moved) + 1), Moved)
+        Next
     End Sub
 
     Sub ResetFileLocations(ByVal NewDirPath As String)
