@@ -392,6 +392,16 @@ Public Class FileHelpTests
         Assert.Equal(OldBack, DirBack)
     End Sub
 
+    ''' <summary>File locations, its kind left at the backups: NewFolder as Browse sets it, and Make the change.</summary>
+    Private Shared Sub MakeTheChange(NewFolder As String)
+        Dim l = Frms.Frm_FileLocations
+        l.Show()
+        l.NewFolderPath = NewFolder : l.Txt_NewFolder.Text = NewFolder
+        l.Btn_MakeChanges.Enabled = True
+        l.Btn_MakeChanges.PerformClick()
+        l.Close()
+    End Sub
+
     <Fact>
     Public Sub FileLocationsAbortAtAnOverwriteKeepsTheOldFolder()
         Dim f = Example()
@@ -400,12 +410,7 @@ Public Class FileHelpTests
         Dim NewBack = Directory.CreateDirectory("bak2").FullName.Replace("\", "/")
         File.WriteAllText(NewBack & "/Backup1.ctx", "two")
         Using TestEnv.Answer(DialogResult.Abort)            ' Abort at "Overwrite existing file?"
-            Dim l = Frms.Frm_FileLocations
-            l.Show()
-            l.NewFolderPath = NewBack : l.Txt_NewFolder.Text = NewBack
-            l.Btn_MakeChanges.Enabled = True
-            l.Btn_MakeChanges.PerformClick()
-            l.Close()
+            MakeTheChange(NewBack)
         End Using
         Assert.Equal(OldBack, DirBack)
         Assert.Contains("<backups>" & OldBack & vbCrLf, File.ReadAllText("c:/aerobatics/filelocs5.ctx"))
@@ -421,12 +426,7 @@ Public Class FileHelpTests
         Dim InTheWay = NewBack & "/" & Path.GetFileName(Directory.GetFiles(DirBack).Last())
         If Abort Then File.WriteAllText(InTheWay, "kept") Else Directory.CreateDirectory(InTheWay)
         Using TestEnv.Answer(If(Abort, DialogResult.Abort, DialogResult.OK))
-            Dim l = Frms.Frm_FileLocations
-            l.Show()
-            l.NewFolderPath = NewBack : l.Txt_NewFolder.Text = NewBack
-            l.Btn_MakeChanges.Enabled = True
-            l.Btn_MakeChanges.PerformClick()
-            l.Close()
+            MakeTheChange(NewBack)
         End Using
         Assert.True(File.Exists(DirBack & "/Backup1.ctx") And File.Exists(DirBack & "/Backup2.ctx"))
     End Sub

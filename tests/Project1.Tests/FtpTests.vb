@@ -26,6 +26,12 @@ Public Class FtpTests
         OnServer(folder, Sub(f) f.Upload(name, local))
     End Sub
 
+    ''' <summary>A 71 x 101 JPEG, the photo the archive tests put on the server.</summary>
+    Private Shared Function SmallJpg() As MemoryStream
+        SmallJpg = New MemoryStream
+        Using b As New Bitmap(71, 101) : b.Save(SmallJpg, Imaging.ImageFormat.Jpeg) : End Using
+    End Function
+
     Private Shared Sub NewFolders()
         NewWorkDir()
         DirTemp = "c:/aerobatics/temp" : DirConx = "c:/aerobatics/datax" : DirCont = "c:/aerobatics/data"
@@ -200,22 +206,13 @@ Public Class FtpTests
         NewFolders()
         PutOnServer("draratia-online/draratia-v5", "webchampdata.txt", System.Text.Encoding.ASCII.GetBytes("CIVA " & Today.Year))
         ' On a thread of its own, so that a read that never ends fails the test.
-        Dim T As New Threading.Thread(Sub()
-                                          Using Answer(DialogResult.OK)
-                                              Module_ftp.GetWebChampData()
-                                          End Using
-                                      End Sub) With {.IsBackground = True}
-        T.Start()
-        Dim Ended As Boolean = T.Join(20000)
-        If Not Ended Then T.Abort()
-        Assert.True(Ended)
+        Assert.True(EndsInTime(Sub() Module_ftp.GetWebChampData()))
     End Sub
 
     <Fact>
     Public Sub PhotoArchive_FetchesTheArchiveThumbnails()
         NewFolders()
-        Dim jpg As New MemoryStream
-        Using b As New Bitmap(71, 101) : b.Save(jpg, Imaging.ImageFormat.Jpeg) : End Using
+        Dim jpg = SmallJpg()
         Dim baseName As String = NameToHex("jane doe") & "GBR"
         PutOnServer("draratia-online/photo_archive", baseName & "s.jpg", jpg.ToArray())
         PutOnServer("draratia-online/photo_archive", baseName & "b.jpg", jpg.ToArray())
@@ -258,8 +255,7 @@ Public Class FtpTests
     <Fact>
     Public Sub PhotoArchive_ShowsItsPhotosWhenSomeFullPhotosHaveNoThumbnail()
         NewFolders()
-        Dim jpg As New MemoryStream
-        Using b As New Bitmap(71, 101) : b.Save(jpg, Imaging.ImageFormat.Jpeg) : End Using
+        Dim jpg = SmallJpg()
         Dim files = {"has thumbnail", "no thumbnail", "no thumbnail two"}.Select(Function(n) NameToHex(n) & "GBRb.jpg").ToList()
         files.Add(NameToHex("has thumbnail") & "GBRs.jpg")
         For Each n In files : PutOnServer("draratia-online/photo_archive", n, jpg.ToArray()) : Next
@@ -283,8 +279,7 @@ Public Class FtpTests
     Public Sub PhotoArchive_ImportingAPhotoGoneFromTheServerKeepsThePersonsPhoto()
         CloseAll()
         NewWorkDir()
-        Dim jpg As New MemoryStream
-        Using b As New Bitmap(71, 101) : b.Save(jpg, Imaging.ImageFormat.Jpeg) : End Using
+        Dim jpg = SmallJpg()
         Dim baseName As String = NameToHex("gone photo") & "GBR"
         PutOnServer("draratia-online/photo_archive", baseName & "s.jpg", jpg.ToArray())
         PutOnServer("draratia-online/photo_archive", baseName & "b.jpg", jpg.ToArray())

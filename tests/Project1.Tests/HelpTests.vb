@@ -128,15 +128,7 @@ Public Class HelpTests
         Dim Items As String() = Nothing
         ' On a thread of its own, so that a menu build that never ends fails the test (the abort
         ' ends in the start's "Help folder lost" box, which OK closes).
-        Dim T As New Threading.Thread(Sub()
-                                          Using Answer(DialogResult.OK)
-                                              Items = StartHelp("index.htm", Other).HelpMenu.Items.Cast(Of ToolStripMenuItem).Select(Function(i) i.Text & ":" & i.DropDownItems.Count).ToArray()
-                                          End Using
-                                      End Sub) With {.IsBackground = True}
-        T.Start()
-        Dim Ended As Boolean = T.Join(20000)
-        If Not Ended Then T.Abort()
-        Assert.True(Ended)
+        Assert.True(EndsInTime(Sub() Items = StartHelp("index.htm", Other).HelpMenu.Items.Cast(Of ToolStripMenuItem).Select(Function(i) i.Text & ":" & i.DropDownItems.Count).ToArray()))
         Assert.Equal({"Help:1"}, Items)
     End Sub
 

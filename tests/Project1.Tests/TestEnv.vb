@@ -74,6 +74,22 @@ Public Module TestEnv
         Return t
     End Function
 
+    ''' <summary>
+    ''' Runs Work on a thread of its own, answering its dialogs with OK, and tells whether it ended
+    ''' within 20 seconds; one that has not is aborted.
+    ''' </summary>
+    Public Function EndsInTime(Work As Action) As Boolean
+        Dim T As New Threading.Thread(Sub()
+                                          Using Answer(DialogResult.OK)
+                                              Work()
+                                          End Using
+                                      End Sub) With {.IsBackground = True}
+        T.Start()
+        Dim Ended As Boolean = T.Join(20000)
+        If Not Ended Then T.Abort()
+        Return Ended
+    End Function
+
     ''' <summary>The text (pdftotext with Mode: -layout or -bbox) of the PDF printed since Since that holds Word.</summary>
     Public Function PrintedPdfText(Word As String, Since As Date, Optional Mode As String = "-layout") As String
         Dim Dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")

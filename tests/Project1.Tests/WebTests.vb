@@ -338,8 +338,7 @@ Public Class WebTests
     <Fact>
     Public Sub Explorer_NewFileWhoseNameEndsAnotherEntry_IsListedAndUploaded_AndThatEntryStaysWhole()
         Dim x As Frm_WebFilesExplorer
-        Using f As New Ftp : f.Connect("127.0.0.1") : f.Login("aero", "x") : f.ChangeFolder(Folder) : If f.FileExists("page.htm") Then f.DeleteFile("page.htm")
-        End Using
+        FtpTests.OnServer(Folder, Sub(f) If f.FileExists("page.htm") Then f.DeleteFile("page.htm"))
         Using TestEnv.Answer(DialogResult.OK)
             Dim Web = OpenExample()
             SetServer()
